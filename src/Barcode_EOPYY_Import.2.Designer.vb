@@ -1,0 +1,55 @@
+Partial Class Barcode_EOPYY_Import
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RDG_Diathesimothta As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents Repository_EDG_Diathesimothta As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents RDG_Katastash As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents Repository_RDG_Katastash As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents Repository_Combo_Apothikes As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents Repository_Combo_Omades As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents Repository_Combo_Ypoomades As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BTN_Excel_Open As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage_Eisagwgh As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Combo_Fyllo_Excel As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents Repository_Fyllo_Excel As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem5 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RepositoryItemRichTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemRichTextEdit
+    Friend WithEvents Combo_Arxeio_Excel As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents Repository_Arxeio_Excel As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarStaticItem6 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem7 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RDG_Sysxetismos As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemRadioGroup1 As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents BarStaticItem8 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Combo_Sthlh_Barcode As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents Repository_Sthlh_Barcode As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem9 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem10 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem11 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Repository_Sthlh_Excel As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem12 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem13 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents SplitContainerControl2 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents Excel_Control As DevExpress.XtraSpreadsheet.SpreadsheetControl
+    Friend WithEvents Grid_List As DevExpress.XtraGrid.GridControl
+    Friend WithEvents LUE_Sthlh_Database As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents Repository_Sthlh_Database As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents Combo_Sthlh_Excel As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Export_XLSX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Chk_Show_Find As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Find_Type As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemRadioGroup2 As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Chk_Show_Row_Filters As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents BTN_Check_Data As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GV_List As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+End Class

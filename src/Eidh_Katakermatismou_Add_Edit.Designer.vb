@@ -1,0 +1,181 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Eidh_Katakermatismou_Add_Edit
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipItem1 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Eidh_Katakermatismou_Add_Edit))
+        Dim SuperToolTip2 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipItem2 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Me.GroupControl1 = New DevExpress.XtraEditors.GroupControl()
+        Me.CHK_Enabled = New DevExpress.XtraEditors.CheckEdit()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.TXT_Perigrafh = New DevExpress.XtraEditors.TextEdit()
+        Me.TXT_Kwdikos = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.Group_OK_Cancel = New DevExpress.XtraEditors.GroupControl()
+        Me.BTN_Cancel = New DevExpress.XtraEditors.SimpleButton()
+        Me.BTN_OK = New DevExpress.XtraEditors.SimpleButton()
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl1.SuspendLayout()
+        CType(Me.CHK_Enabled.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TXT_Perigrafh.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TXT_Kwdikos.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Group_OK_Cancel, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.Group_OK_Cancel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GroupControl1
+        '
+        Me.GroupControl1.AppearanceCaption.BorderColor = System.Drawing.Color.Lavender
+        Me.GroupControl1.AppearanceCaption.Options.UseBorderColor = True
+        Me.GroupControl1.Controls.Add(Me.CHK_Enabled)
+        Me.GroupControl1.Controls.Add(Me.LabelControl2)
+        Me.GroupControl1.Controls.Add(Me.TXT_Perigrafh)
+        Me.GroupControl1.Controls.Add(Me.TXT_Kwdikos)
+        Me.GroupControl1.Controls.Add(Me.LabelControl1)
+        Me.GroupControl1.Location = New System.Drawing.Point(6, 1)
+        Me.GroupControl1.Name = "GroupControl1"
+        Me.GroupControl1.Size = New System.Drawing.Size(600, 80)
+        Me.GroupControl1.TabIndex = 0
+        Me.GroupControl1.Text = "Στοιχεία Είδους"
+        '
+        'CHK_Enabled
+        '
+        Me.CHK_Enabled.EditValue = True
+        Me.CHK_Enabled.Location = New System.Drawing.Point(141, 52)
+        Me.CHK_Enabled.Name = "CHK_Enabled"
+        Me.CHK_Enabled.Properties.Caption = ""
+        Me.CHK_Enabled.Size = New System.Drawing.Size(16, 20)
+        ToolTipItem1.Text = resources.GetString("ToolTipItem1.Text")
+        SuperToolTip1.Items.Add(ToolTipItem1)
+        Me.CHK_Enabled.SuperTip = SuperToolTip1
+        Me.CHK_Enabled.TabIndex = 4
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Location = New System.Drawing.Point(5, 55)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(39, 13)
+        Me.LabelControl2.TabIndex = 0
+        Me.LabelControl2.Text = "Ενεργό:"
+        '
+        'TXT_Perigrafh
+        '
+        Me.TXT_Perigrafh.EditValue = ""
+        Me.TXT_Perigrafh.Location = New System.Drawing.Point(223, 26)
+        Me.TXT_Perigrafh.Name = "TXT_Perigrafh"
+        Me.TXT_Perigrafh.Properties.MaxLength = 200
+        Me.TXT_Perigrafh.Size = New System.Drawing.Size(372, 20)
+        ToolTipItem2.ImageOptions.Image = CType(resources.GetObject("resource.Image"), System.Drawing.Image)
+        ToolTipItem2.Text = "Περιγραφή του Είδους με την οποία θα εμφανίζεται στις λίστες"
+        SuperToolTip2.Items.Add(ToolTipItem2)
+        Me.TXT_Perigrafh.SuperTip = SuperToolTip2
+        Me.TXT_Perigrafh.TabIndex = 1
+        '
+        'TXT_Kwdikos
+        '
+        Me.TXT_Kwdikos.EditValue = "Νέος..."
+        Me.TXT_Kwdikos.Location = New System.Drawing.Point(141, 26)
+        Me.TXT_Kwdikos.Name = "TXT_Kwdikos"
+        Me.TXT_Kwdikos.Properties.ReadOnly = True
+        Me.TXT_Kwdikos.Size = New System.Drawing.Size(76, 20)
+        Me.TXT_Kwdikos.TabIndex = 200
+        Me.TXT_Kwdikos.TabStop = False
+        Me.TXT_Kwdikos.ToolTip = "Κωδικός Υπηρεσίας"
+        Me.TXT_Kwdikos.ToolTipIconType = DevExpress.Utils.ToolTipIconType.Hand
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Location = New System.Drawing.Point(5, 29)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(90, 13)
+        Me.LabelControl1.TabIndex = 0
+        Me.LabelControl1.Text = "Περιγραφή Είδους:"
+        '
+        'Group_OK_Cancel
+        '
+        Me.Group_OK_Cancel.Controls.Add(Me.BTN_Cancel)
+        Me.Group_OK_Cancel.Controls.Add(Me.BTN_OK)
+        Me.Group_OK_Cancel.Location = New System.Drawing.Point(6, 87)
+        Me.Group_OK_Cancel.Name = "Group_OK_Cancel"
+        Me.Group_OK_Cancel.ShowCaption = False
+        Me.Group_OK_Cancel.Size = New System.Drawing.Size(600, 34)
+        Me.Group_OK_Cancel.TabIndex = 47
+        Me.Group_OK_Cancel.Text = "GroupControl1"
+        '
+        'BTN_Cancel
+        '
+        Me.BTN_Cancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BTN_Cancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.BTN_Cancel.ImageOptions.Image = CType(resources.GetObject("BTN_Cancel.ImageOptions.Image"), System.Drawing.Image)
+        Me.BTN_Cancel.Location = New System.Drawing.Point(450, 5)
+        Me.BTN_Cancel.Name = "BTN_Cancel"
+        Me.BTN_Cancel.Size = New System.Drawing.Size(145, 24)
+        Me.BTN_Cancel.TabIndex = 8
+        Me.BTN_Cancel.Text = "Ακύρωση"
+        '
+        'BTN_OK
+        '
+        Me.BTN_OK.ImageOptions.Image = CType(resources.GetObject("BTN_OK.ImageOptions.Image"), System.Drawing.Image)
+        Me.BTN_OK.Location = New System.Drawing.Point(5, 5)
+        Me.BTN_OK.Name = "BTN_OK"
+        Me.BTN_OK.Size = New System.Drawing.Size(145, 24)
+        Me.BTN_OK.TabIndex = 7
+        Me.BTN_OK.Text = "Καταχώρηση"
+        '
+        'Eidh_Katakermatismou_Add_Edit
+        '
+        Me.AcceptButton = Me.BTN_OK
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.BTN_Cancel
+        Me.ClientSize = New System.Drawing.Size(611, 126)
+        Me.Controls.Add(Me.Group_OK_Cancel)
+        Me.Controls.Add(Me.GroupControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.IconOptions.LargeImage = CType(resources.GetObject("Eidh_Katakermatismou_Add_Edit.IconOptions.LargeImage"), System.Drawing.Image)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "Eidh_Katakermatismou_Add_Edit"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Προσθήκη Είδους Κατακερματισμού"
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl1.ResumeLayout(False)
+        Me.GroupControl1.PerformLayout()
+        CType(Me.CHK_Enabled.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TXT_Perigrafh.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TXT_Kwdikos.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Group_OK_Cancel, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.Group_OK_Cancel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents TXT_Kwdikos As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Group_OK_Cancel As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents BTN_Cancel As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BTN_OK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TXT_Perigrafh As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CHK_Enabled As DevExpress.XtraEditors.CheckEdit
+End Class

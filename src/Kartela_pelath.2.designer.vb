@@ -1,0 +1,54 @@
+Partial Class Kartela_pelath
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents Grid_List As DevExpress.XtraGrid.GridControl
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RepositoryItemDateEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RepositoryItemDateEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Refresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Print As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_PDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_XLSX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CHK_View_Timologia As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents CHK_View_Deltia_Apostolhs As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents CHK_View_Apodeikseis As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents CHK_View_Loipes_Kinhseis As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Combo_Epwnymia As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Epwnymia As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemLookUpEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemDateEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RepositoryItemTimeEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
+    Friend WithEvents RepositoryItemLookUpEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Combo_Date_Apo As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Date_Apo As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents Combo_Date_Ews As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Date_Ews As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RepositoryItemTokenEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTokenEdit
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TLS_Item_Tropos_Eisprakshs As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TLS_Item_Orio_Pistwshs_Poso As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TLS_Item_Ypoloipo_Apo_Metafora As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel5 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TLS_Item_Ypoloipo_Periodou As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TLS_Item_Ypoloipo_Synoliko As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel6 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TLS_Item_Orio_Pistwshs_Hmeres As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents CHK_View_Ypoloipo_Apo_Metafora As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Preview As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Export_DOCX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Mail As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_SMS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemDateEdit6 As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class Kinhseis_Eidwn_Pwlhseis_Statistiko
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Refresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_PDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_XLSX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemTimeEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
+    Friend WithEvents RepositoryItemLookUpEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Export_DOCX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Chk_Show_Find As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Chk_Show_Row_Filters As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Επι As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents PopupControlContainer1 As DevExpress.XtraBars.PopupControlContainer
+    Friend WithEvents Find_Type As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemRadioGroup1 As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents REP_LUE_Row_Filter As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BTN_Save_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Delete_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LUE_Row_Filter As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem6 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem7 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem8 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem10 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Pull_Down_Menu_Filters As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BTN_Update_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Rename_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem5 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem11 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents SplashScreenManager1 As DevExpress.XtraSplashScreen.SplashScreenManager
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarStaticItem12 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem13 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Combo_Date_Apo As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Date_Apo As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents Combo_Date_Ews As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Date_Ews As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents PopupContainerControl_Pelates As DevExpress.XtraEditors.PopupContainerControl
+    Friend WithEvents BTN_Pelates_Uncheck As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BTN_Pelates_Check As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SearchControl_Pelates As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents CHK_LB_Pelates As DevExpress.XtraEditors.CheckedListBoxControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Popup_Pelates As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Popup_Pelates As DevExpress.XtraEditors.Repository.RepositoryItemPopupContainerEdit
+End Class

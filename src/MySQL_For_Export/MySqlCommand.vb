@@ -1,0 +1,5 @@
+Namespace MySQL_For_Export
+    Friend Class MySqlCommand
+
+    End Class
+End Namespace

@@ -1,0 +1,57 @@
+Partial Public Class Paraggelies_Add_Edit
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Memo_Shmeiwseis As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents TXT_Kwdikos As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Group_OK_Cancel As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents BTN_OK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BTN_Cancel As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TXT_Search As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl15 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents DefaultToolTipController1 As DevExpress.Utils.DefaultToolTipController
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TXT_Eidos_Perigrafh As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Eidos_Serial_Number As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LUE_Kathestws_FPA As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Parastatiko As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Ypokatasthma As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Pros As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Apo As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Skopos_Diakinhshs As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Oxhma As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Pelaths As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TXT_Tropos_Eisprakshs_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Kathestws_FPA_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Parastatiko_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Ypokatasthma_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Pelaths_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl27 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LUE_Tropos_Eisprakshs As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LUE_Katastash As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents TXT_Katastash_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Skopos_Diakinhshs_Kwd As DevExpress.XtraEditors.TextEdit
+End Class

@@ -1,0 +1,53 @@
+Partial Class Paraggelies_Add_Edit
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GV_List As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents TXT_Eidos_Perigrafh_2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TXT_Eidos_Serial_Number_MK As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Eidos_MK As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl40 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl41 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TXT_Eidos_Kwd_Ergostasiou As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TXT_Eidos_Barcode_EOPYY As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents CHK_Times_Me_FPA As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl50 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl49 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl48 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl51 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl47 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl45 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl52 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl46 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl55 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl54 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl53 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TXT_Timokatalogos_Kwd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LAB_Eidos_Diathesimh_Posothta As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LAB_Eidos_Energo_Gia_Pwlhseis As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents SPIN_Eidos_Diathesimh_Posothta As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LAB_Eidos_Energo_SN As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents BTN_Anazhthsh As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SplashScreenManager1 As DevExpress.XtraSplashScreen.SplashScreenManager
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents BTN_Layout_Restore As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BTN_Remove_Record As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BTN_Edit_Record As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Memo_Parathrhseis As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents SPIN_Teliko_Synolo_Kathara As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SPIN_Teliko_Synolo_FPA As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SPIN_Teliko_Synolo As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SPIN_Ekptwsh_Synoloy_Pososto As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SPIN_Ekptwsh_Synoloy_Poso As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents TXT_Eidos_Kwdikos_FPA As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SPIN_Eidos_FPA_A As DevExpress.XtraEditors.SpinEdit
+End Class

@@ -1,0 +1,48 @@
+Partial Class Paraggelies_Pelatwn_List
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents Grid_List As DevExpress.XtraGrid.GridControl
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Refresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_PDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_XLSX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemTimeEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
+    Friend WithEvents RepositoryItemLookUpEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Combo_Date_Apo As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Date_Apo As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents Combo_Date_Ews As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Date_Ews As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Export_DOCX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Chk_Show_Find As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Chk_Show_Row_Filters As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Επι As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Mail_PDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Mail_XLS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Find_Type As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Find_Type As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GV_List As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents BTN_Restore_Layout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents REP_LUE_Row_Filter As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BTN_Save_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Delete_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LUE_Row_Filter As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_CHK_Kathgories_Pelatwn As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem6 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BTN_Rename_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Pull_Down_Menu_Filters As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BTN_Update_Filter As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+End Class

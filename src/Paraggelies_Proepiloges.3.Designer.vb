@@ -1,0 +1,4 @@
+Partial Class Paraggelies_Proepiloges
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class Parastatiko_Apo_Excel_Unitron
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents Repository_EDG_Diathesimothta As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents Repository_RDG_Katastash As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents BTN_Excel_Open As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Exc As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Combo_Fyllo_Excel As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Fyllo_Excel As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem5 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RepositoryItemRichTextEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemRichTextEdit
+    Friend WithEvents Combo_Arxeio_Excel As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Arxeio_Excel As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarStaticItem6 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem7 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RDG_Sysxetismos As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemRadioGroup1 As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents BarStaticItem8 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents Combo_Sthlh_SN As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Combo_Sthlh_SN As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem10 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem11 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents REP_Combo_Timh_Agoras_XLS As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem13 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents Excel_Control As DevExpress.XtraSpreadsheet.SpreadsheetControl
+    Friend WithEvents Grid_List As DevExpress.XtraGrid.GridControl
+    Friend WithEvents LUE_Timh_Agoras_PEG As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_LUE_Timh_Agoras_PEG As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents Combo_Timh_Agoras_XLS As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Export_XLSX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Chk_Show_Find As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Find_Type As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemRadioGroup2 As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents BTN_Check_Data As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GV_List As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents BTN_Layout_Restore As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BTN_Export_To_ERP_File As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents REP_LUE_Row_Filter As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents BTN_Export_PDF As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class Telos_Etoimothtas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents Grid_List As DevExpress.XtraGrid.GridControl
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents DT_Hm_Ews As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_DT_Hm_Ews As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Επιλο As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPage3 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents BTN_Refresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_XLSX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BTN_Export_PDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DT_Hm_Apo As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_DT_Hm_Apo As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents CHK_Enable_Grouping_Fields As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents RepositoryItemTimeEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemTimeEdit
+    Friend WithEvents GV_List As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
+    Friend WithEvents BTN_Restore_Layout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup13 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Chk_Edit_Lista_Parastatikwn As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Chk_Edit_Lista_Parastatikwn As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents CHK_Edit_Omades As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_CHK_Edit_Omades As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarStaticItem5 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents CHK_Edit_Ypoomades As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_CHK_Edit_Ypoomades As DevExpress.XtraEditors.Repository.RepositoryItemCheckedComboBoxEdit
+    Friend WithEvents BarStaticItem6 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents BTN_Export_DOCX As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SplitContainerControl1 As DevExpress.XtraEditors.SplitContainerControl
+    Friend WithEvents BarStaticItem7 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem8 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Chk_Show_Find As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Find_Type As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Find_Type As DevExpress.XtraEditors.Repository.RepositoryItemRadioGroup
+    Friend WithEvents Chk_Show_Row_Filters As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Popup_Pelates As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents REP_Popup_Pelates As DevExpress.XtraEditors.Repository.RepositoryItemPopupContainerEdit
+    Friend WithEvents PopupContainerControl_Pelates As DevExpress.XtraEditors.PopupContainerControl
+    Friend WithEvents BTN_Pelates_Uncheck As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BTN_Pelates_Check As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SearchControl_Pelates As DevExpress.XtraEditors.SearchControl
+    Friend WithEvents CHK_LB_Pelates As DevExpress.XtraEditors.CheckedListBoxControl
+End Class

@@ -1,0 +1,4 @@
+Partial Class Timologhsh_EOPYY
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Empty on purpose; the ribbon layout and Dispose live in the designer partial.
+''' </summary>
+Public Class rib_test
+
+End Class
