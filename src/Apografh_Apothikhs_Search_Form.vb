@@ -418,7 +418,7 @@ Public Class Apografh_Apothikhs_Search_Form
                 ' Μορφοποίηση Ομάδων Στηλών
                 For i = 0 To GV_List.Bands.Count - 1
                     GV_List.Bands(i).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                    GV_List.Bands(i).AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+                    GV_List.Bands(i).AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
 
                     For C = 0 To GV_List.Bands(i).Columns.Count - 1
                         ' Runs after the band colour is set at 446, so each column header takes

@@ -56,12 +56,12 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                     sxolia = 'Αλλαγή Κόστους => " & Result_Value.ToString("F2", GR_Culture.NumberFormat) & "', " & GET_REM_For_ERP_Update() & " WHERE nr01 = '" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("ΜΚ Εγγραφής"), Columns.GridColumn)).ToString & "'")
             TXT_Dedomena_Eisodou.Text = "(Επιλογή από Λίστα)"
             TXT_Stoixeia_Eidous.Text = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("Περιγραφή"), Columns.GridColumn)).ToString
-            TXT_Stoixeia_Eidous.BackColor = Drawing.Color.LightGreen
+            TXT_Stoixeia_Eidous.BackColor = System.Drawing.Color.LightGreen
             TXT_Katastash_1.Text = "Αλλαγή Κόστους"
-            TXT_Katastash_1.BackColor = Drawing.Color.LightGreen
+            TXT_Katastash_1.BackColor = System.Drawing.Color.LightGreen
             ' The old cost uses N2 in the current culture. The new one uses GR_Culture.
             TXT_Katastash_2.Text = CDbl(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("Κόστος Τεμαχίου"), Columns.GridColumn))).ToString("N2") & "€  =>  " & Result_Value.ToString("F2", GR_Culture.NumberFormat) & "€"
-            TXT_Katastash_2.BackColor = Drawing.Color.LightGreen
+            TXT_Katastash_2.BackColor = System.Drawing.Color.LightGreen
             ' Ανανεώνει ΜΟΝΟ Αυτή την εγγραφή
             Dim MK_Grammhs_Read As Integer = CInt(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("ΜΚ Εγγραφής"), Columns.GridColumn)).ToString)
             Fr_Search_After_Add_Edit_GV_List(MK_Grammhs_Read)
@@ -97,14 +97,14 @@ Partial Public Class Apografh_Apothikhs_Start_Online
         ' Arxikopoihsh TextBoxes
         TXT_Dedomena_Eisodou.Text = ""
         TXT_Stoixeia_Eidous.Text = ""
-        TXT_Stoixeia_Eidous.BackColor = Drawing.Color.FromArgb(240, 240, 240)
+        TXT_Stoixeia_Eidous.BackColor = System.Drawing.Color.FromArgb(240, 240, 240)
         TXT_Info_Pos_Apothikh.Text = "-"
         TXT_Katastash_1.Text = ""
-        TXT_Katastash_1.BackColor = Drawing.Color.FromArgb(240, 240, 240)
+        TXT_Katastash_1.BackColor = System.Drawing.Color.FromArgb(240, 240, 240)
         TXT_Katastash_2.Text = ""
-        TXT_Katastash_2.BackColor = Drawing.Color.FromArgb(240, 240, 240)
+        TXT_Katastash_2.BackColor = System.Drawing.Color.FromArgb(240, 240, 240)
         TXT_Katastash_3.Text = ""
-        TXT_Katastash_3.BackColor = Drawing.Color.FromArgb(240, 240, 240)
+        TXT_Katastash_3.BackColor = System.Drawing.Color.FromArgb(240, 240, 240)
     End Sub
 
     ''' <summary>
@@ -188,7 +188,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                         ' search form starts loading.
                         Windows.Forms.Application.DoEvents()
                         TXT_Stoixeia_Eidous.Text = "Δεν Βρέθηκε" & " -> " & "Αναζήτηση σε Λίστα"
-                        TXT_Stoixeia_Eidous.BackColor = Drawing.Color.Yellow
+                        TXT_Stoixeia_Eidous.BackColor = System.Drawing.Color.Yellow
                         Windows.Forms.Application.DoEvents()
                         Apografh_Apothikhs_Search_Form.Input_String = String_Eisagwghs
                         Apografh_Apothikhs_Search_Form.Apografh_ID = Me.Apografh_ID

@@ -14,6 +14,10 @@ Imports DevExpress.Utils
 Imports DevExpress.Utils.Frames
 Imports DevExpress.Printing
 Imports System.Drawing.Printing
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraBars.Localization
+Imports DevExpress.XtraBars.Ribbon
+Imports DevExpress.XtraPrinting
 
 
 Partial Public Class Astheneis
@@ -271,6 +275,366 @@ Partial Public Class Astheneis
         ' Show Diag 
         Doctors_Report.ShowDialog()
 
+    End Sub
+
+#End Region
+
+#Region "Asistant List Control - ADD RECORD"
+
+    ' ADD NEW RECORD ON MAIN GRID
+    Private Sub BTN_Add_Record_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Add_Record.ItemClick
+        Fr_Add_Record_GV_List()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the add form and then fetches only the new patient's row into the list instead of
+    ''' reloading everything. A Last_Inserted_ID of 0 or less means nothing was saved.
+    ''' </summary>
+    Private Sub Fr_Add_Record_GV_List()
+        Try
+            ' DECLARE VARIABLES
+            Dim New_Rec_ID As Integer
+            Dim Select_Rec_ID As Integer
+
+            ' SET EDIT FLAG FALSE
+            Astheneis_Add_Edit.Do_Edit = False
+
+            ' OPEN EDIT FORM
+            If Astheneis_Add_Edit.ShowDialog() <> DialogResult.OK Then Exit Sub
+
+            ' CHECK NEW RECORD ID
+            If Astheneis_Add_Edit.Last_Inserted_ID <= 0 Then Exit Sub
+
+            ' DEFINE NEW ID POINTER
+            New_Rec_ID = Astheneis_Add_Edit.Last_Inserted_ID
+            Select_Rec_ID = -1
+
+            ' CALL SEARCH AFTER ADD/EDIT FOR NEW RECORD
+            Fr_Search_After_Add_Edit_GV_List(New_Rec_ID)
+            For Each myrow As DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
+                TMP_DataSet.Tables("View_Main").ImportRow(myrow)
+            Next
+
+            ' SELECT THE NEW RECORD IN THE LIST
+            Select_Rec_ID = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), New_Rec_ID.ToString)
+            If Select_Rec_ID > 0 Then
+                GV_List.ClearSelection()
+                GV_List.SelectRow(Select_Rec_ID)
+                GV_List.FocusedRowHandle = Select_Rec_ID
+            End If
+
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Add_Record_GV_List)." & ControlChars.NewLine & "Σφάλμα: " & " " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' DISPOSE CONTROL
+            Astheneis_Add_Edit.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region "EXPORT DATA"
+
+    Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick
+        Try
+            ' CHECK FOR EMPTY LIST
+            If GV_List.DataSource Is Nothing Then
+                XtraMessageBox.Show(Me, "Η λίστα είναι άδεια.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+
+            ' DEFINE NEW CONTROL WITH PRINT SELECTION OPTION
+            Dim MyControl As New MessageControl
+
+            ' ON MASTER/DETAIL PRINT QUESTION
+            If Grid_List.Views.Count > 1 Then
+                Dim TMP_Skin As New DevExpress.LookAndFeel.UserLookAndFeel(Me)
+                TMP_Skin.SetSkinStyle(DevExpress.LookAndFeel.SkinStyle.Bezier)
+                Dim DialogResult As DialogResult = XtraDialog.Show(TMP_Skin, MyControl, "Εντοπίστηκαν Θυγατρικές Λίστες", MessageBoxButtons.OKCancel)
+                If DialogResult <> DialogResult.OK Then Exit Sub
+            End If
+
+            ' INITIALISE FILE DIALOG
+            Dim SaveFileDialog1 As New XtraSaveFileDialog() With {.Filter = "Excel Documents (.xlsx)|*.xlsx", .Title = "Αποθήκευση Αρχείου", .InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)}
+            With SaveFileDialog1
+                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim Count_Options As New XlsxExportOptions With {.SheetName = "Δεδομένα Λίστας"}
+
+                    ' PARENT LIST ONLY, OR PARENT AND EXPANDED CHILD LISTS
+                    If MyControl.RDG_Value = "1" Then
+                        DevExpress.Export.ExportSettings.DefaultExportType = DevExpress.Export.ExportType.DataAware
+                    Else
+                        DevExpress.Export.ExportSettings.DefaultExportType = DevExpress.Export.ExportType.WYSIWYG
+                    End If
+
+                    Grid_List.ExportToXlsx(.FileName, Count_Options)
+
+                    If Check_File_Exists(.FileName) Then
+                        If XtraMessageBox.Show("Επιτυχής εξαγωγή δεδομένων." & ControlChars.NewLine & "Θέλετε να ανοίξετε το αρχείο ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then Process.Start(String.Concat("""", .FileName, """"))
+                    End If
+                End If
+            End With
+
+        Catch ex As Exception
+            XtraMessageBox.Show("Σφάλμα κατά την εξαγωγή δεδομένων." & ControlChars.NewLine & ControlChars.NewLine & "Σφάλμα: " & ex.Message(), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    Private Sub BTN_Export_DOCX_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_DOCX.ItemClick
+        Try
+            If GV_List.DataSource Is Nothing Then
+                XtraMessageBox.Show(Me, "Η λίστα είναι άδεια.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+
+            Dim SaveFileDialog1 As New XtraSaveFileDialog() With {.Filter = "Word Documents (.docx)|*.docx", .Title = "Αποθήκευση Αρχείου", .InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)}
+            With SaveFileDialog1
+                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    Dim Count_Options As New DocxExportOptions With {.ExportMode = DocxExportMode.SingleFile, .KeepRowHeight = True}
+                    GV_List.ExportToDocx(.FileName, Count_Options)
+                    If Check_File_Exists(.FileName) Then
+                        If XtraMessageBox.Show(Me, "Επιτυχής εξαγωγή δεδομένων." & ControlChars.NewLine & "Θέλετε να ανοίξετε το αρχείο ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then Process.Start(String.Concat("""", .FileName, """"))
+                    End If
+                End If
+            End With
+
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Σφάλμα κατά την εξαγωγή δεδομένων." & ControlChars.NewLine & ControlChars.NewLine & "Σφάλμα: " & ex.Message(), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    Private Sub BTN_Export_PDF_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_PDF.ItemClick
+        Try
+            If GV_List.DataSource Is Nothing Then
+                XtraMessageBox.Show(Me, "Η λίστα είναι άδεια.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+
+            Dim SaveFileDialog1 As New XtraSaveFileDialog() With {.Filter = "PDF Documents (.pdf)|*.pdf", .Title = "Αποθήκευση Αρχείου", .InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)}
+            With SaveFileDialog1
+                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    GV_List.ExportToPdf(.FileName)
+                    If Check_File_Exists(.FileName) Then
+                        If XtraMessageBox.Show(Me, "Επιτυχής εξαγωγή δεδομένων." & ControlChars.NewLine & "Θέλετε να ανοίξετε το αρχείο ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then Process.Start(String.Concat("""", .FileName, """"))
+                    End If
+                End If
+            End With
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Σφάλμα κατά την εξαγωγή δεδομένων." & ControlChars.NewLine & ControlChars.NewLine & "Σφάλμα: " & ex.Message(), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+#End Region
+
+#Region "RIBBON CONTROL CUSTOMIZATION"
+
+    Private Sub RibbonControl1_ShowCustomizationMenu(sender As Object, e As RibbonCustomizationMenuEventArgs) Handles RibbonControl1.ShowCustomizationMenu
+        Try
+            If e.HitInfo.HitTest = DevExpress.XtraBars.Ribbon.ViewInfo.RibbonHitTest.Item Then
+                For Each link As BarItemLink In e.CustomizationMenu.ItemLinks
+                    ' REMOVE BARITEM FROM CONTEXT MENU
+                    link.Visible = link.Caption <> BarLocalizer.Active.GetLocalizedString(BarString.AddCommandToToolBar)
+                Next
+            End If
+        Catch ex As Exception : End Try
+    End Sub
+
+#End Region
+
+#Region "CUSTOMIZE GRID UI"
+
+    Private Sub GV_List_CustomDrawBandHeader(sender As Object, e As BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
+        Try
+            If e.Info.CustomizationForm Then
+                If e.Band IsNot Nothing And e.Band.AppearanceHeader.BackColor <> Color.Empty Then e.Appearance.BackColor = e.Band.AppearanceHeader.BackColor : e.Info.AllowColoring = True
+            End If
+        Catch ex As Exception
+            ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
+        Try
+            If e.Info.CustomizationForm Then
+                If e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty Then e.Appearance.BackColor = e.Column.AppearanceHeader.BackColor : e.Info.AllowColoring = True
+            End If
+        Catch ex As Exception
+            ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
+    Private Sub GV_List_ShowCustomizationForm(sender As Object, e As EventArgs) Handles GV_List.ShowCustomizationForm
+        GV_List.CustomizationForm.BackColor = Color.LightYellow
+        GV_List.CustomizationForm.Text = "Διαχείριση Στηλών"
+    End Sub
+
+    Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
+        Try
+            ' SKIP NOT VISIBLE COLUMNS
+            If e.Column.Visible = False Then Exit Sub
+
+            ' The count under "Κωδ." is the list's only total.
+            If {"Κωδ."}.Contains(e.Column.FieldName) Then
+                e.DefaultDraw()
+                Dim Rect As Rectangle = e.Bounds : Rect.Inflate(-1, -1)
+                Dim MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
+                e.Appearance.Font = MV_Font
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                e.Handled = True
+            End If
+
+        Catch ex As Exception
+            ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    Private Sub GV_List_CustomDrawRowFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
+        Try
+            ' SKIP NOT VISIBLE COLUMNS
+            If e.Column.Visible = False Then Exit Sub
+
+            ' The group count under "Κωδ.", with a red frame.
+            If {"Κωδ."}.Contains(e.Column.FieldName) Then
+                e.DefaultDraw()
+                Dim Rect As Rectangle = e.Bounds : Rect.Inflate(-1, -1)
+                Dim MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
+                e.Appearance.Font = MV_Font
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                e.Handled = True
+            End If
+
+        Catch ex As Exception
+            ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    Private Sub GV_List_CustomColumnDisplayText(sender As Object, e As CustomColumnDisplayTextEventArgs) Handles GV_List.CustomColumnDisplayText
+        Try
+            ' Only the birth date and the age computed from it are touched.
+            If Not {"Ημ. Γέννησης", "Ηλικία"}.Contains(e.Column.FieldName) Then Exit Sub
+            If e.Value Is Nothing OrElse e.ListSourceRowIndex < 0 Then Exit Sub
+
+            ' A patient saved with an empty date field carries the empty date (year 1), so both
+            ' cells show empty instead of 01/01/0001 and an age of some 2000 years.
+            Dim Hm_Gennhshs As Object = GV_List.GetListSourceRowCellValue(e.ListSourceRowIndex, "Ημ. Γέννησης")
+            If IsDate(Hm_Gennhshs) AndAlso CDate(Hm_Gennhshs).Year < 1900 Then e.DisplayText = ""
+        Catch ex As Exception
+        End Try
+    End Sub
+
+#End Region
+
+#Region "CUSTOMIZE GRID ACTIONS"
+
+    Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
+
+        ' CLONE OBJECT
+        Dim view As GridView = TryCast(sender, GridView)
+
+        Try
+            ' DATA VIEW MENU
+            If e.MenuType = GridMenuType.Row Then
+
+                ' The row menu is replaced only for a real data cell. Group rows have negative
+                ' handles and get the default menu.
+                If e.HitInfo.Column IsNot Nothing AndAlso e.HitInfo.RowHandle > -1 Then
+                    e.Menu.Items.Clear()
+                    e.Menu.Items.Add(New DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
+                    e.Menu.Items.Add(New DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
+                    e.Menu.Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
+
+                    Dim MV_Name As String = view.Name.ToString
+                    Select Case MV_Name
+                        Case "View_Main"
+                            e.Menu.Items.Add(New DXMenuItem("Προσθήκη Ασθενούς", AddressOf On_add_GV_List, My.Resources.add_16x16) With {.BeginGroup = True})
+                            e.Menu.Items.Add(New DXMenuItem("Διαχείριση Ασθενούς", AddressOf On_Edit_GV_List, My.Resources.edit_16x16))
+                            e.Menu.Items.Add(New DXMenuItem("Διαγραφή Ασθενούς", AddressOf On_Remove_GV_List, My.Resources.remove_16x16))
+                    End Select
+
+                End If
+            End If
+
+            ' COLUMNS HEADER MENU
+            If e.MenuType = GridMenuType.Column Then
+                Dim MV_Name As String = view.Name.ToString
+                Select Case MV_Name
+                    Case "View_Main"
+                        ' REMOVES SHOW DETAILS / EXPAND / COLLAPSE OPTIONS TO HIDE DETAIL CHILD
+                        e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuRowExpandAll)
+                        e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuRowCollapseAll)
+                End Select
+            End If
+
+        Catch ex As Exception
+            ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    Private Sub GV_List_DoubleClick(sender As Object, e As EventArgs) Handles GV_List.DoubleClick
+        Try
+            Dim DXClickInfo As DXMouseEventArgs = TryCast(e, DXMouseEventArgs)
+            Dim view As GridView = TryCast(TryCast(sender, GridView), GridView)
+            Dim RowCell_Info As DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo = view.CalcHitInfo(DXClickInfo.Location)
+            If RowCell_Info.InRow OrElse RowCell_Info.InRowCell Then
+                ' CALL PATIENT EDIT FORM WITH AUTO-SELECTION
+                Fr_Edit_Record_GV_List()
+            End If
+        Catch ex As Exception
+            ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    ' GRID COPY CONTEXT MENU COMMANDS
+    Private Sub OnHeaders_Enabled_ItemCheck(sender As Object, e As EventArgs)
+        Dim menuItem As DXMenuCheckItem = TryCast(sender, DXMenuCheckItem)
+        If menuItem.Checked Then
+            Copy_Headers_Enabled = True : GV_List.OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.True
+        Else
+            Copy_Headers_Enabled = False : GV_List.OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.False
+        End If
+    End Sub
+
+    Private Sub OnCopy_PainText_ItemClick(sender As Object, e As EventArgs)
+        Try
+            Dim TMP_GridView As GridView = TryCast(Grid_List.FocusedView, GridView)
+            TMP_GridView.OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.PlainText
+            TMP_GridView.CopyToClipboard()
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (OnCopy_PainText_ItemClick)." & ControlChars.NewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub OnCopy_Formated_ItemClick(sender As Object, e As EventArgs)
+        Try
+            Dim TMP_GridView As GridView = TryCast(Grid_List.FocusedView, GridView)
+            TMP_GridView.OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.Formatted
+            TMP_GridView.CopyToClipboard()
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (OnCopy_Formated_ItemClick)." & ControlChars.NewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ' CONTEXT MENU RECORD COMMANDS
+    Private Sub On_add_GV_List(sender As Object, e As EventArgs)
+        Fr_Add_Record_GV_List()
+    End Sub
+
+    Private Sub On_Edit_GV_List(sender As Object, e As EventArgs)
+        Fr_Edit_Record_GV_List()
+    End Sub
+
+    Private Sub On_Remove_GV_List(sender As Object, e As EventArgs)
+        Fr_Remove_Record_GV_List()
     End Sub
 
 #End Region

@@ -99,6 +99,12 @@ Partial Public Class B2B_Incomming
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel, View_Eggrafes.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles View_Eggrafes.PopupMenuShowing, View_Akoustika.PopupMenuShowing, GV_List.PopupMenuShowing, View_Ekmageia.PopupMenuShowing
         Dim GridView_View As GridView = TryCast(sender, GridView)
         Try
@@ -175,7 +181,7 @@ Partial Public Class B2B_Incomming
             ' Inflate(-1, -1) shrinks the cell by one pixel per side, e.g. 100x20 becomes 98x18.
             ' The blue fill around it then shows as a one-pixel border.
             Dim LineRect As Rectangle = e.Bounds : LineRect.Inflate(-1, -1)
-            Dim NewFont As New Drawing.Font("Tahoma", 10, FontStyle.Bold)
+            Dim NewFont As New System.Drawing.Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
             e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), LineRect)
             e.Appearance.Font = NewFont
@@ -192,7 +198,7 @@ Partial Public Class B2B_Incomming
             If Not {"Κωδ."}.Contains(e.Column.FieldName) Then Exit Sub
             e.DefaultDraw()
             Dim LineRect As Rectangle = e.Bounds : LineRect.Inflate(-1, -1)
-            Dim NewFont As New Drawing.Font("Tahoma", 10, FontStyle.Bold)
+            Dim NewFont As New System.Drawing.Font("Tahoma", 10, FontStyle.Bold)
             ' Same layout as the column footer, but with a red border for the row footer.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
             e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), LineRect)

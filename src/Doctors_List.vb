@@ -924,6 +924,12 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs)
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
 #End Region
 
 #Region " CUSTOMIZE 'POPUP MENU' ACTIONS "

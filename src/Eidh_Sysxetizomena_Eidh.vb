@@ -240,7 +240,7 @@ Public Class Eidh_Sysxetizomena_Eidh
                 ' its band's colour.
                 For i As Integer = 0 To .Bands.Count - 1
                     .Bands.Item(i).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                    .Bands.Item(i).AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+                    .Bands.Item(i).AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
                     For l As Integer = 0 To .Bands.Item(i).Columns.Count - 1
                         .Bands.Item(i).Columns.Item(l).AppearanceHeader.BackColor = .Bands.Item(i).AppearanceHeader.BackColor
                         .Bands.Item(i).Columns.Item(l).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
@@ -870,6 +870,12 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
 			End If
 		Catch
 		End Try
+	End Sub
+
+	Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs)
+		' The filter panel shows only while the list is filtered; these colours make that stand out.
+		e.Appearance.BackColor = Color.LightYellow
+		e.Appearance.ForeColor = Color.Blue
 	End Sub
 	Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
 		Dim view = TryCast(sender, GridView)

@@ -339,6 +339,234 @@ Partial Public Class Eidh_Texn_Xar
         End Try
 
     End Sub
+    ''' <summary>
+    ''' Rebuilds the item view from scratch (as in Eidh_Apothikhs): the item columns, one column per
+    ''' comparative characteristic of the chosen sub-group (TX_Xarakthristika, each with its lookup
+    ''' Col_Grid_LUE_TX(Row_Index)), the movement and record columns. It then restores the layout
+    ''' saved under View_Main or applies the defaults. Every column starts read-only; CHK_Enable_Edit
+    ''' unlocks the editable ones.
+    ''' </summary>
+    Private Sub Fr_Grid_Arxikopoihsh()
+        Try
+            Grid_List.DataSource = Nothing
+            Grid_List.ViewCollection.Clear()
+
+            With GV_List
+                .Name = "View_Main"
+                .Columns.Clear()
+                .Bands.Clear()
+
+                .OptionsLayout.StoreAllOptions = True
+                .OptionsLayout.Columns.StoreAppearance = True
+                .OptionsLayout.StoreVisualOptions = True
+                .OptionsLayout.StoreAppearance = True
+                .OptionsLayout.StoreDataSettings = True
+                .OptionsLayout.StoreFormatRules = True
+
+                .Appearance.FocusedCell.ForeColor = Color.Blue
+                .Appearance.FocusedRow.ForeColor = Color.Blue
+
+                .OptionsCustomization.AllowColumnMoving = True
+                .OptionsCustomization.AllowSort = True
+                .OptionsCustomization.AllowFilter = False
+                .OptionsCustomization.AllowGroup = True
+                .OptionsView.ShowButtonMode = DevExpress.XtraGrid.Views.Base.ShowButtonModeEnum.ShowAlways
+                .OptionsView.ColumnAutoWidth = False
+                .OptionsView.RowAutoHeight = True
+                .OptionsView.ColumnHeaderAutoHeight = DevExpress.Utils.DefaultBoolean.True
+                .OptionsView.ShowFooter = True
+                .OptionsView.ShowGroupPanel = True
+                .OptionsView.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded
+                .OptionsView.AllowCellMerge = False
+                .OptionsView.EnableAppearanceEvenRow = True
+
+                .OptionsMenu.ShowGroupSummaryEditorItem = False
+                .OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.False
+                .OptionsMenu.ShowSummaryItemMode = DevExpress.Utils.DefaultBoolean.False
+                .OptionsMenu.EnableFooterMenu = False
+                .OptionsMenu.ShowConditionalFormattingItem = False
+                .OptionsFind.ShowFindButton = False
+                .OptionsFind.AllowFindPanel = False
+                .OptionsFind.ShowCloseButton = False
+                .OptionsFind.FindNullPrompt = "Λεκτικό Αναζήτησης..."
+                .OptionsFind.Behavior = DevExpress.XtraEditors.FindPanelBehavior.Search
+                .OptionsBehavior.EditorShowMode = DevExpress.Utils.EditorShowMode.MouseDownFocused
+                .OptionsBehavior.Editable = True
+                .OptionsBehavior.ReadOnly = False
+
+                .OptionsSelection.MultiSelect = True
+                .OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.CellSelect
+                .OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.False
+                ' Paste writes into the existing rows (see GV_List_ClipboardRowPasting).
+                .OptionsClipboard.PasteMode = DevExpress.Export.PasteMode.Update
+
+                ' FieldName is the query's column name; Tag is the database field that a change is saved to.
+                Dim Cols_Eidos As New List(Of BandedGridColumn) From {
+                    New BandedGridColumn With {.FieldName = "ΜΚ", .Tag = "[PEG_DB].i00.nr01", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Ενεργό", .Tag = "[PEG_DB].i00.p203", .Visible = True, .ColumnEdit = Col_Grid_Image_Checkbox},
+                    New BandedGridColumn With {.FieldName = "Εικόνα", .Visible = True, .ColumnEdit = Col_Grid_PictureEdit, .UnboundType = DevExpress.Data.UnboundColumnType.Object},
+                    New BandedGridColumn With {.FieldName = "Περιγραφή Εικόνας", .Tag = "", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Κωδικός", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Αντιστοιχία (Κωδ. Εργοστασίου)", .Tag = "[PEG_DB].i00.p9001", .Visible = True, .ColumnEdit = Col_Grid_Text_Antistoixia},
+                    New BandedGridColumn With {.FieldName = "Περιγραφή", .Tag = "[PEG_DB].i00.name", .Visible = True, .ColumnEdit = Col_Grid_Text_Perigrafh},
+                    New BandedGridColumn With {.FieldName = "Δεύτερη Περιγραφή", .Tag = "[PEG_DB].i00.p9000", .Visible = True, .ColumnEdit = Col_Grid_Text_Deyterh_Perigrafh},
+                    New BandedGridColumn With {.FieldName = "Συνοπτική Περιγραφή Gr", .Tag = "[PEG_DB].i00.px01", .Visible = True, .ColumnEdit = Col_Grid_RichEdit_Synoptikh_Perigrafh_GR},
+                    New BandedGridColumn With {.FieldName = "Barcode", .Tag = "[PEG_DB].i00.p01", .Visible = True, .ColumnEdit = Col_Grid_Text_Barcode},
+                    New BandedGridColumn With {.FieldName = "Κωδικός Προμηθευτή", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Προμηθευτής", .Tag = "[PEG_DB].i00.p602", .Visible = True, .ColumnEdit = Col_Grid_LUE_Promhteyths},
+                    New BandedGridColumn With {.FieldName = "Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)", .Tag = "[PEG_DB].i00.timh1", .Visible = True, .ColumnEdit = Col_Grid_Spin_Timh_Kostous},
+                    New BandedGridColumn With {.FieldName = "Τιμή Αγοράς", .Tag = "[PEG_DB].i00.p610", .Visible = True, .ColumnEdit = Col_Grid_Spin_Timh_Agoras},
+                    New BandedGridColumn With {.FieldName = "Τιμή Υπερχονδρικής", .Tag = "[PEG_DB].i00.timh4", .Visible = True, .ColumnEdit = Col_Grid_Spin_Timh_Yperxondrikhs},
+                    New BandedGridColumn With {.FieldName = "Τιμή Χονδρικής", .Tag = "[PEG_DB].i00.timh3", .Visible = True, .ColumnEdit = Col_Grid_Spin_Timh_Xondrikhs},
+                    New BandedGridColumn With {.FieldName = "Τιμή Λιανικής", .Tag = "[PEG_DB].i00.timh2", .Visible = True, .ColumnEdit = Col_Grid_Spin_Timh_Lianikhs},
+                    New BandedGridColumn With {.FieldName = "Κωδικός Φ.Π.Α", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Φ.Π.Α", .Tag = "[PEG_DB].i00.fpa", .Visible = True, .ColumnEdit = Col_Grid_LUE_FPA_Pososto},
+                    New BandedGridColumn With {.FieldName = "Κωδικός Μονάδας Μέτρησης", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Μονάδα Μέτρησης", .Tag = "[PEG_DB].i00.ths", .Visible = True, .ColumnEdit = Col_Grid_LUE_Mon_Metrhshs},
+                    New BandedGridColumn With {.FieldName = "Κωδικός Δευτερεύουσας Μονάδας Μέτρησης", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Δευτερεύουσα Μονάδα Μέτρησης", .Tag = "[PEG_DB].i00.p200", .Visible = True, .ColumnEdit = Col_Grid_LUE_Dey_Mon_Metrhshs},
+                    New BandedGridColumn With {.FieldName = "Συμμετέχει σε Απογραφή", .Tag = "[PEG_DB].i00.p202", .Visible = True, .ColumnEdit = Col_Grid_Image_Checkbox},
+                    New BandedGridColumn With {.FieldName = "Κωδικός Τύπου Είδους", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Τύπος Είδους", .Tag = "[PEG_DB].i00.p62", .Visible = True, .ColumnEdit = Col_Grid_LUE_Typos_Eidous},
+                    New BandedGridColumn With {.FieldName = "Κωδικός Κατασκευαστή", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Κατασκευαστής", .Tag = "[PEG_DB].i00.p9907", .Visible = True, .ColumnEdit = Col_Grid_LUE_Kataskeyasths},
+                    New BandedGridColumn With {.FieldName = "Παρακολουθεί Serial Number", .Tag = "[PEG_DB].i00.ps01", .Visible = True, .ColumnEdit = Col_Grid_Image_Checkbox},
+                    New BandedGridColumn With {.FieldName = "Παρακολουθεί Παρτίδες", .Tag = "[PEG_DB].i00.p904", .Visible = True, .ColumnEdit = Col_Grid_Image_Checkbox},
+                    New BandedGridColumn With {.FieldName = "Λεκτικό 1 (Κωδ. Amparex)", .Tag = "[PEG_DB].i00.pd10", .Visible = True, .ColumnEdit = Col_Grid_Text_Parametrika_Lektiko},
+                    New BandedGridColumn With {.FieldName = "Λεκτικό 2 (Κωδ. ΕΟΠΠΥ)", .Tag = "[PEG_DB].i00.pd11", .Visible = True, .ColumnEdit = Col_Grid_Text_Parametrika_Lektiko},
+                    New BandedGridColumn With {.FieldName = "Λεκτικό 3 (GTIN)", .Tag = "[PEG_DB].i00.pd12", .Visible = True, .ColumnEdit = Col_Grid_Text_Parametrika_Lektiko},
+                    New BandedGridColumn With {.FieldName = "Λογικό 1 (Συμμετέχει στο B2B)", .Tag = "[PEG_DB].i00.pd20", .Visible = True, .ColumnEdit = Col_Grid_Image_Checkbox},
+                    New BandedGridColumn With {.FieldName = "Λογικό 2", .Tag = "[PEG_DB].i00.pd21", .Visible = True, .ColumnEdit = Col_Grid_Image_Checkbox},
+                    New BandedGridColumn With {.FieldName = "Αριθμός 1 (Ταξινόμηση B2B)", .Tag = "[PEG_DB].i00.pd30", .Visible = True, .ColumnEdit = Col_Grid_Spin_Parametrika_Arithmos}}
+
+                ' One column per characteristic; a change is saved into i39 (p08 = the chosen i60 value).
+                Dim Cols_TX As New List(Of BandedGridColumn)
+                If TMP_DataSet.Tables.Contains("TX_Xarakthristika") Then
+                    For Each r As DataRow In TMP_DataSet.Tables("TX_Xarakthristika").Rows
+                        Dim My_Index_0 As Integer = CInt(r("Row_Index"))
+                        Col_TX(My_Index_0) = New BandedGridColumn With {.FieldName = r("Περιγραφή").ToString, .Tag = "[PEG_DB].i39.p08", .Visible = True, .ColumnEdit = Col_Grid_LUE_TX(My_Index_0)}
+                        Cols_TX.Add(Col_TX(My_Index_0))
+                    Next
+                End If
+
+                Dim Cols_Kinhsh As New List(Of BandedGridColumn) From {
+                    New BandedGridColumn With {.FieldName = "Υπόλοιπο Αποθηκών", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Τελ. Τιμή Αγορών", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Αξία Είδους στην Αποθήκη", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Τελ. Κίνηση Αγορών", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Τελ. Κίνηση Πωλήσεων", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Τελευταίος Πελάτης", .Visible = True}}
+
+                Dim Cols_Eggrafh As New List(Of BandedGridColumn) From {
+                    New BandedGridColumn With {.FieldName = "Ημ. Καταχώρησης", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Χρήστης Καταχώρησης", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Ημ. Τελευταίας Τροποποίησης", .Visible = True},
+                    New BandedGridColumn With {.FieldName = "Χρήστης Τελευταίας Τροποποίησης", .Visible = True}}
+
+                Dim Band_Category_00 As New GridBand With {.Caption = "Στοιχεία Είδους", .Name = "Στοιχεία Είδους", .VisibleIndex = 1}
+                Dim Band_Category_TX As New GridBand With {.Caption = "Τεχνικά Χαρακτηριστικά", .Name = "Τεχνικά Χαρακτηριστικά", .VisibleIndex = 2}
+                Dim Band_Category_01 As New GridBand With {.Caption = "Στοιχεία Κίνησης Είδους", .Name = "Στοιχεία Κίνησης Είδους", .VisibleIndex = 3}
+                Dim Band_Category_02 As New GridBand With {.Caption = "Στοιχεία Εγγραφής Είδους", .Name = "Στοιχεία Εγγραφής Είδους", .VisibleIndex = 4}
+                Band_Category_00.ImageOptions.Image = My.Resources.boproduct_16x16
+                Band_Category_TX.ImageOptions.Image = My.Resources.properties_16x16
+                Band_Category_01.ImageOptions.Image = My.Resources.Arrows_right_left
+                Band_Category_02.ImageOptions.Image = My.Resources.Record_Info_16x16
+
+                Grid_List.ViewCollection.Add(GV_List)
+                .Bands.AddRange(New GridBand() {Band_Category_00, Band_Category_TX, Band_Category_01, Band_Category_02})
+                For Each Col As BandedGridColumn In Cols_Eidos : Band_Category_00.Columns.Add(Col) : Next
+                For Each Col As BandedGridColumn In Cols_TX : Band_Category_TX.Columns.Add(Col) : Next
+                For Each Col As BandedGridColumn In Cols_Kinhsh : Band_Category_01.Columns.Add(Col) : Next
+                For Each Col As BandedGridColumn In Cols_Eggrafh : Band_Category_02.Columns.Add(Col) : Next
+
+                ' Display formats and editing masks, as in Eidh_Apothikhs.
+                For Each Field As String In {"Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)", "Τιμή Αγοράς", "Τιμή Υπερχονδρικής", "Τιμή Χονδρικής", "Τιμή Λιανικής", "Τελ. Τιμή Αγορών", "Αξία Είδους στην Αποθήκη"}
+                    .Columns(Field).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+                    .Columns(Field).DisplayFormat.FormatString = "#,0.00 €"
+                Next
+                .Columns("Αριθμός 1 (Ταξινόμηση B2B)").DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+                .Columns("Αριθμός 1 (Ταξινόμηση B2B)").DisplayFormat.FormatString = "n0"
+                .Columns("Υπόλοιπο Αποθηκών").DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+                .Columns("Υπόλοιπο Αποθηκών").DisplayFormat.FormatString = "#,0.00"
+                For Each Field As String In {"Τελ. Κίνηση Αγορών", "Τελ. Κίνηση Πωλήσεων"}
+                    .Columns(Field).DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+                    .Columns(Field).DisplayFormat.FormatString = "dd/MM/yyyy"
+                Next
+                For Each Field As String In {"Ημ. Καταχώρησης", "Ημ. Τελευταίας Τροποποίησης"}
+                    .Columns(Field).DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+                    .Columns(Field).DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
+                Next
+                Col_Grid_Spin_Timh_Kostous.MaskSettings.MaskExpression = "n2"
+                Col_Grid_Spin_Timh_Agoras.MaskSettings.MaskExpression = "n2"
+                Col_Grid_Spin_Timh_Yperxondrikhs.MaskSettings.MaskExpression = "n2"
+                Col_Grid_Spin_Timh_Xondrikhs.MaskSettings.MaskExpression = "n2"
+                Col_Grid_Spin_Timh_Lianikhs.MaskSettings.MaskExpression = "n2"
+                Col_Grid_Spin_Parametrika_Arithmos.MaskSettings.MaskExpression = "n0"
+
+                Dim Get_Grid_Layout As Byte() = Load_Grid_Layout(Me.Name, .Name)
+                If Get_Grid_Layout IsNot Nothing Then
+                    .RestoreLayoutFromStream(New MemoryStream(Get_Grid_Layout))
+                Else
+                    Band_Category_00.AppearanceHeader.BackColor = Color.Aquamarine
+                    Band_Category_TX.AppearanceHeader.BackColor = Color.PaleTurquoise
+                    Band_Category_01.AppearanceHeader.BackColor = Color.LightYellow
+                    Band_Category_02.AppearanceHeader.BackColor = Color.SkyBlue
+                    For Band_Count As Integer = 0 To .Bands.Count - 1
+                        .Bands(Band_Count).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                        .Bands(Band_Count).AppearanceHeader.FontStyleDelta = FontStyle.Bold
+                        For Grid_Column_Count As Integer = 0 To .Bands(Band_Count).Columns.Count - 1
+                            .Bands(Band_Count).Columns(Grid_Column_Count).AppearanceHeader.BackColor = .Bands(Band_Count).AppearanceHeader.BackColor
+                            .Bands(Band_Count).Columns(Grid_Column_Count).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                        Next
+                    Next
+
+                    ' Default widths; the characteristic columns get 110.
+                    For Col_Count As Integer = 0 To .Columns.Count - 1
+                        .Columns(Col_Count).Width = 110
+                    Next
+                    For Each Field As String In {"ΜΚ", "Ενεργό", "Κωδικός", "Συμμετέχει σε Απογραφή"}
+                        .Columns(Field).Width = 70
+                    Next
+                    .Columns("Εικόνα").Width = 40
+                    For Each Field As String In {"Περιγραφή", "Δεύτερη Περιγραφή", "Συνοπτική Περιγραφή Gr"}
+                        .Columns(Field).Width = 200
+                    Next
+                    For Each Field As String In {"Προμηθευτής", "Τελευταίος Πελάτης"}
+                        .Columns(Field).Width = 150
+                    Next
+                    For Each Field As String In {"Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)", "Τιμή Αγοράς", "Τιμή Υπερχονδρικής", "Τιμή Χονδρικής", "Τιμή Λιανικής", "Κωδικός Προμηθευτή", "Κωδικός Φ.Π.Α", "Φ.Π.Α", "Υπόλοιπο Αποθηκών", "Τελ. Τιμή Αγορών", "Τελ. Κίνηση Αγορών", "Τελ. Κίνηση Πωλήσεων"}
+                        .Columns(Field).Width = 80
+                    Next
+                    For Each Field As String In {"Κωδικός", "Κωδικός Μονάδας Μέτρησης", "Κωδικός Δευτερεύουσας Μονάδας Μέτρησης", "Τελ. Κίνηση Αγορών", "Τελ. Κίνηση Πωλήσεων", "Ημ. Καταχώρησης", "Ημ. Τελευταίας Τροποποίησης"}
+                        .Columns(Field).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                    Next
+                    .Columns("Φ.Π.Α").AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+
+                    ' Hidden by default, as in Eidh_Apothikhs.
+                    For Each Field As String In {"Εικόνα", "Περιγραφή Εικόνας", "Αντιστοιχία (Κωδ. Εργοστασίου)", "Δεύτερη Περιγραφή", "Συνοπτική Περιγραφή Gr", "Κωδικός Προμηθευτή", "Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)", "Κωδικός Φ.Π.Α", "Κωδικός Μονάδας Μέτρησης", "Κωδικός Δευτερεύουσας Μονάδας Μέτρησης", "Δευτερεύουσα Μονάδα Μέτρησης", "Συμμετέχει σε Απογραφή", "Κωδικός Τύπου Είδους", "Τύπος Είδους", "Κωδικός Κατασκευαστή", "Παρακολουθεί Παρτίδες", "Λεκτικό 1 (Κωδ. Amparex)", "Λεκτικό 2 (Κωδ. ΕΟΠΠΥ)", "Λεκτικό 3 (GTIN)", "Λογικό 1 (Συμμετέχει στο B2B)", "Λογικό 2", "Αριθμός 1 (Ταξινόμηση B2B)"}
+                        .Columns(Field).Visible = False
+                    Next
+                    Band_Category_02.Visible = False
+
+                    .Columns("ΜΚ").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "ΜΚ", "# {0} # "))
+                    .Columns("Υπόλοιπο Αποθηκών").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Υπόλοιπο Αποθηκών", "{0:0,#.##} Τεμ. "))
+                    .Columns("Αξία Είδους στην Αποθήκη").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Αξία Είδους στην Αποθήκη", "{0:0,#.00} € "))
+                    .GroupSummary.Clear()
+                    .GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "ΜΚ", .Columns("ΜΚ"), "# {0} # "))
+                    .GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Υπόλοιπο Αποθηκών", .Columns("Υπόλοιπο Αποθηκών"), "{0:0,#.##} Τεμ. "))
+                    .GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Αξία Είδους στην Αποθήκη", .Columns("Αξία Είδους στην Αποθήκη"), "{0:0,#.00} € "))
+                End If
+
+                ' Read-only until CHK_Enable_Edit is checked, whatever a restored layout holds.
+                For GV_Columns_Count As Integer = 0 To .Columns.Count - 1
+                    .Columns(GV_Columns_Count).OptionsColumn.AllowEdit = False
+                    .Columns(GV_Columns_Count).OptionsColumn.ReadOnly = True
+                Next
+            End With
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Grid_Arxikopoihsh)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(Not ex.InnerException Is Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
     Private Shared Function Fr_Sql_Literal(Value As String) As String
         Return MySqlHelper.EscapeString(If(Value, ""))
     End Function

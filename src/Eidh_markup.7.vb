@@ -10,7 +10,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Partial Public Class Eidh_markup
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Paste_First_Row As Integer
+    Private ReadOnly Data_SEP_Decimal As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
 
 #Region "GridView Event Handlers & Filter"
     Private Sub GV_List_RowCellStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles GV_List.RowCellStyle

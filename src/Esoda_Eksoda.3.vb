@@ -309,9 +309,9 @@ Partial Class Esoda_Eksoda
                                     Den_Plirothike_Irem, Plirothike_Merika, Plirothike_Kata_Poly, Plirothike_Ola
                                     })
                             End With
-                            ' The inner With ended on the line above, so .FormatRules and .Columns
-                            ' here refer to GV_List again, not to the icon set.
-                            .FormatRules.Add(New GridFormatRule With {.Column = .Columns(i), .Rule = IconSet
+                            ' The inner With ended on the line above, so .FormatRules
+                            ' here refers to GV_List again; inside the initializer a leading dot names the new rule.
+                            .FormatRules.Add(New GridFormatRule With {.Column = GV_List.Columns(i), .Rule = IconSet
                                                                })
                         End If
                     Next

@@ -297,7 +297,7 @@ Partial Public Class Esoda_Eksoda
                     ' including the payroll band that has no image.
                     For i As Integer = 0 To .Bands.Count - 1
                         .Bands(i).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                        .Bands(i).AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+                        .Bands(i).AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
                         For j As Integer = 0 To .Bands(i).Columns.Count - 1
                             ' Each column header copies its band's colour, so this loop must run
                             ' after the band colours are set above. Otherwise the headers pick up
@@ -321,7 +321,7 @@ Partial Public Class Esoda_Eksoda
                             ' column's range.
                             Ko_EikonesApo50.IconSet.ValueType = FormatConditionValueType.Number
                             Ko_EikonesApo50.IconSet.Icons.Add(Eikonidio)
-                            .FormatRules.Add(New DevExpress.XtraGrid.GridFormatRule With {.Column = .Columns(j), .Rule = Ko_EikonesApo50})
+                            .FormatRules.Add(New DevExpress.XtraGrid.GridFormatRule With {.Column = GV_Mhnes.Columns(j), .Rule = Ko_EikonesApo50})
                         End If
                     Next
 

@@ -1,4 +1,5 @@
 Imports System.Globalization
+Imports DevExpress.XtraEditors
 Public Class Image_Gallery_Add_Edit
 
     Private ReadOnly US_Culture As CultureInfo = CultureInfo.CreateSpecificCulture("En-Us")

@@ -236,7 +236,7 @@ Partial Public Class Kartela_pelath
             Question_Label4 = New LabelControl With {
                 .Text = "*  Εξαγωγή θυγατρικών θα γίνει σε όσες έχετε κάνει Expand." & ControlChars.CrLf & "*  Αν θέλετε να κάνετε εξαγωγή μόνο σε θυγατρική λίστα μπορείτε να την κάνετe Maximaze." & ControlChars.CrLf,
                 .AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.Vertical,
-                .ForeColor = Drawing.Color.Blue
+                .ForeColor = System.Drawing.Color.Blue
             }
             RDG_Type.Properties.Items.AddRange({New DevExpress.XtraEditors.Controls.RadioGroupItem With {.Description = "Γονική Λίστα", .Value = "1"}, New DevExpress.XtraEditors.Controls.RadioGroupItem With {.Description = "Γονική και Θυγατρικές Λίστες", .Value = "2"}})
             RDG_Type.Properties.Columns = 1

@@ -28,7 +28,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
             If e.Column.Visible = False Then Exit Sub
 
             Dim Footer_List_Columns() As String = {"Ποσότητα Κίνησης (Τεμαχιακή)", "Ποσότητα Κίνησης (Αξιακή)", "Αξία Κίνησης (Με Φόρους)", "Φ.Π.Α Κίνησης", "Τελική Αξία Κίνησης", "Αξιακή Ποσότητα * Τιμή Αγοράς"}
-            If Footer_List_Columns.Contains(Of String)(e.Column.FieldName) = False Then Exit Sub
+            If Footer_List_Columns.Contains(e.Column.FieldName) = False Then Exit Sub
 
             ' The default drawing runs first, then it is painted over with a red frame, a
             ' header-coloured fill and bold text; Handled stops the grid from drawing the cell a
@@ -62,7 +62,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
 
             Dim Validate_Quantity_Colmns() As String = {"Ποσότητα Κίνησης (Τεμαχιακή)", "Ποσότητα Κίνησης (Αξιακή)"}
 
-            If Validate_Quantity_Colmns.Contains(Of String)(e.Column.FieldName) = False Then Exit Sub
+            If Validate_Quantity_Colmns.Contains(e.Column.FieldName) = False Then Exit Sub
 
             ' The values are compared as text, not as numbers, so equal amounts written
             ' differently count as a mismatch; any exception here leaves the cell with its default
@@ -81,7 +81,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
     ''' value comparison.
     ''' </summary>
     Private Sub GV_List_CellMerge(sender As Object, e As CellMergeEventArgs) Handles GV_List.CellMerge
-        If ({"Τύπος Παραστατικού Κίνησης"}.Contains(Of String)(e.Column.FieldName) = True) Then
+        If ({"Τύπος Παραστατικού Κίνησης"}.Contains(e.Column.FieldName) = True) Then
             Dim view As GridView = CType(sender, GridView)
 
             Dim val1 As String = view.GetRowCellValue(e.RowHandle1, "ΜΚ Παραστατικού Κίνησης").ToString

@@ -93,6 +93,10 @@ Partial Public Class MainForm
 
     End Sub
 
+    Private Sub BAR_BTN_Settings_M1_EOPYY_Defaults_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BAR_BTN_Settings_M1_EOPYY_Defaults.ItemClick
+        Settings_M1_EOPYY.ShowDialog()
+    End Sub
+
     Private Sub BAR_BTN_Settings_Export_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BAR_BTN_Settings_Export.ItemClick
 
     End Sub

@@ -278,7 +278,7 @@ Public Class Misthos_Ergazomenou
                     ' Εδώ θέτουμε rule ώστε όλες οι επικεφαλίδες που μας έρχονται να έχουν την κεντρική στοίχιση ανεξαρτήτως του τι περιέχουν οι δικές τους ρυθμίσεις.
                     For i = 0 To .Bands.Count - 1
                         .Bands(i).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                        .Bands(i).AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+                        .Bands(i).AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
                         For j = 0 To .Bands(i).Columns.Count - 1
                             .Bands(i).Columns(j).AppearanceHeader.BackColor = .Bands(i).AppearanceHeader.BackColor
                             .Bands(i).Columns(j).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
@@ -812,6 +812,12 @@ Public Class Misthos_Ergazomenou
             End If
         Catch ex As Exception
         End Try
+    End Sub
+
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
     End Sub
     Private Sub GV_List_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         Dim View As GridView = TryCast(sender, GridView)

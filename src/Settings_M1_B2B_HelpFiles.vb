@@ -971,6 +971,12 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     'Εμφάνιση του Menu Στο δεξί κλικ του Ποντικιού
     Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         Dim View As GridView = TryCast(sender, GridView)
@@ -1032,7 +1038,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
             If Not {"Κωδ."}.Contains(e.Column.FieldName) Then Exit Sub
 
             e.DefaultDraw()
-            Dim RectF As Drawing.Rectangle = e.Bounds
+            Dim RectF As System.Drawing.Rectangle = e.Bounds
             ' Filling the full bounds in blue and then the inset rectangle in the header colour
             ' leaves a one-pixel blue border. For example, 80x20 bounds give a 78x18 inner area.
             RectF.Inflate(-1, -1)
@@ -1054,7 +1060,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
             If Not {"Κωδ."}.Contains(e.Column.FieldName) Then Exit Sub
 
             e.DefaultDraw()
-            Dim RectF As Drawing.Rectangle = e.Bounds
+            Dim RectF As System.Drawing.Rectangle = e.Bounds
             RectF.Inflate(-1, -1)
             Dim F As New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
@@ -1137,6 +1143,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
 
     'Εντολή από δεξί κλικ Create του Context Menu
     Private Sub On_add_GV_List(ByVal sender As Object, ByVal e As EventArgs)
+        Fr_Add_Record_GV_List()
     End Sub
     'Εντολή από δεξί κλικ Edit του Context Menu
     Private Sub On_Edit_GV_List(ByVal sender As Object, ByVal e As EventArgs)
@@ -1147,6 +1154,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
     End Sub
     'Εντολή από δεξί κλικ Delete του Context Menu
     Private Sub On_Remove_GV_List(ByVal sender As Object, ByVal e As EventArgs)
+        Fr_Remove_Record_GV_List()
     End Sub
 
     'Εντολές για την ενημέρωση του πίνακα αποτελεσμάτων (Edit - Add Records)
@@ -1166,6 +1174,42 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
         TMP_DataSet.Tables.Add(RETURN_TABLE(Query_GV_Temp, "View_Main_Edited_Rows"))
 
     End Sub
+    'Φόρτωση φόρμας Add (Νέα Εγγραφή)
+    Private Sub BTN_Add_Record_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Add_Record.ItemClick
+        Fr_Add_Record_GV_List()
+    End Sub
+    Private Sub Fr_Add_Record_GV_List()
+        Try
+            Settings_M1_HelpFiles_Add_Edit.Do_Edit = False
+
+            If Settings_M1_HelpFiles_Add_Edit.ShowDialog = DialogResult.OK AndAlso Settings_M1_HelpFiles_Add_Edit.Last_Inserted_ID > 0 Then
+                Dim Last_Inserted_ID As Integer = Settings_M1_HelpFiles_Add_Edit.Last_Inserted_ID
+
+                'Νέο Query και προσθήκη της νέας εγγραφής στο Main Table
+                Fr_Search_After_Add_Edit_GV_List(Last_Inserted_ID)
+                For Each V_Source As DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
+                    TMP_DataSet.Tables("View_Main").ImportRow(V_Source)
+                Next
+
+                'Επιλογή της νέας εγγραφής
+                Dim Row_Handle As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), Last_Inserted_ID.ToString)
+                If Row_Handle >= 0 Then
+                    GV_List.ClearSelection()
+                    GV_List.SelectRow(Row_Handle)
+                    GV_List.FocusedRowHandle = Row_Handle
+                End If
+            End If
+
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Add_Record_GV_List)." & vbNewLine &
+                    "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος",
+                    MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            'Αποδέσμευση Μνήμης
+            Settings_M1_HelpFiles_Add_Edit.Dispose()
+        End Try
+    End Sub
+
     'Φόρτωση φόρμας Add Edit
     Private Sub BTN_Edit_Record_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Edit_Record.ItemClick
         'Φόρτωση Φόρμας Επεξεργασίας
@@ -1236,6 +1280,43 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
 
     'Διαγραφή Εγγραφής
     Private Sub BTN_Remove_Record_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Remove_Record.ItemClick
+        Fr_Remove_Record_GV_List()
+    End Sub
+    Private Sub Fr_Remove_Record_GV_List()
+        Dim Selected_ID As Integer = -1
+        Try
+
+            'Βασικοί Έλεγχοι
+            If Query_GV_List = "" OrElse GV_List.RowCount < 1 OrElse GV_List.FocusedRowHandle < 0 OrElse GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ.").ToString = "" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει εγγραφή.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+            Selected_ID = CInt(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ."))
+
+            'Κλείδωμα της εγγραφής για διαγραφή
+            If Not Lock_Record_For_Edit(SQL_Table_Name, Selected_ID) Then Exit Sub
+
+            Try
+                If XtraMessageBox.Show(Me, "Θέλετε να διαγράψετε το αρχείο βοήθειας [Κωδ. " & Selected_ID & "] ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+
+                    'Αφαίρεση από τον SQL Server
+                    DATABASE_UPDATE_PARAMS("DELETE FROM [DEM_DB].m1_b2b_helpfiles WHERE nr01 = @p0", Selected_ID)
+
+                    'Αφαίρεση από το DataSet του GridView
+                    For Each V_Target As DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Selected_ID)
+                        TMP_DataSet.Tables("View_Main").Rows.Remove(V_Target)
+                    Next
+                End If
+            Finally
+                'Ξεκλείδωμα της εγγραφής
+                Call Unlock_Record_After_Edit(SQL_Table_Name, Selected_ID)
+            End Try
+
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List)." & vbNewLine &
+                    "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος",
+                    MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

@@ -68,7 +68,7 @@ Public Class Settings_Mail_Server
             ' them saved but disabled.
             Fr_Save_Values_To_Registry(False)
 
-            Dim Result_Text As String = Send_Email(1, "0", "", TXT_Email_Sender_Address.Text, "", "Έλεγχος Ρυθμίσεων Mail Server", Attachment_path, "")
+            Dim Result_Text As String = Mod_Mail_Functions.Send_Email(1, "0", "", TXT_Email_Sender_Address.Text, "", "Έλεγχος Ρυθμίσεων Mail Server", Attachment_path, "")
 
             ' Each test adds a timestamped block to the log, with a blank line between blocks.
             TXT_SMTP_Report.Text = TXT_SMTP_Report.Text + If(TXT_SMTP_Report.Text.Length > 0, vbNewLine, "") + Date.Now.ToString("HH:mm:ss") + vbNewLine + Result_Text + vbNewLine

@@ -34,7 +34,7 @@ Public Class Settings_SMS_Server
             ' a successful send.
             Fr_Save_Values_To_Registry(False)
 
-            Dim MSG As String = Send_SMS("0", "", SMS_Phone, "Δοκιμαστικό SMS")
+            Dim MSG As String = Mod_SMS_Functions.Send_SMS("0", "", SMS_Phone, "Δοκιμαστικό SMS")
             TXT_SMS_Result.Text &= vbNewLine & DateTime.Now.ToString("HH:mm:ss") & If(TXT_SMS_Result.Text.Length > 0, vbNewLine, "") & MSG & vbNewLine
             ' Success is detected only by this phrase appearing in the returned text.
             If MSG.Contains("Επιτυχημένη Αποστολή") Then

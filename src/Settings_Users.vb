@@ -691,6 +691,12 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 
 		End Try
 	End Sub
+
+	Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs)
+		' The filter panel shows only while the list is filtered; these colours make that stand out.
+		e.Appearance.BackColor = Color.LightYellow
+		e.Appearance.ForeColor = Color.Blue
+	End Sub
 	Private Sub GV_List_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
 		Dim TMP_View_List As GridView = TryCast(sender, GridView)
 		Try

@@ -190,7 +190,7 @@ Partial Public Class Syndromes
                     BandRegister.AppearanceHeader.BackColor = Color.SkyBlue
                     For i = 0 To .Bands.Count - 1 Step 1
                         .Bands(i).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                        .Bands(i).AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+                        .Bands(i).AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
                         For j = 0 To .Bands(i).Columns.Count - 1 Step 1
                             .Bands(i).Columns(j).AppearanceHeader.BackColor = .Bands(i).AppearanceHeader.BackColor
                             .Bands(i).Columns(j).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center

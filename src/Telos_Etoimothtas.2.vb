@@ -19,7 +19,6 @@ Partial Public Class Telos_Etoimothtas
 
     Private Sub Telos_Etoimothtas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            InitializeComponent()
             ' Lets pending window messages run so the form can paint before the database loads
             ' below.
             Application.DoEvents()

@@ -51,6 +51,7 @@ Partial Public Class Telos_Etoimothtas
     }
 
     Public Sub New()
+        InitializeComponent()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -15,6 +15,7 @@ Imports DevExpress.XtraCharts
 Imports DevExpress.XtraCharts.Universal
 Imports DevExpress.XtraGrid.Views.BandedGrid
 Imports DevExpress.Office.Utils
+Imports Util = DevExpress.Utils
 
 Partial Public Class Timologhsh_EOPYY
     Inherits DevExpress.XtraEditors.XtraForm

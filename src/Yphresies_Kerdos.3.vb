@@ -50,7 +50,7 @@ Partial Public Class Yphresies_Kerdos
                 '---------------------------------------------------------------------------------------------------------
                 '------------------------------------------ On Focused Row - Focused Cell --------------------------------
                 '---------------------------------------------------------------------------------------------------------
-                .Appearance.FocusedRow.ForeColor = Drawing.Color.Blue
+                .Appearance.FocusedRow.ForeColor = System.Drawing.Color.Blue
                 '---------------------------------------------------------------------------------------------------------
                 '---------------------------------------------------------------------------------------------------------
                 '---------------------------------------------------------------------------------------------------------
@@ -179,13 +179,13 @@ Partial Public Class Yphresies_Kerdos
                     .RestoreLayoutFromStream(Stream_)
                 Else
 
-                    Band_Els_Anansewsewn.AppearanceHeader.BackColor = Drawing.Color.Aquamarine
-                    Band_Els_Oikonomikwn.AppearanceHeader.BackColor = Drawing.Color.Bisque
+                    Band_Els_Anansewsewn.AppearanceHeader.BackColor = System.Drawing.Color.Aquamarine
+                    Band_Els_Oikonomikwn.AppearanceHeader.BackColor = System.Drawing.Color.Bisque
 
                     For ic As Integer = 0 To .Bands.Count - 1
 
                         .Bands(ic).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                        .Bands(ic).AppearanceHeader.FontStyleDelta = Drawing.FontStyle.Bold
+                        .Bands(ic).AppearanceHeader.FontStyleDelta = System.Drawing.FontStyle.Bold
 
                         For jc = 0 To .Bands(ic).Columns.Count - 1
                             .Bands(ic).Columns(jc).AppearanceHeader.BackColor = .Bands(ic).AppearanceHeader.BackColor
@@ -214,7 +214,7 @@ Partial Public Class Yphresies_Kerdos
                     IconSet.ValueType = FormatConditionValueType.Number
                     IconSet.Icons.AddRange(New FormatConditionIconSetIcon() {ColIcon1, ColIcon2, ColIcon3, ColIcon4})
 
-                    .FormatRules.Add(New GridFormatRule() With {.Column = .Columns("Ποσοστό Κέρδους"), .Rule = CRIconSet})
+                    .FormatRules.Add(New GridFormatRule() With {.Column = GV_List.Columns("Ποσοστό Κέρδους"), .Rule = CRIconSet})
 
                     ' Widths are scaled and rounded by CInt, which rounds halves to even: 130 *
                     ' 1.25 = 162.5 gives 162.

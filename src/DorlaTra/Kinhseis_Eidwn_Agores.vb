@@ -23,7 +23,6 @@ Imports DevExpress.XtraBars.Docking2010.Views.Tabbed
 
 
 
-Namespace Global.DorlaTra
 Partial Public Class Kinhseis_Eidwn_Agores
     Inherits XtraForm
 
@@ -450,4 +449,3 @@ Partial Public Class Kinhseis_Eidwn_Agores
 
 
 End Class
-End Namespace

@@ -1,29 +1,7 @@
 Imports SelteVel_ERP_Manager
-Namespace Global.DorlaTra
 Partial Public Class Misthodosia_Add_Mass
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Friend WithEvents Grid_List As DevExpress.XtraGrid.GridControl
-    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
-    Friend WithEvents BTN_Refresh As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents Spin_Year As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents Combo_Month As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents REP_Combo_Month As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents Combo_Typos As DevExpress.XtraBars.BarEditItem
-    Friend WithEvents REP_Combo_Typos As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
-    Friend WithEvents SplashScreenManager1 As DevExpress.XtraSplashScreen.SplashScreenManager
-    Friend WithEvents DefaultToolTipController1 As DevExpress.Utils.DefaultToolTipController
-
-#Region "Private Variables"
-    Private Paroxh1_Name As String
-    Private Paroxh2_Name As String
-    Private Paroxh3_Name As String
-
-    '-- Form Related
-    Private ReadOnly Grid_Checkbox As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-    Private ReadOnly Grid_Image_Checkbox As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
-#End Region
 
 #Region "Main Form"
     Private Sub Misthodosia_Add_Mass_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -103,4 +81,3 @@ Partial Public Class Misthodosia_Add_Mass
 #End Region
 
 End Class
-End Namespace

@@ -1,0 +1,1348 @@
+-- Stand-in for the ERP package's database ([PEG_DB], named peg_erp00), written from this program's queries:
+-- the tables a*, i*, t*, d*, p07/p75/cor000, us0, erpa13 ... with the columns this program reads and writes
+-- (types fit the program's use), and the *_dels archive tables Move_From_Table_To_Dels / Move_From_i01_To_Dels
+-- write to. No data except the record-numbering rows (p07 counters, cor000) that Find_New_NR01 reads.
+-- Load with: mariadb peg_erp00 < stubs/PEG_DB/peg_erp.sql   (.ci/mariadb.sh load does it)
+
+CREATE TABLE IF NOT EXISTS a00 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(50),
+  p03 VARCHAR(50),
+  p0400 TINYINT(1) NOT NULL DEFAULT 0,
+  p19 VARCHAR(255),
+  p190 VARCHAR(255),
+  p20 VARCHAR(255),
+  p21 VARCHAR(50),
+  p27 DECIMAL(18,2),
+  p48 VARCHAR(50),
+  p8 VARCHAR(255),
+  p9 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a01 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p0100 DECIMAL(18,2),
+  p0101 VARCHAR(50),
+  p02 VARCHAR(255),
+  p03 VARCHAR(255),
+  p04 VARCHAR(255),
+  p0400 TINYINT(1) NOT NULL DEFAULT 0,
+  p05 VARCHAR(50),
+  p07 VARCHAR(50),
+  p10 VARCHAR(50),
+  p19 VARCHAR(255),
+  p190 VARCHAR(255),
+  p2 VARCHAR(50),
+  p20 VARCHAR(255),
+  p21 VARCHAR(50),
+  p22 VARCHAR(255),
+  p23 VARCHAR(255),
+  p25 DATE,
+  p27 DECIMAL(18,2),
+  p3 VARCHAR(255),
+  p4 VARCHAR(255),
+  p45 DECIMAL(18,2),
+  p48 VARCHAR(255),
+  p4_3 VARCHAR(255),
+  p5 VARCHAR(255),
+  p7 VARCHAR(255),
+  p8 VARCHAR(255),
+  p801 VARCHAR(50),
+  p804 VARCHAR(50),
+  p9 VARCHAR(255),
+  pc22 VARCHAR(255),
+  pl20 VARCHAR(50),
+  pnr01 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a03 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a04 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a05 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a10 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p02_1 VARCHAR(255),
+  p04 VARCHAR(50),
+  p05 VARCHAR(50),
+  ptax INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a11 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(255),
+  p04 VARCHAR(50),
+  p05 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a14 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p012 VARCHAR(50),
+  p02 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a20 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a26 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p04 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a27 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p1 VARCHAR(255),
+  p2 VARCHAR(255),
+  p3 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a30 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(50),
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p02_1 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a33 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p03 INT,
+  p05 INT,
+  p05_1 INT,
+  p101 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a52 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a55 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 DATE,
+  p010 VARCHAR(255),
+  p0100 DECIMAL(18,2),
+  p0102 DECIMAL(18,2),
+  p0105 DECIMAL(18,2),
+  p0108 DECIMAL(18,2),
+  p0109 DECIMAL(18,2),
+  p0121 VARCHAR(50),
+  p015 VARCHAR(50),
+  p02 VARCHAR(50),
+  p03 VARCHAR(255),
+  p05 VARCHAR(255),
+  p06 VARCHAR(255),
+  p701 VARCHAR(255),
+  p703 VARCHAR(50),
+  vp0112 DECIMAL(18,2),
+  vp0113 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a56 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 DATE,
+  p0100 DECIMAL(18,2),
+  p0102 DECIMAL(18,2),
+  p0105 DECIMAL(18,2),
+  p0108 DECIMAL(18,2),
+  p0109 DECIMAL(18,2),
+  p0121 VARCHAR(50),
+  p03 VARCHAR(50),
+  p05 VARCHAR(255),
+  p06 VARCHAR(255),
+  p701 VARCHAR(255),
+  p703 VARCHAR(50),
+  vp0112 DECIMAL(18,2),
+  vp0113 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a57 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 DATE,
+  p010 VARCHAR(50),
+  p0100 DECIMAL(18,2),
+  p0101 DECIMAL(18,8),
+  p0102 DECIMAL(18,2),
+  p0105 DECIMAL(18,2),
+  p0108 DECIMAL(18,2),
+  p0109 DECIMAL(18,2),
+  p011 VARCHAR(255),
+  p0110 INT,
+  p0112 INT,
+  p0113 INT,
+  p012 VARCHAR(255),
+  p0121 VARCHAR(50),
+  p013 VARCHAR(255),
+  p014 VARCHAR(255),
+  p015 VARCHAR(50),
+  p016 VARCHAR(50),
+  p017 INT,
+  p02 TIME,
+  p03 VARCHAR(50),
+  p04 VARCHAR(50),
+  p05 VARCHAR(50),
+  p07 TINYINT NOT NULL DEFAULT 0,
+  p09 VARCHAR(50),
+  p201 DECIMAL(18,2),
+  p202 DECIMAL(18,2),
+  p203 DECIMAL(18,2),
+  p204 DECIMAL(18,2),
+  p205 DECIMAL(18,2),
+  p206 DECIMAL(18,2),
+  p207 DECIMAL(18,2),
+  p208 DECIMAL(18,2),
+  p209 DECIMAL(18,2),
+  p30 VARCHAR(255),
+  p301 DECIMAL(18,2),
+  p302 DECIMAL(18,2),
+  p303 DECIMAL(18,2),
+  p304 DECIMAL(18,2),
+  p305 DECIMAL(18,2),
+  p306 DECIMAL(18,2),
+  p307 DECIMAL(18,2),
+  p308 DECIMAL(18,2),
+  p309 DECIMAL(18,2),
+  p401 VARCHAR(50),
+  p402 VARCHAR(50),
+  p403 VARCHAR(50),
+  p404 VARCHAR(50),
+  p405 VARCHAR(50),
+  p406 VARCHAR(50),
+  p407 VARCHAR(50),
+  p408 VARCHAR(50),
+  p409 VARCHAR(50),
+  p415 INT,
+  p416 INT,
+  p501 INT,
+  p502 INT,
+  p590 VARCHAR(50),
+  p591 INT,
+  p702 VARCHAR(255),
+  p703 VARCHAR(50),
+  pn02 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a58 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 INT,
+  p703 VARCHAR(255),
+  timh1 DECIMAL(18,2),
+  timh2 DECIMAL(18,2),
+  timh3 DECIMAL(18,2),
+  timh4 DECIMAL(18,2),
+  v101 VARCHAR(50),
+  v102 VARCHAR(255),
+  v103 DECIMAL(18,2),
+  v104 DECIMAL(18,2),
+  v1042 DECIMAL(18,2),
+  v105 DECIMAL(18,2),
+  v105a DECIMAL(18,2),
+  v105b DECIMAL(18,2),
+  v106 DECIMAL(18,2),
+  v106a DECIMAL(18,2),
+  v107 DECIMAL(18,2),
+  v108 DECIMAL(18,2),
+  v160 VARCHAR(255),
+  v306 VARCHAR(255),
+  v308 VARCHAR(255),
+  v309 VARCHAR(255),
+  vapc1 VARCHAR(255),
+  vapcl1 VARCHAR(255),
+  vd100 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a61 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 DATE,
+  p010 VARCHAR(255),
+  p011 VARCHAR(255),
+  p012 VARCHAR(255),
+  p0121 VARCHAR(255),
+  p02 TIME,
+  p03 VARCHAR(255),
+  p04 VARCHAR(255),
+  p05 VARCHAR(255),
+  p30 VARCHAR(255),
+  p590 VARCHAR(255),
+  p702 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a62 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 INT,
+  p03 VARCHAR(255),
+  p04 VARCHAR(255),
+  timh1 DECIMAL(18,2),
+  timh2 DECIMAL(18,2),
+  timh3 DECIMAL(18,2),
+  timh4 DECIMAL(18,2),
+  v101 VARCHAR(255),
+  v102 VARCHAR(255),
+  v103 DECIMAL(18,2),
+  v108 DECIMAL(18,2),
+  v160 VARCHAR(255),
+  v308 VARCHAR(255),
+  v900 VARCHAR(255),
+  vapc1 VARCHAR(255),
+  vapc2 VARCHAR(255),
+  vapcl1 VARCHAR(255),
+  vapcl2 VARCHAR(255),
+  vd100 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a64 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p101 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a71 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p600 VARCHAR(50),
+  p601 VARCHAR(255),
+  p6010 VARCHAR(255),
+  p6011 VARCHAR(50),
+  p6016 VARCHAR(50),
+  p603 VARCHAR(255),
+  p604 VARCHAR(255),
+  p605 VARCHAR(255),
+  p606 VARCHAR(255),
+  p607 VARCHAR(255),
+  p608 VARCHAR(255),
+  p609 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a98 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS a99 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS cor000 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  min_nr01 INT NOT NULL DEFAULT 1,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS d00 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p19 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS d22 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p03 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS d23 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS d27 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  d23 VARCHAR(50),
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS d40 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS erpa13 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p101 INT,
+  p102 INT,
+  p103 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS f01 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(50),
+  p03 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i00 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  dat DATE,
+  fpa DECIMAL(18,2),
+  name VARCHAR(255),
+  p01 VARCHAR(255),
+  p200 VARCHAR(255),
+  p202 INT,
+  p203 TINYINT(1) NOT NULL DEFAULT 0,
+  p602 VARCHAR(255),
+  p610 VARCHAR(50),
+  p62 VARCHAR(255),
+  p9000 VARCHAR(255),
+  p9001 VARCHAR(255),
+  p904 TINYINT(1) NOT NULL DEFAULT 0,
+  p910 VARCHAR(255),
+  p911 VARCHAR(255),
+  p9901 VARCHAR(50),
+  p9902 VARCHAR(50),
+  p9907 VARCHAR(50),
+  p9908 VARCHAR(50),
+  pd10 VARCHAR(255),
+  pd11 VARCHAR(255),
+  pd12 VARCHAR(50),
+  pd20 INT,
+  pd21 INT,
+  pd30 VARCHAR(50),
+  pno VARCHAR(50),
+  ps01 TINYINT(1) NOT NULL DEFAULT 0,
+  px01 VARCHAR(255),
+  ths VARCHAR(255),
+  timh1 DECIMAL(18,2),
+  timh2 DECIMAL(18,2),
+  timh3 DECIMAL(18,2),
+  timh4 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i01 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  fp011 DECIMAL(18,2),
+  p01 VARCHAR(50),
+  p010 DECIMAL(18,2),
+  p010a DECIMAL(18,2),
+  p011 DECIMAL(18,2),
+  p012 DECIMAL(18,2),
+  p013 DATE,
+  p013t TIME,
+  p02 VARCHAR(255),
+  p022 DECIMAL(18,2),
+  p023 VARCHAR(255),
+  p03 DECIMAL(18,3),
+  p04 DECIMAL(18,2),
+  p041 DECIMAL(18,2),
+  p05 VARCHAR(255),
+  p06 VARCHAR(50),
+  p0601 VARCHAR(255),
+  p07 INT,
+  p305 INT,
+  p306 INT,
+  p309 INT,
+  p610 VARCHAR(50),
+  p616 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i01_kin1 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  fpaeis DECIMAL(18,2),
+  koeis DECIMAL(18,2),
+  p01 VARCHAR(255),
+  p013 VARCHAR(255),
+  p013t VARCHAR(255),
+  p03 DECIMAL(18,2),
+  p06 VARCHAR(50),
+  poseis DECIMAL(18,2),
+  saxeis DECIMAL(18,2),
+  sposeis DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i01_kin2 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  axex DECIMAL(18,2),
+  fpaex DECIMAL(18,2),
+  koex DECIMAL(18,2),
+  p01 VARCHAR(50),
+  p013 DATE,
+  p03 DECIMAL(18,2),
+  p04_2 DECIMAL(18,2),
+  p06 VARCHAR(50),
+  posex DECIMAL(18,2),
+  saxex DECIMAL(18,2),
+  sposex DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i01_tot1 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  code VARCHAR(255),
+  xoros VARCHAR(255),
+  ypolp DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i01_tot2 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  code VARCHAR(50),
+  ypolp DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i08 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  i49p01 VARCHAR(50),
+  pe01 VARCHAR(255),
+  pe02 VARCHAR(255),
+  pe020 VARCHAR(50),
+  pe03 VARCHAR(50),
+  pe06 VARCHAR(50),
+  petim1 DECIMAL(18,2),
+  petim2 DECIMAL(18,2),
+  petim3 DECIMAL(18,2),
+  petim4 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i10 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i13 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p03 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i15 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p03 DECIMAL(18,2),
+  p04 DECIMAL(18,2),
+  p05 DECIMAL(18,2),
+  p06 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i16 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(255),
+  p02 VARCHAR(50),
+  p101 VARCHAR(50),
+  p7 VARCHAR(255),
+  t07p01 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i21 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(255),
+  p02 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i22 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i23 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p03_1 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i24 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i29 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i30 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i31 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p015 VARCHAR(255),
+  p02 VARCHAR(255),
+  p023 TINYINT NOT NULL DEFAULT 0,
+  p03 DATE,
+  p04 DATE,
+  p07 INT,
+  p070 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i32 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 INT,
+  p01 VARCHAR(255),
+  p010 INT,
+  p02 VARCHAR(255),
+  pnr01 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i32_d01 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p100 VARCHAR(50),
+  p102 DECIMAL(18,2),
+  p103 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i36 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  p03 INT,
+  p04 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i39 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  i00 INT,
+  p01 VARCHAR(50),
+  p02 INT,
+  p03 INT,
+  p04 VARCHAR(255),
+  p05 VARCHAR(255),
+  p06 INT,
+  p07 INT,
+  p08 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i49 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i52 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i53 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  tax DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i54 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p010 VARCHAR(50),
+  p011 VARCHAR(50),
+  p012 VARCHAR(50),
+  p013 VARCHAR(50),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i55 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS i60 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS p07 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(20),
+  p010 INT NOT NULL DEFAULT 0,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS p75 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(20),
+  p010 INT NOT NULL DEFAULT 0,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t00 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t01 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 DATE,
+  p02t TIME,
+  p03 DECIMAL(18,2),
+  p04 DECIMAL(18,2),
+  p05 VARCHAR(50),
+  p06 VARCHAR(50),
+  p07 VARCHAR(50),
+  p302 INT,
+  p303 INT,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t01_kin2 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p03 DECIMAL(18,2),
+  p201 DECIMAL(18,2),
+  p302 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t01_kin6 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p302 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t02 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(50),
+  p03 DECIMAL(18,2),
+  p04 DECIMAL(18,2),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t03 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p0101 VARCHAR(255),
+  p0103 VARCHAR(50),
+  p04 DATE,
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t07 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(255),
+  p02 VARCHAR(255),
+  tit_line1 VARCHAR(255),
+  tit_line2 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t08 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p010 VARCHAR(255),
+  p05 VARCHAR(50),
+  p06 VARCHAR(255),
+  p701 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t09 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(50),
+  p01 VARCHAR(50),
+  p02 VARCHAR(255),
+  p03 DECIMAL(18,2),
+  p04 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t10 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p00 VARCHAR(255),
+  p01 VARCHAR(50),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t11 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS t42 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p02 VARCHAR(255),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS us0 (
+  nr01 INT NOT NULL AUTO_INCREMENT,
+  p01 VARCHAR(50),
+  p100 VARCHAR(100),
+  pp01 VARCHAR(50),
+  remdate DATE,
+  remtime TIME,
+  remuser VARCHAR(50),
+  remfdate DATE,
+  remftime TIME,
+  remfuser VARCHAR(50),
+  PRIMARY KEY (nr01)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Archive tables: every column of the source table plus who/when deleted (no primary key: a number may be archived twice).
+CREATE TABLE IF NOT EXISTS a57_dels LIKE a57;
+ALTER TABLE a57_dels MODIFY nr01 INT NOT NULL, DROP PRIMARY KEY, ADD KEY nr01 (nr01),
+  ADD COLUMN remddate DATE, ADD COLUMN remdtime TIME, ADD COLUMN remduser VARCHAR(50);
+
+CREATE TABLE IF NOT EXISTS a58_dels LIKE a58;
+ALTER TABLE a58_dels MODIFY nr01 INT NOT NULL, DROP PRIMARY KEY, ADD KEY nr01 (nr01),
+  ADD COLUMN remddate DATE, ADD COLUMN remdtime TIME, ADD COLUMN remduser VARCHAR(50);
+
+CREATE TABLE IF NOT EXISTS i01_dels LIKE i01;
+ALTER TABLE i01_dels MODIFY nr01 INT NOT NULL, DROP PRIMARY KEY, ADD KEY nr01 (nr01),
+  ADD COLUMN remddate DATE, ADD COLUMN remdtime TIME, ADD COLUMN remduser VARCHAR(50);
+
+CREATE TABLE IF NOT EXISTS i32_dels LIKE i32;
+ALTER TABLE i32_dels MODIFY nr01 INT NOT NULL, DROP PRIMARY KEY, ADD KEY nr01 (nr01),
+  ADD COLUMN remddate DATE, ADD COLUMN remdtime TIME, ADD COLUMN remduser VARCHAR(50);
+
+-- Record numbering (Find_New_NR01, LAN mode while p07 exists): one counter row per numbered table.
+INSERT INTO p07 (p01, p010) VALUES
+  ('a57', 0),
+  ('a58', 0),
+  ('a61', 0),
+  ('a62', 0),
+  ('i00', 0),
+  ('i01', 0),
+  ('i08', 0),
+  ('i32', 0),
+  ('i36', 0),
+  ('i39', 0);
+-- Cloud mode (no p07) starts a missing p75 counter from cor000 row 1.
+INSERT INTO cor000 (nr01, min_nr01) VALUES (1, 1);

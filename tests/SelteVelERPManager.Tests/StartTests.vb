@@ -1,0 +1,22 @@
+Public Class StartTests
+
+    ''' <summary>
+    ''' The start as My.Application makes it: MainForm shown runs its own checks (regional settings, application
+    ''' ID, licence). With no licence it says the program is not active, offers the activation form, and closes.
+    ''' </summary>
+    <Fact>
+    Public Sub Unlicensed_start_offers_activation_and_goes_no_further()
+        Ui.Run(Sub()
+                   Using watcher As New DialogWatcher()
+                       Dim main = Ui.Forms.MainForm
+                       main.Show()
+                       Ui.Pump(500)
+                       Assert.True(watcher.SawText("Η εφαρμογή δεν είναι ενεργή."), String.Join(vbLf, watcher.Seen))
+                       Assert.Contains(watcher.Seen, Function(s) s.StartsWith("Activate_Software:"))
+                       Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), String.Join(vbLf, watcher.Seen))
+                       Assert.True(main.IsDisposed OrElse Not main.Visible)
+                   End Using
+               End Sub)
+    End Sub
+
+End Class

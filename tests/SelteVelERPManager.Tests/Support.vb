@@ -1,0 +1,120 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+Imports App = SelteVel_ERP_Manager.My.MyProject
+
+''' <summary>
+''' Runs every test body on one long-lived STA thread, as the program runs on its one UI thread: the program's
+''' default form instances (My.Forms) belong to the thread that made them.
+''' </summary>
+Friend Module Ui
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private Worker As Thread
+
+    Public Sub Run(body As Action)
+        SyncLock Work
+            If Worker Is Nothing Then
+                Worker = New Thread(Sub()
+                                        For Each a In Work.GetConsumingEnumerable()
+                                            a()
+                                        Next
+                                    End Sub)
+                Worker.SetApartmentState(ApartmentState.STA)
+                Worker.IsBackground = True
+                Worker.Start()
+            End If
+        End SyncLock
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim(False)
+            Work.Add(Sub()
+                         Try
+                             body()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The UI thread did not finish the test body.")
+        End Using
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>The program's default instances (My.Forms) on the UI thread.</summary>
+    Public ReadOnly Property Forms As SelteVel_ERP_Manager.My.MyProject.MyForms
+        Get
+            Return App.Forms
+        End Get
+    End Property
+
+    ''' <summary>Lets the message loop run for a while (timers, painting, posted events).</summary>
+    Public Sub Pump(Optional milliseconds As Integer = 200)
+        Dim until = Date.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Date.Now < until
+    End Sub
+End Module
+
+''' <summary>
+''' Answers the modal windows the program opens while a test drives it, as a user would: every tick it
+''' records the texts of each modal form that is not the one under test and closes it with the answer the
+''' test chose for it (by default the form's cancel/close).
+''' </summary>
+Public Class DialogWatcher
+    Implements IDisposable
+
+    Public ReadOnly Seen As New List(Of String)
+    ''' <summary>Given the dialog, return the DialogResult to close it with, or Nothing to leave it open. By default a
+    ''' message box is answered OK and any other dialog is cancelled.</summary>
+    Public Answer As Func(Of Form, DialogResult?) = Function(f) If(f.GetType().Name.Contains("MessageBox"), DialogResult.OK, DialogResult.Cancel)
+    ''' <summary>Called once for each newly seen dialog before it is answered (e.g. to fill an editor).</summary>
+    Public OnDialog As Action(Of Form)
+    Private ReadOnly Timer As New System.Windows.Forms.Timer With {.Interval = 150}
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Private ReadOnly Ready As New HashSet(Of Form)
+
+    Public Sub New()
+        AddHandler Timer.Tick, AddressOf Tick
+        Timer.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+        For Each f In open
+            If Handled.Add(f) Then
+                Seen.Add(f.GetType().Name & ": " & f.Text & " | " & String.Join(" | ", AllTexts(f)))
+                OnDialog?.Invoke(f)
+            End If
+        Next
+        ' Only the topmost dialog is answered, one tick after it was first seen, so that a dialog whose Load
+        ' shows a message box of its own is not closed while it is still loading.
+        If open.Count = 0 Then Return
+        Dim top = open.Last()
+        If Not Ready.Add(top) Then
+            Dim r = Answer(top)
+            If r.HasValue Then
+                top.DialogResult = r.Value
+                top.Close()
+            End If
+        End If
+    End Sub
+
+    Public Shared Function AllTexts(c As Control) As IEnumerable(Of String)
+        Dim l As New List(Of String)
+        For Each ch As Control In c.Controls
+            If Not String.IsNullOrWhiteSpace(ch.Text) Then l.Add(ch.Text)
+            l.AddRange(AllTexts(ch))
+        Next
+        Return l
+    End Function
+
+    Public Function SawText(part As String) As Boolean
+        Return Seen.Any(Function(s) s.Contains(part))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer.Stop()
+        Timer.Dispose()
+    End Sub
+End Class
