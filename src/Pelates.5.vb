@@ -203,7 +203,7 @@ Partial Public Class Pelates
 
                 Dim colTk As New BandedGridColumn With
                      {.FieldName = "Τ.Κ",
-                    .Tag = "[PEG_DB].a01.p07",
+                    .Tag = "[PEG_DB].a01.p7",
                     .Visible = True,
                     .ColumnEdit = Col_Grid_Text_TK}
 

@@ -637,7 +637,7 @@ CREATE TABLE IF NOT EXISTS i00 (
   p202 INT,
   p203 TINYINT(1) NOT NULL DEFAULT 0,
   p602 VARCHAR(255),
-  p610 VARCHAR(50),
+  p610 DECIMAL(18,2),
   p62 VARCHAR(255),
   p9000 VARCHAR(255),
   p9001 VARCHAR(255),
@@ -1091,7 +1091,7 @@ CREATE TABLE IF NOT EXISTS i55 (
 CREATE TABLE IF NOT EXISTS i60 (
   nr01 INT NOT NULL AUTO_INCREMENT,
   p01 VARCHAR(50),
-  p02 DECIMAL(18,2),
+  p02 VARCHAR(255),
   remdate DATE,
   remtime TIME,
   remuser VARCHAR(50),
@@ -1346,3 +1346,8 @@ INSERT INTO p07 (p01, p010) VALUES
   ('i39', 0);
 -- Cloud mode (no p07) starts a missing p75 counter from cor000 row 1.
 INSERT INTO cor000 (nr01, min_nr01) VALUES (1, 1);
+-- The ERP's three price lists (p03_1: prices include VAT), named by the markup settings of [DEM_DB].
+INSERT IGNORE INTO i23 (nr01, p01, p02, p03_1) VALUES
+  (1, '1', 'Λιανική', '1'),
+  (2, '2', 'Χονδρική', '0'),
+  (3, '3', 'Υπερχονδρική', '0');

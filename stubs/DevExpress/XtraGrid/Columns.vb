@@ -489,9 +489,9 @@ Namespace DevExpress.XtraGrid
             Return it
         End Function
 
-        Public Sub AddRange(items As IEnumerable(Of GridGroupSummaryItem))
+        Public Sub AddRange(items As IEnumerable(Of GridSummaryItem))
             For Each it In items
-                Add(it)
+                Add(DirectCast(it, GridGroupSummaryItem))
             Next
         End Sub
     End Class

@@ -413,18 +413,33 @@ Namespace DevExpress.XtraGrid
 
         ' ---- in-place editors ----
 
+        Private _placingEditor As Boolean
+
         Friend Sub ShowInplaceEditor(v As ColumnView, ed As DevExpress.XtraEditors.BaseEdit, rowHandle As Integer, col As GridColumn)
             Dim vw = ViewerFor(v)
             If vw IsNot Nothing Then vw.ShowInplaceEditor(v, ed, rowHandle, col) : Return
             If v IsNot _mainView OrElse Not IsHandleCreated Then Return
-            EnsureUiNow()
-            Dim ci = ColumnIndexOf(col)
-            If ci < 0 OrElse rowHandle < 0 OrElse rowHandle >= _dgv.RowCount Then Return
-            MakeRowVisible(v, rowHandle)
-            Dim r = _dgv.GetCellDisplayRectangle(ci, rowHandle, False)
-            If r.Width <= 0 OrElse r.Height <= 0 Then Return
-            ed.Bounds = r
-            _dgv.Controls.Add(ed)
+            ' bringing the grid up to date and the row into view may scroll, and adding a list editor makes Mono rebind
+            ' the DataGridView (its current cell jumps to the first cell): neither may close the editor being placed
+            _placingEditor = True
+            Try
+                EnsureUiNow()
+                MakeRowVisible(v, rowHandle)
+                Dim ci = ColumnIndexOf(col)
+                If ci < 0 OrElse rowHandle < 0 OrElse rowHandle >= _dgv.RowCount Then Return
+                Dim r = _dgv.GetCellDisplayRectangle(ci, rowHandle, False)
+                If r.Width <= 0 OrElse r.Height <= 0 Then Return
+                ed.Bounds = r
+                _syncing = True
+                Try
+                    _dgv.Controls.Add(ed)
+                Finally
+                    _syncing = False
+                End Try
+                SyncCurrentCell()
+            Finally
+                _placingEditor = False
+            End Try
             AddHandler ed.KeyDown, Sub(s, e)
                                        If e.KeyCode = Keys.Enter Then v.CloseEditor() : _dgv.Focus() : e.Handled = True
                                        If e.KeyCode = Keys.Escape Then v.HideEditor() : _dgv.Focus() : e.Handled = True
@@ -1031,7 +1046,7 @@ Namespace DevExpress.XtraGrid
             AddHandler _dgv.ColumnDisplayIndexChanged, AddressOf Dgv_ColumnDisplayIndexChanged
             AddHandler _dgv.CellMouseClick, AddressOf Dgv_CellMouseClick
             AddHandler _dgv.Scroll, Sub()
-                                        If _shown IsNot Nothing Then _shown.CloseEditor()
+                                        If _shown IsNot Nothing AndAlso Not _placingEditor Then _shown.CloseEditor()
                                         PlaceAutoFilterBoxes()
                                         Invalidate()
                                     End Sub
