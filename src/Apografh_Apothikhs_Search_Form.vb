@@ -31,6 +31,10 @@ Public Class Apografh_Apothikhs_Search_Form
     ''' </summary>
     Public Apografh_ID As String
     ''' <summary>
+    ''' The calling count form's choice to list also items that take no part in stock-taking.
+    ''' </summary>
+    Public Mh_Apografomena As Boolean
+    ''' <summary>
     ''' The three Return_ values stay empty unless a row is chosen.
     ''' </summary>
     Public Return_PNO As String = ""
@@ -56,7 +60,7 @@ Public Class Apografh_Apothikhs_Search_Form
     End Function
 
     ''' <summary>
-    ''' Entry point. Set Input_String and Apografh_ID first, then call this before showing the form.
+    ''' Entry point. Set Input_String, Apografh_ID and Mh_Apografomena first, then call this before showing the form.
     ''' The Load handler is empty, so without this call the grid stays empty.
     ''' </summary>
     Public Sub Fr_Call_Me_Before_Load()
@@ -242,7 +246,7 @@ Public Class Apografh_Apothikhs_Search_Form
             SqlString = SqlString.Replace("[%%Apografh_ID%%]", Fr_Sql_Escape(Apografh_ID))
             ' The list is fixed text, so it is inserted unescaped. Checked on the start form, it
             ' also admits items with p202 = 1. Unchecked, it admits only p202 = 0.
-            SqlString = SqlString.Replace("[%%Symmetexei_Se_Apografh%%]", If(My.Forms.Apografh_Apothikhs_start.CHK_Search_Mh_Apografomena.Checked, "(0, 1)", "(0)"))
+            SqlString = SqlString.Replace("[%%Symmetexei_Se_Apografh%%]", If(Mh_Apografomena, "(0, 1)", "(0)"))
             SqlString = SqlString.Replace("[%%Serial_Number%%]", Fr_Sql_Escape(Input_String))
             SqlString = SqlString.Replace("[%%Input_String%%]", Fr_Sql_Escape(Input_String))
 
@@ -713,7 +717,7 @@ Public Class Apografh_Apothikhs_Search_Form
                 ORDER BY i00.pno"
 
         ' The serial list follows the same participation choice as the first search.
-        SqlString = SqlString.Replace("[%%Symmetexei_Se_Apografh%%]", If(My.Forms.Apografh_Apothikhs_start.CHK_Search_Mh_Apografomena.Checked, "(0, 1)", "(0)"))
+        SqlString = SqlString.Replace("[%%Symmetexei_Se_Apografh%%]", If(Mh_Apografomena, "(0, 1)", "(0)"))
 
         If TMP_DataSet.Tables.Contains("List") Then TMP_DataSet.Tables.Remove("List")
         TMP_DataSet.Tables.Add(RETURN_TABLE(SqlString, "List"))

@@ -192,6 +192,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                         Windows.Forms.Application.DoEvents()
                         Apografh_Apothikhs_Search_Form.Input_String = String_Eisagwghs
                         Apografh_Apothikhs_Search_Form.Apografh_ID = Me.Apografh_ID
+                        Apografh_Apothikhs_Search_Form.Mh_Apografomena = CHK_Search_Mh_Apografomena.Checked
                         Apografh_Apothikhs_Search_Form.Fr_Call_Me_Before_Load()
                         Console.Beep(500, 300)
                         Console.Beep(500, 300)

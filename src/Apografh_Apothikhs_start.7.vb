@@ -350,6 +350,7 @@ Partial Public Class Apografh_Apothikhs_start
                 ' Εκκίνηση της φόρμας Apografh_Apothikhs_Search_Form
                 Apografh_Apothikhs_Search_Form.Input_String = Input
                 Apografh_Apothikhs_Search_Form.Apografh_ID = Apografh_ID
+                Apografh_Apothikhs_Search_Form.Mh_Apografomena = CHK_Search_Mh_Apografomena.Checked
 
                 Call Apografh_Apothikhs_Search_Form.Fr_Call_Me_Before_Load()
 

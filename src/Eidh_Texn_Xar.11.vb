@@ -47,7 +47,7 @@ Partial Public Class Eidh_Texn_Xar
 
                     Dim X_Kwd As String = Row(0)("Κωδ.").ToString
 
-                    Dim Prev_MKs As List(Of Object) = TMP_DataSet.Tables("TX_Xarakthristika").AsEnumerable().Select(Function(rw) rw("ΜΚ")).ToList()
+                    Dim Prev_MKs As List(Of Object) = TMP_DataSet.Tables("TX_Xarakthristika").AsEnumerable().Select(Function(rw) rw("Κωδ.")).ToList()
 
                     Prev_MKs.RemoveAll(Function(o) o.ToString = X_Kwd)
 

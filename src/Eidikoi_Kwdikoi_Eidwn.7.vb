@@ -49,7 +49,7 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
         Finally
             ' The Finally block runs on every exit, including the early Returns and a declined
             ' confirmation.
-            Call Unlock_Record_After_Edit(SQL_Table_Name, Code)
+            Call Unlock_Record_After_Edit(SQL_Table_Name_View2, Code)
         End Try
     End Sub
 

@@ -577,7 +577,8 @@ If(Combo_Xrhsths.EditValue.ToString = "", "", "AND Send_To_Logs.remfuser = '[%%K
         Chk_Show_Find.Checked = False
         Chk_Show_Row_Filters.Checked = False
         ' The layout is written on every close. Load restores it, and BTN_Layout_Restore deletes
-        ' it.
+        ' it. Nothing else creates the documents folder, so it is made here first.
+        IO.Directory.CreateDirectory(MainForm.MyDocs_Directory)
         GV_Results_Email.SaveLayoutToXml(MainForm.MyDocs_Directory & "\Istoriko_Apostolwn_Email.xml")
         GV_Results_SMS.SaveLayoutToXml(MainForm.MyDocs_Directory & "\Istoriko_Apostolwn_SMS.xml")
         Me.Dispose()

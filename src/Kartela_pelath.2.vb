@@ -29,6 +29,8 @@ Partial Public Class Kartela_pelath
 			' setup and refresh below run.
 			Fr_Load_Defaults()
 			Fr_Arxikopoihsh_View_Main()
+			' Opened from the customer balances, the card shows the statement type chosen there.
+			If Call_From_Ypoloipa_Typos_Analyshs <> "" Then RDG_Provolh.EditValue = Call_From_Ypoloipa_Typos_Analyshs
 
 			BTN_Refresh.PerformClick()
 

@@ -426,6 +426,12 @@ Public Class Paraggelies_Allagh_Katasthma
                 Val_Band_02.Columns.Add(Col_Text_11)
                 Val_Band_02.Columns.Add(Col_Text_12)
                 Val_Band_02.Columns.Add(Col_Text_13)
+                ' The packaging code and the four prices are read back by name below and in BTN_OK_Click.
+                Val_Band_02.Columns.Add(Col_Text_14)
+                Val_Band_02.Columns.Add(Col_Price_01)
+                Val_Band_02.Columns.Add(Col_Price_02)
+                Val_Band_02.Columns.Add(Col_Price_03)
+                Val_Band_02.Columns.Add(Col_Price_04)
 
                 Val_Band_02.Columns.Add(Col_Price_05)
                 Val_Band_02.Columns.Add(Col_Price_06)

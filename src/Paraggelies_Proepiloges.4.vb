@@ -139,7 +139,7 @@ Partial Public Class Paraggelies_Proepiloges
                     nr01 AS `ΜΚ`,
                     p00  AS `Κωδ.`,
                     p01  AS `Περιγραφή`
-                FROM [RALDANIA].i16
+                FROM [PEG_DB].i16
                 WHERE t07p01 = '" & MySqlHelper.EscapeString(LUE_Lian_Katasthma.EditValue.ToString) & "' 
                 ORDER BY p01"
 
@@ -186,7 +186,7 @@ Partial Public Class Paraggelies_Proepiloges
 
             ' The warehouse is accepted only if exactly one row matches it for the selected store.
             ' Zero or duplicate matches exit without mirroring or filling the code.
-            If RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [RALDANIA].i16 WHERE p00 = '" & MySqlHelper.EscapeString(LUE_Lian_Apothikh.EditValue.ToString) & "' AND t07p01 = '" & MySqlHelper.EscapeString(LUE_Lian_Katasthma.EditValue.ToString) & "'") <> 1 Then Exit Sub
+            If RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].i16 WHERE p00 = '" & MySqlHelper.EscapeString(LUE_Lian_Apothikh.EditValue.ToString) & "' AND t07p01 = '" & MySqlHelper.EscapeString(LUE_Lian_Katasthma.EditValue.ToString) & "'") <> 1 Then Exit Sub
 
             ' This mirror raises the LUE_Tim_Apothikh handler, which fills TXT_Tim_Apothikh_kwd.
             LUE_Tim_Apothikh.EditValue = LUE_Lian_Apothikh.EditValue
@@ -217,7 +217,7 @@ Partial Public Class Paraggelies_Proepiloges
             If LUE_Tim_Pelaths.EditValue IsNot Nothing Then
                 If IsNumeric(LUE_Tim_Pelaths.EditValue) Then
 
-                    If RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [RALDANIA].a71 WHERE p601 = '" & MySqlHelper.EscapeString(LUE_Tim_Pelaths.EditValue.ToString) & "'") > 0 Then
+                    If RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].a71 WHERE p601 = '" & MySqlHelper.EscapeString(LUE_Tim_Pelaths.EditValue.ToString) & "'") > 0 Then
 
                         LUE_Tim_Ypokatasthma.Enabled = True
 
@@ -226,7 +226,7 @@ Partial Public Class Paraggelies_Proepiloges
                         Dim query As String = "SELECT
                             nr01                                                    AS `Κωδ.`,
 	            			CONCAT(p603, IF(p605='', '', CONCAT(' (', p605, ')')))  AS `Στοιχεία`
-                        FROM [RALDANIA].a71
+                        FROM [PEG_DB].a71
                         WHERE p601 = '" & MySqlHelper.EscapeString(LUE_Tim_Pelaths.EditValue.ToString) & "'
                         ORDER BY `Στοιχεία`"
 

@@ -37,6 +37,9 @@ Public Class Send_SMS
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_OK_Click)." & Chr(13) & Chr(10) &
                                                        "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        ' Closed as Send_Email is after sending: hiding alone ends the dialog but leaves it undisposed
+        ' (and under Mono leaves the calling window disabled).
+        Me.Close()
 
     End Sub
 

@@ -375,7 +375,7 @@ ORDER BY p0400 ASC, p19 ASC"
             ' The access right is checked only when editing. Adding does not check it here.
             If Do_Edit = True Then
                 ' Check user access
-                If Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Διαχείριση Υπηρεσίας -> Καταχώρηση") = False Then
+                If Check_User_Access(MainForm.Username, "Συνδρομητικές Υπηρεσίες", "Διαχείριση Συνδρομής -> Καταχώρηση") = False Then
                     XtraMessageBox.Show("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If

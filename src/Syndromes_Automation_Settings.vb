@@ -313,7 +313,8 @@ WHERE nr01 = '1'")
     End Sub
 
     Private Sub BTN_OK_Click(sender As Object, e As EventArgs) Handles BTN_OK.Click
-
+        ' The settings are stored by the mail test and by adding the task; OK closes the dialog.
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub BTN_Cancel_Click(sender As Object, e As EventArgs) Handles BTN_Cancel.Click

@@ -36,9 +36,9 @@ Partial Public Class Syndromes_Send_Info
 
                 If XtraMessageBox.Show("Η κίνηση είνα οριστική και αμετάκλητη. Θέλετε να προχωρήσετε ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                     Dim SQL_ID_Eidous As String = RETURN_SINGLE_VALUE("SELECT nr01_eidous_katakermatismou FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = '" & MySqlHelper.EscapeString(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("Κωδ. Υπηρεσίας")).ToString) & "'")
-                    ' The flag is compared as text, so only a cell value of "1" counts as a sale
-                    ' with allocation.
-                    Dim Sale_With_Katak As Boolean = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("Πώληση με Κατακερματισμό")).ToString = "1"
+                    ' This list has no "Πώληση με Κατακερματισμό" column; a service sells with
+                    ' allocation when it names an allocation item (the service editor stores 0 otherwise).
+                    Dim Sale_With_Katak As Boolean = Val(SQL_ID_Eidous) > 0
 
                     Dim SQL_Years_Katak As String = ""
                     If Sale_With_Katak = True Then

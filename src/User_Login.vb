@@ -41,9 +41,9 @@ Public Class User_Login
                 CAST(us0.remdate AS DATE)                           AS `us0_remdate`,
                 CAST(us0.remtime AS TIME)                           AS `us0_remtime`,
                 CAST(CONCAT(
-                    us0.remdate,
+                    IFNULL(us0.remdate, '0100-01-01'),
                     ' ',
-                    us0.remtime) AS DATETIME)                       AS `us0_remdatetime`,
+                    IFNULL(us0.remtime, '00:00:00')) AS DATETIME)   AS `us0_remdatetime`,
                 us0.remuser                                         AS `us0_remuser`,
                 CAST(us0.remfdate AS DATE)                          AS `us0_remfdate`,
                 CAST(us0.remftime AS TIME)                          AS `us0_remftime`,

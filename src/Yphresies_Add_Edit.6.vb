@@ -15,7 +15,7 @@ Partial Public Class Yphresies_Add_Edit
     Private Sub BTN_OK_Click(sender As Object, e As EventArgs) Handles BTN_OK.Click
         Try
             If Do_Edit Then
-                If Not Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Συνδρομητικές Υπηρεσίες", "Διαχείριση Συνδρομής -> Καταχώρηση") Then
+                If Not Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Διαχείριση Υπηρεσίας -> Καταχώρηση") Then
                     XtraMessageBox.Show("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If

@@ -96,6 +96,17 @@ Partial Public Class Ypoloipa_pelatwn
 
             TMP_DataSet.Tables.Add(RETURN_TABLE(qr, "View_Main"))
 
+            ' The send buttons read per row whether a balance is owed (Υπόλοιπο) and whether it is over the
+            ' credit limit amount (Υπέρβαση Πίστωσης), and keep each row's send results in the arrays parallel
+            ' to Kwd_Pelath_Array, so both are set up from the loaded rows.
+            With TMP_DataSet.Tables("View_Main")
+                .Columns.Add("Υπόλοιπο", GetType(String), "IIF([Σύνολο] > 0, 'T', 'F')")
+                .Columns.Add("Υπέρβαση Πίστωσης", GetType(String), "IIF(ISNULL([Ποσό], 0) > 0 AND [Σύνολο] > ISNULL([Ποσό], 0), 'T', 'F')")
+                Kwd_Pelath_Array = .Rows.Cast(Of DataRow)().Select(Function(r) CInt(r("Κωδ."))).ToArray()
+            End With
+            ReDim Mail_Result_Array(Kwd_Pelath_Array.Length - 1)
+            ReDim SMS_Result_Array(Kwd_Pelath_Array.Length - 1)
+
             ' Rebinding to the new table is what makes the grid show the refreshed rows.
             Grid_List.DataSource = TMP_DataSet.Tables("View_Main")
 

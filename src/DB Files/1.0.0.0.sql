@@ -678,7 +678,7 @@ CREATE TABLE IF NOT EXISTS m0_syndromes_eidh_katakermatismou (
 CREATE TABLE IF NOT EXISTS m0_syndromes_eidh_katakermatismou_agores (
   nr01 INT NOT NULL AUTO_INCREMENT,
   hm_agoras DATE,
-  nr01_eidous INT,
+  nr01_eidous BIGINT,
   timh_agoras DECIMAL(18,2),
   remdate DATE,
   remtime TIME,
@@ -733,7 +733,7 @@ CREATE TABLE IF NOT EXISTS m0_syndromes_yphresies (
   aitiologia_timologiou VARCHAR(255),
   enabled TINYINT(1) NOT NULL DEFAULT 0,
   katakermatismos_enabled TINYINT(1) NOT NULL DEFAULT 0,
-  nr01_eidous_katakermatismou INT,
+  nr01_eidous_katakermatismou BIGINT,
   nr01_i00 INT,
   perigrafh VARCHAR(255),
   periodos_pos INT,
@@ -988,7 +988,7 @@ CREATE TABLE IF NOT EXISTS m1_b2b_paraggelies (
 CREATE TABLE IF NOT EXISTS m1_b2b_paraggelies_eggrafes (
   nr01 INT NOT NULL AUTO_INCREMENT,
   fpa DECIMAL(18,2),
-  id_paraggelias VARCHAR(255),
+  id_paraggelias INT,
   meriko_synolo DECIMAL(18,2),
   mk_eidous INT,
   perigrafh_eidous VARCHAR(255),

@@ -50,7 +50,7 @@ CREATE TABLE IF NOT EXISTS a01 (
   p27 DECIMAL(18,2),
   p3 VARCHAR(255),
   p4 VARCHAR(255),
-  p45 DECIMAL(18,2),
+  p45 VARCHAR(50),
   p48 VARCHAR(255),
   p4_3 VARCHAR(255),
   p5 VARCHAR(255),
@@ -307,8 +307,8 @@ CREATE TABLE IF NOT EXISTS a57 (
   p0109 DECIMAL(18,2),
   p011 VARCHAR(255),
   p0110 INT,
-  p0112 INT,
-  p0113 INT,
+  p0112 INT NOT NULL DEFAULT 0,
+  p0113 INT NOT NULL DEFAULT 0,
   p012 VARCHAR(255),
   p0121 VARCHAR(50),
   p013 VARCHAR(255),
@@ -630,7 +630,7 @@ CREATE TABLE IF NOT EXISTS f01 (
 CREATE TABLE IF NOT EXISTS i00 (
   nr01 INT NOT NULL AUTO_INCREMENT,
   dat DATE,
-  fpa DECIMAL(18,2),
+  fpa INT,
   name VARCHAR(255),
   p01 VARCHAR(255),
   p200 VARCHAR(255),
@@ -974,8 +974,8 @@ CREATE TABLE IF NOT EXISTS i32 (
 CREATE TABLE IF NOT EXISTS i32_d01 (
   nr01 INT NOT NULL AUTO_INCREMENT,
   p100 VARCHAR(50),
-  p102 DECIMAL(18,2),
-  p103 DECIMAL(18,2),
+  p102 INT,
+  p103 INT,
   remdate DATE,
   remtime TIME,
   remuser VARCHAR(50),
@@ -1351,3 +1351,30 @@ INSERT IGNORE INTO i23 (nr01, p01, p02, p03_1) VALUES
   (1, '1', 'Λιανική', '1'),
   (2, '2', 'Χονδρική', '0'),
   (3, '3', 'Υπερχονδρική', '0');
+
+-- Stock totals follow the movements, as in the ERP: the program reads i01_tot1 (item code, warehouse) after it
+-- writes, moves or deletes i01 movements (stock-taking), each counted as quantity p03 times its type's
+-- quantity coefficient i15.p03.
+DELIMITER $$
+CREATE TRIGGER i01_tot1_ai AFTER INSERT ON i01 FOR EACH ROW
+BEGIN
+  IF EXISTS (SELECT 1 FROM i01_tot1 WHERE code = NEW.p01 AND xoros = NEW.p610) THEN
+    UPDATE i01_tot1 SET ypolp = IFNULL(ypolp, 0) + NEW.p03 * IFNULL((SELECT p03 FROM i15 WHERE p01 = NEW.p05 LIMIT 1), 0)
+      WHERE code = NEW.p01 AND xoros = NEW.p610;
+  ELSEIF NEW.p01 IS NOT NULL AND NEW.p610 IS NOT NULL THEN
+    INSERT INTO i01_tot1 (code, xoros, ypolp) VALUES (NEW.p01, NEW.p610, NEW.p03 * IFNULL((SELECT p03 FROM i15 WHERE p01 = NEW.p05 LIMIT 1), 0));
+  END IF;
+END$$
+CREATE TRIGGER i01_tot1_au AFTER UPDATE ON i01 FOR EACH ROW
+BEGIN
+  UPDATE i01_tot1 SET ypolp = IFNULL(ypolp, 0) - OLD.p03 * IFNULL((SELECT p03 FROM i15 WHERE p01 = OLD.p05 LIMIT 1), 0)
+    WHERE code = OLD.p01 AND xoros = OLD.p610;
+  UPDATE i01_tot1 SET ypolp = IFNULL(ypolp, 0) + NEW.p03 * IFNULL((SELECT p03 FROM i15 WHERE p01 = NEW.p05 LIMIT 1), 0)
+    WHERE code = NEW.p01 AND xoros = NEW.p610;
+END$$
+CREATE TRIGGER i01_tot1_ad AFTER DELETE ON i01 FOR EACH ROW
+BEGIN
+  UPDATE i01_tot1 SET ypolp = IFNULL(ypolp, 0) - OLD.p03 * IFNULL((SELECT p03 FROM i15 WHERE p01 = OLD.p05 LIMIT 1), 0)
+    WHERE code = OLD.p01 AND xoros = OLD.p610;
+END$$
+DELIMITER ;

@@ -118,3 +118,48 @@ Public Class DialogWatcher
         Timer.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' stubs/LocalServers (SMTP, SMS gateway, tax-number service, update FTP/HTTP), started once for the test run on free
+''' ports of 127.0.0.1, as a user would start it; it keeps mails and SMS under OutDir.
+''' </summary>
+Friend Module Servers
+    Public SmtpPort, HttpPort, FtpPort As Integer
+    Public OutDir As String
+    Private Proc As Process
+
+    Public Sub Start()
+        If Proc IsNot Nothing Then Return
+        SmtpPort = FreePort() : HttpPort = FreePort() : FtpPort = FreePort()
+        OutDir = Path.Combine(Path.GetTempPath(), "erp-tests-servers-" & Process.GetCurrentProcess().Id)
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LocalServers.exe")
+        Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" --smtp-port {1} --http-port {2} --ftp-port {3} --out ""{4}"" --update-root ""{5}"" --registry ""{6}""",
+                                                               exe, SmtpPort, HttpPort, FtpPort, OutDir, DataFile("update-root"), DataFile("taxis-registry.xml"))) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True}
+        Proc = Process.Start(info)
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not Proc.HasExited Then Proc.Kill()
+        Do
+            Dim line = Proc.StandardOutput.ReadLine()
+            If line Is Nothing Then Throw New InvalidOperationException("LocalServers did not start.")
+            If line.EndsWith(" ready") Then Exit Do
+        Loop
+        Dim drain As New Threading.Thread(Sub() Proc.StandardOutput.ReadToEnd()) With {.IsBackground = True}
+        drain.Start()
+    End Sub
+
+    ''' <summary>A file of stubs/LocalServers in the tree the tests were built from.</summary>
+    Private Function DataFile(name As String) As String
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Do Until File.Exists(Path.Combine(dir, "stubs", "LocalServers", "LocalServers.vbproj"))
+            dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
+        Loop
+        Return Path.Combine(dir, "stubs", "LocalServers", name)
+    End Function
+
+    Private Function FreePort() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+    End Function
+End Module

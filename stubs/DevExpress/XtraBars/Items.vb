@@ -780,7 +780,7 @@ Namespace DevExpress.XtraBars
                 If Object.Equals(_editValue, value) Then Return
                 _editValue = value
                 PushValueToEditors()
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+                If Manager Is Nothing OrElse Not Manager.IsLoading Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

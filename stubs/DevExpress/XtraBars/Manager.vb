@@ -136,6 +136,13 @@ Namespace DevExpress.XtraBars
             _initializing = True
         End Sub
 
+        ''' <summary>True between BeginInit and EndInit (the designer code); edit items raise no EditValueChanged then.</summary>
+        Friend Overridable ReadOnly Property IsLoading As Boolean
+            Get
+                Return _initializing
+            End Get
+        End Property
+
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             _initializing = False
             Build()

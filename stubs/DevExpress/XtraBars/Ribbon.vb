@@ -299,6 +299,11 @@ Namespace DevExpress.XtraBars.Ribbon
                 Return _ribbon
             End Get
         End Property
+        Friend Overrides ReadOnly Property IsLoading As Boolean
+            Get
+                Return _ribbon.IsLoading
+            End Get
+        End Property
         Public Overrides Sub CloseMenus()
             MyBase.CloseMenus()
             _ribbon.CloseMenus()
@@ -408,6 +413,12 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initializing = True
         End Sub
+
+        Friend ReadOnly Property IsLoading As Boolean
+            Get
+                Return _initializing
+            End Get
+        End Property
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             _initializing = False

@@ -6,22 +6,12 @@ Namespace DevExpress.XtraEditors.Controls
     Public Enum ButtonPredefines
         Glyph
         Close
-        Right
-        Left
-        Up
         Down
         Ellipsis
         Combo
-        Minus
-        Plus
-        OK
         Delete
-        Undo
-        Redo
         Search
         Clear
-        Separator
-        DropDown
     End Enum
 
     Public Enum PaintStyles
@@ -40,18 +30,13 @@ Namespace DevExpress.XtraEditors.Controls
         AutoComplete
         AutoFilter
         AutoSuggest
-        AutoSearch
     End Enum
 
     Public Enum BorderStyles
         [Default]
         NoBorder
         Simple
-        Flat
         HotFlat
-        UltraFlat
-        Style3D
-        Office2003
     End Enum
 
     Public Enum CheckBoxStyle
@@ -60,12 +45,8 @@ Namespace DevExpress.XtraEditors.Controls
         SvgCheckBox1
         SvgCheckBox2
         SvgFlag1
-        SvgFlag2
         SvgImageBox
         SvgToggle1
-        SvgRadio1
-        SvgRadio2
-        SvgStar1
     End Enum
 
     Public Enum EditValueChangedFiringMode
@@ -75,68 +56,12 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Enum PictureSizeMode
         Clip
-        Stretch
         Zoom
-        StretchHorizontal
-        StretchVertical
         Squeeze
     End Enum
 
     Public Enum CameraMenuItemVisibility
         Auto
-        Always
-        Never
-    End Enum
-
-    Public Enum PictureStoreMode
-        [Default]
-        [Object]
-        ByteArray
-        Image
-    End Enum
-
-    Public Enum DetailLevel
-        [Default]
-        Minimum
-        Full
-    End Enum
-
-    Public Enum ShowDropDown
-        SingleClick
-        DoubleClick
-        Never
-    End Enum
-
-    Public Enum PopupBorderStyles
-        [Default]
-        NoBorder
-        Simple
-        Flat
-        Style3D
-    End Enum
-
-    Public Enum ProgressViewStyle
-        [Default]
-        Broken
-        Solid
-    End Enum
-
-    Public Enum BestFitMode
-        None
-        BestFit
-        BestFitResizePopup
-    End Enum
-
-    Public Enum CheckStyles
-        Standard
-        Radio
-        UserDefined
-    End Enum
-
-    Public Enum NullStyles
-        Unchecked
-        Grayed
-        InactiveChecked
     End Enum
 
     ''' <summary>A button on a ButtonEdit-like editor.</summary>
@@ -188,7 +113,6 @@ Namespace DevExpress.XtraEditors.Controls
         End Property
         Public Property Width As Integer = -1
         Public Property IsLeft As Boolean
-        Public Property IsDefaultButton As Boolean
         Public Property Tag As Object
         Public Property ToolTip As String = ""
         Public Property Image As Image
@@ -210,15 +134,9 @@ Namespace DevExpress.XtraEditors.Controls
         Friend Function GlyphText() As String
             If fCaption <> "" Then Return fCaption
             Select Case Kind
-                Case ButtonPredefines.Combo, ButtonPredefines.Down, ButtonPredefines.DropDown : Return "▾"
+                Case ButtonPredefines.Combo, ButtonPredefines.Down : Return "▾"
                 Case ButtonPredefines.Close, ButtonPredefines.Delete, ButtonPredefines.Clear : Return "✕"
                 Case ButtonPredefines.Search : Return "⌕"
-                Case ButtonPredefines.Plus : Return "+"
-                Case ButtonPredefines.Minus : Return "-"
-                Case ButtonPredefines.Up : Return "▴"
-                Case ButtonPredefines.Left : Return "◂"
-                Case ButtonPredefines.Right : Return "▸"
-                Case ButtonPredefines.OK : Return "✓"
                 Case ButtonPredefines.Glyph : Return "•"
                 Case Else : Return "…"
             End Select
@@ -366,11 +284,11 @@ Namespace DevExpress.XtraEditors.Controls
             If fUpdate = 0 AndAlso Changed IsNot Nothing Then Changed()
         End Sub
 
-        Public Sub BeginUpdate()
+        Friend Sub BeginUpdate()
             fUpdate += 1
         End Sub
 
-        Public Sub EndUpdate()
+        Friend Sub EndUpdate()
             If fUpdate > 0 Then fUpdate -= 1
             NotifyChanged()
         End Sub
@@ -391,14 +309,14 @@ Namespace DevExpress.XtraEditors.Controls
             Add(New RadioGroupItem(value, description))
         End Sub
 
-        Public Function GetItemIndexByValue(value As Object) As Integer
+        Friend Function GetItemIndexByValue(value As Object) As Integer
             For i = 0 To Count - 1
                 If ValuesMatch(Me(i).Value, value) Then Return i
             Next
             Return -1
         End Function
 
-        Public Function GetItemByValue(value As Object) As RadioGroupItem
+        Friend Function GetItemByValue(value As Object) As RadioGroupItem
             Dim i = GetItemIndexByValue(value)
             If i < 0 Then Return Nothing
             Return Me(i)
@@ -442,11 +360,11 @@ Namespace DevExpress.XtraEditors.Controls
             If fUpdate = 0 AndAlso Changed IsNot Nothing Then Changed()
         End Sub
 
-        Public Sub BeginUpdate()
+        Friend Sub BeginUpdate()
             fUpdate += 1
         End Sub
 
-        Public Sub EndUpdate()
+        Friend Sub EndUpdate()
             If fUpdate > 0 Then fUpdate -= 1
             NotifyChanged()
         End Sub
@@ -542,15 +460,6 @@ Namespace DevExpress.XtraEditors.Controls
             End Set
         End Property
 
-        Public Property CheckedValue As Boolean
-            Get
-                Return fCheckState = CheckState.Checked
-            End Get
-            Set(v As Boolean)
-                CheckState = If(v, CheckState.Checked, CheckState.Unchecked)
-            End Set
-        End Property
-
         Public Overrides Function ToString() As String
             If Not String.IsNullOrEmpty(Description) Then Return Description
             Return Convert.ToString(Value)
@@ -567,11 +476,11 @@ Namespace DevExpress.XtraEditors.Controls
             If fUpdate = 0 AndAlso Changed IsNot Nothing Then Changed()
         End Sub
 
-        Public Sub BeginUpdate()
+        Friend Sub BeginUpdate()
             fUpdate += 1
         End Sub
 
-        Public Sub EndUpdate()
+        Friend Sub EndUpdate()
             If fUpdate > 0 Then fUpdate -= 1
             NotifyChanged()
         End Sub
@@ -631,7 +540,7 @@ Namespace DevExpress.XtraEditors.Controls
             SetAll(CheckState.Checked)
         End Sub
 
-        Public Sub UncheckAll()
+        Friend Sub UncheckAll()
             SetAll(CheckState.Unchecked)
         End Sub
 
@@ -641,7 +550,7 @@ Namespace DevExpress.XtraEditors.Controls
             Next
         End Sub
 
-        Public Function GetCheckedValues() As List(Of Object)
+        Friend Function GetCheckedValues() As List(Of Object)
             Return (From it In Me Where it.CheckState = CheckState.Checked Select it.Value).ToList()
         End Function
 
@@ -714,9 +623,6 @@ Namespace DevExpress.XtraEditors.Controls
             Next
         End Sub
 
-        Public Function VisibleCount() As Integer
-            Return Enumerable.Count(Me, Function(c) c.Visible)
-        End Function
     End Class
 
     Public Class BaseContainerValidateEditorEventArgs
@@ -730,26 +636,5 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Delegate Sub BaseContainerValidateEditorEventHandler(sender As Object, e As BaseContainerValidateEditorEventArgs)
-
-    Public Class ConvertEditValueEventArgs
-        Inherits EventArgs
-        Public Sub New(value As Object)
-            Me.Value = value
-        End Sub
-        Public Property Value As Object
-        Public Property Handled As Boolean
-    End Class
-
-    Public Class CustomDisplayTextEventArgs
-        Inherits EventArgs
-        Public Sub New(value As Object, displayText As String)
-            Me.Value = value
-            Me.DisplayText = displayText
-        End Sub
-        Public ReadOnly Property Value As Object
-        Public Property DisplayText As String
-    End Class
-
-    Public Delegate Sub CustomDisplayTextEventHandler(sender As Object, e As CustomDisplayTextEventArgs)
 
 End Namespace

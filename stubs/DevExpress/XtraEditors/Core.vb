@@ -33,7 +33,6 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
         Public Property LargeImage As Image
-        Public Property ShowIcon As Boolean = True
     End Class
 
     Partial Public Class XtraForm
@@ -46,8 +45,36 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Property FormBorderEffect As FormBorderEffect
-        Public Property ShowMdiChildCaptionInParentTitle As Boolean
-        Public Property AllowFormSkin As Boolean = True
+
+        Private fDialogDepth As Integer
+        Private fDisposeDeferred As Boolean
+
+        ''' <summary>Shows the form modally. A form that disposes itself while its dialog runs (from Load, Shown or
+        ''' FormClosing, as Windows allows) is disposed when the dialog has ended: Mono's modal loop still needs it.</summary>
+        Public Shadows Function ShowDialog() As DialogResult
+            Return ShowDialog(Nothing)
+        End Function
+
+        Public Shadows Function ShowDialog(owner As IWin32Window) As DialogResult
+            fDialogDepth += 1
+            Try
+                Return If(owner Is Nothing, MyBase.ShowDialog(), MyBase.ShowDialog(owner))
+            Finally
+                fDialogDepth -= 1
+                If fDialogDepth = 0 AndAlso fDisposeDeferred Then
+                    fDisposeDeferred = False
+                    Dispose()
+                End If
+            End Try
+        End Function
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso fDialogDepth > 0 Then
+                fDisposeDeferred = True
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Partial Public Class XtraUserControl
@@ -55,10 +82,8 @@ Namespace DevExpress.XtraEditors
     End Class
 
     Public Enum FormBorderEffect
-    [Default]
-        None
+        [Default]
         Shadow
-        Glow
     End Enum
 
     ''' <summary>Base of all editors: a plain Control that hosts the real WinForms editor inside it.</summary>
@@ -69,7 +94,6 @@ Namespace DevExpress.XtraEditors
 
         Private fProperties As RepositoryItem
         Private fEditValue As Object
-        Private fOldEditValue As Object
         ''' <summary>True while the editor's own control pushes a user change into EditValue.</summary>
         Protected fFromUser As Boolean
         ''' <summary>True while EditValue is pushed into the inner control.</summary>
@@ -143,7 +167,6 @@ Namespace DevExpress.XtraEditors
                 RefreshDisplay()
                 Return
             End If
-            fOldEditValue = fEditValue
             fEditValue = ce.NewValue
             If Not fFromUser Then RefreshDisplay()
             IsModified = True
@@ -161,8 +184,15 @@ Namespace DevExpress.XtraEditors
             End Try
         End Sub
 
+        ''' <summary>False until the hosted control exists (WinForms calls some overrides from its own constructor).</summary>
+        Protected Overridable ReadOnly Property CanDisplay As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+
         Protected Sub RefreshDisplay()
-            If fUpdatingDisplay Then Return
+            If fUpdatingDisplay OrElse fProperties Is Nothing OrElse Not CanDisplay Then Return
             fUpdatingDisplay = True
             Try
                 UpdateDisplay()
@@ -191,42 +221,34 @@ Namespace DevExpress.XtraEditors
             fProperties.RaiseEditValueChanged(Me, e)
         End Sub
 
-        Public ReadOnly Property OldEditValue As Object
-            Get
-                Return fOldEditValue
-            End Get
-        End Property
-
         <Browsable(False)>
         Public Property IsModified As Boolean
-
-        Public Overridable ReadOnly Property IsEditorActive As Boolean
-            Get
-                Return ContainsFocus
-            End Get
-        End Property
 
         Public Property ErrorText As String
         Public Property ToolTip As String
         Public Property ToolTipTitle As String
-        Public Property EnterMoveNextControl As Boolean
-        Public Property StyleController As Object
         Public Property MenuManager As Object
-        Public Property AllowHtmlTextInToolTip As Object
 
         ''' <summary>The text shown for the current value.</summary>
         Public Overrides Property Text As String
             Get
+                If fProperties Is Nothing Then Return ""
                 Return GetDisplayTextCore()
             End Get
             Set(value As String)
-                EditValue = value
+                If fProperties Is Nothing Then Return
+                SetTextCore(value)
             End Set
         End Property
 
+        ''' <summary>The text for Text (the WinForms constructor may ask before this editor is built: Text guards that).</summary>
         Protected Overridable Function GetDisplayTextCore() As String
             Return fProperties.GetDisplayText(fEditValue)
         End Function
+
+        Protected Overridable Sub SetTextCore(value As String)
+            EditValue = value
+        End Sub
 
         Public Overridable Sub SelectAll()
         End Sub
@@ -235,20 +257,10 @@ Namespace DevExpress.XtraEditors
             EditValue = Nothing
         End Sub
 
-        Public Overridable Function DoValidate() As Boolean
-            Return True
-        End Function
-
-        Public Overridable Sub SendKey(e As KeyEventArgs)
+        Friend Overridable Sub ClosePopup()
         End Sub
 
-        Public Overridable Sub ClosePopup()
-        End Sub
-
-        Public Overridable Sub ShowPopup()
-        End Sub
-
-        Public Overridable Sub CancelPopup()
+        Friend Overridable Sub ShowPopup()
         End Sub
 
         ''' <summary>Forwards the keyboard and mouse events of the hosted control to this editor.</summary>
@@ -383,7 +395,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property Tag As Object
         Public Property AutoHeight As Boolean = True
         Public Property AllowFocused As Boolean = True
-        Public Property AllowMouseWheel As Boolean = True
         Public Property BorderStyle As BorderStyles
         Public Property ExportMode As Object
         Public Property EditValueChangedFiringMode As EditValueChangedFiringMode
@@ -419,7 +430,7 @@ Namespace DevExpress.XtraEditors.Repository
 
         ''' <summary>The first editor that uses this item (Nothing for an item only held by a grid column or bar item).</summary>
         <Browsable(False)>
-        Public ReadOnly Property OwnerEdit As BaseEdit
+        Friend ReadOnly Property OwnerEdit As BaseEdit
             Get
                 If fOwners.Count > 0 Then Return fOwners(0)
                 Return Nothing
@@ -502,21 +513,6 @@ Namespace DevExpress.XtraEditors.Repository
             fReadOnly = item.fReadOnly
             fNullText = item.fNullText
             AutoHeight = item.AutoHeight
-            NotifyChanged()
-        End Sub
-
-        Public Overridable Function Clone() As RepositoryItem
-            Dim r = CType(Activator.CreateInstance([GetType]()), RepositoryItem)
-            r.Assign(Me)
-            Return r
-        End Function
-
-        Public Sub BeginUpdate()
-            fInit += 1
-        End Sub
-
-        Public Sub EndUpdate()
-            If fInit > 0 Then fInit -= 1
             NotifyChanged()
         End Sub
 

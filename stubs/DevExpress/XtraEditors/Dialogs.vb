@@ -123,11 +123,6 @@ Namespace DevExpress.XtraEditors
             Me.Form = form
         End Sub
         Public ReadOnly Property Form As Form
-        Public ReadOnly Property MessageBoxForm As XtraMessageBoxForm
-            Get
-                Return TryCast(Form, XtraMessageBoxForm)
-            End Get
-        End Property
     End Class
 
     Public Delegate Sub XtraMessageShowingEventHandler(sender As Object, e As XtraMessageShowingArgs)
@@ -152,7 +147,6 @@ Namespace DevExpress.XtraEditors
         Public Property MessageBoxIcon As MessageBoxIcon
         Public Property DefaultButtonIndex As Integer
         Public Property AllowHtmlText As DefaultBoolean
-        Public Property AutoCloseOptions As Object
         Public Property LookAndFeel As UserLookAndFeel
         Public Event Showing As XtraMessageShowingEventHandler
         Friend Sub RaiseShowing(f As Form)
@@ -166,7 +160,6 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Shared Property AllowHtmlText As Boolean
-        Public Shared Property SmartTextWrap As Boolean
         Public Shared Event Showing As XtraMessageShowingEventHandler
 
         Private Shared Function DefaultIndex(b As MessageBoxDefaultButton) As Integer
@@ -247,9 +240,6 @@ Namespace DevExpress.XtraEditors
             Return ShowCore(Nothing, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0, Nothing)
         End Function
 
-        Public Shared Function Show(args As XtraMessageBoxArgs) As DialogResult
-            Return ShowCore(args.Owner, args.Text, args.Caption, If(args.Buttons, {DialogResult.OK}), args.MessageBoxIcon, args.DefaultButtonIndex, args)
-        End Function
     End Class
 
     ''' <summary>Settings of an input box: the prompt, caption, editor and starting value.</summary>
@@ -315,15 +305,14 @@ Namespace DevExpress.XtraEditors
             End Using
         End Function
 
-        Public Shared Function Show(owner As IWin32Window, prompt As String, title As String, defaultResponse As String) As String
-            Dim r = Show(New XtraInputBoxArgs(owner, prompt, title, defaultResponse))
+        ''' <summary>An input box with a text editor; returns the typed text ("" when cancelled).</summary>
+        Public Shared Function Show(prompt As String, title As String, defaultResponse As String) As String
+            Dim r = Show(New XtraInputBoxArgs(Nothing, prompt, title, defaultResponse))
             If r Is Nothing Then Return ""
             Return Convert.ToString(r)
         End Function
 
-        Public Shared Function Show(prompt As String, title As String, defaultResponse As String) As String
-            Return Show(Nothing, prompt, title, defaultResponse)
-        End Function
+
     End Class
 
     ''' <summary>A modal dialog hosting the given control with the given buttons.</summary>
@@ -388,21 +377,13 @@ Namespace DevExpress.XtraEditors
     Public MustInherit Class XtraFileDialogBase
         Inherits Component
         Public Property FileName As String = ""
-        Public Property FileNames As String() = New String() {}
         Public Property Filter As String = ""
-        Public Property FilterIndex As Integer = 1
         Public Property Title As String = ""
         Public Property InitialDirectory As String = ""
-        Public Property DefaultExt As String = ""
-        Public Property AddExtension As Boolean = True
-        Public Property CheckFileExists As Boolean
-        Public Property CheckPathExists As Boolean = True
         Public Property RestoreDirectory As Boolean
-        Public Property DereferenceLinks As Boolean = True
-        Public Property ValidateNames As Boolean = True
+        Public Property AddExtension As Boolean = True
         Public Property UseParentFormIcon As Boolean
         Public Property Tag As Object
-        Public Property KeepPosition As Boolean
 
         Protected MustOverride Function CreateDialog() As FileDialog
 
@@ -414,19 +395,16 @@ Namespace DevExpress.XtraEditors
             Using d = CreateDialog()
                 d.FileName = If(FileName, "")
                 d.Filter = If(Filter, "")
-                d.FilterIndex = FilterIndex
                 d.Title = If(Title, "")
                 d.InitialDirectory = If(InitialDirectory, "")
-                d.DefaultExt = If(DefaultExt, "")
-                d.AddExtension = AddExtension
-                d.CheckFileExists = CheckFileExists
-                d.CheckPathExists = CheckPathExists
                 d.RestoreDirectory = RestoreDirectory
+                d.AddExtension = AddExtension
                 Dim r = If(owner IsNot Nothing, d.ShowDialog(owner), d.ShowDialog())
                 If r = DialogResult.OK Then
                     FileName = d.FileName
-                    FileNames = d.FileNames
-                    FilterIndex = d.FilterIndex
+                    ' As with the Windows dialogs, the chosen file's folder becomes the current directory (the program
+                    ' opens picked scripts by their bare name), unless RestoreDirectory.
+                    If Not RestoreDirectory AndAlso FileName <> "" Then Environment.CurrentDirectory = IO.Path.GetDirectoryName(IO.Path.GetFullPath(FileName))
                 End If
                 Return r
             End Using
@@ -434,7 +412,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub Reset()
             FileName = ""
-            FileNames = New String() {}
         End Sub
     End Class
 
@@ -445,30 +422,21 @@ Namespace DevExpress.XtraEditors
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub
-        Public Property OverwritePrompt As Boolean = True
-        Public Property CreatePrompt As Boolean
         Protected Overrides Function CreateDialog() As FileDialog
-            Return New SaveFileDialog() With {.OverwritePrompt = OverwritePrompt, .CreatePrompt = CreatePrompt}
+            Return New SaveFileDialog()
         End Function
     End Class
 
     Public Class XtraOpenFileDialog
         Inherits XtraFileDialogBase
         Public Sub New()
-            CheckFileExists = True
         End Sub
         Public Sub New(container As IContainer)
-            Me.New()
             container?.Add(Me)
         End Sub
         Public Property Multiselect As Boolean
-        Public Property ReadOnlyChecked As Boolean
-        Public Property ShowReadOnly As Boolean
         Protected Overrides Function CreateDialog() As FileDialog
-            Return New OpenFileDialog() With {.Multiselect = Multiselect}
-        End Function
-        Public Function OpenFile() As IO.Stream
-            Return IO.File.OpenRead(FileName)
+            Return New OpenFileDialog()
         End Function
     End Class
 
@@ -482,17 +450,15 @@ Namespace DevExpress.XtraEditors
         Public Property SelectedPath As String = ""
         Public Property Description As String = ""
         Public Property Title As String = ""
-        Public Property ShowNewFolderButton As Boolean = True
         Public Property UseParentFormIcon As Boolean
         Public Property RootFolder As Environment.SpecialFolder = Environment.SpecialFolder.Desktop
-        Public Property DialogStyle As Object
 
         Public Function ShowDialog() As DialogResult
             Return ShowDialog(Form.ActiveForm)
         End Function
 
         Public Function ShowDialog(owner As IWin32Window) As DialogResult
-            Using d As New FolderBrowserDialog() With {.SelectedPath = If(SelectedPath, ""), .ShowNewFolderButton = ShowNewFolderButton,
+            Using d As New FolderBrowserDialog() With {.SelectedPath = If(SelectedPath, ""),
                 .Description = If(String.IsNullOrEmpty(Description), If(Title, ""), Description)}
                 Dim r = If(owner IsNot Nothing, d.ShowDialog(owner), d.ShowDialog())
                 If r = DialogResult.OK Then SelectedPath = d.SelectedPath

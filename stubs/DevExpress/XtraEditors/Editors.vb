@@ -23,6 +23,12 @@ Namespace DevExpress.XtraEditors
             Return New TextBox() With {.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle}
         End Function
 
+        Protected Overrides ReadOnly Property CanDisplay As Boolean
+            Get
+                Return fInner IsNot Nothing
+            End Get
+        End Property
+
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemTextEdit()
         End Function
@@ -38,12 +44,6 @@ Namespace DevExpress.XtraEditors
         Protected ReadOnly Property Box As TextBoxBase
             Get
                 Return TryCast(fInner, TextBoxBase)
-            End Get
-        End Property
-
-        Public ReadOnly Property MaskBox As TextBoxBase
-            Get
-                Return Box
             End Get
         End Property
 
@@ -86,20 +86,19 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
-        Public Overrides Property Text As String
-            Get
-                If Box IsNot Nothing Then Return Box.Text
-                Return MyBase.Text
-            End Get
-            Set(value As String)
-                If Box IsNot Nothing Then
-                    If Box.Text = value AndAlso EditValue IsNot Nothing Then Return
-                    SetEditValueCore(ParseEditText(If(value, "")))
-                Else
-                    MyBase.Text = value
-                End If
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            If Box IsNot Nothing Then Return Box.Text
+            Return MyBase.GetDisplayTextCore()
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            If Box IsNot Nothing Then
+                If Box.Text = value AndAlso EditValue IsNot Nothing Then Return
+                SetEditValueCore(ParseEditText(If(value, "")))
+            Else
+                MyBase.SetTextCore(value)
+            End If
+        End Sub
 
         Protected Friend Overrides Sub OnPropertiesChanged()
             Dim tb = TryCast(fInner, TextBox)
@@ -108,8 +107,6 @@ Namespace DevExpress.XtraEditors
                 tb.ReadOnly = p.ReadOnly
                 tb.MaxLength = If(p.MaxLength > 0, p.MaxLength, 32767)
                 If p.PasswordChar <> ChrW(0) Then tb.PasswordChar = p.PasswordChar
-                tb.UseSystemPasswordChar = p.UseSystemPasswordChar
-                If p.CharacterCasing <> CharacterCasing.Normal Then tb.CharacterCasing = p.CharacterCasing
             End If
             Dim be = TryCast(Properties, RepositoryItemButtonEdit)
             If be IsNot Nothing Then BuildButtons(be)
@@ -145,16 +142,11 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         ''' <summary>Raises ButtonPressed and ButtonClick for a button (as a user click does).</summary>
-        Public Overridable Sub PerformButtonClick(button As EditorButton)
+        Friend Overridable Sub PerformButtonClick(button As EditorButton)
             Dim be = TryCast(Properties, RepositoryItemButtonEdit)
             Dim e As New ButtonPressedEventArgs(button)
-            OnButtonPressed(e)
-            If be IsNot Nothing Then be.RaiseButtonPressed(Me, e)
             OnButtonClick(e)
             If be IsNot Nothing Then be.RaiseButtonClick(Me, e)
-        End Sub
-
-        Protected Overridable Sub OnButtonPressed(e As ButtonPressedEventArgs)
         End Sub
 
         Protected Overridable Sub OnButtonClick(e As ButtonPressedEventArgs)
@@ -175,10 +167,6 @@ Namespace DevExpress.XtraEditors
             If cb IsNot Nothing Then cb.SelectAll()
         End Sub
 
-        Public Sub DeselectAll()
-            If Box IsNot Nothing Then Box.DeselectAll()
-        End Sub
-
         Public Overloads Sub [Select](start As Integer, length As Integer)
             If Box IsNot Nothing Then Box.Select(start, length)
         End Sub
@@ -193,36 +181,12 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property SelectionLength As Integer
-            Get
-                If Box IsNot Nothing Then Return Box.SelectionLength
-                Return 0
-            End Get
-            Set(value As Integer)
-                If Box IsNot Nothing Then Box.SelectionLength = value
-            End Set
-        End Property
-
-        Public Property SelectedText As String
-            Get
-                If Box IsNot Nothing Then Return Box.SelectedText
-                Return ""
-            End Get
-            Set(value As String)
-                If Box IsNot Nothing Then Box.SelectedText = value
-            End Set
-        End Property
-
         Public Sub ScrollToCaret()
             If Box IsNot Nothing Then Box.ScrollToCaret()
         End Sub
 
         Public Sub Copy()
             If Box IsNot Nothing Then Box.Copy()
-        End Sub
-
-        Public Sub Cut()
-            If Box IsNot Nothing Then Box.Cut()
         End Sub
 
         Public Sub Paste()
@@ -263,8 +227,6 @@ Namespace DevExpress.XtraEditors
             Dim p = TryCast(MyBase.Properties, RepositoryItemMemoEdit)
             If tb IsNot Nothing AndAlso p IsNot Nothing Then
                 tb.ScrollBars = p.ScrollBars
-                tb.WordWrap = p.WordWrap
-                tb.AcceptsTab = p.AcceptsTab
             End If
             MyBase.OnPropertiesChanged()
         End Sub
@@ -280,7 +242,6 @@ Namespace DevExpress.XtraEditors
         Inherits TextEdit
 
         Public Event ButtonClick As ButtonPressedEventHandler
-        Public Event ButtonPressed As ButtonPressedEventHandler
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemButtonEdit()
@@ -294,10 +255,6 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
             RaiseEvent ButtonClick(Me, e)
-        End Sub
-
-        Protected Overrides Sub OnButtonPressed(e As ButtonPressedEventArgs)
-            RaiseEvent ButtonPressed(Me, e)
         End Sub
 
         Protected Friend Overrides Sub OnPropertiesChanged()
@@ -316,7 +273,6 @@ Namespace DevExpress.XtraEditors
     Public Class PopupBaseEdit
         Inherits ButtonEdit
 
-        Public Event QueryPopUp As CancelEventHandler
         Public Event Popup As EventHandler
         Public Event Closed As EventHandler
 
@@ -331,24 +287,16 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overrides Function OwnsButton(b As EditorButton) As Boolean
-            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.DropDown
+            Return b.Kind = ButtonPredefines.Combo
         End Function
 
-        Public Overridable ReadOnly Property IsPopupOpen As Boolean
+        Friend Overridable ReadOnly Property IsPopupOpen As Boolean
             Get
                 Dim cb = TryCast(fInner, ComboBox)
                 If cb IsNot Nothing Then Return cb.DroppedDown
                 Return False
             End Get
         End Property
-
-        ''' <summary>Raises QueryPopUp; False when a handler cancelled the popup.</summary>
-        Protected Function RaiseQueryPopUp() As Boolean
-            Dim e As New CancelEventArgs()
-            RaiseEvent QueryPopUp(Me, e)
-            If e.Cancel Then Return False
-            Return Properties.RaiseQueryPopUp(Me)
-        End Function
 
         Protected Sub RaisePopup()
             RaiseEvent Popup(Me, EventArgs.Empty)
@@ -360,19 +308,16 @@ Namespace DevExpress.XtraEditors
             Properties.RaiseClosed(Me)
         End Sub
 
-        Public Overrides Sub ShowPopup()
+        Friend Overrides Sub ShowPopup()
             Dim cb = TryCast(fInner, ComboBox)
             If cb IsNot Nothing AndAlso cb.IsHandleCreated Then cb.DroppedDown = True
         End Sub
 
-        Public Overrides Sub ClosePopup()
+        Friend Overrides Sub ClosePopup()
             Dim cb = TryCast(fInner, ComboBox)
             If cb IsNot Nothing AndAlso cb.IsHandleCreated Then cb.DroppedDown = False
         End Sub
 
-        Public Overrides Sub CancelPopup()
-            ClosePopup()
-        End Sub
     End Class
 
     ''' <summary>A SpinEdit: EditValue and Value are Decimal; hosts a NumericUpDown.</summary>
@@ -409,13 +354,12 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overrides Function OwnsButton(b As EditorButton) As Boolean
-            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.Up OrElse b.Kind = ButtonPredefines.Down OrElse b.Kind = ButtonPredefines.Ellipsis
+            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.Down OrElse b.Kind = ButtonPredefines.Ellipsis
         End Function
 
         Private Sub SpinValueChanged(sender As Object, e As EventArgs)
             If fUpdatingDisplay Then Return
             Dim v = Spin.Value
-            If Not Properties.IsFloatValue Then v = Decimal.Round(v)
             SetEditValueFromUser(Properties.Clamp(v))
         End Sub
 
@@ -453,14 +397,14 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Overrides Property Text As String
-            Get
-                Return Spin.Text
-            End Get
-            Set(value As String)
-                EditValue = ToDecimal(value)
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            If fInner Is Nothing Then Return ""
+            Return Spin.Text
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            EditValue = ToDecimal(value)
+        End Sub
 
         Private Function DecimalsFor(v As Decimal) As Integer
             Dim m = Properties.NumericMask()
@@ -572,16 +516,15 @@ Namespace DevExpress.XtraEditors
             OnTextChanged(EventArgs.Empty)
         End Sub
 
-        Public Overrides Property Text As String
-            Get
-                If TypeOf EditValue Is Date Then Return CDate(EditValue).ToString(PickerFormat())
-                Return ""
-            End Get
-            Set(value As String)
-                Dim d As Date
-                If Date.TryParse(value, d) Then EditValue = d Else EditValue = Nothing
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            If TypeOf EditValue Is Date Then Return CDate(EditValue).ToString(PickerFormat())
+            Return ""
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            Dim d As Date
+            If Date.TryParse(value, d) Then EditValue = d Else EditValue = Nothing
+        End Sub
 
         ''' <summary>The value as a Date (DateTime.MinValue when empty).</summary>
         Public Property DateTime As Date
@@ -642,7 +585,7 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Protected Overrides Function OwnsButton(b As EditorButton) As Boolean
-            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.Up OrElse b.Kind = ButtonPredefines.Down
+            Return b.Kind = ButtonPredefines.Combo OrElse b.Kind = ButtonPredefines.Down
         End Function
 
         Private Function PickerFormat() As String
@@ -681,16 +624,15 @@ Namespace DevExpress.XtraEditors
             OnTextChanged(EventArgs.Empty)
         End Sub
 
-        Public Overrides Property Text As String
-            Get
-                If TypeOf EditValue Is Date Then Return CDate(EditValue).ToString(PickerFormat())
-                Return ""
-            End Get
-            Set(value As String)
-                Dim d As Date
-                If Date.TryParse(value, d) Then EditValue = d Else EditValue = Nothing
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            If TypeOf EditValue Is Date Then Return CDate(EditValue).ToString(PickerFormat())
+            Return ""
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            Dim d As Date
+            If Date.TryParse(value, d) Then EditValue = d Else EditValue = Nothing
+        End Sub
 
         Public Property Time As Date
             Get
@@ -710,7 +652,6 @@ Namespace DevExpress.XtraEditors
         Private fLastState As CheckState = CheckState.Unchecked
 
         Public Event CheckedChanged As EventHandler
-        Public Event CheckStateChanged As EventHandler
 
         Public Sub New()
             fBox = New CheckBox() With {.AutoCheck = False, .AutoSize = False}
@@ -773,7 +714,6 @@ Namespace DevExpress.XtraEditors
                 fLastState = st
                 RaiseEvent CheckedChanged(Me, EventArgs.Empty)
                 Properties.RaiseCheckedChanged(Me)
-                RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
             End If
         End Sub
 
@@ -790,14 +730,13 @@ Namespace DevExpress.XtraEditors
             MyBase.OnPropertiesChanged()
         End Sub
 
-        Public Overrides Property Text As String
-            Get
-                Return Properties.Caption
-            End Get
-            Set(value As String)
-                Properties.Caption = value
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            Return Properties.Caption
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            Properties.Caption = value
+        End Sub
 
         Public Overrides Sub Reset()
             EditValue = Properties.ValueUnchecked
@@ -813,24 +752,8 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
-    Public Class ToggleSwitch
-        Inherits CheckEdit
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemToggleSwitch()
-        End Function
-        Public Property IsOn As Boolean
-            Get
-                Return Checked
-            End Get
-            Set(value As Boolean)
-                Checked = value
-            End Set
-        End Property
-    End Class
-
     Public Enum RadioGroupItemsLayout
         [Default]
-        Column
         Flow
         Row
     End Enum
@@ -908,6 +831,7 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub UpdateDisplay()
+            If fPanel Is Nothing Then Return
             Dim idx = SelectedIndex
             For i = 0 To fButtons.Count - 1
                 fButtons(i).Checked = (i = idx)
@@ -937,14 +861,13 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
-        Public Overrides Property Text As String
-            Get
-                Return Properties.GetDisplayText(EditValue)
-            End Get
-            Set(value As String)
-                MyBase.Text = value
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            Return Properties.GetDisplayText(EditValue)
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            MyBase.SetTextCore(value)
+        End Sub
     End Class
 
     ''' <summary>A ComboBoxEdit hosting a ComboBox; EditValue is the chosen item (or the typed text).</summary>
@@ -980,7 +903,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Private Sub ComboDropDown(sender As Object, e As EventArgs)
-            RaiseQueryPopUp()
             RaisePopup()
         End Sub
 
@@ -1079,19 +1001,15 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Overrides Property Text As String
-            Get
-                Return Combo.Text
-            End Get
-            Set(value As String)
-                Dim idx = IndexOfValue(value)
-                If idx >= 0 Then EditValue = Properties.Items(idx) Else EditValue = value
-            End Set
-        End Property
-    End Class
+        Protected Overrides Function GetDisplayTextCore() As String
+            If fInner Is Nothing Then Return ""
+            Return Combo.Text
+        End Function
 
-    Public Class ImageComboBoxEdit
-        Inherits ComboBoxEdit
+        Protected Overrides Sub SetTextCore(value As String)
+            Dim idx = IndexOfValue(value)
+            If idx >= 0 Then EditValue = Properties.Items(idx) Else EditValue = value
+        End Sub
     End Class
 
 End Namespace

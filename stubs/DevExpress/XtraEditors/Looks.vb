@@ -7,7 +7,6 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class FormIconOptions
         Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property SvgImageSize As Size
     End Class
 
     Partial Public Class XtraForm
@@ -70,7 +69,6 @@ Namespace DevExpress.XtraEditors
             fLooksBack = Properties.Appearance.BackColor
             fLooksFore = Properties.Appearance.ForeColor
             Dim a = Properties.Appearance
-            If Properties.ReadOnly AndAlso Properties.AppearanceReadOnly.Options.UseBackColor Then a = Properties.AppearanceReadOnly
             ApplyColors(If(a.Options.UseBackColor, a.BackColor, Color.Empty), If(a.Options.UseForeColor, a.ForeColor, Color.Empty))
             If Properties.Appearance.Options.UseFont Then
                 Dim f = Properties.Appearance.GetFont()
@@ -94,9 +92,7 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class SimpleButton
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearanceHovered As New AppearanceObject()
         Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public Property SuperTip As SuperToolTip
         Public Property ToolTipController As ToolTipController
@@ -112,14 +108,11 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class LabelControlImageOptions
         Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property SvgImageSize As Size
     End Class
 
     Partial Public Class LabelControl
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearanceHovered As New AppearanceObject()
         Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public Property SuperTip As SuperToolTip
         Public Property ToolTipController As ToolTipController
@@ -183,7 +176,6 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class GroupCaptionImageOptions
         Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property SvgImageSize As Size
     End Class
 
     Partial Public Class GroupControl
@@ -202,16 +194,10 @@ Namespace DevExpress.XtraEditors.Repository
 
     Partial Public Class RepositoryItem
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearanceReadOnly As New AppearanceObject()
-        Public ReadOnly Property AppearanceFocused As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
-        Public ReadOnly Property AppearanceDropDown As New AppearanceObject()
-        Public ReadOnly Property AppearanceDropDownHeader As New AppearanceObject()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public ReadOnly Property DisplayFormat As New FormatInfo()
         Public ReadOnly Property EditFormat As New FormatInfo()
         Public Property AllowNullInput As DefaultBoolean
-        Public Property AllowHtmlDraw As DefaultBoolean
 
         Private Sub FormatDisplay(value As Object, ByRef text As String)
             If DisplayFormat.FormatType <> FormatType.None AndAlso Not String.IsNullOrEmpty(DisplayFormat.FormatString) Then
@@ -227,7 +213,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class ContextItemImageOptions
         Public Property Image As Image
         Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property SvgImageSize As Size
         Public Property Alignment As Object
     End Class
 
@@ -246,7 +231,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SvgImageChecked As DevExpress.Utils.Svg.SvgImage
         Public Property SvgImageUnchecked As DevExpress.Utils.Svg.SvgImage
         Public Property SvgImageGrayed As DevExpress.Utils.Svg.SvgImage
-        Public Property SvgImageSize As Size
     End Class
 
     Partial Public Class RepositoryItemCheckEdit
@@ -260,19 +244,13 @@ Namespace DevExpress.XtraEditors.Controls
     Public Class EditorButtonImageOptions
         Public Property Image As Image
         Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property SvgImageSize As Size
         Public Property Location As DevExpress.XtraEditors.ImageLocation
-        Public Property ImageToTextAlignment As Object
-        Public Property ImageList As Object
-        Public Property ImageIndex As Integer = -1
         Public Property AllowGlyphSkinning As DefaultBoolean
     End Class
 
     Partial Public Class EditorButton
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearanceHovered As New AppearanceObject()
         Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
         Public Property Shortcut As KeyShortcut
         Public Property SuperTip As SuperToolTip
         Public Property ToolTipAnchor As ToolTipAnchor
@@ -299,9 +277,7 @@ Namespace DevExpress.XtraEditors.Controls
             If imageOptions IsNot Nothing Then Me.Image = imageOptions.Image
             Me.Shortcut = shortcut
             If appearance IsNot Nothing Then Me.Appearance.Assign(appearance)
-            If appearanceHovered IsNot Nothing Then Me.AppearanceHovered.Assign(appearanceHovered)
             If appearancePressed IsNot Nothing Then Me.AppearancePressed.Assign(appearancePressed)
-            If appearanceDisabled IsNot Nothing Then Me.AppearanceDisabled.Assign(appearanceDisabled)
             Me.ToolTip = If(toolTip, "")
             Me.Tag = tag
             Me.SuperTip = superTip

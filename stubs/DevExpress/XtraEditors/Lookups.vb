@@ -51,7 +51,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Private Sub ComboDropDown(sender As Object, e As EventArgs)
-            RaiseQueryPopUp()
             RebuildItems()
             RaisePopup()
         End Sub
@@ -119,15 +118,14 @@ Namespace DevExpress.XtraEditors
             MyBase.OnPropertiesChanged()
         End Sub
 
-        Public Overrides Property Text As String
-            Get
-                Return Properties.GetDisplayText(EditValue)
-            End Get
-            Set(value As String)
-                Dim row = Properties.GetDataSourceRowByDisplayValue(value)
-                If row IsNot Nothing Then EditValue = DataHelper.GetField(row, Properties.ValueMember)
-            End Set
-        End Property
+        Protected Overrides Function GetDisplayTextCore() As String
+            Return Properties.GetDisplayText(EditValue)
+        End Function
+
+        Protected Overrides Sub SetTextCore(value As String)
+            Dim row = Properties.GetDataSourceRowByDisplayValue(value)
+            If row IsNot Nothing Then EditValue = DataHelper.GetField(row, Properties.ValueMember)
+        End Sub
 
         ''' <summary>The index of the chosen row in the data source (-1 when none).</summary>
         Public Property ItemIndex As Integer
@@ -157,10 +155,6 @@ Namespace DevExpress.XtraEditors
             EditValue = Nothing
         End Sub
 
-        Public Sub RefreshEditValue()
-            fItemsStale = True
-            RefreshDisplay()
-        End Sub
     End Class
 
     Public Class LookUpEdit
@@ -254,20 +248,19 @@ Namespace DevExpress.XtraEditors
             RaiseClosed()
         End Sub
 
-        Public Overrides Sub ShowPopup()
+        Friend Overrides Sub ShowPopup()
             If Properties.ReadOnly OrElse Not Enabled Then Return
-            If Not RaiseQueryPopUp() Then Return
             Dim c = GetPopupContent()
             If c Is Nothing Then Return
             fPopup.Show(Me, c, Width)
             RaisePopup()
         End Sub
 
-        Public Overrides Sub ClosePopup()
+        Friend Overrides Sub ClosePopup()
             fPopup.Close()
         End Sub
 
-        Public Overrides ReadOnly Property IsPopupOpen As Boolean
+        Friend Overrides ReadOnly Property IsPopupOpen As Boolean
             Get
                 Return fPopup.IsOpen
             End Get
@@ -300,7 +293,7 @@ Namespace DevExpress.XtraEditors
 
         Private ReadOnly Property HasSelectAll As Boolean
             Get
-                Return Properties.SelectAllItemVisible AndAlso Not String.IsNullOrEmpty(Properties.SelectAllItemCaption)
+                Return Not String.IsNullOrEmpty(Properties.SelectAllItemCaption)
             End Get
         End Property
 
@@ -375,10 +368,6 @@ Namespace DevExpress.XtraEditors
             ApplyCheckedItems()
         End Sub
 
-        Public Sub RefreshEditValue()
-            Properties.RefreshBoundItems()
-            RefreshDisplay()
-        End Sub
     End Class
 
     ''' <summary>An editor whose popup shows a PopupContainerControl.</summary>
@@ -462,13 +451,8 @@ Namespace DevExpress.XtraEditors
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Public Property HotTrackItems As Boolean
-        Public Property HighlightedItemStyle As Object
         Public Function GetItemValue(index As Integer) As Object
             Return DataHelper.GetField(Items(index), ValueMember)
-        End Function
-        Public Function GetItemText(index As Integer) As String
-            Return GetItemText(Items(index))
         End Function
         Public ReadOnly Property ItemCount As Integer
             Get
@@ -538,11 +522,6 @@ Namespace DevExpress.XtraEditors
                 Rebuild()
             End Set
         End Property
-
-        Public Property HotTrackItems As Boolean
-        Public Property HighlightedItemStyle As Object
-        Public Property CheckStyle As CheckStyles
-        Public Property ShowFocusRect As Boolean
 
         Private Function RowText(item As Object) As String
             If fDisplayMember <> "" AndAlso item IsNot Nothing Then
@@ -649,18 +628,6 @@ Namespace DevExpress.XtraEditors
             Return DataHelper.GetField(it, fValueMember)
         End Function
 
-        Public Function GetItem(index As Integer) As Object
-            Return Items(index)
-        End Function
-
-        Public Overloads Function GetItemText(index As Integer) As String
-            Return RowText(Items(index))
-        End Function
-
-        Public Function GetItemChecked(index As Integer, dummy As Boolean) As Boolean
-            Return GetItemCheckState(index) = CheckState.Checked
-        End Function
-
         Private Sub ApplySearch(text As String) Implements ISearchClient.ApplySearch
             fFilter = If(text, "").Trim()
             Rebuild()
@@ -711,9 +678,6 @@ Namespace DevExpress.XtraEditors
             ApplyToClient("")
         End Sub
 
-        Public Sub SetFilter(text As String)
-            EditValue = text
-        End Sub
     End Class
 
 End Namespace

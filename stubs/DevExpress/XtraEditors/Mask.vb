@@ -4,16 +4,7 @@ Namespace DevExpress.XtraEditors.Mask
 
     Public Enum MaskType
         None
-        DateTime
-        DateTimeAdvancingCaret
         Numeric
-        RegEx
-        Regular
-        Simple
-        Custom
-        TimeSpan
-        DateOnly
-        TimeOnly
     End Enum
 
     ''' <summary>The older mask settings (Properties.Mask).</summary>
@@ -23,10 +14,6 @@ Namespace DevExpress.XtraEditors.Mask
         Public Property UseMaskAsDisplayFormat As Boolean
         Public Property BeepOnError As Boolean
         Public Property AutoComplete As Object
-        Public Property IgnoreMaskBlank As Boolean = True
-        Public Property PlaceHolder As Char = "_"c
-        Public Property SaveLiteral As Boolean = True
-        Public Property ShowPlaceHolders As Boolean = True
         Public Property Culture As Globalization.CultureInfo
     End Class
 

@@ -7,38 +7,20 @@ Namespace DevExpress.XtraEditors
 
     Public Enum ImageLocation
         [Default]
-        TopLeft
         TopCenter
-        TopRight
         MiddleLeft
         MiddleCenter
         MiddleRight
-        BottomLeft
-        BottomCenter
-        BottomRight
     End Enum
 
     Public Enum LabelAutoSizeMode
         [Default]
         None
-        Horizontal
         Vertical
     End Enum
 
     Public Enum SplitPanelVisibility
         Both
-        Panel1
-        Panel2
-    End Enum
-
-    Public Enum SplitFixedPanel
-        None
-        Panel1
-        Panel2
-    End Enum
-
-    Public Enum SplitCollapsePanel
-        None
         Panel1
         Panel2
     End Enum
@@ -50,33 +32,12 @@ Namespace DevExpress.XtraEditors
         Highlight
     End Enum
 
-    Public Enum ImageAlignToText
-        None
-        LeftTop
-        LeftCenter
-        LeftBottom
-        RightTop
-        RightCenter
-        RightBottom
-        TopLeft
-        TopCenter
-        TopRight
-        BottomLeft
-        BottomCenter
-        BottomRight
-    End Enum
-
     Friend Module LayoutHelpers
         Friend Function ToContentAlignment(loc As ImageLocation) As ContentAlignment
             Select Case loc
-                Case ImageLocation.TopLeft : Return ContentAlignment.TopLeft
                 Case ImageLocation.TopCenter : Return ContentAlignment.TopCenter
-                Case ImageLocation.TopRight : Return ContentAlignment.TopRight
                 Case ImageLocation.MiddleCenter : Return ContentAlignment.MiddleCenter
                 Case ImageLocation.MiddleRight : Return ContentAlignment.MiddleRight
-                Case ImageLocation.BottomLeft : Return ContentAlignment.BottomLeft
-                Case ImageLocation.BottomCenter : Return ContentAlignment.BottomCenter
-                Case ImageLocation.BottomRight : Return ContentAlignment.BottomRight
                 Case Else : Return ContentAlignment.MiddleLeft
             End Select
         End Function
@@ -118,11 +79,6 @@ Namespace DevExpress.XtraEditors
                 End If
             End Set
         End Property
-        Public Property ImageToTextAlignment As ImageAlignToText
-        Public Property ImageToTextIndent As Integer
-        Public Property ImageList As Object
-        Public Property ImageIndex As Integer = -1
-        Public Property SvgImageSize As Size
         Public Property AllowGlyphSkinning As Boolean
     End Class
 
@@ -140,10 +96,6 @@ Namespace DevExpress.XtraEditors
         Public Property PaintStyle As PaintStyles
         Public Property ToolTip As String
         Public Property ToolTipTitle As String
-        Public Property AllowFocus As Boolean = True
-        Public Property AutoWidthInLayoutControl As Boolean
-        Public Property AllowHtmlDraw As Object
-        Public Property StyleController As Object
         Public Property ButtonStyle As BorderStyles
 
         Public Shadows Property ImageLocation As ImageLocation
@@ -170,9 +122,6 @@ Namespace DevExpress.XtraEditors
 
         Public Event CheckedChanged As EventHandler
 
-        Public Property GroupIndex As Integer = -1
-        Public Property AllowAllUnchecked As Boolean
-
         Public Property Checked As Boolean
             Get
                 Return fChecked
@@ -181,21 +130,12 @@ Namespace DevExpress.XtraEditors
                 If value = fChecked Then Return
                 fChecked = value
                 FlatStyle = If(value, FlatStyle.Flat, FlatStyle.Standard)
-                If value AndAlso GroupIndex >= 0 AndAlso Parent IsNot Nothing Then
-                    For Each c In Parent.Controls.OfType(Of CheckButton)()
-                        If c IsNot Me AndAlso c.GroupIndex = GroupIndex Then c.Checked = False
-                    Next
-                End If
                 Invalidate()
                 RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
         Protected Overrides Sub OnClick(e As EventArgs)
-            If GroupIndex >= 0 AndAlso fChecked AndAlso Not AllowAllUnchecked Then
-                MyBase.OnClick(e)
-                Return
-            End If
             Checked = Not fChecked
             MyBase.OnClick(e)
         End Sub
@@ -204,8 +144,6 @@ Namespace DevExpress.XtraEditors
     Partial Public Class LabelControlImageOptions
         Public Property Image As Image
         Public Property Alignment As ContentAlignment = ContentAlignment.MiddleLeft
-        Public Property ImageIndex As Integer = -1
-        Public Property ImageList As Object
     End Class
 
     ''' <summary>A label; AutoSizeMode Vertical wraps the text within the width and grows downwards.</summary>
@@ -224,7 +162,7 @@ Namespace DevExpress.XtraEditors
             End Get
             Set(value As LabelAutoSizeMode)
                 fAutoSizeMode = value
-                AutoSize = (value = LabelAutoSizeMode.Default OrElse value = LabelAutoSizeMode.Horizontal)
+                AutoSize = (value = LabelAutoSizeMode.Default)
                 FitHeight()
             End Set
         End Property
@@ -238,16 +176,8 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        Public Property ImageAlignToText As ImageAlignToText
-        Public Property LineVisible As Boolean
-        Public Property LineOrientation As Object
-        Public Property LineLocation As Object
-        Public Property AllowHtmlString As Boolean
         Public Property ToolTip As String
         Public Property ToolTipTitle As String
-        Public Property ShowLineShadow As Boolean
-        Public Property StyleController As Object
-        Public Property IndentBetweenImageAndText As Integer
 
         Private Sub FitHeight()
             If fAutoSizeMode <> LabelAutoSizeMode.Vertical OrElse Width <= 0 Then Return
@@ -288,10 +218,6 @@ Namespace DevExpress.XtraEditors
         Implements ISupportInitialize
 
         Public Shadows Property BorderStyle As BorderStyles
-        Public Property ContentImage As Image
-        Public Property ContentImageAlignment As ContentAlignment
-        Public Property AllowTouchScroll As Boolean
-        Public Property FireScrollEventOnMouseWheel As Boolean
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -306,10 +232,6 @@ Namespace DevExpress.XtraEditors
             MyBase.OnHandleCreated(e)
             ApplyLooks()
         End Sub
-    End Class
-
-    Public Class XtraScrollableControl
-        Inherits PanelControl
     End Class
 
     ''' <summary>A panel with a caption bar (DevExpress GroupControl).</summary>
@@ -332,10 +254,8 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property CaptionLocation As DevExpress.Utils.Locations
         Public Property GroupStyle As DevExpress.Utils.GroupStyle
         Public Property CaptionImageOptions As New GroupCaptionImageOptions()
-        Public Property CustomHeaderButtons As New List(Of Object)
 
         <Browsable(True), EditorBrowsable(EditorBrowsableState.Always), DesignerSerializationVisibility(DesignerSerializationVisibility.Visible)>
         Public Overrides Property Text As String
@@ -424,13 +344,9 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly fSplitter As New Splitter() With {.Width = 5, .Height = 5}
         Private fHorizontal As Boolean = True
         Private fPosition As Integer = 100
-        Private fFixedPanel As SplitFixedPanel = SplitFixedPanel.Panel1
         Private fVisibility As SplitPanelVisibility = SplitPanelVisibility.Both
         Private fInit As Integer
         Private fApplying As Boolean
-
-        Public Event SplitterPositionChanged As EventHandler
-        Public Event SplitterMoved As EventHandler
 
         Public Sub New()
             Controls.Add(fPanel2)
@@ -471,17 +387,6 @@ Namespace DevExpress.XtraEditors
                 If value = fPosition Then Return
                 fPosition = Math.Max(0, value)
                 ApplyLayout()
-                RaiseEvent SplitterPositionChanged(Me, EventArgs.Empty)
-            End Set
-        End Property
-
-        Public Property FixedPanel As SplitFixedPanel
-            Get
-                Return fFixedPanel
-            End Get
-            Set(value As SplitFixedPanel)
-                fFixedPanel = value
-                ApplyLayout()
             End Set
         End Property
 
@@ -504,14 +409,8 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property CollapsePanel As SplitCollapsePanel
-        Public Property Collapsed As Boolean
         Public Property ShowCaption As Boolean
         Public Property ShowSplitGlyph As DevExpress.Utils.DefaultBoolean
-        Public Property AlwaysScrollActiveControlIntoView As Boolean
-        Public Property SplitterInfo As Object
-        Public Property AllowTouchScroll As Boolean
-        Public Property FireScrollEventOnMouseWheel As Boolean
         Public Shadows Property BorderStyle As BorderStyles
 
         Private Sub ApplyLayout()
@@ -519,17 +418,11 @@ Namespace DevExpress.XtraEditors
             fApplying = True
             Try
                 SuspendLayout()
-                Dim fixed2 = (fFixedPanel = SplitFixedPanel.Panel2)
-                Dim sized As Control = If(fixed2, CType(fPanel2, Control), fPanel1)
-                Dim filled As Control = If(fixed2, CType(fPanel1, Control), fPanel2)
-                Controls.SetChildIndex(filled, 0)
-                Controls.SetChildIndex(fSplitter, 1)
-                Controls.SetChildIndex(sized, 2)
-                Dim sideDock = If(fHorizontal, If(fixed2, DockStyle.Right, DockStyle.Left), If(fixed2, DockStyle.Bottom, DockStyle.Top))
-                filled.Dock = DockStyle.Fill
-                sized.Dock = sideDock
+                Dim sideDock = If(fHorizontal, DockStyle.Left, DockStyle.Top)
+                fPanel2.Dock = DockStyle.Fill
+                fPanel1.Dock = sideDock
                 fSplitter.Dock = sideDock
-                If fHorizontal Then sized.Width = fPosition Else sized.Height = fPosition
+                If fHorizontal Then fPanel1.Width = fPosition Else fPanel1.Height = fPosition
                 fPanel1.Visible = fVisibility <> SplitPanelVisibility.Panel2
                 fPanel2.Visible = fVisibility <> SplitPanelVisibility.Panel1
                 fSplitter.Visible = fVisibility = SplitPanelVisibility.Both
@@ -542,14 +435,7 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Private Sub OnSplitterMoved(sender As Object, e As SplitterEventArgs)
-            Dim sized As Control = If(fFixedPanel = SplitFixedPanel.Panel2, CType(fPanel2, Control), fPanel1)
-            fPosition = If(fHorizontal, sized.Width, sized.Height)
-            RaiseEvent SplitterMoved(Me, EventArgs.Empty)
-            RaiseEvent SplitterPositionChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Public Sub SetPanelCollapsed(collapsed As Boolean)
-            Me.Collapsed = collapsed
+            fPosition = If(fHorizontal, fPanel1.Width, fPanel1.Height)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -602,10 +488,6 @@ Namespace DevExpress.XtraEditors
             Position = Math.Min(Properties.Maximum, Position + value)
         End Sub
 
-        Public Sub Decrement(value As Integer)
-            Position = Math.Max(Properties.Minimum, Position - value)
-        End Sub
-
         Protected Overrides Sub UpdateDisplay()
             If fBar Is Nothing Then Return
             Dim v = Math.Max(fBar.Minimum, Math.Min(fBar.Maximum, Position))
@@ -623,16 +505,10 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    Public Class MarqueeProgressBarControl
-        Inherits ProgressBarControl
-    End Class
-
     ''' <summary>A track bar: EditValue and Value are the position.</summary>
     Public Class TrackBarControl
         Inherits BaseEdit
         Private ReadOnly fBar As TrackBar
-
-        Public Event ValueChanged As EventHandler
 
         Public Sub New()
             fBar = New TrackBar() With {.AutoSize = False}
@@ -668,11 +544,6 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Protected Overrides Sub OnEditValueChanged(e As EventArgs)
-            MyBase.OnEditValueChanged(e)
-            RaiseEvent ValueChanged(Me, e)
-        End Sub
-
         Protected Overrides Sub UpdateDisplay()
             If fBar Is Nothing Then Return
             fBar.Value = Math.Max(fBar.Minimum, Math.Min(fBar.Maximum, Value))
@@ -685,11 +556,6 @@ Namespace DevExpress.XtraEditors
                 fBar.Minimum = Math.Min(p.Minimum, p.Maximum)
                 fBar.Maximum = Math.Max(p.Minimum, p.Maximum)
                 fUpdatingDisplay = False
-                fBar.SmallChange = p.SmallChange
-                fBar.LargeChange = p.LargeChange
-                fBar.TickFrequency = Math.Max(1, p.TickFrequency)
-                fBar.TickStyle = p.TickStyle
-                fBar.Orientation = p.Orientation
                 fBar.Enabled = Not p.ReadOnly
             End If
             MyBase.OnPropertiesChanged()
@@ -758,14 +624,10 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub UpdateDisplay()
             If fBox Is Nothing Then Return
             fBox.Image = Image
-            Select Case Properties.SizeMode
-                Case PictureSizeMode.Clip : fBox.SizeMode = PictureBoxSizeMode.Normal
-                Case PictureSizeMode.Stretch, PictureSizeMode.StretchHorizontal, PictureSizeMode.StretchVertical : fBox.SizeMode = PictureBoxSizeMode.StretchImage
-                Case Else : fBox.SizeMode = PictureBoxSizeMode.Zoom
-            End Select
+            fBox.SizeMode = If(Properties.SizeMode = PictureSizeMode.Clip, PictureBoxSizeMode.Normal, PictureBoxSizeMode.Zoom)
         End Sub
 
-        Public Sub LoadImage()
+        Friend Sub LoadImage()
             Using d As New OpenFileDialog() With {.Filter = "Images|*.png;*.jpg;*.jpeg;*.bmp;*.gif|All|*.*"}
                 If d.ShowDialog(FindForm()) = DialogResult.OK Then
                     Using fs = IO.File.OpenRead(d.FileName)
@@ -776,23 +638,23 @@ Namespace DevExpress.XtraEditors
             End Using
         End Sub
 
-        Public Sub SaveImage()
+        Friend Sub SaveImage()
             If Image Is Nothing Then Return
             Using d As New SaveFileDialog() With {.Filter = "PNG|*.png|JPEG|*.jpg|Bitmap|*.bmp"}
                 If d.ShowDialog(FindForm()) = DialogResult.OK Then Image.Save(d.FileName)
             End Using
         End Sub
 
-        Public Sub CopyImage()
+        Friend Sub CopyImage()
             If Image IsNot Nothing Then Clipboard.SetImage(Image)
         End Sub
 
-        Public Sub PasteImage()
+        Friend Sub PasteImage()
             If Properties.ReadOnly OrElse Not Clipboard.ContainsImage() Then Return
             Image = Clipboard.GetImage()
         End Sub
 
-        Public Sub CutImage()
+        Friend Sub CutImage()
             CopyImage()
             If Not Properties.ReadOnly Then Image = Nothing
         End Sub
@@ -828,7 +690,7 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Overrides Sub ShowPopup()
+        Friend Overrides Sub ShowPopup()
             If Properties.ReadOnly Then Return
             Using d As New ColorDialog() With {.Color = Color, .FullOpen = True}
                 If d.ShowDialog(FindForm()) = DialogResult.OK Then
@@ -852,7 +714,6 @@ Namespace DevExpress.XtraEditors
     End Class
 
     Public Enum FormatConditionComparisonType
-        Greater
         GreaterOrEqual
     End Enum
 
@@ -872,10 +733,6 @@ Namespace DevExpress.XtraEditors
         Public Property PredefinedName As String
         Public Property Minimum As Decimal
         Public Property Maximum As Decimal
-        Public Property MinimumType As FormatConditionValueType
-        Public Property MaximumType As FormatConditionValueType
-        Public Property DrawAxis As Boolean
-        Public Property ShowBarOnly As Boolean
     End Class
 
     Public Class FormatConditionIcon
@@ -909,7 +766,6 @@ Namespace DevExpress.XtraEditors
     Public Class FormatConditionRuleIconSet
         Inherits FormatConditionRuleBase
         Public Property IconSet As FormatConditionIconSet = New FormatConditionIconSet()
-        Public Property RangeDescription As String
     End Class
 
 End Namespace
@@ -924,7 +780,6 @@ Namespace DevExpress.XtraEditors.Events
         End Sub
         Public ReadOnly Property Menu As Object
         Public ReadOnly Property Point As Point
-        Public Property RestoreMenu As Boolean
     End Class
 
     Public Delegate Sub PopupMenuShowingEventHandler(sender As Object, e As PopupMenuShowingEventArgs)

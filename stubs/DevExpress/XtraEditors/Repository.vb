@@ -6,11 +6,11 @@ Imports DevExpress.XtraEditors.Mask
 Namespace DevExpress.XtraEditors.Repository
 
     ''' <summary>Reads rows and fields of any data source the editors are bound to (DataTable, DataView, lists).</summary>
-    Public NotInheritable Class DataHelper
+    Friend NotInheritable Class DataHelper
         Private Sub New()
         End Sub
 
-        Public Shared Function GetList(dataSource As Object) As IList
+        Friend Shared Function GetList(dataSource As Object) As IList
             If dataSource Is Nothing Then Return Nothing
             Try
                 Return TryCast(ListBindingHelper.GetList(dataSource, ""), IList)
@@ -19,7 +19,7 @@ Namespace DevExpress.XtraEditors.Repository
             End Try
         End Function
 
-        Public Shared Function GetField(row As Object, member As String) As Object
+        Friend Shared Function GetField(row As Object, member As String) As Object
             If row Is Nothing Then Return Nothing
             If String.IsNullOrEmpty(member) Then Return row
             Dim drv = TryCast(row, DataRowView)
@@ -37,7 +37,7 @@ Namespace DevExpress.XtraEditors.Repository
             Return pd.GetValue(row)
         End Function
 
-        Public Shared Function GetFieldNames(dataSource As Object) As List(Of String)
+        Friend Shared Function GetFieldNames(dataSource As Object) As List(Of String)
             Dim names As New List(Of String)
             Dim l = GetList(dataSource)
             If l Is Nothing Then Return names
@@ -58,7 +58,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
 
         ''' <summary>Loose key comparison: 5 (Integer) matches 5 (Long), "5" and 5D.</summary>
-        Public Shared Function KeysEqual(a As Object, b As Object) As Boolean
+        Friend Shared Function KeysEqual(a As Object, b As Object) As Boolean
             Dim an = a Is Nothing OrElse TypeOf a Is DBNull
             Dim bn = b Is Nothing OrElse TypeOf b Is DBNull
             If an OrElse bn Then Return an AndAlso bn
@@ -114,15 +114,10 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
 
-        Public Property UseSystemPasswordChar As Boolean
-        Public Property CharacterCasing As CharacterCasing
         Public Property UseMaskAsDisplayFormat As Boolean
         Public Property ValidateOnEnterKey As Boolean
         Public Property NullValuePrompt As String
-        Public Property NullValuePromptShowForEmptyValue As Boolean
-        Public Property ShowNullValuePromptWhenFocused As Boolean
         Public Property BeepOnError As Boolean
-        Public Property HideSelection As Boolean = True
         Public Property AutoComplete As Boolean
 
         ''' <summary>The mask expression (kept in Mask.EditMask).</summary>
@@ -200,9 +195,7 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemMemoEdit
         Inherits RepositoryItemTextEdit
         Public Property ScrollBars As ScrollBars = ScrollBars.Vertical
-        Public Property WordWrap As Boolean = True
         Public Property AcceptsReturn As Boolean = True
-        Public Property AcceptsTab As Boolean
         Public Property LinesCount As Integer
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New MemoEdit()
@@ -215,7 +208,6 @@ Namespace DevExpress.XtraEditors.Repository
         Private fTextEditStyle As TextEditStyles
 
         Public Event ButtonClick As ButtonPressedEventHandler
-        Public Event ButtonPressed As ButtonPressedEventHandler
 
         Public Sub New()
             fButtons.Changed = AddressOf NotifyChanged
@@ -237,14 +229,9 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
 
-        Public Property ButtonsStyle As BorderStyles
 
         Protected Friend Overridable Sub RaiseButtonClick(sender As Object, e As ButtonPressedEventArgs)
             RaiseEvent ButtonClick(sender, e)
-        End Sub
-
-        Protected Friend Overridable Sub RaiseButtonPressed(sender As Object, e As ButtonPressedEventArgs)
-            RaiseEvent ButtonPressed(sender, e)
         End Sub
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
@@ -254,24 +241,10 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemPopupBase
         Inherits RepositoryItemButtonEdit
-        Public Event QueryPopUp As CancelEventHandler
         Public Event Popup As EventHandler
         Public Event Closed As EventHandler
         Public Property PopupFormMinSize As Size
-        Public Property PopupFormSize As Size
         Public Property PopupSizeable As Boolean = True
-        Public Property ShowPopupCloseButton As Boolean = True
-        Public Property CloseOnOuterMouseClick As Boolean = True
-        Public Property ShowDropDown As ShowDropDown
-        Public Property PopupBorderStyle As PopupBorderStyles
-        Public Property ImmediatePopup As Boolean
-        Public Property CloseUpKey As Object
-
-        Friend Function RaiseQueryPopUp(sender As Object) As Boolean
-            Dim e As New CancelEventArgs()
-            RaiseEvent QueryPopUp(sender, e)
-            Return Not e.Cancel
-        End Function
 
         Friend Sub RaisePopup(sender As Object)
             RaiseEvent Popup(sender, EventArgs.Empty)
@@ -282,13 +255,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
     End Class
 
-    Public Class RepositoryItemPopupBaseAutoSearchEdit
-        Inherits RepositoryItemPopupBase
-        Public Property ImmediatePopupDelay As Integer
-    End Class
-
     Public Class RepositoryItemComboBox
-        Inherits RepositoryItemPopupBaseAutoSearchEdit
+        Inherits RepositoryItemPopupBase
         Private ReadOnly fItems As New ComboBoxItemCollection()
 
         Public Event SelectedIndexChanged As EventHandler
@@ -305,9 +273,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property DropDownRows As Integer = 7
         Public Property Sorted As Boolean
-        Public Property CycleOnDblClick As Boolean = True
-        Public Property UseCtrlScroll As Boolean
-        Public Property HighlightedItemStyle As Object
 
         Friend Sub RaiseSelectedIndexChanged(sender As Object)
             RaiseEvent SelectedIndexChanged(sender, EventArgs.Empty)
@@ -320,7 +285,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     ''' <summary>Common part of lookups: DataSource mapped by ValueMember (EditValue) and DisplayMember (text).</summary>
     Public Class RepositoryItemLookUpEditBase
-        Inherits RepositoryItemPopupBaseAutoSearchEdit
+        Inherits RepositoryItemPopupBase
         Private fDataSource As Object
         Private fDisplayMember As String = ""
         Private fValueMember As String = ""
@@ -358,19 +323,13 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property PopupFilterMode As PopupFilterMode
         Public Property SearchMode As SearchMode
-        Public Property ThrowExceptionOnInvalidLookUpEditValueType As Boolean
-        Public Property AcceptEditorTextAsNewValue As DevExpress.Utils.DefaultBoolean
-        Public Property ProcessNewValue As Object
-        Public Property CaseSensitiveSearch As Boolean
-        Public Property HighlightedItemStyle As Object
         Public Property PopupWidth As Integer
-        Public Property PopupWidthMode As Object
 
         Protected Overridable Sub OnDataSourceChanged()
         End Sub
 
         ''' <summary>The rows of the data source (DataRowView for tables).</summary>
-        Public Function GetRows() As IList
+        Friend Function GetRows() As IList
             Dim l = DataHelper.GetList(fDataSource)
             If l Is Nothing Then Return New ArrayList()
             Return l
@@ -382,16 +341,10 @@ Namespace DevExpress.XtraEditors.Repository
             End Get
         End Property
 
-        Public Function GetKeyValue(index As Integer) As Object
+        Friend Function GetKeyValue(index As Integer) As Object
             Dim rows = GetRows()
             If index < 0 OrElse index >= rows.Count Then Return Nothing
             Return DataHelper.GetField(rows(index), fValueMember)
-        End Function
-
-        Public Function GetDisplayValue(index As Integer) As Object
-            Dim rows = GetRows()
-            If index < 0 OrElse index >= rows.Count Then Return Nothing
-            Return DataHelper.GetField(rows(index), EffectiveDisplayMember())
         End Function
 
         Friend Function EffectiveDisplayMember() As String
@@ -399,7 +352,7 @@ Namespace DevExpress.XtraEditors.Repository
             Return fValueMember
         End Function
 
-        Public Function GetIndexByKeyValue(keyValue As Object) As Integer
+        Friend Function GetIndexByKeyValue(keyValue As Object) As Integer
             If keyValue Is Nothing OrElse TypeOf keyValue Is DBNull Then Return -1
             Dim rows = GetRows()
             For i = 0 To rows.Count - 1
@@ -424,22 +377,14 @@ Namespace DevExpress.XtraEditors.Repository
             Return Nothing
         End Function
 
-        Public Function GetDataSourceRowByIndex(index As Integer) As Object
+        Friend Function GetDataSourceRowByIndex(index As Integer) As Object
             Dim rows = GetRows()
             If index < 0 OrElse index >= rows.Count Then Return Nothing
             Return rows(index)
         End Function
 
-        Public Function GetKeyValueByDisplayValue(displayValue As Object) As Object
+        Friend Function GetKeyValueByDisplayValue(displayValue As Object) As Object
             Return DataHelper.GetField(GetDataSourceRowByDisplayValue(displayValue), fValueMember)
-        End Function
-
-        Public Function GetKeyValueByDisplayText(displayText As String) As Object
-            Return GetKeyValueByDisplayValue(displayText)
-        End Function
-
-        Public Function GetDisplayValueByKeyValue(keyValue As Object) As Object
-            Return DataHelper.GetField(GetDataSourceRowByKeyValue(keyValue), EffectiveDisplayMember())
         End Function
 
         Public Function GetDisplayTextByKeyValue(keyValue As Object) As String
@@ -480,12 +425,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property AutoSearchColumnIndex As Integer
         Public Property ShowHeader As Boolean = True
         Public Property ShowFooter As Boolean = True
-        Public Property ShowLines As Boolean = True
         Public Property DropDownRows As Integer = 7
-        Public Property DropDownItemHeight As Integer
-        Public Property BestFitMode As BestFitMode
-        Public Property SortColumnIndex As Integer
-        Public Property HeaderClickMode As Object
 
         ''' <summary>Makes one column per field of the data source.</summary>
         Public Sub PopulateColumns()
@@ -493,9 +433,6 @@ Namespace DevExpress.XtraEditors.Repository
             For Each n In DataHelper.GetFieldNames(DataSource)
                 fColumns.Add(New LookUpColumnInfo(n))
             Next
-        End Sub
-
-        Public Sub ForceInitialize()
         End Sub
 
         Friend Sub RaiseCustomDrawCell(sender As Object, e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs)
@@ -564,13 +501,8 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property SortOrder As SortOrder
         Public Property SelectAllItemCaption As String = "(Select All)"
-        Public Property SelectAllItemVisible As Boolean = True
         Public Property DropDownRows As Integer = 7
-        Public Property ShowButtons As Boolean = True
-        Public Property IncrementalSearch As Boolean
         Public Property AllowMultiSelect As Boolean
-        Public Property EditValueType As Object
-        Public Property ForceUpdateEditValue As DevExpress.Utils.DefaultBoolean
 
         ''' <summary>The items typed in (Items) — for a bound editor GetItems gives the data source's items.</summary>
         Public ReadOnly Property Items As CheckedListBoxItemCollection
@@ -666,14 +598,8 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
     End Class
 
-    Public Class RepositoryItemBaseSpinEdit
-        Inherits RepositoryItemButtonEdit
-        Public Property SpinStyle As Object
-        Public Property AllowFocusedAppearance As Boolean
-    End Class
-
     Public Class RepositoryItemSpinEdit
-        Inherits RepositoryItemBaseSpinEdit
+        Inherits RepositoryItemButtonEdit
         Private fMin As Decimal
         Private fMax As Decimal
 
@@ -698,7 +624,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
 
         Public Property Increment As Decimal = 1D
-        Public Property IsFloatValue As Boolean = True
         Public Property ValueType As Object
 
         ''' <summary>Keeps a value within MinValue..MaxValue (no limits when both are 0).</summary>
@@ -715,11 +640,7 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
 
     Public Class RepositoryItemTimeEdit
-        Inherits RepositoryItemBaseSpinEdit
-        Public Property TimeEditStyle As Object
-        Public Property ShowDropDown As ShowDropDown
-        Public Property TouchUIMinuteIncrement As Integer
-        Public Property TimeFormat As Object
+        Inherits RepositoryItemButtonEdit
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New TimeEdit()
         End Function
@@ -738,15 +659,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property MinValue As Date
         Public Property MaxValue As Date
-        Public Property VistaDisplayMode As DevExpress.Utils.DefaultBoolean
-        Public Property VistaEditTime As DevExpress.Utils.DefaultBoolean
-        Public Property CalendarTimeEditing As DevExpress.Utils.DefaultBoolean
-        Public Property CalendarView As Object
-        Public Property ShowClear As Boolean = True
-        Public Property ShowToday As Boolean = True
-        Public Property ShowWeekNumbers As Boolean
-        Public Property FirstDayOfWeek As DayOfWeek = DayOfWeek.Monday
-        Public Property DateOnly As Boolean
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New DateEdit()
@@ -763,8 +675,6 @@ Namespace DevExpress.XtraEditors.Repository
         Private fCheckBoxOptions As CheckBoxOptions
 
         Public Event CheckedChanged As EventHandler
-        Public Event QueryCheckStateByValue As EventHandler
-        Public Event QueryValueByCheckState As EventHandler
 
         Public Property Caption As String
             Get
@@ -819,14 +729,8 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property DisplayValueChecked As String
         Public Property DisplayValueUnchecked As String
         Public Property DisplayValueGrayed As String
-        Public Property CheckStyle As CheckStyles
-        Public Property NullStyle As NullStyles
-        Public Property FullFocusRect As Boolean
-        Public Property AllowHtmlDraw As DevExpress.Utils.DefaultBoolean
         Public Property ContentAlignment As DevExpress.Utils.HorzAlignment
         Public Property GlyphAlignment As DevExpress.Utils.HorzAlignment
-        Public Property GlyphVAlignment As DevExpress.Utils.VertAlignment
-        Public Property RadioGroupIndex As Integer = -1
 
         Public ReadOnly Property CheckBoxOptions As CheckBoxOptions
             Get
@@ -836,7 +740,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Property
 
         ''' <summary>The check state that a value stands for (ValueChecked/ValueUnchecked/ValueGrayed).</summary>
-        Public Function GetCheckStateByValue(value As Object) As CheckState
+        Friend Function GetCheckStateByValue(value As Object) As CheckState
             If DataHelper.KeysEqual(value, fValueChecked) Then Return CheckState.Checked
             If DataHelper.KeysEqual(value, fValueUnchecked) Then Return CheckState.Unchecked
             If fAllowGrayed AndAlso DataHelper.KeysEqual(value, fValueGrayed) Then Return CheckState.Indeterminate
@@ -850,7 +754,7 @@ Namespace DevExpress.XtraEditors.Repository
         End Function
 
         ''' <summary>The value that stands for a check state.</summary>
-        Public Function GetValueByCheckState(state As CheckState) As Object
+        Friend Function GetValueByCheckState(state As CheckState) As Object
             Select Case state
                 Case CheckState.Checked : Return fValueChecked
                 Case CheckState.Indeterminate : Return fValueGrayed
@@ -880,14 +784,12 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SvgColorChecked As Color
         Public Property SvgColorUnchecked As Color
         Public Property SvgColorGrayed As Color
-        Public Property SvgImageSize As Size
     End Class
 
     Public Class RepositoryItemToggleSwitch
         Inherits RepositoryItemCheckEdit
         Public Property OnText As String = "On"
         Public Property OffText As String = "Off"
-        Public Property ShowText As Boolean = True
     End Class
 
     Public Class RepositoryItemRadioGroup
@@ -928,11 +830,7 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
 
-        Public Property EnableFocusRect As Boolean
-        Public Property ItemHorzAlignment As Object
-        Public Property ItemVertAlignment As Object
         Public Property GlyphAlignment As DevExpress.Utils.HorzAlignment
-        Public Property AllowAsyncSelection As Boolean
 
         Public Overrides Function GetDisplayText(editValue As Object) As String
             Dim it = fItems.GetItemByValue(editValue)
@@ -966,10 +864,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property ShowZoomSubMenu As DevExpress.Utils.DefaultBoolean
         Public Property ShowEditMenuItem As DevExpress.Utils.DefaultBoolean
         Public Property ShowScrollBars As Boolean
-        Public Property PictureStoreMode As PictureStoreMode
-        Public Property PictureAlignment As ContentAlignment = Drawing.ContentAlignment.MiddleCenter
-        Public Property ZoomAccelerationFactor As Double = 1.0
-        Public Property CustomHeight As Integer
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New PictureEdit()
         End Function
@@ -978,8 +872,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemPopupContainerEdit
         Inherits RepositoryItemPopupBase
         Private fPopupControl As PopupContainerControl
-        Public Event QueryResultValue As EventHandler
-        Public Event QueryDisplayText As EventHandler
 
         Public Property PopupControl As PopupContainerControl
             Get
@@ -991,7 +883,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Set
         End Property
 
-        Public Property ShowPopupShadow As Boolean = True
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New PopupContainerEdit()
@@ -1000,9 +891,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemMemoExEdit
         Inherits RepositoryItemPopupBase
-        Public Property ShowIcon As Boolean = True
         Public Property ScrollBars As ScrollBars = ScrollBars.Vertical
-        Public Property WordWrap As Boolean = True
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New MemoEdit()
         End Function
@@ -1015,10 +904,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property [Step] As Integer = 10
         Public Property ShowTitle As Boolean
         Public Property PercentView As Boolean = True
-        Public Property ProgressViewStyle As ProgressViewStyle
-        Public Property StartColor As Color
-        Public Property EndColor As Color
-        Public Property FlowAnimationEnabled As Boolean
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New ProgressBarControl()
         End Function
@@ -1028,31 +913,14 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
         Public Property Minimum As Integer
         Public Property Maximum As Integer = 10
-        Public Property SmallChange As Integer = 1
-        Public Property LargeChange As Integer = 5
-        Public Property TickFrequency As Integer = 1
-        Public Property TickStyle As TickStyle = TickStyle.BottomRight
-        Public Property ShowValueToolTip As Boolean
-        Public Property Orientation As Orientation
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New TrackBarControl()
         End Function
     End Class
 
-    Public Class RepositoryItemColorEdit
-        Inherits RepositoryItemPopupBase
-        Public Property ShowCustomColors As Boolean = True
-        Public Property ShowSystemColors As Boolean = True
-        Public Property ShowWebColors As Boolean = True
-        Public Property StoreColorAsInteger As Boolean
-        Public Property ColorAlignment As DevExpress.Utils.HorzAlignment
-    End Class
-
     Public Class RepositoryItemColorPickEdit
-        Inherits RepositoryItemColorEdit
+        Inherits RepositoryItemPopupBase
         Public Property AutomaticColor As Color = Color.Black
-        Public Property ShowMoreColorsButton As Boolean = True
-        Public Property ShowColorDialog As Boolean = True
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New ColorPickEdit()
         End Function
@@ -1061,18 +929,11 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemTokenEdit
         Inherits RepositoryItemTextEdit
         Public Property Separators As New List(Of String)
-        Public Property EditMode As Object
-        Public Property DropDownShowMode As Object
-        Public Property ShowDropDown As Boolean = True
     End Class
 
     Public Class RepositoryItemSearchControl
         Inherits RepositoryItemButtonEdit
         Public Property Client As Object
-        Public Property ShowClearButton As Boolean = True
-        Public Property ShowSearchButton As Boolean = True
-        Public Property ShowMRUButton As Boolean
-        Public Property FindDelay As Integer = 1000
         Public Property AllowGlyphSkinning As Boolean
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New SearchControl()

@@ -10,8 +10,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property DocumentFormat As DevExpress.XtraRichEdit.DocumentFormat
         Public ReadOnly Property OptionsExport As New DevExpress.XtraRichEdit.Export.RichTextEditDocumentExportOptions()
         Public Property ShowCaretInReadOnly As Boolean = True
-        Public Property MaxHeight As Integer
-        Public Property CustomHeight As Integer
         Public Property Encoding As System.Text.Encoding
 
         Public Overrides Function GetDisplayText(editValue As Object) As String

@@ -1428,9 +1428,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 e.FieldValue = GetListValueByField(_rows(h), field)
                 RaiseCustomSummary(e)
             Next
+            ' Finalize keeps the last row's FieldValue: the program's handlers return early on a Nothing value.
             e.SummaryProcess = CustomSummaryProcess.Finalize
             e.RowHandle = GridControl.InvalidRowHandle
-            e.FieldValue = Nothing
             RaiseCustomSummary(e)
             Return e.TotalValue
         End Function

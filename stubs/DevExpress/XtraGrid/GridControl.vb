@@ -74,6 +74,12 @@ Namespace DevExpress.XtraGrid
             MyBase.InsertItem(index, item)
             item._grid = _grid
         End Sub
+        ''' <summary>The grid's MainView stays registered (the program clears the repository, then saves the layouts
+        ''' of the views it still holds).</summary>
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            If _grid IsNot Nothing AndAlso _grid.MainView IsNot Nothing Then MyBase.InsertItem(0, _grid.MainView)
+        End Sub
     End Class
 
     Public Class GridControlNavigator

@@ -519,6 +519,13 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
             Next
         End Sub
 
+        ''' <summary>The band's column of that name (Nothing when none).</summary>
+        Default Public Overloads ReadOnly Property Item(name As String) As BandedGridColumn
+            Get
+                Return Me.FirstOrDefault(Function(c) c.Name = name)
+            End Get
+        End Property
+
         Protected Overrides Sub InsertItem(index As Integer, item As BandedGridColumn)
             If item Is Nothing OrElse Contains(item) Then Return
             If item._ownerBand IsNot Nothing AndAlso item._ownerBand IsNot _band Then item._ownerBand.Columns.Remove(item)

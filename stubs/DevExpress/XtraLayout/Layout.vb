@@ -13,7 +13,6 @@ Namespace DevExpress.XtraLayout
 
     Public Class OptionsItemText
         Public Property TextToControlDistance As Integer = 5
-        Public Property TextAlignMode As Object
     End Class
 
     ''' <summary>Base of all layout items (settings; a LayoutControl arranges its items top to bottom).</summary>
@@ -36,10 +35,9 @@ Namespace DevExpress.XtraLayout
         Public Property Tag As Object
         Public Property Visibility As Object
         Public Property Padding As Padding
-        Public Property Spacing As Padding
         Public Property Id As Integer
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject()
-        Public Property Parent As LayoutGroup
+        Public Property Parent As LayoutControlGroup
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -50,8 +48,8 @@ Namespace DevExpress.XtraLayout
 
     Public Class LayoutItemCollection
         Inherits System.Collections.ObjectModel.Collection(Of BaseLayoutItem)
-        Private ReadOnly fOwner As LayoutGroup
-        Friend Sub New(owner As LayoutGroup)
+        Private ReadOnly fOwner As LayoutControlGroup
+        Friend Sub New(owner As LayoutControlGroup)
             fOwner = owner
         End Sub
         Public Sub AddRange(items As BaseLayoutItem())
@@ -68,15 +66,9 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutControlItem
         Inherits BaseLayoutItem
         Public Property Control As Control
-        Public Property ContentVisible As Boolean = True
-        Public Property TextAlignMode As Object
     End Class
 
     Public Class SimpleLabelItem
-        Inherits BaseLayoutItem
-    End Class
-
-    Public Class EmptySpaceItem
         Inherits BaseLayoutItem
     End Class
 
@@ -84,7 +76,7 @@ Namespace DevExpress.XtraLayout
         Inherits BaseLayoutItem
     End Class
 
-    Public Class LayoutGroup
+    Public Class LayoutControlGroup
         Inherits BaseLayoutItem
         Private ReadOnly fItems As LayoutItemCollection
 
@@ -99,12 +91,9 @@ Namespace DevExpress.XtraLayout
         End Property
 
         Public Property GroupBordersVisible As Boolean = True
-        Public Property EnableIndentsWithoutBorders As DefaultBoolean
         Public Property HeaderButtonsLocation As GroupElementLocation
-        Public Property ExpandButtonVisible As Boolean
         Public Property Expanded As Boolean = True
         Public ReadOnly Property AppearanceGroup As New AppearanceObject()
-        Public ReadOnly Property AppearanceTabPage As New AppearanceObject()
         Public ReadOnly Property OptionsItemText As New OptionsItemText()
 
         Public Function AddItem() As LayoutControlItem
@@ -120,11 +109,7 @@ Namespace DevExpress.XtraLayout
         End Function
     End Class
 
-    Public Class LayoutControlGroup
-        Inherits LayoutGroup
-    End Class
-
-    Public Class TabbedGroup
+    Public Class TabbedControlGroup
         Inherits BaseLayoutItem
         Private ReadOnly fPages As New LayoutItemCollection(Nothing)
         Public ReadOnly Property TabPages As LayoutItemCollection
@@ -132,19 +117,7 @@ Namespace DevExpress.XtraLayout
                 Return fPages
             End Get
         End Property
-        Public Property SelectedTabPage As LayoutGroup
-        Public Property SelectedTabPageIndex As Integer
-            Get
-                Return fPages.IndexOf(SelectedTabPage)
-            End Get
-            Set(value As Integer)
-                If value >= 0 AndAlso value < fPages.Count Then SelectedTabPage = TryCast(fPages(value), LayoutGroup)
-            End Set
-        End Property
-    End Class
-
-    Public Class TabbedControlGroup
-        Inherits TabbedGroup
+        Public Property SelectedTabPage As LayoutControlGroup
     End Class
 
     ''' <summary>Arranges its items top to bottom: each item's caption (when it has one) on the left, its control filling the rest.</summary>
@@ -172,8 +145,6 @@ Namespace DevExpress.XtraLayout
             End Get
         End Property
 
-        Public Property AllowCustomizationMenu As Boolean = True
-        Public Property OptionsCustomizationForm As Object
         Public Property OptionsView As Object
         Public Property MenuManager As Object
 
@@ -244,15 +215,6 @@ Namespace DevExpress.XtraLayout
 
         Protected Overrides Sub OnResize(e As EventArgs)
             MyBase.OnResize(e)
-            PerformLayout()
-        End Sub
-
-        Public Sub BeginUpdate()
-            fInit += 1
-        End Sub
-
-        Public Sub EndUpdate()
-            If fInit > 0 Then fInit -= 1
             PerformLayout()
         End Sub
 

@@ -33,7 +33,6 @@ Namespace DevExpress.XtraSplashScreen
 
     Public Class SplashScreen
         Inherits SplashFormBase
-        Public Property ShowMode As Object
     End Class
 
     ''' <summary>Shows a splash or wait form over a parent form without blocking the caller.
@@ -64,9 +63,6 @@ Namespace DevExpress.XtraSplashScreen
         End Sub
 
         Public Property ClosingDelay As Integer
-        Public Property SplashFormStartPosition As Object
-        Public Property SplashFormLocation As Point
-        Public Property ActiveGlowColor As Color
         Public Property Properties As Object
 
         ''' <summary>The manager of the last form shown by ShowForm (or by a manager's ShowWaitForm).</summary>
@@ -82,12 +78,6 @@ Namespace DevExpress.XtraSplashScreen
         Public ReadOnly Property IsSplashFormVisible As Boolean
             Get
                 Return fVisible
-            End Get
-        End Property
-
-        Public ReadOnly Property SplashForm As Form
-            Get
-                Return fForm
             End Get
         End Property
 
@@ -154,15 +144,6 @@ Namespace DevExpress.XtraSplashScreen
             If w Is Nothing Then Return
             OnFormThread(w, Sub()
                                 w.SetDescription(description)
-                                w.Refresh()
-                            End Sub)
-        End Sub
-
-        Public Sub SetWaitFormCaption(caption As String)
-            Dim w = TryCast(fForm, WaitForm)
-            If w Is Nothing Then Return
-            OnFormThread(w, Sub()
-                                w.SetCaption(caption)
                                 w.Refresh()
                             End Sub)
         End Sub
@@ -255,12 +236,7 @@ Namespace DevExpress.XtraWaitForm
         Public ReadOnly Property AppearanceCaption As New AppearanceObject()
         Public ReadOnly Property AppearanceDescription As New AppearanceObject()
         Public Property ImageHorzOffset As Integer
-        Public Property AnimationToTextDistance As Integer
-        Public Property ShowCaption As Boolean = True
-        Public Property ShowDescription As Boolean = True
         Public Property WaitAnimationType As Object
-        Public Property BarAnimationElementThickness As Integer
-        Public Property LineAnimationElementType As Object
         Public Property ContentAlignment As Object
         Public Property BarAnimationMotionType As Object
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
@@ -276,11 +252,9 @@ Namespace DevExpress.XtraWaitForm
             Dim capFont = If(AppearanceCaption.Options.UseFont, AppearanceCaption.Font, New Font(Font.FontFamily, 11.0F))
             Dim descFont = If(AppearanceDescription.Options.UseFont, AppearanceDescription.Font, Font)
             Dim y = 0
-            If ShowCaption Then
-                TextRenderer.DrawText(e.Graphics, fCaption, capFont, New Point(x, y), ForeColor)
-                y += capFont.Height
-            End If
-            If ShowDescription Then TextRenderer.DrawText(e.Graphics, fDescription, descFont, New Point(x, y), ForeColor)
+            TextRenderer.DrawText(e.Graphics, fCaption, capFont, New Point(x, y), ForeColor)
+            y += capFont.Height
+            TextRenderer.DrawText(e.Graphics, fDescription, descFont, New Point(x, y), ForeColor)
         End Sub
     End Class
 

@@ -23,10 +23,6 @@ Namespace DevExpress.XtraTab
 
     Public Class PageAppearance
         Public ReadOnly Property Header As New AppearanceObject()
-        Public ReadOnly Property HeaderActive As New AppearanceObject()
-        Public ReadOnly Property HeaderDisabled As New AppearanceObject()
-        Public ReadOnly Property HeaderHotTracked As New AppearanceObject()
-        Public ReadOnly Property PageClient As New AppearanceObject()
     End Class
 
     Public Class XtraTabPage
@@ -43,7 +39,6 @@ Namespace DevExpress.XtraTab
 
         Public ReadOnly Property Appearance As New PageAppearance()
         Public Property ScrollBarSmallChange As Integer
-        Public Property TabPageWidth As Integer
         Public Property Tooltip As String
 
         Public Property PageEnabled As Boolean
@@ -56,7 +51,6 @@ Namespace DevExpress.XtraTab
             End Set
         End Property
 
-        Public Property PageVisible As Boolean = True
 
         Friend Sub SetImage(img As Image)
             Dim tc = TryCast(Parent, TabControl)
@@ -72,25 +66,10 @@ Namespace DevExpress.XtraTab
         End Sub
     End Class
 
-    Public Class TabPageChangedEventArgs
-        Inherits EventArgs
-        Public Sub New(prevPage As XtraTabPage, page As XtraTabPage)
-            Me.PrevPage = prevPage
-            Me.Page = page
-        End Sub
-        Public ReadOnly Property PrevPage As XtraTabPage
-        Public ReadOnly Property Page As XtraTabPage
-    End Class
-
-    Public Delegate Sub TabPageChangedEventHandler(sender As Object, e As TabPageChangedEventArgs)
-
     Public Class XtraTabControl
         Inherits TabControl
         Implements System.ComponentModel.ISupportInitialize
-        Private fPrev As XtraTabPage
         Private fShowHeader As DefaultBoolean = DefaultBoolean.Default
-
-        Public Event SelectedPageChanged As TabPageChangedEventHandler
 
         Public Property SelectedTabPage As XtraTabPage
             Get
@@ -98,15 +77,6 @@ Namespace DevExpress.XtraTab
             End Get
             Set(value As XtraTabPage)
                 SelectedTab = value
-            End Set
-        End Property
-
-        Public Property SelectedTabPageIndex As Integer
-            Get
-                Return SelectedIndex
-            End Get
-            Set(value As Integer)
-                SelectedIndex = value
             End Set
         End Property
 
@@ -133,18 +103,6 @@ Namespace DevExpress.XtraTab
             End Set
         End Property
 
-        Public Property HeaderLocation As Object
-        Public Property HeaderOrientation As Object
-        Public Property ClosePageButtonShowMode As Object
-        Public ReadOnly Property AppearancePage As New PageAppearance()
-        Public Property BorderStylePage As Object
-
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            Dim cur = SelectedTabPage
-            RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(fPrev, cur))
-            fPrev = cur
-        End Sub
 
         Protected Overrides Sub OnSelecting(e As TabControlCancelEventArgs)
             MyBase.OnSelecting(e)
