@@ -188,6 +188,8 @@ Module Mod_Update_Functions
 
     Public Function Set_Folder_Permissions() As String
         Try
+            ' Mono on Unix has no Windows ACLs (the user name maps to no SID): the folder's own permissions apply.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Return ""
             Dim folderPath As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly.Location)
             Dim userName As String = Environment.UserName
             ' Give modify permissions to the current user on the folder 

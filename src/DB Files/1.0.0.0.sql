@@ -414,7 +414,7 @@ CREATE TABLE IF NOT EXISTS m0_pegasus_import_sets (
   nr01 INT NOT NULL AUTO_INCREMENT,
   dbtable VARCHAR(64),
   name VARCHAR(255),
-  omada_stx INT,
+  omada_stx INT DEFAULT -1,
   remdate DATE,
   remtime TIME,
   remuser VARCHAR(50),
@@ -1313,3 +1313,31 @@ INSERT IGNORE INTO m0_eidh_markup_settings (nr01, type, nr01_i23, pedio_timhs_ag
   (1, 'Λιανική', 1, 'i00.p610', 0, 0, 10, 100, 2, 2, 2),
   (2, 'Χονδρική', 2, 'i00.p610', 0, 0, 10, 100, 2, 2, 2),
   (3, 'Υπερχονδρική', 3, 'i00.p610', 0, 0, 10, 100, 2, 2, 2);
+
+/* The ERP item fields (i00) that item-import templates can hold (Apothikh_Eidh_Import(_Maketes) read them and never */
+/* write them): label, type (S text, N number "integer,decimal" digits, B yes/no), whether every template must hold */
+/* it, whether its values must be unique, and for fields that store a code of another ERP table: that table, the */
+/* column stored and the column the Excel text matches, and the field it needs first ('_' for none). */
+INSERT IGNORE INTO m0_pegasus_tables (nr01, table_name, peg_id, name, var_type, var_length, forced_value, unique_values, is_connected, connected_table, connected_table_give, connected_table_return, connected_subtable_check_before) VALUES
+  (1, 'i00', 'nr01', 'ΜΚ', 'N', '10,1', 0, 1, 0, '_', '', '', '_'),
+  (2, 'i00', 'pno', 'Κωδικός', 'S', '50', 0, 1, 0, '_', '', '', '_'),
+  (3, 'i00', 'name', 'Περιγραφή', 'S', '100', 1, 0, 0, '_', '', '', '_'),
+  (4, 'i00', 'p9000', 'Δεύτερη Περιγραφή', 'S', '100', 0, 0, 0, '_', '', '', '_'),
+  (5, 'i00', 'p9001', 'Αντιστοιχία (Κωδ. Εργοστασίου)', 'S', '25', 0, 1, 0, '_', '', '', '_'),
+  (6, 'i00', 'p01', 'Barcode', 'S', '25', 0, 1, 0, '_', '', '', '_'),
+  (7, 'i00', 'timh1', 'Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)', 'N', '16,3', 0, 0, 0, '_', '', '', '_'),
+  (8, 'i00', 'p610', 'Τιμή Αγοράς', 'N', '16,3', 0, 0, 0, '_', '', '', '_'),
+  (9, 'i00', 'timh2', 'Τιμή Λιανικής', 'N', '16,3', 0, 0, 0, '_', '', '', '_'),
+  (10, 'i00', 'timh3', 'Τιμή Χονδρικής', 'N', '16,3', 0, 0, 0, '_', '', '', '_'),
+  (11, 'i00', 'timh4', 'Τιμή Υπερχονδρικής', 'N', '16,3', 0, 0, 0, '_', '', '', '_'),
+  (12, 'i00', 'fpa', 'Φ.Π.Α', 'S', '0', 0, 0, 1, 'i13', 'nr01', '[AS_TABLE].p03', '_'),
+  (13, 'i00', 'ths', 'Μονάδα Μέτρησης', 'S', '0', 0, 0, 1, 'i24', 'p01', '[AS_TABLE].p02', '_'),
+  (14, 'i00', 'p602', 'Προμηθευτής', 'S', '0', 0, 0, 1, 'a00', 'nr01', '[AS_TABLE].p19', '_'),
+  (15, 'i00', 'p62', 'Τύπος Είδους', 'S', '0', 0, 0, 1, 'i10', 'p01', '[AS_TABLE].p02', '_'),
+  (16, 'i00', 'p9907', 'Κατασκευαστής', 'S', '0', 0, 0, 1, 'i49', 'p01', '[AS_TABLE].p02', '_'),
+  (17, 'i00', 'p9901', 'Ομάδα', 'S', '0', 0, 0, 1, 'i21', 'nr01', '[AS_TABLE].p00', '_'),
+  (18, 'i00', 'p9902', 'Υποομάδα', 'S', '0', 0, 0, 1, 'i22', 'nr01', '[AS_TABLE].p00', '[DB_TABLE].p9901'),
+  (19, 'i00', 'p910', 'Οικογένεια', 'S', '0', 0, 0, 1, 'i29', 'nr01', '[AS_TABLE].p00', '[DB_TABLE].p9902'),
+  (20, 'i00', 'p911', 'Υποοικογένεια', 'S', '0', 0, 0, 1, 'i30', 'nr01', '[AS_TABLE].p00', '[DB_TABLE].p910'),
+  (21, 'i00', 'ps01', 'Παρακολουθεί Serial Number', 'B', '0', 0, 0, 0, '_', '', '', '_'),
+  (22, 'i00', 'p904', 'Παρακολουθεί Παρτίδες', 'B', '0', 0, 0, 0, '_', '', '', '_');

@@ -1378,3 +1378,5 @@ BEGIN
     WHERE code = OLD.p01 AND xoros = OLD.p610;
 END$$
 DELIMITER ;
+-- The ERP's automatic item code (read by the item import): six digits, numbered from position 1, no prefix or suffix.
+INSERT IGNORE INTO f01 (nr01, p01, p02, p03) VALUES (1, '000000', '1', '6');

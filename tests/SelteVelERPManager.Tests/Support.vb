@@ -1,41 +1,31 @@
-Imports System.Collections.Concurrent
 Imports System.Threading
 Imports App = SelteVel_ERP_Manager.My.MyProject
 
 ''' <summary>
-''' Runs every test body on one long-lived STA thread, as the program runs on its one UI thread: the program's
-''' default form instances (My.Forms) belong to the thread that made them.
+''' Runs each test body on an STA thread of its own, as the program runs on its one UI thread: the program's default
+''' form instances (My.Forms) belong to the thread that made them, so every test starts from fresh forms, and a test
+''' that hangs does not hold up the next one.
 ''' </summary>
 Friend Module Ui
-    Private ReadOnly Work As New BlockingCollection(Of Action)
-    Private Worker As Thread
-
     Public Sub Run(body As Action)
-        SyncLock Work
-            If Worker Is Nothing Then
-                Worker = New Thread(Sub()
-                                        For Each a In Work.GetConsumingEnumerable()
-                                            a()
-                                        Next
-                                    End Sub)
-                Worker.SetApartmentState(ApartmentState.STA)
-                Worker.IsBackground = True
-                Worker.Start()
-            End If
-        End SyncLock
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim(False)
-            Work.Add(Sub()
-                         Try
-                             body()
-                         Catch ex As Exception
-                             failure = ex
-                         Finally
-                             done.Set()
-                         End Try
-                     End Sub)
-            If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The UI thread did not finish the test body.")
-        End Using
+        Dim worker As New Thread(Sub()
+                                     Try
+                                         body()
+                                     Catch ex As Exception
+                                         failure = ex
+                                     Finally
+                                         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(o) Not o.InvokeRequired).ToList()
+                                             Try
+                                                 f.Dispose()
+                                             Catch
+                                             End Try
+                                         Next
+                                     End Try
+                                 End Sub) With {.IsBackground = True}
+        worker.SetApartmentState(ApartmentState.STA)
+        worker.Start()
+        If Not worker.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("The UI thread did not finish the test body.")
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
