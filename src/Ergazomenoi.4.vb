@@ -22,7 +22,7 @@ Partial Public Class Ergazomenoi
                     `Μισθοί`,
                     `Πληρωμές`,
                     `Μισθοί` - `Πληρωμές`  AS `Υπόλοιπο Προς Πληρωμή`,  
-                    `Ενεργός`, `Ημ. Πρόσληψης`, `Ημ. Απόλυσης`, `Σημειώσεις`,
+                    `Ενεργός`, `Ημ. Πρόσληψης`, `Ημ. Απόλυσης`, `Παρατηρήσεις`,
                     `Ημ. Καταχώρησης`, `Χρήστης Καταχώρησης`, `Ημ. Τελευταίας Τροποποίησης`, `Χρήστης Τελευταίας Τροποποίησης`
                 FROM(
                     SELECT
@@ -50,7 +50,7 @@ Partial Public Class Ergazomenoi
                         IF(m0_ergazomenoi.enabled = '1', 'T', 'F')      AS `Ενεργός`,
                         CAST(m0_ergazomenoi.hm_proslhpshs AS DATETIME)  AS `Ημ. Πρόσληψης`,
                         CAST(m0_ergazomenoi.hm_apolyshs AS DATETIME)    AS `Ημ. Απόλυσης`,
-                        m0_ergazomenoi.info                             AS 'Σημειώσεις',
+                        m0_ergazomenoi.info                             AS 'Παρατηρήσεις',
                         CAST(CONCAT(m0_ergazomenoi.remfdate, ' ', m0_ergazomenoi.remftime) AS DATETIME) AS `Ημ. Καταχώρησης`,
                         m0_ergazomenoi.remfuser                                                         AS `Χρήστης Καταχώρησης`,
                         CAST(CONCAT(m0_ergazomenoi.remdate, ' ', m0_ergazomenoi.remtime) AS DATETIME)   AS `Ημ. Τελευταίας Τροποποίησης`,

@@ -182,7 +182,7 @@ periodos_apo = '" & If(Combo_Kin_Code.SelectedIndex = 0, Convert.ToDateTime(DT_P
 periodos_ews = '" & If(Combo_Kin_Code.SelectedIndex = 0, Convert.ToDateTime(DT_Periodos_Ews.EditValue).ToString("yyyy-MM-dd"), "0100-01-01") & "', 
 typos        = '" & If(Combo_Kin_Code.SelectedIndex = 0, "1", "2") & "', 
 poso         = '" & CDec(Spin_Poso.EditValue).ToString("F2", US_Culture.NumberFormat) & "', 
-sxolia       = '" & String_Limit(Memo_Sxolia.Text, 1000) & "', 
+sxolia       = '" & EscapeSTR(String_Limit(Memo_Sxolia.Text, 1000)) & "', 
 " & GET_REM_For_ERP_Update() & "WHERE nr01 = '" & Do_Edit_ID & "'"
 
                     DATABASE_UPDATE(fr_String)
@@ -198,7 +198,7 @@ sxolia       = '" & String_Limit(Memo_Sxolia.Text, 1000) & "',
 '" & If(Combo_Kin_Code.SelectedIndex = 0, Convert.ToDateTime(DT_Periodos_Ews.EditValue).ToString("yyyy-MM-dd"), "0100-01-01") & "', 
 '" & If(Combo_Kin_Code.SelectedIndex = 0, "1", "2") & "', 
 '" & CDec(Spin_Poso.EditValue).ToString("F2", US_Culture.NumberFormat) & "', 
-'" & String_Limit(Memo_Sxolia.Text, 1000) & "', 
+'" & EscapeSTR(String_Limit(Memo_Sxolia.Text, 1000)) & "', 
 " & GET_REM_For_ERP_Insert() & "); SELECT LAST_INSERT_ID();"
 
                     Last_Inserted_ID = DATABASE_UPDATE_RETURN_LAST_ID(Insert_String)

@@ -261,7 +261,7 @@ Public Class Misthodosia_Add_Edit
     End Sub
 
     Private Sub Spin_Bonus_EditValueChanged(sender As Object, e As EventArgs) Handles Spin_Bonus.EditValueChanged, Spin_Misthos.EditValueChanged, Spin_Asfaleia_Ergazomenou.EditValueChanged, Spin_Asfaleia_Ergodoth.EditValueChanged, SPIN_EFKA.EditValueChanged, Spin_FMY.EditValueChanged, SPIN_Paroxh1.EditValueChanged, SPIN_Paroxh2.EditValueChanged, SPIN_Paroxh3.EditValueChanged
-        Spin_Synolo.EditValue = SPIN_Paroxh1.Value + SPIN_Paroxh2.Value + SPIN_Paroxh3.Value + Spin_Bonus.Value + Spin_Misthos.Value + Spin_Asfaleia_Ergazomenou.Value + Spin_Asfaleia_Ergodoth.Value + Spin_FMY.Value
+        Spin_Synolo.EditValue = SPIN_Paroxh1.Value + SPIN_Paroxh2.Value + SPIN_Paroxh3.Value + Spin_Bonus.Value + Spin_Misthos.Value + Spin_Asfaleia_Ergazomenou.Value + Spin_Asfaleia_Ergodoth.Value + SPIN_EFKA.Value + Spin_FMY.Value
 
         LAB_Paroxes.Text = Format(SPIN_Paroxh1.Value + SPIN_Paroxh2.Value + SPIN_Paroxh3.Value, "#,0.00 €")
         LAB_Misthos.Text = Format(Spin_Bonus.Value + Spin_Misthos.Value, "#,0.00 €")

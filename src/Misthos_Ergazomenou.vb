@@ -390,7 +390,7 @@ Public Class Misthos_Ergazomenou
                     CAST(CONCAT(Misthos.remfdate, ' ', Misthos.remftime) AS DATETIME)                           AS `Ημ. Καταχώρησης`,
                     Misthos.remfuser                                                                            AS `Χρήστης Καταχώρησης`,
                     CAST(CONCAT(Misthos.remdate, ' ', Misthos.remtime) AS DATETIME)                             AS `Ημ. Τελευταίας Τροποποίησης`,
-                    Misthos.remuser    
+                    Misthos.remuser                                                                             AS `Χρήστης Τελευταίας Τροποποίησης`
 
                 FROM [DEM_DB].m0_ergazomenoi_misthos AS `Misthos`
                 LEFT JOIN [DEM_DB].m0_ergazomenoi    AS `Ergazomenoi` ON Misthos.ergazomenos_nr01 = Ergazomenoi.nr01

@@ -135,13 +135,14 @@ Partial Public Class Pelates
             CHK_Kathgoria_1.EditValue = String.Join(",", checked_values)
 
             'Fill Kathgoria Pelatwn 2 DataSet
+            ' Customer category 2 (a01.p04) is kept in a04, as the grid's own lookup below reads it.
             SQL_QUERY = "SELECT
 					'0'					AS `Κωδικός`,
 					' '					AS `Κατηγορία 2`
 				UNION SELECT
 					p01					AS `Κωδικός`,
 					p02					AS `Κατηγορία 2`
-				FROM [PEG_DB].i21
+				FROM [PEG_DB].a04
 				ORDER BY `Κατηγορία 2`"
             ' This table keeps the name "Κατηγορία 2", and every lookup below must use that same
             ' name.

@@ -319,10 +319,15 @@ Partial Public Class Ypoloipa_pelatwn
                     Fr_Prepare_Kartela(Rowhandle_int)
 
                     ' Show then Hide runs the statement form's load logic without leaving a window
-                    ' on screen. Send_Result is read right after, so only a change made during
-                    ' this cycle is recorded for the row.
+                    ' on screen.
                     Kartela_pelath.Show()
                     Kartela_pelath.Hide()
+                    ' In bulk the e-mail goes out directly, as the SMS below does, without the Send_Email
+                    ' dialog: with what the row's send button puts into that dialog.
+                    Send_Result = Mod_Mail_Functions.Send_Email(1, GV_List.GetRowCellValue(Rowhandle_int, "Κωδ.").ToString, "Pelaths",
+                                                                GV_List.GetRowCellValue(Rowhandle_int, "Email Λογιστηρίου").ToString, List_Apostoles_Euresh_Stoixeiwn_ERP(4).ToString,
+                                                                List_Apostoles_Oikonomikh_Kartela_Pelath(1).ToString,
+                                                                List_Apostoles_Oikonomikh_Kartela_Pelath(If(GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T", 2, 7)).ToString, "")
                     If Not Send_Result = "Pending" Then
                         GV_List.SetRowCellValue(Rowhandle_int, "Email Result", If(Send_Result.Contains("Επιτυχημένη Αποστολή"), "T", "F"))
                         Mail_Result_Array(index_NEW) = DateTime.Now.ToString("H:mm:ss")

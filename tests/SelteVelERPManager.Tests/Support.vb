@@ -122,7 +122,7 @@ Friend Module Servers
         If Proc IsNot Nothing Then Return
         SmtpPort = FreePort() : HttpPort = FreePort() : FtpPort = FreePort()
         OutDir = Path.Combine(Path.GetTempPath(), "erp-tests-servers-" & Process.GetCurrentProcess().Id)
-        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "LocalServers.exe")
+        Dim exe = Path.Combine(Here, "LocalServers.exe")
         Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" --smtp-port {1} --http-port {2} --ftp-port {3} --out ""{4}"" --update-root ""{5}"" --registry ""{6}""",
                                                                exe, SmtpPort, HttpPort, FtpPort, OutDir, DataFile("update-root"), DataFile("taxis-registry.xml"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
@@ -139,11 +139,16 @@ Friend Module Servers
 
     ''' <summary>A file of stubs/LocalServers in the tree the tests were built from.</summary>
     Private Function DataFile(name As String) As String
-        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Dim dir = Here
         Do Until File.Exists(Path.Combine(dir, "stubs", "LocalServers", "LocalServers.vbproj"))
             dir = Path.GetDirectoryName(dir.TrimEnd(Path.DirectorySeparatorChar))
         Loop
         Return Path.Combine(dir, "stubs", "LocalServers", name)
+    End Function
+
+    ''' <summary>The folder of the test assembly (the runner's own folder is the AppDomain's base).</summary>
+    Private Function Here() As String
+        Return Path.GetDirectoryName(GetType(Servers).Assembly.Location)
     End Function
 
     Private Function FreePort() As Integer

@@ -1,0 +1,698 @@
+Public Class CustomersTests
+
+    Private Shared Seq As Integer = Environment.TickCount And &HFFFFF
+
+    ''' <summary>A customer of this test's own (a01 + its ledger account in t00), returning its code.</summary>
+    Private Shared Function NewCustomer(name As String, Optional acc As String = Nothing) As Integer
+        Seq += 1
+        acc = If(acc, "30-" & Seq)
+        Db.Exec("INSERT INTO [PEG_DB].a01 (p19, p20, p21, p0400, p48, p02, p03, p04, p7, p8, p27, p01, remfdate, remftime) " &
+                "VALUES (@p0, '', @p1, 0, '0', '0', '0', '0', '', '', 0, '', CURRENT_DATE, CURRENT_TIME)", name & " " & Seq, acc)
+        Dim code = CInt(Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].a01"))
+        Db.Exec("INSERT INTO [PEG_DB].t00 (p01) VALUES (@p0)", acc)
+        Return code
+    End Function
+
+    Private Shared Function Row(view As DevExpress.XtraGrid.Views.Grid.GridView, field As String, value As Object) As Integer
+        For h = 0 To view.RowCount - 1
+            If Convert.ToString(view.GetRowCellValue(h, field)) = Convert.ToString(value) Then Return h
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Types a value into a cell as a user does: focus the cell, open its editor, change the value.</summary>
+    Private Shared Sub Edit(view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String, value As Object)
+        view.FocusedRowHandle = handle
+        view.FocusedColumn = view.Columns(field)
+        view.ShowEditor()
+        view.ActiveEditor.EditValue = value
+    End Sub
+
+    <Fact>
+    Public Sub Customers_list_edits_are_saved_to_a01_through_each_column_tag()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = NewCustomer("Πελάτης Λίστας")
+                   Db.Exec("INSERT INTO [PEG_DB].d40 (p01, p02) VALUES ('ΔΟΥ Δοκιμής', @p0)", "D" & Seq)
+                   Db.Exec("INSERT INTO [PEG_DB].a04 (p01, p02) VALUES (@p0, 'Κατηγορία Δοκιμής')", "7" & Seq)
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       Dim pel = Ui.Forms.Pelates
+                       pel.BTN_Refresh.PerformClick()
+                       Dim h = Row(pel.GV_List, "Κωδικός", code)
+                       Assert.True(h >= 0, "customer not listed")
+                       pel.CHK_Enable_Edit.Checked = True
+                       Edit(pel.GV_List, h, "Επωνυμία", "Νέα Επωνυμία " & Seq)
+                       Edit(pel.GV_List, h, "Τ.Κ", "54321")
+                       Edit(pel.GV_List, h, "Όριο Πίστωσης", 1500.5)
+                       Edit(pel.GV_List, h, "Δ.Ο.Υ", "D" & Seq)
+                       Edit(pel.GV_List, h, "Κατηγορία 2", "7" & Seq)
+                       Edit(pel.GV_List, h, "Ενεργός", "0")
+                       Assert.Equal("6", pel.TXT_Changed_Values.EditValue.ToString)
+                       pel.BTN_Save_To_DB.PerformClick()
+                       Ui.Pump(400)
+                       Dim r = Db.Table("SELECT p19, p7, p27, pc22, p04, p0400 FROM [PEG_DB].a01 WHERE nr01 = @p0", code).Rows(0)
+                       Assert.Equal("Νέα Επωνυμία " & Seq, r("p19"))
+                       Assert.Equal("54321", r("p7"))
+                       Assert.Equal(1500.5D, CDec(r("p27")))
+                       Assert.Equal("D" & Seq, r("pc22"))
+                       Assert.Equal("7" & Seq, r("p04"))
+                       Assert.True(CBool(r("p0400")), "inactive is stored as p0400 = 1")
+                       Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       pel.CHK_Enable_Edit.Checked = False
+                       pel.RDG_Energa.EditValue = "3"
+                       pel.BTN_Refresh.PerformClick()
+                       Assert.Equal("7" & Seq, pel.GV_List.GetRowCellValue(Row(pel.GV_List, "Κωδικός", code), "Κωδικός Κατηγορίας 2"))
+                       pel.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customers_list_rejects_a_wrong_tax_number_and_asks_before_saving_a_duplicate()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim other = NewCustomer("Πελάτης ΑΦΜ")
+                   Dim afm = (Seq Mod 100000000).ToString("00000000")
+                   afm &= ((Enumerable.Range(0, 8).Sum(Function(i) CInt(afm(i).ToString) << (8 - i)) Mod 11) Mod 10).ToString
+                   Db.Exec("UPDATE [PEG_DB].a01 SET p20 = @p1 WHERE nr01 = @p0", other, afm)
+                   Dim code = NewCustomer("Πελάτης Διπλού ΑΦΜ")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       Dim pel = Ui.Forms.Pelates
+                       pel.BTN_Refresh.PerformClick()
+                       Dim h = Row(pel.GV_List, "Κωδικός", code)
+                       pel.CHK_Enable_Edit.Checked = True
+                       Edit(pel.GV_List, h, "Α.Φ.Μ", "123456789")
+                       Assert.True(w.SawText("δεν αντιστοιχεί σε σωστό Ελληνικό Α.Φ.Μ. Θέλετε να γίνει παράβλεψη ελέγχου ?"), String.Join(vbLf, w.Seen))
+                       Assert.Equal("0", pel.TXT_Changed_Values.EditValue.ToString)
+                       Escape(pel.GV_List)
+                       Edit(pel.GV_List, h, "Όριο Πίστωσης", 10000000000D)
+                       Assert.Equal("0", pel.TXT_Changed_Values.EditValue.ToString)
+                       Escape(pel.GV_List)
+                       Edit(pel.GV_List, h, "Α.Φ.Μ", afm)
+                       Assert.Equal("1", pel.TXT_Changed_Values.EditValue.ToString)
+                       pel.BTN_Save_To_DB.PerformClick()
+                       Assert.True(w.SawText("υπάρχει ήδη στον πελάτη με κωδικό [" & other & "]"), String.Join(vbLf, w.Seen))
+                       Assert.Equal("", Db.Scalar("SELECT p20 FROM [PEG_DB].a01 WHERE nr01 = @p0", code))
+                       Assert.Equal("", pel.GV_List.GetRowCellValue(h, "Α.Φ.Μ").ToString)
+                       Edit(pel.GV_List, h, "Επώνυμο", "Αλλαγή")
+                       w.Answer = Function(f) If(f.GetType().Name.Contains("MessageBox"), DialogResult.Yes, DialogResult.Cancel)
+                       pel.BTN_Undo_All.PerformClick()
+                       Assert.Equal("0", pel.TXT_Changed_Values.EditValue.ToString)
+                       Assert.Equal("", pel.GV_List.GetRowCellValue(h, "Επώνυμο").ToString)
+                       pel.CHK_Enable_Edit.Checked = False
+                       pel.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customers_list_keeps_its_row_filters_per_user()
+        Ui.Run(Sub()
+                   Db.Connect("t12_user_a")
+                   Dim code = NewCustomer("Πελάτης Φίλτρου")
+                   Dim name = "Πελάτης Φίλτρου " & Seq
+                   Dim filterName = "Φίλτρο " & Seq
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       Dim pel = Ui.Forms.Pelates
+                       pel.BTN_Refresh.PerformClick()
+                       pel.Chk_Show_Row_Filters.Checked = True
+                       pel.BTN_Save_Filter.PerformClick()
+                       Assert.True(w.SawText("Δεν έχετε ορίσει κανένα φίλτρο."))
+                       pel.BTN_Delete_Filter.PerformClick()
+                       Assert.True(w.SawText("Δεν έχετε επιλέξει φίλτρο προς διαγραφή"))
+                       pel.GV_List.ActiveFilterString = "[Επωνυμία] = '" & name & "'"
+                       w.OnDialog = Sub(f) If f.Text = "Νέο Φίλτρο" Then Find(Of DevExpress.XtraEditors.TextEdit)(f).EditValue = filterName
+                       pel.BTN_Save_Filter.PerformClick()
+                       Assert.True(w.SawText("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Dim id = Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_settings_layout_filters WHERE user = 't12_user_a' AND form_name = 'Pelates' AND name = @p0 AND value = @p1", filterName, "[Επωνυμία] = '" & name & "'")
+                       Assert.NotNull(id)
+                       pel.LUE_Row_Filter.EditValue = Nothing
+                       Assert.True(pel.GV_List.RowCount > 1)
+                       pel.LUE_Row_Filter.EditValue = CULng(id)
+                       Assert.Equal(1, pel.GV_List.RowCount)
+                       Assert.Equal(code, CInt(pel.GV_List.GetRowCellValue(0, "Κωδικός")))
+                       w.OnDialog = Sub(f) If f.Text = "Μετονομασία Φίλτρου" Then Find(Of DevExpress.XtraEditors.TextEdit)(f).EditValue = filterName & " Β"
+                       pel.BTN_Rename_Filter.PerformClick()
+                       pel.GV_List.ActiveFilterString = "[Κωδικός] = " & code
+                       pel.BTN_Update_Filter.PerformClick()
+                       Assert.True(w.SawText("Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου."))
+                       filterName &= " Β"
+                       Assert.Equal(filterName & "|[Κωδικός] = " & code, Db.Scalar("SELECT CONCAT(name, '|', value) FROM [DEM_DB].m0_settings_layout_filters WHERE nr01 = @p0", id))
+                       pel.Close()
+                       Db.Connect("t12_user_b")
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       Assert.Equal(0, CType(Ui.Forms.Pelates.REP_LUE_Row_Filter.DataSource, DataTable).Select("[Κωδ.] = " & id.ToString).Length)
+                       Ui.Forms.Pelates.Close()
+                       Db.Connect("t12_user_a")
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       pel = Ui.Forms.Pelates
+                       pel.Chk_Show_Row_Filters.Checked = True
+                       pel.LUE_Row_Filter.EditValue = CULng(id)
+                       w.Answer = Function(f) If(f.GetType().Name.Contains("MessageBox"), If(DialogWatcher.AllTexts(f).Contains("&Yes") OrElse DialogWatcher.AllTexts(f).Contains("Yes"), DialogResult.Yes, DialogResult.OK), DialogResult.Cancel)
+                       pel.BTN_Delete_Filter.PerformClick()
+                       Assert.True(w.SawText("Θέλετε να διαγράψετε το φίλτρο [" & filterName & "] ?"))
+                       Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_settings_layout_filters WHERE nr01 = @p0", id)))
+                       pel.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customer_picker_finds_and_returns_the_chosen_customer()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Ui.Forms.MainForm.MyDocs_Directory = Path.GetTempPath()
+                   Dim code = NewCustomer("Πελάτης Επιλογής")
+                   Using w As New DialogWatcher()
+                       Dim picker As New Search_List_a01 With {.Filter_String = "Πελάτης Επιλογής " & Seq}
+                       Dim listed = -1
+                       w.OnDialog = Sub(f)
+                                        If f IsNot picker Then Return
+                                        listed = picker.GV_a01.RowCount
+                                        Dim dgv = Find(Of DataGridView)(picker.Grid_a01)
+                                        GetType(DataGridView).GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv,
+                                            {New DataGridViewCellMouseEventArgs(1, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+                                        picker.BTN_OK.PerformClick()
+                                    End Sub
+                       Assert.Equal(DialogResult.OK, picker.ShowDialog())
+                       Assert.Equal(1, listed)
+                       Assert.Equal(code, picker.Return_ID)
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>A customer with a charge of 50 before the period and, in the last 60 days, a charge of 300 and a payment of 100.</summary>
+    Private Shared Function CustomerWithLedger(name As String) As Integer
+        Dim code = NewCustomer(name)
+        Dim acc = Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", code)
+        Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p02t, p03, p04, p05, p303) VALUES " &
+                "(@p0, CURRENT_DATE - INTERVAL 90 DAY, '09:00:00', 50, 0, 'Παλαιά χρέωση', 0), " &
+                "(@p0, CURRENT_DATE - INTERVAL 30 DAY, '10:00:00', 300, 0, 'Χρέωση', 0), " &
+                "(@p0, CURRENT_DATE - INTERVAL 10 DAY, '11:00:00', 0, 100, 'Πληρωμή', 0)", acc)
+        Return code
+    End Function
+
+    Private Shared Function Euro(v As Double) As String
+        Return v.ToString("N2") & " €"
+    End Function
+
+    <Fact>
+    Public Sub Customer_card_shows_the_movements_with_the_carried_and_running_balance()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = CustomerWithLedger("Πελάτης Καρτέλας")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
+                       Dim k = Ui.Forms.Kartela_pelath
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
+                       k.Combo_Date_Ews.EditValue = Date.Today
+                       k.Combo_Epwnymia.EditValue = code
+                       k.BTN_Refresh.PerformClick()
+                       Assert.Equal(3, k.GV_List.RowCount)
+                       Assert.Equal({50D, 350D, 250D}, Enumerable.Range(0, 3).Select(Function(i) CDbl(k.GV_List.GetRowCellValue(i, "Προοδευτικό Υπόλοιπο"))).ToArray())
+                       Assert.Equal(Euro(50), k.TLS_Item_Ypoloipo_Apo_Metafora.Text)
+                       Assert.Equal(Euro(200), k.TLS_Item_Ypoloipo_Periodou.Text)
+                       Assert.Equal(Euro(250), k.TLS_Item_Ypoloipo_Synoliko.Text)
+                       Dim file = Path.Combine(Path.GetTempPath(), "t12_card_" & Seq & ".xlsx")
+                       SaveAs(w, file)
+                       k.BTN_Export_XLSX.PerformClick()
+                       Using book As New ClosedXML.Excel.XLWorkbook(file)
+                           Dim head = book.Worksheet(1).CellsUsed().First(Function(c) c.GetString() = "Προοδευτικό Υπόλοιπο")
+                           Assert.Equal({50D, 350D, 250D}, Enumerable.Range(1, 3).Select(Function(i) head.CellBelow(i).GetValue(Of Decimal)()).ToArray())
+                       End Using
+                       k.CHK_View_Loipes_Kinhseis.Checked = False
+                       Assert.Equal(1, k.GV_List.RowCount)
+                       Assert.Equal(Euro(0), k.TLS_Item_Ypoloipo_Periodou.Text)
+                       k.RDG_Provolh.EditValue = "Συνοπτική"
+                       Assert.False(k.GV_List.Columns("Περιγραφή Κίνησης").Visible)
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(1)
+                       k.BTN_Refresh.PerformClick()
+                       Assert.True(w.SawText("Δεν έχετε ορίσει σωστές Ημερομηνίες"))
+                       k.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customers_list_opens_the_card_of_the_focused_customer()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = CustomerWithLedger("Πελάτης Μενού")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       Dim pel = Ui.Forms.Pelates
+                       pel.BTN_Refresh.PerformClick()
+                       Dim menu = RightClick(pel.Grid_List, pel.GV_List, Row(pel.GV_List, "Κωδικός", code), "Επωνυμία")
+                       Dim card As Object = Nothing
+                       Dim answer = w.Answer
+                       w.Answer = Function(f)
+                                      Dim k = TryCast(f, Kartela_pelath)
+                                      If k Is Nothing Then Return answer(f)
+                                      If k.GV_List.RowCount = 0 Then Return Nothing
+                                      card = {k.Combo_Epwnymia.EditValue, k.GV_List.RowCount, k.RDG_Provolh.EditValue}
+                                      Return DialogResult.Cancel
+                                  End Function
+                       Dim reports = menu.Items.OfType(Of DevExpress.Utils.Menu.DXSubMenuItem)().First(Function(m) m.Caption = "Αναφορές")
+                       Click(reports.Items.OfType(Of DevExpress.Utils.Menu.DXMenuItem)().First(Function(m) m.Caption = "Οικονομική Καρτέλα"))
+                       Assert.NotNull(card)
+                       Assert.Equal(code, CInt(card(0)))
+                       Assert.True(CInt(card(1)) >= 1)
+                       Assert.Equal("Αναλυτική", card(2))
+                       pel.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customer_card_prints_through_the_stored_report_layout()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = CustomerWithLedger("Πελάτης Εκτύπωσης")
+                   Db.Exec("INSERT IGNORE INTO [DEM_DB].m0_settings_apostoles_email_sms (nr01) VALUES (2)")
+                   Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET email_kartela_analytikh = NULL WHERE nr01 = 2")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
+                       Dim k = Ui.Forms.Kartela_pelath
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
+                       k.Combo_Epwnymia.EditValue = code
+                       k.BTN_Refresh.PerformClick()
+                       k.BTN_Preview.PerformClick()
+                       Assert.True(w.SawText("Δεν βρέθηκε φόρμα εκτύπωσης."))
+                       StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
+                       Dim shown As New Dictionary(Of String, String)
+                       Dim rows = -1
+                       w.OnDialog = Sub(f)
+                                        Dim lv = Find(Of ListView)(f)
+                                        If lv Is Nothing Then Return
+                                        For Each it As ListViewItem In lv.Items
+                                            shown(it.Text) = it.SubItems(1).Text
+                                        Next
+                                        rows = Find(Of DataGridView)(f).Rows.Count
+                                    End Sub
+                       k.BTN_Preview.PerformClick()
+                       Assert.Equal("Πελάτης Εκτύπωσης " & Seq, shown("Stoixeia_Epwnymia"))
+                       Assert.Equal(code.ToString, shown("Stoixeia_Kwdikos"))
+                       Assert.Equal(250.ToString("N2"), shown("Footer_Ypoloipo_Synolo"))
+                       Assert.Equal(300.ToString("N2"), shown("Footer_Xrewseis_Periodou"))
+                       Assert.Equal(3, rows)
+                       k.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>Starts stubs/LocalServers (SMTP keeping .eml files, SMS gateway) on free ports and points the program's
+    ''' mail server 1, SMS server and statement-sending settings at them, saved as the program's settings code saves them.</summary>
+    Private Shared Sub UseLocalServers()
+        Servers.Start()
+        Mod_Check_Settings.Mail_Server_Settings_Save(1, "True", "erp@test.local", "ERP", "erp", "erp", "127.0.0.1", Servers.SmtpPort.ToString, "Κανένα")
+        Db.Exec("INSERT INTO [DEM_DB].m0_settings_smsserver (nr01, enabled, server_address, username, authorization_key) VALUES (1, 'True', @p0, 'ERP', @p1) " &
+                "ON DUPLICATE KEY UPDATE enabled = 'True', server_address = @p0, username = 'ERP', authorization_key = @p1",
+                "http://127.0.0.1:" & Servers.HttpPort & "/?", Fr_Encrypt_Me("local-sms-key", 14))
+        Db.Exec("INSERT INTO [DEM_DB].m0_settings_pedia_apostolwn (nr01, pel_email, pel_sms, prom_email, prom_sms, cc_email, cc_sms) VALUES (1, 'p01', 'p8', '', '', '', '') " &
+                "ON DUPLICATE KEY UPDATE pel_email = 'p01', pel_sms = 'p8', cc_email = '', cc_sms = ''")
+        Dim body = Path.Combine(Path.GetTempPath(), "t12_body.docx")
+        If Not File.Exists(body) Then
+            Using d = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Create(body, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+                d.AddMainDocumentPart().Document = New DocumentFormat.OpenXml.Wordprocessing.Document(New DocumentFormat.OpenXml.Wordprocessing.Body(
+                    New DocumentFormat.OpenXml.Wordprocessing.Paragraph(New DocumentFormat.OpenXml.Wordprocessing.Run(New DocumentFormat.OpenXml.Wordprocessing.Text("Η καρτέλα σας.")))))
+            End Using
+        End If
+        Dim key = Ui.Forms.MainForm.Reg_Path & "\Apostoles\Oikonomikh Kartela Pelath"
+        For Each kv In {({"Mail Enabled", "True"}), ({"Mail Subject", "Οικονομική Καρτέλα"}), ({"Mail Message Attachment", body}), ({"Mail Message Attachment Ypervash", body}),
+                        ({"SMS Enabled", "True"}), ({"SMS Message Text", "Υπόλοιπο [%YPOL%] ΑΦΜ [%AFM%]"}), ({"SMS Message Text Ypervash", "Υπέρβαση [%YPOL%] ΑΦΜ [%AFM%]"})}
+            My.Computer.Registry.SetValue(key, kv(0), kv(1))
+        Next
+    End Sub
+
+    ''' <summary>A customer whose statement can be sent: e-mail in a01.p01, mobile in a01.p8, tax number in p20.</summary>
+    Private Shared Function CustomerToContact(name As String) As Integer
+        Dim code = CustomerWithLedger(name)
+        Db.Exec("UPDATE [PEG_DB].a01 SET p01 = @p1, p8 = @p2, p20 = @p3 WHERE nr01 = @p0", code, "c" & Seq & "@test.local", "69" & (Seq Mod 100000000).ToString("00000000"), "AFM" & Seq)
+        Return code
+    End Function
+
+    Private Shared Function Mails(code As Integer) As List(Of String)
+        Return Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains("c" & Seq & "@test.local")).ToList()
+    End Function
+
+    Private Shared Function Texts() As List(Of String)
+        Return Directory.GetFiles(Path.Combine(Servers.OutDir, "sms")).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains("AFM" & Seq)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub Customer_card_is_sent_by_email_and_sms_and_the_sending_is_logged()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   UseLocalServers()
+                   Dim code = CustomerToContact("Πελάτης Αποστολής")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
+                       Dim k = Ui.Forms.Kartela_pelath
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
+                       k.Combo_Epwnymia.EditValue = code
+                       k.BTN_Refresh.PerformClick()
+                       Mod_Check_Settings.Mail_Server_Settings_Save(1, "False", "", "", "", "", "", "", "")
+                       k.BTN_Mail_PDF.PerformClick()
+                       Assert.True(w.SawText("ρυθμίσετε την επικοινωνία με τον Mail Server"))
+                       UseLocalServers()
+                       w.OnDialog = Sub(f)
+                                        If TypeOf f Is Send_Email Then CType(f, Send_Email).BTN_OK.PerformClick()
+                                        If TypeOf f Is Send_SMS Then CType(f, Send_SMS).BTN_OK.PerformClick()
+                                    End Sub
+                       k.BTN_Mail_PDF.PerformClick()
+                       k.BTN_SMS.PerformClick()
+                       Dim mail = Mails(code).Single()
+                       Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", mail)
+                       Dim sms = Texts().Single()
+                       Assert.Contains("to=69" & (Seq Mod 100000000).ToString("00000000"), sms)
+                       Assert.Contains("text=Υπόλοιπο " & Euro(250).Replace(" ", "") & " ΑΦΜ AFM" & Seq, sms)
+                       Dim logs = Db.Table("SELECT type, email_result, sms_result FROM [DEM_DB].send_to_logs WHERE ID_Synallasomenou = @p0 AND Synallassomenos_Type = 'Pelaths' ORDER BY nr01", code.ToString)
+                       Assert.Equal({"1|Επιτυχημένη Αποστολή", "2|Επιτυχημένη Αποστολή"}, logs.Rows.Cast(Of DataRow)().Select(Function(r) r("type").ToString & "|" & r(CInt(r("type"))).ToString).ToArray())
+                       Dim history As Integer() = Nothing
+                       w.OnDialog = Sub(f) If TypeOf f Is Email_SMS_Result Then history = {CType(f, Email_SMS_Result).GV_Results_Email.RowCount, CType(f, Email_SMS_Result).GV_Results_SMS.RowCount}
+                       Ui.Forms.MainForm.MyDocs_Directory = Path.Combine(Path.GetTempPath(), "t12_docs_" & Seq)
+                       k.BTN_Results.PerformClick()
+                       Assert.Equal({1, 1}, history)
+                       k.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>A contactable customer owing 350 (200 charged 100 days ago, 300 charged 20 days ago, 150 paid 5 days ago) over a credit limit of 100.</summary>
+    Private Shared Function CustomerInDebt(name As String) As Integer
+        Dim code = NewCustomer(name)
+        Dim acc = Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", code)
+        Db.Exec("UPDATE [PEG_DB].a01 SET p01 = @p1, p8 = @p2, p20 = @p3, p27 = 100 WHERE nr01 = @p0", code, "c" & Seq & "@test.local", "69" & (Seq Mod 100000000).ToString("00000000"), "AFM" & Seq)
+        Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p02t, p03, p04, p05, p303) VALUES " &
+                "(@p0, CURRENT_DATE - INTERVAL 100 DAY, '09:00:00', 200, 0, 'Παλαιά χρέωση', 0), " &
+                "(@p0, CURRENT_DATE - INTERVAL 20 DAY, '10:00:00', 300, 0, 'Χρέωση', 0), " &
+                "(@p0, CURRENT_DATE - INTERVAL 5 DAY, '11:00:00', 0, 150, 'Πληρωμή', 0)", acc)
+        Return code
+    End Function
+
+    ''' <summary>Presses one of the buttons of a cell's button editor, as a user clicks it in the grid.</summary>
+    Private Shared Sub PressCellButton(view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String, caption As String)
+        view.FocusedRowHandle = handle
+        view.FocusedColumn = view.Columns(field)
+        view.ShowEditor()
+        Dim b = FindAll(Of Button)(view.ActiveEditor).First(Function(x) TypeOf x.Tag Is DevExpress.XtraEditors.Controls.EditorButton AndAlso CType(x.Tag, DevExpress.XtraEditors.Controls.EditorButton).Caption = caption)
+        b.PerformClick()
+    End Sub
+
+    Private Shared Function FindAll(Of T As Control)(c As Control) As List(Of T)
+        Dim l = c.Controls.OfType(Of T)().ToList()
+        For Each ch As Control In c.Controls
+            l.AddRange(FindAll(Of T)(ch))
+        Next
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub Customer_balances_age_the_debt_and_send_to_the_ticked_customers_in_bulk()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   UseLocalServers()
+                   Dim code = CustomerInDebt("Πελάτης Υπολοίπων")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
+                       Dim y = Ui.Forms.Ypoloipa_pelatwn
+                       Dim h = Row(y.GV_List, "Κωδ.", code)
+                       Assert.Equal({350D, 300D, 0D, 0D, 50D}, {"Σύνολο", "Περίοδος 1", "Περίοδος 2", "Περίοδος 3", "Περίοδος 4"}.Select(Function(c) CDec(y.GV_List.GetRowCellValue(h, c))).ToArray())
+                       Assert.Equal("c" & Seq & "@test.local", y.GV_List.GetRowCellValue(h, "Email Λογιστηρίου"))
+                       Edit(y.GV_List, h, "Send SMS", "T")
+                       Edit(y.GV_List, h, "Send Email", "T")
+                       y.BTN_Mass_Send_Selected.PerformClick()
+                       Assert.Equal("Pending", y.GV_List.GetRowCellValue(h, "SMS Result"))
+                       w.Answer = Function(f) If(f.GetType().Name.Contains("MessageBox"), DialogResult.Yes, DialogResult.Cancel)
+                       y.BTN_Mass_Send_Selected.PerformClick()
+                       Assert.Equal("T", y.GV_List.GetRowCellValue(h, "SMS Result"))
+                       Assert.Equal("T", y.GV_List.GetRowCellValue(h, "Email Result"))
+                       Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", Mails(code).Single())
+                       Assert.Contains("text=Υπέρβαση " & 350D.ToString("F2") & " ΑΦΜ AFM" & Seq, Texts().Single())
+                       Assert.Equal("Επιτυχημένη Αποστολή", Db.Scalar("SELECT sms_result FROM [DEM_DB].send_to_logs WHERE type = 2 AND ID_Synallasomenou = @p0", code.ToString))
+                       y.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customer_balances_mail_and_preview_the_statement_of_a_row()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   UseLocalServers()
+                   Dim code = CustomerInDebt("Πελάτης Καρτέλας Email")
+                   StoreLayout("email_kartela_synoptikh", "Συνοπτική Καρτέλα")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
+                       Dim y = Ui.Forms.Ypoloipa_pelatwn
+                       Dim h = Row(y.GV_List, "Κωδ.", code)
+                       Dim sent = False
+                       w.OnDialog = Sub(f)
+                                        If TypeOf f Is Send_Email Then
+                                            sent = CType(f, Send_Email).ΤΧΤ_Email_SendTo_Address.Text = "c" & Seq & "@test.local"
+                                            CType(f, Send_Email).BTN_OK.PerformClick()
+                                        End If
+                                    End Sub
+                       PressCellButton(y.GV_List, h, "Email Λογιστηρίου", "Αποστολή Οικονομικής Καρτέλας PDF")
+                       Assert.True(sent, String.Join(vbLf, w.Seen))
+                       Assert.Equal("T", y.GV_List.GetRowCellValue(h, "Email Result"))
+                       Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", Mails(code).Single())
+                       y.RDG_Typos_Analyshs.EditValue = "Συνοπτική"
+                       PressCellButton(y.GV_List, h, "Email Λογιστηρίου", "Προβολή Οικονομικής Καρτέλας PDF")
+                       Assert.True(w.SawText("ReportPreviewForm: Συνοπτική Καρτέλα"), String.Join(vbLf, w.Seen))
+                       PressCellButton(y.GV_List, h, "Τηλέφωνο Λογιστηρίου", "Προβολή Μηνύματος")
+                       Assert.True(w.SawText("Υπέρβαση " & 350D.ToString("F2") & " ΑΦΜ AFM" & Seq), String.Join(vbLf, w.Seen))
+                       My.Computer.Registry.SetValue(Ui.Forms.MainForm.Reg_Path & "\Apostoles\Oikonomikh Kartela Pelath", "SMS Enabled", "False")
+                       y.Close()
+                       Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
+                       PressCellButton(Ui.Forms.Ypoloipa_pelatwn.GV_List, Row(Ui.Forms.Ypoloipa_pelatwn.GV_List, "Κωδ.", code), "Τηλέφωνο Λογιστηρίου", "Αποστολή Μηνύματος")
+                       Assert.True(w.SawText("ρυθμίσετε τα πεδία αποστολών"))
+                       Ui.Forms.Ypoloipa_pelatwn.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customer_and_supplier_turnover_by_year()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = NewCustomer("Πελάτης Τζίρου")
+                   Dim acc = Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", code)
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, MAKEDATE(YEAR(CURRENT_DATE), 1), 40000, 0, 0), " &
+                           "(@p0, MAKEDATE(YEAR(CURRENT_DATE) - 1, 1), 25000, 0, 0), (@p0, MAKEDATE(YEAR(CURRENT_DATE), 2), 0, 10000, 0)", acc)
+                   Dim recent = NewCustomer("Πελάτης Νέος")
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 90000, 0, 0)", Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", recent))
+                   Db.Exec("INSERT INTO [PEG_DB].a00 (p19, p21, p0400) VALUES (@p0, @p1, 0)", "Προμηθευτής Τζίρου " & Seq, "50-" & Seq)
+                   Dim supplier = Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].a00")
+                   Db.Exec("INSERT INTO [PEG_DB].t00 (p01) VALUES (@p0)", "50-" & Seq)
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 0, 700, 0), (@p0, CURRENT_DATE, 200, 0, 0)", "50-" & Seq)
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Tziros_Pelatwn.PerformClick()
+                       Dim t = Ui.Forms.Tziros_Pelatwn
+                       Dim h = Row(t.GV_List, "Κωδ.", code)
+                       Assert.Equal({65000D, 40000D, 25000D, 55000D}, {"Τζίρος (Σύνολο)", "Year1", "Year2", "Υπόλοιπο"}.Select(Function(c) CDec(t.GV_List.GetRowCellValue(h, c))).ToArray())
+                       Assert.True(Row(t.GV_List, "Κωδ.", recent) >= 0)
+                       t.Chk_Top10.Checked = True
+                       t.Spin_Top10_Years.EditValue = 1
+                       t.BTN_Refresh.PerformClick()
+                       Assert.True(Row(t.GV_List, "Κωδ.", code) >= 0)
+                       Assert.Equal(-1, Row(t.GV_List, "Κωδ.", recent))
+                       Dim card As Object = Nothing
+                       w.OnDialog = Sub(f) If TypeOf f Is Kartela_pelath Then card = CType(f, Kartela_pelath).Combo_Epwnymia.EditValue
+                       PressCellButton(t.GV_List, Row(t.GV_List, "Κωδ.", code), "Επωνυμία", "Προβολή Αναλυτικής Καρτέλας")
+                       Assert.Equal(code, CInt(card))
+                       t.Close()
+                       Ui.Forms.MainForm.BAR_BTN_Tziros_Promhtheytwn.PerformClick()
+                       Dim s = Ui.Forms.Tziros_Promhtheytwn
+                       h = Row(s.GV_List, "Κωδ.", supplier)
+                       Assert.Equal({700D, 700D, 500D}, {"Τζίρος (Σύνολο)", "Year1", "Υπόλοιπο"}.Select(Function(c) CDec(s.GV_List.GetRowCellValue(h, c))).ToArray())
+                       s.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Income_and_expenses_by_year_and_month_with_the_chart()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Const Y = 1990
+                   Db.Exec("DELETE FROM [PEG_DB].i01 WHERE p07 = 2 AND p06 IN (SELECT nr01 FROM [PEG_DB].a55 WHERE YEAR(p01) = @p0)", Y)
+                   Db.Exec("DELETE FROM [PEG_DB].i01 WHERE p07 = 1 AND p06 IN (SELECT nr01 FROM [PEG_DB].a56 WHERE YEAR(p01) = @p0)", Y)
+                   Db.Exec("DELETE FROM [PEG_DB].a55 WHERE YEAR(p01) = @p0", Y)
+                   Db.Exec("DELETE FROM [PEG_DB].a56 WHERE YEAR(p01) = @p0", Y)
+                   Db.Exec("DELETE FROM [PEG_DB].t01 WHERE YEAR(p02) = @p0", Y)
+                   Db.Exec("DELETE FROM [PEG_DB].i15 WHERE p01 = 'T12S'")
+                   Db.Exec("INSERT INTO [PEG_DB].i15 (p01, p05, p06) VALUES ('T12S', 1, 1)")
+                   Db.Exec("INSERT INTO [PEG_DB].a55 (p01) VALUES (MAKEDATE(@p0, 69))", Y)
+                   Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, p022, fp011, p03) VALUES (LAST_INSERT_ID(), 2, 'T12S', 1, 100, 24, 1)")
+                   Db.Exec("INSERT INTO [PEG_DB].a56 (p01) VALUES (MAKEDATE(@p0, 95))", Y)
+                   Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, p022, fp011, p03) VALUES (LAST_INSERT_ID(), 1, 'T12S', 1, 40, 9.6, 1)")
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p302) VALUES ('30-T12', MAKEDATE(@p0, 79), 0, 124, 0), ('50-T12', MAKEDATE(@p0, 110), 49.6, 0, 0)", Y)
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Esoda_Eksoda.PerformClick()
+                       Dim f = Ui.Forms.Esoda_Eksoda
+                       f.DT_Hm_Apo.EditValue = New Date(Y, 1, 1)
+                       f.DT_Hm_Ews.EditValue = New Date(Y, 12, 31)
+                       f.BTN_Refresh.PerformClick()
+                       Dim h = Row(f.GV_List, "Έτη", Y)
+                       Assert.Equal({124D, 49.6D, 60D, 124D, 49.6D, 74.4D}, {"Έσοδα Τελικό Σύνολο", "Έξοδα Τελικό Σύνολο", "Κέρδος (Καθαρά)", "Εισπράξεις (Πωλήσεις)", "Πληρωμές (Αγορές)", "Ισοζύγιο"}.Select(Function(c) CDec(f.GV_List.GetRowCellValue(h, c))).ToArray())
+                       f.Chk_Chart.Checked = True
+                       Assert.Equal({"Έσοδα Τελικό Σύνολο", "Έξοδα Τελικό Σύνολο", "Εισπράξεις", "Πληρωμές"}, f.Chart_Eth.Series.Cast(Of DevExpress.XtraCharts.Series)().Select(Function(x) x.Name).ToArray())
+                       f.GV_List.FocusedRowHandle = h
+                       f.GV_List.SetMasterRowExpanded(h, 0, True)
+                       Dim months = CType(f.GV_List.GetDetailView(h, 0), DevExpress.XtraGrid.Views.Grid.GridView)
+                       Assert.Equal({"03", "04"}, Enumerable.Range(0, months.RowCount).Select(Function(i) months.GetRowCellValue(i, "Μήνες").ToString.Substring(0, 2)).ToArray())
+                       Ui.Pump(300)
+                       Dim monthGrid = FindAll(Of DevExpress.XtraGrid.GridControl)(f.Grid_List).Single()
+                       GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Find(Of DataGridView)(monthGrid), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                       Dim byMonth = CType(f.Chart_Eth.Series(0).DataSource, DataView)
+                       Assert.Equal(2, byMonth.Count)
+                       Assert.Equal(124D, CDec(byMonth(0)("Έσοδα Τελικό Σύνολο")))
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Customer_orders_report_lists_the_orders_of_the_chosen_states()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = NewCustomer("Πελάτης Παραγγελίας")
+                   Dim shown = (900000000 + Seq).ToString, other = (800000000 + Seq).ToString
+                   Db.Exec("INSERT INTO [PEG_DB].a33 (p01, p02) VALUES (@p0, @p1), (@p2, @p3)", shown, "Ανοιχτή " & Seq, other, "Κλειστή " & Seq)
+                   For Each st In {shown, other}
+                       Db.Exec("INSERT INTO [PEG_DB].a57 (p01, p02, p03, p590, p0109, p0105, p0101, p07) VALUES (CURRENT_DATE, '10:00:00', @p0, @p1, 124, 24, 0, 0)", code, st)
+                       Db.Exec("INSERT INTO [PEG_DB].a58 (p00, v101, v102, v103, v104, v105, v107) VALUES (LAST_INSERT_ID(), 'E1', 'Είδος 1', 2, 30, 24, 60), (LAST_INSERT_ID(), 'E2', 'Είδος 2', 1, 40, 24, 40)")
+                   Next
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Paraggelies_Pelatwn_Report.PerformClick()
+                       Dim p = Ui.Forms.Paraggelies_Pelatwn_List
+                       p.PopupContainerControl_Katastaseis.Visible = True
+                       p.BTN_Katastaseis_Uncheck.PerformClick()
+                       Dim lb = p.CHK_LB_Katastaseis
+                       lb.SetItemChecked(Enumerable.Range(0, lb.ItemCount).First(Function(i) lb.GetItemValue(i).ToString = shown), True)
+                       GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p.PopupContainerControl_Katastaseis, {EventArgs.Empty})
+                       Assert.Equal(shown, p.Popup_Katastaseis.Tag)
+                       p.BTN_Refresh.PerformClick()
+                       Assert.Equal(2, p.GV_List.RowCount)
+                       Assert.All(Enumerable.Range(0, 2), Sub(i) Assert.Equal("Πελάτης Παραγγελίας " & Seq, p.GV_List.GetRowCellValue(i, "Επωνυμία Πελάτη")))
+                       Assert.Equal(124D, CDec(p.GV_List.Columns("Σύνολο Παραγγελίας").SummaryItem.SummaryValue))
+                       Assert.Equal(100D, CDec(p.GV_List.Columns("Αξία Μετά Εκπτώσεων").SummaryItem.SummaryValue))
+                       Assert.Equal(3D, CDec(p.GV_List.Columns("Ποσότητα").SummaryItem.SummaryValue))
+                       p.BTN_Katastaseis_Uncheck.PerformClick()
+                       GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p.PopupContainerControl_Katastaseis, {EventArgs.Empty})
+                       p.BTN_Refresh.PerformClick()
+                       Assert.Equal(0, p.GV_List.RowCount)
+                       Assert.Empty(w.Seen)
+                       p.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>A statement layout (as the report designer saves it) with the parameters the card fills, stored as the user's (row 2).</summary>
+    Private Shared Sub StoreLayout(column As String, title As String)
+        Dim layout As New DevExpress.XtraReports.UI.XtraReport With {.DisplayName = title}
+        For Each p In {"Stoixeia_Kwdikos", "Stoixeia_Epwnymia", "Stoixeia_AFM", "Stoixeia_Dieythinsh", "Analysh_Timologiwn", "Analysh_Deltiwn_Apostolhs",
+                       "Analysh_Apodeiksewn_Eisprakshs", "Analysh_Loipwn_Kinhsewn", "Analysh_Kentriko", "Analysh_Ypokatasthmata", "Hm_Apo", "Hm_Ews", "Hm_Ekdoshs",
+                       "Orio_Pistwshs", "Tropos_Eisprakshs", "Footer_Kathara_Periodou", "Footer_FPA_Periodou", "Footer_Xrewseis_Periodou", "Footer_Pistwseis_Periodou",
+                       "Footer_Ypoloipo_Apo_Metafora_Enabled", "Footer_Ypoloipo_Apo_Metafora", "Footer_Ypoloipo_Periodou", "Footer_Ypoloipo_Synolo"}
+            layout.Parameters.Add(New DevExpress.XtraReports.Parameters.Parameter With {.Name = p})
+        Next
+        Using ms As New MemoryStream()
+            layout.SaveLayoutToXml(ms)
+            Db.Exec("INSERT IGNORE INTO [DEM_DB].m0_settings_apostoles_email_sms (nr01) VALUES (2)")
+            Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET " & column & " = @p0 WHERE nr01 = 2", ms.ToArray())
+        End Using
+    End Sub
+
+    ''' <summary>A right click on a cell: the grid builds its row menu (the form adds its items) and the test takes it instead of showing it.</summary>
+    Private Shared Function RightClick(grid As DevExpress.XtraGrid.GridControl, view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String) As DevExpress.XtraGrid.Menu.GridViewMenu
+        Dim menu As DevExpress.XtraGrid.Menu.GridViewMenu = Nothing
+        Dim take = Sub(s As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
+                       menu = e.Menu
+                       e.Allow = False
+                   End Sub
+        AddHandler view.PopupMenuShowing, take
+        view.FocusedRowHandle = handle
+        view.FocusedColumn = view.Columns(field)
+        Ui.Pump(100)
+        Dim dgv = Find(Of DataGridView)(grid)
+        Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = field).Index, handle, False)
+        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
+        RemoveHandler view.PopupMenuShowing, take
+        Return menu
+    End Function
+
+    ''' <summary>A click on a menu item (what the shown menu does when the user picks it).</summary>
+    Private Shared Sub Click(item As DevExpress.Utils.Menu.DXMenuItem)
+        GetType(DevExpress.Utils.Menu.DXMenuItem).GetMethod("GenerateClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(item, Nothing)
+    End Sub
+
+    ''' <summary>Esc in the open cell editor: the grid drops the typed value.</summary>
+    Private Shared Sub Escape(view As DevExpress.XtraGrid.Views.Grid.GridView)
+        Dim ed = view.ActiveEditor
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ed, {New KeyEventArgs(Keys.Escape)})
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(c As Control) As T
+        For Each ch As Control In c.Controls
+            If TypeOf ch Is T Then Return DirectCast(ch, T)
+            Dim r = Find(Of T)(ch)
+            If r IsNot Nothing Then Return r
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub Customers_list_search_and_export_to_xlsx_pdf_and_docx()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = NewCustomer("Πελάτης Εξαγωγής")
+                   Dim name = "Πελάτης Εξαγωγής " & Seq
+                   Dim dir = Path.Combine(Path.GetTempPath(), "t12_export_" & Seq)
+                   Directory.CreateDirectory(dir)
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
+                       Dim pel = Ui.Forms.Pelates
+                       pel.BTN_Refresh.PerformClick()
+                       pel.Chk_Show_Find.Checked = True
+                       pel.Find_Type.EditValue = "2"
+                       pel.GV_List.FindFilterText = name
+                       Assert.Equal(1, pel.GV_List.RowCount)
+                       SaveAs(w, Path.Combine(dir, "list.xlsx"))
+                       pel.BTN_Export_XLS.PerformClick()
+                       SaveAs(w, Path.Combine(dir, "list.docx"))
+                       pel.BTN_Export_DOC.PerformClick()
+                       SaveAs(w, Path.Combine(dir, "list.pdf"))
+                       pel.BTN_Export_PDF.PerformClick()
+                       Assert.Equal(3, w.Seen.Where(Function(x) x.Contains("Επιτυχής εξαγωγή δεδομένων.")).Count)
+                       pel.Close()
+                   End Using
+                   Using book As New ClosedXML.Excel.XLWorkbook(Path.Combine(dir, "list.xlsx"))
+                       Dim sheet = book.Worksheet("Δεδομένα Λίστας")
+                       Dim cells = sheet.CellsUsed().Where(Function(c) c.GetString() = name).ToList()
+                       Assert.Single(cells)
+                       Assert.Equal(code.ToString, sheet.Row(cells(0).Address.RowNumber).CellsUsed().First().GetString())
+                   End Using
+                   Using doc = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(Path.Combine(dir, "list.docx"), False)
+                       Dim rows = doc.MainDocumentPart.Document.Body.Descendants(Of DocumentFormat.OpenXml.Wordprocessing.TableRow)().ToList()
+                       Assert.Single(rows.Where(Function(r) r.InnerText.Contains(name)))
+                   End Using
+                   Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(File.ReadAllBytes(Path.Combine(dir, "list.pdf")), 0, 4))
+               End Sub)
+    End Sub
+
+    ''' <summary>Answers the next file dialog as a user does: types the path into the file name box and presses Save.</summary>
+    Private Shared Sub SaveAs(w As DialogWatcher, file As String)
+        w.OnDialog = Sub(f)
+                         If f.GetType().Name <> "DialogForm" Then Return
+                         Dim box = f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso Not c.GetType().Name.Contains("Dir"))
+                         box.Text = file
+                         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                     End Sub
+    End Sub
+
+End Class
