@@ -82,14 +82,11 @@ Public Class ItemsTests
         Return String.Join(",", Db.Table("SELECT p02 FROM [PEG_DB].i36 WHERE p01 = @p0 ORDER BY p02", main).Rows.Cast(Of DataRow)().Select(Function(r) r("p02").ToString))
     End Function
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     ''' <summary>Fills a file dialog (open or save) with a path and presses its accept button, as a user does.</summary>
     Private Shared Function FileDialogAccept(d As Form, file As String) As Boolean
-        Dim box = AllControls(d).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        Dim ok = AllControls(d).OfType(Of Button)().FirstOrDefault(Function(b) {"&Save", "&Open", "Save", "Open"}.Contains(b.Text))
+        Dim box = Ui.AllControls(d).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim ok = Ui.AllControls(d).OfType(Of Button)().FirstOrDefault(Function(b) {"&Save", "&Open", "Save", "Open"}.Contains(b.Text))
         If box Is Nothing OrElse ok Is Nothing Then Return False
         d.BeginInvoke(Sub()
                           box.Text = file
@@ -429,7 +426,7 @@ Public Class ItemsTests
                        w.Answer = Function(d) If(TypeOf d Is Image_Gallery_Add_Edit OrElse TypeOf d Is Image_Picker, CType(Nothing, DialogResult?), DialogResult.OK)
                        w.OnDialog = Sub(d)
                                         If TypeOf d Is Image_Gallery_Add_Edit OrElse TypeOf d Is Image_Picker Then d.BeginInvoke(Sub() fill(d))
-                                        If d.Text = "Νέα Κατηγορία" Then DirectCast(AllControls(d).OfType(Of DevExpress.XtraEditors.TextEdit)().First(), DevExpress.XtraEditors.TextEdit).EditValue = "Κατ " & name
+                                        If d.Text = "Νέα Κατηγορία" Then DirectCast(Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.TextEdit)().First(), DevExpress.XtraEditors.TextEdit).EditValue = "Κατ " & name
                                     End Sub
                        f.BTN_Add_Kathgoria.PerformClick()
                        Dim cat = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_image_gallery_categories WHERE name = @p0", "Κατ " & name))
@@ -651,7 +648,7 @@ Public Class ItemsTests
                                                                    mk.Close()
                                                                End Sub)
                                             ElseIf answers.ContainsKey(d.Text) Then
-                                                AllControls(d).OfType(Of DevExpress.XtraEditors.BaseEdit)().First().EditValue = answers(d.Text)
+                                                Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.BaseEdit)().First().EditValue = answers(d.Text)
                                             ElseIf Not d.GetType().Name.Contains("MessageBox") AndAlso Not FileDialogAccept(d, files.Dequeue()) Then
                                                 d.Close()
                                             End If

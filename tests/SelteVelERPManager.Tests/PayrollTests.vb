@@ -88,15 +88,12 @@ Public Class PayrollTests
         ''' <summary>Mono's file dialog ("DialogForm") saves to the given path.</summary>
         Public Sub SaveTo(path As String)
             Steps("DialogForm") = Sub(f)
-                                      Dim all = AllControls(f)
+                                      Dim all = Ui.AllControls(f)
                                       all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
                                       all.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
                                   End Sub
         End Sub
 
-        Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-        End Function
 
         ''' <summary>Asserts the program showed the text, and that no step failed and no unexpected error was shown.</summary>
         Public Sub Saw(ParamArray texts() As String)

@@ -105,8 +105,8 @@ Public Class StockTakingTests
 
     ''' <summary>Answers the (Mono) save-file dialog with the given path.</summary>
     Private Shared Sub SaveAs(f As Form, path As String)
-        AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-        AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+        Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
     End Sub
 
     Private Shared Function Nums(t As DataTable, col As String) As Decimal()
@@ -115,16 +115,13 @@ Public Class StockTakingTests
 
     ''' <summary>Sets the counted quantity in the online count's item panel (Add_Eidos_Layout) and confirms it.</summary>
     Private Shared Sub CountInPanel(f As Form, qty As Decimal)
-        Dim spins = AllControls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Where(Function(s) Not s.ReadOnly).ToList()
+        Dim spins = Ui.AllControls(f).OfType(Of DevExpress.XtraEditors.SpinEdit)().Where(Function(s) Not s.ReadOnly).ToList()
         If spins.Count <> 2 Then Return
         spins(0).Value = qty
         f.DialogResult = DialogResult.OK
         f.Close()
     End Sub
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(ch) {ch}.Concat(AllControls(ch)))
-    End Function
 
     ''' <summary>Presses a key on a control as the keyboard does (its KeyDown handlers run).</summary>
     Private Shared Sub Press(c As Control, k As Keys)
@@ -318,7 +315,7 @@ Public Class StockTakingTests
                                                                        found.Add(f.GV_List.GetRowCellValue(h, "Κωδικός Είδους").ToString())
                                                                    Next
                                                                    f.GV_List.FocusedRowHandle = f.GV_List.LocateByDisplayText(0, f.GV_List.Columns("Κωδικός Είδους"), "S" & wh & "-1")
-                                                                   Press(AllControls(f.Grid_List).OfType(Of DataGridView)().First(), Keys.Enter)
+                                                                   Press(Ui.AllControls(f.Grid_List).OfType(Of DataGridView)().First(), Keys.Enter)
                                                                End Sub)
                        d.On(Of Apografh_Apothikhs_Start_Online)(Sub(f)
                                                                     f.CHK_Search_ETC.Checked = True

@@ -219,7 +219,7 @@ Public Class SubscriptionsTests
                                        a.BTN_OK.PerformClick()
                                    End Sub)
                        w.OnDialog = Sub(d)
-                                        If TypeOf d Is XtraMessageBoxForm Then AllControls(d).OfType(Of SpinEdit)().Single().Value = 30
+                                        If TypeOf d Is XtraMessageBoxForm Then Ui.AllControls(d).OfType(Of SpinEdit)().Single().Value = 30
                                     End Sub
                        f.BTN_Ananewsh_Syndromhs.PerformClick()
                        Assert.False(w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
@@ -573,9 +573,6 @@ Public Class SubscriptionsTests
                End Sub)
     End Sub
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     ''' <summary>
     ''' Subscriptions list: the grid's filter is saved under a name for the user, the list exports to an Excel file
@@ -594,11 +591,11 @@ Public Class SubscriptionsTests
                    Dim f = OpenSyndromes()
                    Using w = Watch()
                        w.OnDialog = Sub(d)
-                                        Dim input = AllControls(d).OfType(Of TextEdit)().FirstOrDefault()
+                                        Dim input = Ui.AllControls(d).OfType(Of TextEdit)().FirstOrDefault()
                                         If TypeOf d Is XtraMessageBoxForm AndAlso input IsNot Nothing Then input.Text = "Φίλτρο " & id
                                         If d.GetType().Name = "DialogForm" Then
-                                            AllControls(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = xlsx
-                                            AllControls(d).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                            Ui.AllControls(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = xlsx
+                                            Ui.AllControls(d).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
                                         End If
                                     End Sub
                        f.Chk_Show_Row_Filters.Checked = True
@@ -651,11 +648,11 @@ Public Class SubscriptionsTests
                                        End If
                                    End Sub)
                        w.OnDialog = Sub(d)
-                                        If Not AllControls(d).OfType(Of Yphresies_Add_Edit.Set_Prices_Layout)().Any() Then Return
-                                        Dim spins = AllControls(d).OfType(Of SpinEdit)().ToList()
+                                        If Not Ui.AllControls(d).OfType(Of Yphresies_Add_Edit.Set_Prices_Layout)().Any() Then Return
+                                        Dim spins = Ui.AllControls(d).OfType(Of SpinEdit)().ToList()
                                         spins(0).Value = 15
                                         spins(1).Value = 35
-                                        AllControls(d).OfType(Of CheckedComboBoxEdit)().Single().EditValue = subs(0) & ", " & subs(2)
+                                        Ui.AllControls(d).OfType(Of CheckedComboBoxEdit)().Single().EditValue = subs(0) & ", " & subs(2)
                                     End Sub
                        s.BTN_Yphresies_Show.PerformClick()
                        Assert.True(w.SawText("Η αλλαγή τιμών ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))

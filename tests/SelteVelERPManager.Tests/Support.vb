@@ -36,6 +36,11 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>Every control inside c, depth first.</summary>
+    Public Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
     ''' <summary>Lets the message loop run for a while (timers, painting, posted events).</summary>
     Public Sub Pump(Optional milliseconds As Integer = 200)
         Dim until = Date.Now.AddMilliseconds(milliseconds)
