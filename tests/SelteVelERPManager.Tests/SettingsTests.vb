@@ -1,0 +1,761 @@
+Imports DevExpress.XtraEditors
+
+''' <summary>Settings, users and administration (issue 11), through the program's own forms and modules.</summary>
+Public Class SettingsTests
+    Implements IClassFixture(Of SettingsTests.Servers)
+
+    Private ReadOnly Srv As Servers
+
+    Public Sub New(servers As Servers)
+        Srv = servers
+    End Sub
+
+    ''' <summary>stubs/LocalServers (SMTP, SMS gateway, tax-number service, update server) on free ports for this class.</summary>
+    Public Class Servers
+        Implements IDisposable
+        Public ReadOnly Smtp As Integer = FreePort(), Http As Integer = FreePort(), Ftp As Integer = FreePort()
+        Public ReadOnly OutDir As String = Path.Combine(Path.GetTempPath(), "t11_servers_" & Process.GetCurrentProcess().Id)
+        Private ReadOnly P As Process
+
+        Public Sub New()
+            Dim stubs = Here
+            Do Until Directory.Exists(Path.Combine(stubs, "stubs", "LocalServers"))
+                stubs = Path.GetDirectoryName(stubs)
+            Loop
+            stubs = Path.Combine(stubs, "stubs", "LocalServers")
+            Dim args = String.Format("""{0}"" --smtp-port {1} --http-port {2} --ftp-port {3} --out ""{4}"" --update-root ""{5}"" --registry ""{6}""",
+                                     Path.Combine(Here, "LocalServers.exe"), Smtp, Http, Ftp, OutDir, Path.Combine(stubs, "update-root"), Path.Combine(stubs, "taxis-registry.xml"))
+            P = Process.Start(New ProcessStartInfo("mono", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Do
+                Dim line = P.StandardOutput.ReadLine()
+                If line Is Nothing OrElse line.EndsWith("ready") Then Exit Do
+            Loop
+            Dim drain As New Threading.Thread(Sub() P.StandardOutput.ReadToEnd()) With {.IsBackground = True}
+            drain.Start()
+        End Sub
+
+        Private Shared Function FreePort() As Integer
+            Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+            l.Start()
+            FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+            l.Stop()
+        End Function
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Not P.HasExited Then P.Kill()
+            Directory.Delete(OutDir, True)
+        End Sub
+    End Class
+
+    ' Answers the program's dialogs as a user would: an input box gets the next of Inputs, a file dialog the next of
+    ' Files, a question Yes (No when its text holds one of NoTo), a message OK. A program form shown modally is given
+    ' to its handler in Forms (posted to its own message loop), which fills it and closes it; a form named in Dismiss
+    ' is cancelled.
+    Private Class Driver
+        Implements IDisposable
+        Public ReadOnly W As New DialogWatcher()
+        Public ReadOnly Inputs As New Queue(Of Object)
+        Public ReadOnly Files As New Queue(Of String)
+        Public ReadOnly NoTo As New List(Of String)
+        Public ReadOnly Forms As New Dictionary(Of String, Action(Of Form))
+        Public ReadOnly Dismiss As New List(Of String)
+        Private ReadOnly Chosen As New HashSet(Of Form)
+        Private ReadOnly Drawn As New List(Of String)
+
+        Public Sub New(ParamArray inputValues() As Object)
+            For Each v In inputValues
+                Inputs.Enqueue(v)
+            Next
+            W.OnDialog = AddressOf Fill
+            W.Answer = AddressOf Decide
+        End Sub
+
+
+        Private Sub Fill(f As Form)
+            Dim ed = All(f).OfType(Of BaseEdit).FirstOrDefault()
+            If TypeOf f Is XtraMessageBoxForm Then
+                If ed IsNot Nothing AndAlso Inputs.Count > 0 Then ed.EditValue = Inputs.Dequeue()
+            ElseIf f.GetType().Name = "DialogForm" AndAlso Files.Count > 0 Then
+                ' Mono's file dialog: the file name goes in its editable combo box, then Open/Save is pressed.
+                All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Files.Dequeue()
+                Chosen.Add(f)
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                ' Mono's MessageBox (the program's MsgBox) draws its text itself: it is read from the form's fields.
+                Drawn.Add(String.Join(" | ", f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                      Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) fi.GetValue(f))))
+            ElseIf Forms.ContainsKey(f.GetType().Name) Then
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 Forms(f.GetType().Name)(f)
+                                             Catch ex As Exception
+                                                 Drawn.Add("Handler of " & f.GetType().Name & " failed: " & ex.ToString())
+                                                 f.Close()
+                                             End Try
+                                         End Sub))
+            End If
+        End Sub
+
+        Private Function Decide(f As Form) As DialogResult?
+            If Chosen.Remove(f) Then
+                Dim ok = All(f).OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save")
+                f.BeginInvoke(New Action(AddressOf ok.PerformClick))
+                Return Nothing
+            End If
+            If f.GetType().Name = "MessageBoxForm" Then Return DialogResult.OK
+            If Dismiss.Contains(f.GetType().Name) Then Return DialogResult.Cancel
+            If Not TypeOf f Is XtraMessageBoxForm Then Return Nothing
+            If All(f).OfType(Of BaseEdit).Any() OrElse Not f.Controls.Find("btnYes", True).Any() Then Return DialogResult.OK
+            Return If(NoTo.Any(Function(t) CType(f, XtraMessageBoxForm).Message.Contains(t)), DialogResult.No, DialogResult.Yes)
+        End Function
+
+        Public Shared Function All(c As Control) As IEnumerable(Of Control)
+            Return c.Controls.Cast(Of Control).SelectMany(Function(ch) {ch}.Concat(All(ch)))
+        End Function
+
+        Public Function Saw(part As String) As Boolean
+            Return W.SawText(part) OrElse Drawn.Any(Function(t) t.Contains(part))
+        End Function
+
+        Public ReadOnly Property Seen As String
+            Get
+                Return String.Join(vbLf, W.Seen.Concat(Drawn))
+            End Get
+        End Property
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            W.Dispose()
+        End Sub
+    End Class
+
+    ' The folder of the built program (and of this test assembly); under xunit the entry assembly is the runner.
+    Private Shared ReadOnly Here As String = Path.GetDirectoryName(GetType(SettingsTests).Assembly.Location)
+
+    ' The program's SQL-server settings in the registry (MainForm.Reg_Path\SQL Server).
+    Private Shared ReadOnly Property SqlKey As String
+        Get
+            Return Ui.Forms.MainForm.Reg_Path.Replace("HKEY_CURRENT_USER\", "") & "\SQL Server"
+        End Get
+    End Property
+
+    Private Shared Function Unique(prefix As String) As String
+        Return prefix & Date.Now.ToString("HHmmssfff")
+    End Function
+
+    ' Keeps a settings row as it is and gives it back when disposed (all tests share one database).
+    Private Class Kept
+        Implements IDisposable
+        Private ReadOnly Table, Where As String
+        Private ReadOnly Row As DataTable
+
+        Public Sub New(table As String, where As String)
+            Me.Table = table
+            Me.Where = where
+            Row = Db.Table("SELECT * FROM [DEM_DB]." & table & " WHERE " & where)
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Db.Exec("DELETE FROM [DEM_DB]." & Table & " WHERE " & Where)
+            For Each r As DataRow In Row.Rows
+                Dim cols = Row.Columns.Cast(Of DataColumn).ToList()
+                Db.Exec("INSERT INTO [DEM_DB]." & Table & " (" & String.Join(", ", cols.Select(Function(c) "`" & c.ColumnName & "`")) & ") VALUES (" &
+                        String.Join(", ", cols.Select(Function(c) "@p" & c.Ordinal)) & ")", r.ItemArray)
+            Next
+        End Sub
+    End Class
+
+    Private Shared Function GridValues(view As DevExpress.XtraGrid.Views.Grid.GridView, column As String) As List(Of String)
+        Return Enumerable.Range(0, view.RowCount).Select(Function(i) Convert.ToString(view.GetRowCellValue(i, column))).ToList()
+    End Function
+
+    ''' <summary>
+    ''' Settings_DataBase as the SQL-server ribbon item opens it: it connects to the server and lists its
+    ''' databases, creates a new one, restructures it with the structure script beside the exe into one that
+    ''' passes the program's connection check, saves it as the program's database (read back on the next
+    ''' opening), backs it up to a dump that restores, and drops it.
+    ''' </summary>
+    <Fact>
+    Public Sub DataBase_settings_create_restructure_save_backup_and_drop()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim name = Unique("t11db")
+                   Using d As New Driver(name)
+                       Dim f = Ui.Forms.Settings_DataBase
+                       f.Show()
+                       f.TXT_DB_Host.Text = "127.0.0.1"
+                       f.TXT_DB_Port.Text = Db.Port
+                       f.TXT_DB_User.Text = "erp"
+                       f.TXT_DB_Pass.Text = "erp_pass"
+                       f.BTN_Check_Connection.PerformClick()
+                       Assert.Contains("peg_erp00", f.LB_PEG.Items.Cast(Of Object).Select(Function(o) o.ToString))
+                       f.BTN_Create_Database.PerformClick()
+                       Assert.True(d.Saw("Η νέα Data Base [" & name & "] κατασκευάστηκε επιτυχώς."), d.Seen)
+                       d.Inputs.Enqueue(name) : d.Inputs.Enqueue("Αναζήτηση σε αποθηκευτικό μέσο")
+                       d.Files.Enqueue(Path.Combine(Here, "DB Files", "1.0.0.0.sql"))
+                       f.BTN_DataBase_Update.PerformClick()
+                       Assert.True(d.Saw("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Seen)
+                       f.LB_PEG.SelectedItem = "peg_erp00"
+                       f.LB_DEM.SelectedItem = name
+                       f.BTN_Check_Base.PerformClick()
+                       Assert.True(d.Saw("Επιτυχής αναγνώριση DataBase."), d.Seen)
+                       f.BTN_OK.PerformClick()
+                       Assert.Equal({"127.0.0.1", Db.Port, "erp", "erp_pass", "peg_erp00", name}, SQL_Server_Settings_Load().Take(6).ToArray())
+                       f = Ui.Forms.Settings_DataBase
+                       f.Show()
+                       Assert.Equal(name, f.LB_DEM.SelectedItem)
+                       Dim dump = Path.Combine(Path.GetTempPath(), name & "_Backup.sql")
+                       d.Inputs.Enqueue(name) : d.Files.Enqueue(dump)
+                       f.BTN_Backup.PerformClick()
+                       Assert.True(d.Saw("Το Backup της DataBase [" & name & "] Ολοκληρώθηκε επιτυχώς"), d.Seen)
+                       d.Inputs.Enqueue(name)
+                       f.BTN_Drop_Database.PerformClick()
+                       Assert.True(d.Saw("Η διαγραφή της Data Base [" & name & "] ολοκληρώθηκε επιτυχώς."), d.Seen)
+                       Assert.Null(Db.Scalar("SELECT SCHEMA_NAME FROM information_schema.SCHEMATA WHERE SCHEMA_NAME = @p0", name))
+                       f.Close()
+                       Using cn As New MySqlConnection(Db.ConnectionString(""))
+                           cn.Open()
+                           Call New MySqlScript(cn, File.ReadAllText(dump)).Execute()
+                       End Using
+                       Assert.Equal("True", Check_SQL_Server_Connection(SQL_Server_Settings_Load())(2))
+                       Db.Exec("DROP DATABASE `" & name & "`")
+                       My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_DataBase refuses to work on the server before a connection, to save before the schema check and
+    ''' to drop a database the program is using; a wrong password gives the server's refusal.
+    ''' </summary>
+    <Fact>
+    Public Sub DataBase_settings_refuse_without_connection_or_check_and_keep_databases_in_use()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
+                   Using d As New Driver("erp_manager")
+                       Dim f = Ui.Forms.Settings_DataBase
+                       f.Show()
+                       f.BTN_Create_Database.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε κάνει σύνδεση με τον MySQL Server."), d.Seen)
+                       f.TXT_DB_Host.Text = "127.0.0.1"
+                       f.TXT_DB_Port.Text = Db.Port
+                       f.TXT_DB_User.Text = "erp"
+                       f.TXT_DB_Pass.Text = "wrong"
+                       f.BTN_Check_Connection.PerformClick()
+                       Assert.True(d.Saw("Αδύνατη επικοινωνία."), d.Seen)
+                       Assert.Equal(0, f.LB_DEM.Items.Count)
+                       f.TXT_DB_Pass.Text = "erp_pass"
+                       f.BTN_Check_Connection.PerformClick()
+                       f.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Αποθήκευση μη επιτρεπτή."), d.Seen)
+                       f.BTN_Drop_Database.PerformClick()
+                       Assert.True(d.Saw("χρησιμοποιείται. Δεν μπορείτε να την διαγράψετε."), d.Seen)
+                       Assert.Equal("erp_manager", CStr(Db.Scalar("SELECT SCHEMA_NAME FROM information_schema.SCHEMATA WHERE SCHEMA_NAME = 'erp_manager'")))
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' User_Login copies the ERP's users ([PEG_DB].us0) into m0_users when it loads, and drops those gone from
+    ''' it; it lets a user in by name and password only, opens the users settings to an admin only, and logs in
+    ''' by itself with the user and password the start hands on from the command line.
+    ''' </summary>
+    <Fact>
+    Public Sub Login_copies_ERP_users_and_checks_name_password_and_admin()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim main = Ui.Forms.MainForm
+                   Dim user = Unique("u11")
+                   Dim pegId = CInt(Db.Scalar("INSERT INTO [PEG_DB].us0 (p01, p100, pp01, remdate, remtime) VALUES (@p0, @p1, 'pw1', CURDATE(), CURTIME()); SELECT LAST_INSERT_ID()", user, "Χρήστης " & user))
+                   Using d As New Driver()
+                       Dim listed As List(Of String) = Nothing
+                       d.Forms("Settings_Users") = Sub(f)
+                                                       listed = GridValues(CType(f, Settings_Users).GV_List, "Όνομα Χρήστη")
+                                                       f.Close()
+                                                   End Sub
+                       Dim login = Ui.Forms.User_Login
+                       login.Show()
+                       Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users WHERE peg_nr01 = @p0 AND username = @p1", pegId, user)))
+                       login.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει Στοιχεία Χρήστη."), d.Seen)
+                       login.TXT_User.Text = user & "x"
+                       login.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Ο Χρήστης δεν βρέθηκε."), d.Seen)
+                       login.TXT_User.Text = user
+                       login.TXT_Password.Text = "wrong"
+                       login.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Ο Κωδικός Χρήστη δεν είναι σωστός."), d.Seen)
+                       login.TXT_Password.Text = "pw1"
+                       login.BTN_Users_Settings.PerformClick()
+                       Assert.True(d.Saw("Ο Χρήστης δεν έχει δικαιώματα Admin"), d.Seen)
+                       Db.Exec("UPDATE [DEM_DB].m0_users SET admin = 1 WHERE peg_nr01 = @p0", pegId)
+                       login.BTN_Users_Settings.PerformClick()
+                       Assert.True(listed IsNot Nothing AndAlso listed.Contains(user), d.Seen)
+                       login.BTN_OK.PerformClick()
+                       Assert.Equal(DialogResult.OK, login.DialogResult)
+                       Assert.Equal(user, main.Username)
+                       Assert.Equal("Χρήστης " & user, main.Fullname)
+                       login.Close()
+                       Db.Connect()
+                       login = Ui.Forms.User_Login
+                       login.User_From_Argument = user
+                       login.Pass_From_Argument = "pw1"
+                       Assert.Equal(DialogResult.OK, login.ShowDialog())
+                       Assert.Equal(user, main.Username)
+                       Db.Exec("DELETE FROM [PEG_DB].us0 WHERE nr01 = @p0", pegId)
+                       Ui.Forms.User_Login.Show()
+                       Ui.Forms.User_Login.Close()
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users WHERE peg_nr01 = @p0", pegId)))
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Users (opened from the login's users settings) edits a user in Settings_Users_Add_Edit: the
+    ''' password, the admin flag and the access rights of a category, which Check_User_Access then grants; a user
+    ''' without the right is refused the accounting menu item. An empty password is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub Users_editor_sets_password_admin_and_rights_that_gate_the_menus()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim main = Ui.Forms.MainForm
+                   Dim user = Unique("u11")
+                   Dim pegId = CInt(Db.Scalar("INSERT INTO [PEG_DB].us0 (p01, p100, pp01, remdate, remtime) VALUES (@p0, @p1, 'pw1', CURDATE(), CURTIME()); SELECT LAST_INSERT_ID()", user, "Χρήστης " & user))
+                   ' The modules a licensed start reads from the serial number (MainForm.Modules): accounting (C).
+                   main.Serial_Number_Modules.Add("C")
+                   Try
+                       Using d As New Driver()
+                           Ui.Forms.User_Login.Show()
+                           Ui.Forms.User_Login.Close()
+                           Db.Connect(user)
+                           main.BAR_BTN_Ergazomenoi.PerformClick()
+                           Assert.True(d.Saw("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή."), d.Seen)
+                           d.Forms("Settings_Users_Add_Edit") = Sub(x)
+                                                                    Dim e = CType(x, Settings_Users_Add_Edit)
+                                                                    e.TXT_Password.Text = ""
+                                                                    e.BTN_OK.PerformClick()
+                                                                    e.TXT_Password.Text = "pw2"
+                                                                    e.CHK_Admin.Checked = True
+                                                                    e.LISTBOX_Kathgories.SelectedIndex = 0
+                                                                    e.CHKED_LISTBOX_Access.SetItemChecked(0, True)
+                                                                    e.BTN_Save_Access_Settings.PerformClick()
+                                                                    e.BTN_OK.PerformClick()
+                                                                End Sub
+                           Dim f = Ui.Forms.Settings_Users
+                           f.Show()
+                           f.GV_List.FocusedRowHandle = GridValues(f.GV_List, "Όνομα Χρήστη").IndexOf(user)
+                           f.BTN_Edit_Record.PerformClick()
+                           Assert.True(d.Saw("Συμπληρώστε Κωδικό. Είναι υποχρεωτικό πεδίο."), d.Seen)
+                           Dim row = Db.Table("SELECT admin, password FROM [DEM_DB].m0_users WHERE peg_nr01 = @p0", pegId).Rows(0)
+                           Assert.True(CBool(row("admin")))
+                           Assert.Equal("pw2", Mod_Encrypt.Fr_Decrypt_me(row("password").ToString, 4 + pegId))
+                           Assert.Equal("pw2", f.GV_List.GetRowCellValue(f.GV_List.FocusedRowHandle, "Κωδικός Χρήστη"))
+                           Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_users'")))
+                           Assert.True(Check_User_Access(user, "Λογιστήριο", "Εργαζόμενοι / Πρόσβαση στη Φόρμα"))
+                           Assert.False(Check_User_Access(user, "Λογιστήριο", "Απόδοση Φ.Π.Α / Πρόσβαση στη Φόρμα"))
+                           f.Close()
+                       End Using
+                   Finally
+                       main.Serial_Number_Modules.Clear()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Tmhmata (from the users settings' departments button) adds a department with its colour and users
+    ''' in Settings_Tmhmata_Add_Edit, edits it, and removes it after two confirmations; a department without a
+    ''' name is refused, and one another user is editing stays locked.
+    ''' </summary>
+    <Fact>
+    Public Sub Departments_add_edit_and_remove_with_their_users()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim user = Unique("u11")
+                   Dim dept = Unique("Τμήμα ")
+                   Db.Exec("INSERT INTO [PEG_DB].us0 (p01, p100, pp01, remdate, remtime) VALUES (@p0, @p1, 'pw', CURDATE(), CURTIME())", user, "Χρήστης " & user)
+                   Using d As New Driver()
+                       Ui.Forms.User_Login.Show()
+                       Ui.Forms.User_Login.Close()
+                       Dim userId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_users WHERE username = @p0", user))
+                       d.Forms("Settings_Tmhmata_Add_Edit") = Sub(x)
+                                                                  Dim e = CType(x, Settings_Tmhmata_Add_Edit)
+                                                                  If Not e.Do_Edit Then
+                                                                      e.BTN_OK.PerformClick()
+                                                                      e.TXT_Perigrafh.Text = dept
+                                                                      e.CPE_Xrwma.Color = Color.Red
+                                                                      e.CHK_List_Xrhstes.SetItemChecked(Enumerable.Range(0, e.CHK_List_Xrhstes.ItemCount).First(Function(k) CInt(e.CHK_List_Xrhstes.GetItemValue(k)) = userId), True)
+                                                                  Else
+                                                                      e.TXT_Perigrafh.Text = dept & " Β"
+                                                                      e.CHK_List_Xrhstes.UnCheckAll()
+                                                                  End If
+                                                                  e.BTN_OK.PerformClick()
+                                                              End Sub
+                       Dim users = Ui.Forms.Settings_Users
+                       users.Show()
+                       users.BTN_Tmhmata.PerformClick()
+                       Dim f = Ui.Forms.Settings_Tmhmata
+                       f.BTN_Add_Record.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), d.Seen)
+                       Dim id = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_users_tmhmata WHERE perigrafh = @p0", dept))
+                       Assert.Equal(Color.Red.ToArgb.ToString, Db.Scalar("SELECT xrwma FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id).ToString)
+                       Assert.Equal(userId, CInt(Db.Scalar("SELECT m0_users_nr01 FROM [DEM_DB].m0_users_per_tmhma WHERE m0_tmhmata_nr01 = @p0", id)))
+                       Assert.Equal("Χρήστης " & user, f.GV_List.GetRowCellValue(f.GV_List.FocusedRowHandle, "Χρήστες Τμήματος"))
+                       Db.Exec("INSERT INTO [DEM_DB].m0_locked_recs (table_name, user, rec_num) VALUES ('m0_users_tmhmata', 'other', @p0)", id)
+                       f.BTN_Edit_Record.PerformClick()
+                       Assert.True(d.Saw("Η εγγραφή βρίσκεται σε επεξεργασία από τον Χρήστη"), d.Seen)
+                       Db.Exec("DELETE FROM [DEM_DB].m0_locked_recs WHERE user = 'other'")
+                       f.BTN_Edit_Record.PerformClick()
+                       Assert.Equal(dept & " Β", Db.Scalar("SELECT perigrafh FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id))
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users_per_tmhma WHERE m0_tmhmata_nr01 = @p0", id)))
+                       f.BTN_Remove_Record.PerformClick()
+                       Assert.True(d.Saw("Η διαγραφή ολοκληρώθηκε επιτυχώς."), d.Seen)
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id)))
+                       f.Close()
+                       users.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Activate_Software as the serial-number ribbon item opens it: the licence server cannot be reached, so the
+    ''' serial check fails, activation is refused, no key is stored and the licence check still fails.
+    ''' </summary>
+    <Fact>
+    Public Sub Activation_is_refused_without_the_licence_server()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using d As New Driver()
+                       Dim appId As String = Nothing, canActivate As Boolean = True
+                       d.Forms("Activate_Software") = Sub(x)
+                                                          Dim f = CType(x, Activate_Software)
+                                                          appId = f.TXT_App_ID.Text
+                                                          f.TXT_SN.Text = "SN-T11-0001"
+                                                          f.TXT_Installation_Text.Text = "Δοκιμή"
+                                                          f.BTN_Check_SN.PerformClick()
+                                                          canActivate = f.BTN_Energopoihsh.Enabled
+                                                          f.Close()
+                                                      End Sub
+                       Ui.Forms.MainForm.BAR_BTN_Settings_Serial_Number.PerformClick()
+                       Assert.Equal(Ui.Forms.MainForm.AppID, appId)
+                       Assert.True(d.Saw("Μη Αναμενόμενο Σφάλμα (BTN_Check_SN_Click)."), d.Seen)
+                       Assert.False(canActivate)
+                       Assert.Equal("False", Fr_Check_Serial_Number()(0))
+                       Assert.Equal("", Fn_Load_Registry_SN_Values().Skip(4).DefaultIfEmpty("").First())
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Update_Server saves the update server only after a passed connection test against it (both
+    ''' products' folders listed over FTP); Live Update then asks it for a newer version; the download the update
+    ''' and restructure steps use fetches a file from it over HTTP.
+    ''' </summary>
+    <Fact>
+    Public Sub Update_server_is_tested_saved_and_used_by_live_update()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d As New Driver()
+                       Dim host = "127.0.0.1:" & Srv.Ftp
+                       Dim f = Ui.Forms.Settings_Update_Server
+                       f.Show()
+                       f.TXT_Srv_Address.Text = host
+                       f.TXT_Srv_Path_ERP_Manager.Text = "ERP Manager\v1"
+                       f.TXT_Srv_Path_B2B_Connector.Text = "B2B Connector\v1"
+                       f.TXT_Srv_User.Text = "updates"
+                       f.TXT_Srv_Pass.Text = "wrong"
+                       f.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Δεν επιτρέπεται η αποθήκευση. Εκτελέστε έλεγχο ρυθμίσεων."), d.Seen)
+                       f.BTN_Check_Connection.PerformClick()
+                       Assert.True(d.Saw("Αποτυχία Σύνδεσης με Update Server."), d.Seen)
+                       f.TXT_Srv_Pass.Text = "updates-local"
+                       f.BTN_Check_Connection.PerformClick()
+                       Assert.True(d.Saw("Επιτυχής Σύνδεση με Update Server."), d.Seen)
+                       f.BTN_OK.PerformClick()
+                       Assert.Equal({host, "ERP Manager\v1", "B2B Connector\v1", "updates", "updates-local", "False"}, Update_Server_Settings_Load().ToArray())
+                       Ui.Forms.MainForm.BAR_BTN_Live_Update.PerformClick()
+                       Assert.True(d.Saw("Δεν βρέθηκε νεότερη έκδοση."), d.Seen)
+                       Dim dir = Path.Combine(Path.GetTempPath(), Unique("t11dl"))
+                       Assert.Equal("", Download_File_To_Directory(host, "ERP Manager\v1\DB Files", dir, "1.0.0.1.sql"))
+                       Assert.Contains("cur_ver = '1.0.0.1'", File.ReadAllText(Path.Combine(dir, "1.0.0.1.sql")))
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Mail_Server's test sends a mail through the SMTP server with the entered settings and, when it
+    ''' arrives, stores them enabled (the secrets encrypted); missing fields are refused.
+    ''' </summary>
+    <Fact>
+    Public Sub Mail_server_test_sends_a_mail_and_enables_the_settings()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using keep As New Kept("m0_settings_mailserver", "nr01 = 1"), d As New Driver()
+                       Dim sender = Unique("erp") & "@local.test"
+                       Dim f = Ui.Forms.Settings_Mail_Server
+                       f.Show()
+                       f.TXT_Email_Sender_Address.Text = ""
+                       f.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), d.Seen)
+                       f.TXT_Email_Sender_Address.Text = sender
+                       f.TXT_Email_Sender_Name.Text = "ERP Manager"
+                       f.TXT_Email_Sender_Username.Text = "erp"
+                       f.TXT_Email_Sender_Password.Text = "secret"
+                       f.TXT_Email_SMTP_Address.Text = "127.0.0.1"
+                       f.TXT_Email_SMTP_Port.Text = Srv.Smtp.ToString
+                       f.CB_Email_SMTP_Type.EditValue = "Κανένα"
+                       f.BTN_OK.PerformClick()
+                       Assert.Contains("Επιτυχημένη Αποστολή", f.TXT_SMTP_Report.Text)
+                       Assert.True(f.CHK_Enabled.Checked)
+                       Assert.Equal({"True", sender, "ERP Manager", "erp", "secret", "127.0.0.1", Srv.Smtp.ToString, "Κανένα"}, Mail_Server_Settings_Load(1).ToArray())
+                       Assert.NotEqual("secret", Db.Scalar("SELECT password FROM [DEM_DB].m0_settings_mailserver WHERE nr01 = 1"))
+                       Dim mail = Directory.GetFiles(Path.Combine(Srv.OutDir, "mail")).Select(Function(p) File.ReadAllText(p)).Single(Function(t) t.Contains(sender))
+                       Assert.Contains("X-Auth-User: erp", mail)
+                       Assert.Contains("<p>Mail Server Test</p>", mail)
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_SMS_Server's test sends an SMS through the gateway to the number asked for and, when the gateway
+    ''' accepts it, stores the settings enabled; a number of the wrong length is not sent.
+    ''' </summary>
+    <Fact>
+    Public Sub SMS_server_test_sends_an_SMS_and_enables_the_settings()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d As New Driver("691234", "6912345678")
+                       Dim f = Ui.Forms.Settings_SMS_Server
+                       f.Show()
+                       f.TXT_SMS_Domain.Text = "http://127.0.0.1:" & Srv.Http & "/sms?"
+                       f.TXT_SMS_User.Text = "ERPT11"
+                       f.TXT_SMS_Auth_Key.Text = "local-sms-key"
+                       f.BTN_OK.PerformClick()
+                       Assert.Contains("έχει λάνθασμένο αριθμό ψηφίων", f.TXT_SMS_Result.Text)
+                       Assert.False(f.CHK_Enabled.Checked)
+                       f.BTN_OK.PerformClick()
+                       Assert.Contains("Επιτυχημένη Αποστολή", f.TXT_SMS_Result.Text)
+                       Assert.True(f.CHK_Enabled.Checked)
+                       Assert.Equal({"True", "http://127.0.0.1:" & Srv.Http & "/sms?", "ERPT11", "local-sms-key"}, SMS_Server_Settings_Load().ToArray())
+                       Dim sms = Directory.GetFiles(Path.Combine(Srv.OutDir, "sms")).Select(Function(p) File.ReadAllText(p)).Where(Function(t) t.Contains("from=ERPT11")).ToList()
+                       Assert.Single(sms)
+                       Assert.Contains("to=6912345678", sms(0))
+                       Assert.Contains("text=Δοκιμαστικό SMS", sms(0))
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Email_SMS_Result, opened from a customer's card as Kartela_pelath opens it, lists that customer's sent SMS
+    ''' and mails from the send log, with the reason of a failed sending.
+    ''' </summary>
+    <Fact>
+    Public Sub Send_history_lists_a_customers_SMS_and_failed_mail()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d As New Driver()
+                       Dim text = Unique("Υπενθύμιση ")
+                       Dim customer = CInt(Db.Scalar("INSERT INTO [PEG_DB].a01 (p19) VALUES (@p0); SELECT LAST_INSERT_ID()", text))
+                       Db.Exec("REPLACE INTO [DEM_DB].m0_settings_smsserver (nr01, enabled, server_address, username, authorization_key) VALUES (1, 'True', @p0, 'ERPT11', @p1)",
+                               "http://127.0.0.1:" & Srv.Http & "/sms?", Fr_Encrypt_Me("local-sms-key", 14))
+                       Assert.Equal("Επιτυχημένη Αποστολή", Mod_SMS_Functions.Send_SMS(customer.ToString, "Pelaths", "6912345678", text))
+                       Mod_Mail_Functions.Send_Email(1, customer.ToString, "Pelaths", "", "", text, "", "")
+                       Dim f = Ui.Forms.Email_SMS_Result
+                       f.Combo_Date_Apo.EditValue = New DateTime(Date.Now.Year, 1, 1)
+                       f.Combo_Date_Ews.EditValue = DateTime.Now
+                       f.Combo_Epwnymia.EditValue = customer.ToString
+                       f.Combo_Synallassomenos_Type.EditValue = "Pelaths"
+                       f.Combo_Xrhsths.EditValue = Ui.Forms.MainForm.Username
+                       f.Show()
+                       Assert.Equal({text}, GridValues(f.GV_Results_SMS, "Μήνυμα"))
+                       Assert.Equal({"T"}, GridValues(f.GV_Results_SMS, "Αποστολή"))
+                       Assert.Equal({text}, GridValues(f.GV_Results_SMS, "Συναλλασσόμενος"))
+                       Assert.Equal({"F"}, GridValues(f.GV_Results_Email, "Αποστολή"))
+                       Assert.Contains("Η διεύθυνση αποστολής είναι κενή.", GridValues(f.GV_Results_Email, "Σφάλματα Αποστολής")(0))
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Taxis saves the tax-number service's settings only after a passed test against it;
+    ''' Taxis_Request_Form then fetches a tax number's registry details into its fields, and gives the program's
+    ''' messages for an empty or malformed number and for one the registry does not know.
+    ''' </summary>
+    <Fact>
+    Public Sub Tax_number_service_is_set_and_fills_the_lookup_form()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using keep As New Kept("m0_settings_taxis", "Type = 'Request'"), d As New Driver()
+                       Dim s = Ui.Forms.Settings_Taxis
+                       s.Show()
+                       s.TXT_Address.Text = "http://127.0.0.1:" & Srv.Http & "/"
+                       s.TXT_AFM.Text = "099990016"
+                       s.TXT_Username.Text = "taxis-local"
+                       s.TXT_Password.Text = "wrong"
+                       s.BTN_Check_Connection.PerformClick()
+                       Assert.True(d.Saw("Αποτυχία πιστοποίησης"), d.Seen)
+                       s.BTN_OK.PerformClick()
+                       Assert.True(d.Saw("Δεν επιτρέπεται η αποθήκευση. Εκτελέστε έλεγχο ρυθμίσεων."), d.Seen)
+                       s.TXT_Password.Text = "taxis-local-pass"
+                       s.BTN_Check_Connection.PerformClick()
+                       Assert.True(d.Saw("Επιτυχής Σύνδεση με Taxis."), d.Seen)
+                       s.BTN_OK.PerformClick()
+                       Assert.Equal({"http://127.0.0.1:" & Srv.Http & "/", "099990016", "taxis-local", "taxis-local-pass"},
+                                    Taxis_Settings_Load().Where(Function(v, i) {0, 2, 3, 4}.Contains(i)).ToArray())
+                       s.Close()
+                       Ui.Forms.MainForm.BAR_BTN_Taxis_AFM.PerformClick()
+                       Dim f = Ui.Forms.Taxis_Request_Form
+                       f.BTN_Check.PerformClick()
+                       Assert.True(d.Saw("Συμπληρώστε Α.Φ.Μ. για την αναζήτηση στοιχείων στο TAXIS."), d.Seen)
+                       f.TXT_Request_AFM.Text = "09999A016"
+                       f.BTN_Check.PerformClick()
+                       Assert.True(d.Saw("δεν αντιστοιχούν σε μορφή Α.Φ.Μ."), d.Seen)
+                       f.TXT_Request_AFM.Text = "099999999"
+                       f.BTN_Check.PerformClick()
+                       Assert.True(d.Saw("δεν βρέθηκε στο μητρώο"), d.Seen)
+                       f.TXT_Request_AFM.Text = "099990028"
+                       f.BTN_Check.PerformClick()
+                       Assert.Equal("099990028", f.TXT_AFM.Text)
+                       Assert.Equal("ΥΠΟΘΕΤΙΚΟ ΚΑΤΑΣΤΗΜΑ ΠΕΛΑΤΗ Ο.Ε.", f.TXT_Epwnymia.Text)
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Apostoles stores which customer/supplier fields give the mail and SMS addresses, the copies, the
+    ''' subject and the SMS text; its message is written in Settings_Editor_DOCX and stored as a document that the
+    ''' preview loads back; a layout without a preinstalled one to restore gives the program's message.
+    ''' </summary>
+    <Fact>
+    Public Sub Sending_settings_store_fields_texts_and_the_message_document()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using k1 As New Kept("m0_settings_pedia_apostolwn", "nr01 = 1"), k2 As New Kept("m0_settings_apostoles_email_sms", "nr01 IN (1, 2)"), d As New Driver()
+                       Db.Exec("DELETE FROM [DEM_DB].m0_settings_apostoles_email_sms WHERE nr01 = 1")
+                       Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET email_kartela_synoptikh = NULL WHERE nr01 = 2")
+                       Dim subject = Unique("Καρτέλα ")
+                       d.Forms("Settings_Editor_DOCX") = Sub(x)
+                                                             Dim e = CType(x, Settings_Editor_DOCX)
+                                                             e.RichEditControl1.Text = "Αγαπητέ πελάτη, " & subject
+                                                             e.BTN_OK.PerformClick()
+                                                         End Sub
+                       d.Dismiss.Add("PrintPreviewDialog")
+                       Dim f = Ui.Forms.Settings_Apostoles
+                       f.Show()
+                       f.LUE_Pel_Email.EditValue = "p01"
+                       f.LUE_Pel_SMS.EditValue = "p8"
+                       f.LUE_Prom_Email.EditValue = "p01"
+                       f.LUE_Prom_SMS.EditValue = "p9"
+                       f.TXT_Email_Address_CC.Text = "cc@local.test"
+                       f.TXT_SMS_CC.Text = "6900000000"
+                       f.TXT_Mail_Subject.Text = subject
+                       f.TXT_SMS_Message.Text = "Υπόλοιπο [%YPOL%]"
+                       f.XtraTabControl1.SelectedTabPage = f.XtraTabPage1
+                       f.BTN_Mail_Message_Edit.PerformClick()
+                       f.BTN_Report_Kartela_Synoptikh_Edit.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε σχεδιάσει καμία μακέτα."), d.Seen)
+                       Assert.True(d.Saw("Δεν βρέθηκε προεγκατεστημένη μακέτα."), d.Seen)
+                       f.BTN_Mail_Message_Preview.PerformClick()
+                       Assert.Contains("Αγαπητέ πελάτη, " & subject, Ui.Forms.Settings_Editor_DOCX.RichEditControl1.Text)
+                       f.BTN_OK.PerformClick()
+                       Assert.True(f.IsDisposed)
+                       Assert.Equal({"p01", "p8", "p01", "p9", "cc@local.test", "6900000000"}, Apostoles_Euresh_Stoixeiwn_ERP().ToArray())
+                       Assert.Equal({subject, "Υπόλοιπο [%YPOL%]"}, Apostoles_Euresh_stoixweiwn_email_sms().ToArray())
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Settings_Labels (locked to one user at a time) adds a label layout for a data table in Settings_Labels_Add,
+    ''' its printed fields, renames it, designs it in Settings_Report_Designer over the table's rows and stores the
+    ''' design, deletes a field and the layout; a nameless layout and fields without a layout are refused.
+    ''' </summary>
+    <Fact>
+    Public Sub Label_layouts_are_added_designed_and_removed()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim name = Unique("Ετικέτα ")
+                   Dim city = Unique("Πόλη ")
+                   Db.Exec("INSERT INTO [DEM_DB].m0_pinakes_poleis (perigrafh) VALUES (@p0)", city)
+                   Dim typeId = CInt(Db.Scalar("INSERT INTO [DEM_DB].m0_labels_types (name, table_name) VALUES (@p0, '[DEM_DB].m0_pinakes_poleis'); SELECT LAST_INSERT_ID()", name))
+                   Using d As New Driver("perigrafh", "Πόλη", name & " Β")
+                       Dim rows As New List(Of String)
+                       d.Forms("Settings_Labels_Add") = Sub(x)
+                                                            Dim e = CType(x, Settings_Labels_Add)
+                                                            e.BTN_OK.PerformClick()
+                                                            e.TXT_Report_Name.Text = name
+                                                            e.BTN_OK.PerformClick()
+                                                        End Sub
+                       d.Forms("Settings_Report_Designer") = Sub(x)
+                                                                 Dim e = CType(x, Settings_Report_Designer)
+                                                                 rows = GridValues(e.GV_Data, "Πόλη")
+                                                                 e.BTN_Design.PerformClick()
+                                                                 e.Close()
+                                                             End Sub
+                       d.Forms("Form") = Sub(x) x.DialogResult = DialogResult.OK
+                       Dim f = Ui.Forms.Settings_Labels
+                       f.Show()
+                       Assert.Equal(Ui.Forms.MainForm.Username, Db.Scalar("SELECT user FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_Labels'"))
+                       f.LUE_Pinakas_Dedomenwn.EditValue = typeId
+                       f.BTN_Add_New_Col.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε επιλέξει Μακέτα."), d.Seen)
+                       f.BTN_Add_Report.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει το όνομα της μακέτας."), d.Seen)
+                       Dim labelId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_labels WHERE label_name = @p0 AND label_type = @p1", name, typeId))
+                       Assert.Equal(labelId, CInt(f.LUE_Maketes.EditValue))
+                       f.BTN_Add_New_Col.PerformClick()
+                       Assert.Equal({"Πόλη"}, GridValues(f.GV_Report, "Περιγραφή"))
+                       f.BNT_Edit_Report_Name.PerformClick()
+                       Assert.Equal(name & " Β", Db.Scalar("SELECT label_name FROM [DEM_DB].m0_labels WHERE nr01 = @p0", labelId))
+                       f.BTN_Edit_Report.PerformClick()
+                       Assert.Contains(city, rows)
+                       Assert.True(CType(Db.Scalar("SELECT label_layout FROM [DEM_DB].m0_labels WHERE nr01 = @p0", labelId), Byte()).Length > 0)
+                       f.GV_Report.FocusedRowHandle = 0
+                       f.BTN_Delete_Column.PerformClick()
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_labels_cols WHERE label_nr01 = @p0", labelId)))
+                       f.BTN_Delete_Report.PerformClick()
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_labels WHERE nr01 = @p0", labelId)))
+                       f.Close()
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_Labels'")))
+                   End Using
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Pinakes_poleis adds a city in Pinakes_Poleis_Add_Edit and shows it focused, renames it and deletes it; a
+    ''' city without a name is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub Cities_are_added_renamed_and_deleted()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim name = Unique("Πόλη ")
+                   Using d As New Driver()
+                       d.Forms("Pinakes_Poleis_Add_Edit") = Sub(x)
+                                                                Dim e = CType(x, Pinakes_Poleis_Add_Edit)
+                                                                If Not e.Do_Edit Then e.BTN_OK.PerformClick()
+                                                                e.TXT_Onoma.Text = If(e.Do_Edit, name & " Β", name)
+                                                                e.BTN_OK.PerformClick()
+                                                            End Sub
+                       Dim f = Ui.Forms.Pinakes_poleis
+                       f.Show()
+                       f.BTN_Add_Record.PerformClick()
+                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία."), d.Seen)
+                       Dim id = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_pinakes_poleis WHERE perigrafh = @p0", name))
+                       Assert.Equal(id, CInt(f.GV_List.GetRowCellValue(f.GV_List.FocusedRowHandle, "Κωδ.")))
+                       f.BTN_Edit_Record.PerformClick()
+                       Assert.Equal(name & " Β", Db.Scalar("SELECT perigrafh FROM [DEM_DB].m0_pinakes_poleis WHERE nr01 = @p0", id))
+                       Assert.Equal(name & " Β", f.GV_List.GetRowCellValue(f.GV_List.FocusedRowHandle, "Όνομα Πόλης"))
+                       f.BTN_Remove_Record.PerformClick()
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_pinakes_poleis WHERE nr01 = @p0", id)))
+                       Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_pinakes_poleis'")))
+                       f.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+End Class
