@@ -170,7 +170,8 @@ Public Class StockTakingTests
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Dim ws = wb.Worksheet("Δεδομένα Λίστας")
                            Dim hit = ws.CellsUsed().First(Function(c) c.GetString() = "Count B " & t)
-                           Assert.Equal(36D, CDec(ws.Row(hit.Address.RowNumber).CellsUsed().First(Function(c) c.GetString().Contains("36")).GetDouble()))
+                           Dim col = ws.CellsUsed().First(Function(c) c.GetString() = "Κόστος (Αποθήκης)").Address.ColumnNumber
+                           Assert.Equal(36D, CDec(ws.Cell(hit.Address.RowNumber, col).GetDouble()))
                        End Using
                        a.Close()
                        Ui.Pump(200)
