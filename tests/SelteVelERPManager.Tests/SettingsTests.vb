@@ -2,53 +2,9 @@ Imports DevExpress.XtraEditors
 
 ''' <summary>Settings, users and administration (issue 11), through the program's own forms and modules.</summary>
 Public Class SettingsTests
-    Implements IClassFixture(Of SettingsTests.Servers)
-
-    Private ReadOnly Srv As Servers
-
-    Public Sub New(servers As Servers)
-        Srv = servers
-    End Sub
-
-    ''' <summary>stubs/LocalServers (SMTP, SMS gateway, tax-number service, update server) on free ports for this class.</summary>
-    Public Class Servers
-        Implements IDisposable
-        Public ReadOnly Smtp As Integer = FreePort(), Http As Integer = FreePort(), Ftp As Integer = FreePort()
-        Public ReadOnly OutDir As String = Path.Combine(Path.GetTempPath(), "t11_servers_" & Process.GetCurrentProcess().Id)
-        Private ReadOnly P As Process
-
-        Public Sub New()
-            Dim stubs = Here
-            Do Until Directory.Exists(Path.Combine(stubs, "stubs", "LocalServers"))
-                stubs = Path.GetDirectoryName(stubs)
-            Loop
-            stubs = Path.Combine(stubs, "stubs", "LocalServers")
-            Dim args = String.Format("""{0}"" --smtp-port {1} --http-port {2} --ftp-port {3} --out ""{4}"" --update-root ""{5}"" --registry ""{6}""",
-                                     Path.Combine(Here, "LocalServers.exe"), Smtp, Http, Ftp, OutDir, Path.Combine(stubs, "update-root"), Path.Combine(stubs, "taxis-registry.xml"))
-            P = Process.Start(New ProcessStartInfo("mono", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Do
-                Dim line = P.StandardOutput.ReadLine()
-                If line Is Nothing OrElse line.EndsWith("ready") Then Exit Do
-            Loop
-            Dim drain As New Threading.Thread(Sub() P.StandardOutput.ReadToEnd()) With {.IsBackground = True}
-            drain.Start()
-        End Sub
-
-        Private Shared Function FreePort() As Integer
-            Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-            l.Start()
-            FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-            l.Stop()
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            If Not P.HasExited Then P.Kill()
-            Directory.Delete(OutDir, True)
-        End Sub
-    End Class
 
     ' Answers the program's dialogs as a user would: an input box gets the next of Inputs, a file dialog the next of
-    ' Files, a question Yes (No when its text holds one of NoTo), a message OK. A program form shown modally is given
+    ' Files, a question Yes, a message OK. A program form shown modally is given
     ' to its handler in Forms (posted to its own message loop), which fills it and closes it; a form named in Dismiss
     ' is cancelled.
     Private Class Driver
@@ -56,7 +12,6 @@ Public Class SettingsTests
         Public ReadOnly W As New DialogWatcher()
         Public ReadOnly Inputs As New Queue(Of Object)
         Public ReadOnly Files As New Queue(Of String)
-        Public ReadOnly NoTo As New List(Of String)
         Public ReadOnly Forms As New Dictionary(Of String, Action(Of Form))
         Public ReadOnly Dismiss As New List(Of String)
         Private ReadOnly Chosen As New HashSet(Of Form)
@@ -69,7 +24,6 @@ Public Class SettingsTests
             W.OnDialog = AddressOf Fill
             W.Answer = AddressOf Decide
         End Sub
-
 
         Private Sub Fill(f As Form)
             Dim ed = All(f).OfType(Of BaseEdit).FirstOrDefault()
@@ -104,8 +58,7 @@ Public Class SettingsTests
             If f.GetType().Name = "MessageBoxForm" Then Return DialogResult.OK
             If Dismiss.Contains(f.GetType().Name) Then Return DialogResult.Cancel
             If Not TypeOf f Is XtraMessageBoxForm Then Return Nothing
-            If All(f).OfType(Of BaseEdit).Any() OrElse Not f.Controls.Find("btnYes", True).Any() Then Return DialogResult.OK
-            Return If(NoTo.Any(Function(t) CType(f, XtraMessageBoxForm).Message.Contains(t)), DialogResult.No, DialogResult.Yes)
+            Return If(f.Controls.Find("btnYes", True).Any(), DialogResult.Yes, DialogResult.OK)
         End Function
 
         Public Shared Function All(c As Control) As IEnumerable(Of Control)
@@ -455,8 +408,9 @@ Public Class SettingsTests
     Public Sub Update_server_is_tested_saved_and_used_by_live_update()
         Ui.Run(Sub()
                    Db.Connect()
+                   Servers.Start()
                    Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d As New Driver()
-                       Dim host = "127.0.0.1:" & Srv.Ftp
+                       Dim host = "127.0.0.1:" & Servers.FtpPort
                        Dim f = Ui.Forms.Settings_Update_Server
                        f.Show()
                        f.TXT_Srv_Address.Text = host
@@ -490,6 +444,7 @@ Public Class SettingsTests
     Public Sub Mail_server_test_sends_a_mail_and_enables_the_settings()
         Ui.Run(Sub()
                    Db.Connect()
+                   Servers.Start()
                    Using keep As New Kept("m0_settings_mailserver", "nr01 = 1"), d As New Driver()
                        Dim sender = Unique("erp") & "@local.test"
                        Dim f = Ui.Forms.Settings_Mail_Server
@@ -502,14 +457,14 @@ Public Class SettingsTests
                        f.TXT_Email_Sender_Username.Text = "erp"
                        f.TXT_Email_Sender_Password.Text = "secret"
                        f.TXT_Email_SMTP_Address.Text = "127.0.0.1"
-                       f.TXT_Email_SMTP_Port.Text = Srv.Smtp.ToString
+                       f.TXT_Email_SMTP_Port.Text = Servers.SmtpPort.ToString
                        f.CB_Email_SMTP_Type.EditValue = "Κανένα"
                        f.BTN_OK.PerformClick()
                        Assert.Contains("Επιτυχημένη Αποστολή", f.TXT_SMTP_Report.Text)
                        Assert.True(f.CHK_Enabled.Checked)
-                       Assert.Equal({"True", sender, "ERP Manager", "erp", "secret", "127.0.0.1", Srv.Smtp.ToString, "Κανένα"}, Mail_Server_Settings_Load(1).ToArray())
+                       Assert.Equal({"True", sender, "ERP Manager", "erp", "secret", "127.0.0.1", Servers.SmtpPort.ToString, "Κανένα"}, Mail_Server_Settings_Load(1).ToArray())
                        Assert.NotEqual("secret", Db.Scalar("SELECT password FROM [DEM_DB].m0_settings_mailserver WHERE nr01 = 1"))
-                       Dim mail = Directory.GetFiles(Path.Combine(Srv.OutDir, "mail")).Select(Function(p) File.ReadAllText(p)).Single(Function(t) t.Contains(sender))
+                       Dim mail = Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Select(Function(p) File.ReadAllText(p)).Single(Function(t) t.Contains(sender))
                        Assert.Contains("X-Auth-User: erp", mail)
                        Assert.Contains("<p>Mail Server Test</p>", mail)
                        f.Close()
@@ -525,11 +480,13 @@ Public Class SettingsTests
     Public Sub SMS_server_test_sends_an_SMS_and_enables_the_settings()
         Ui.Run(Sub()
                    Db.Connect()
+                   Servers.Start()
                    Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d As New Driver("691234", "6912345678")
+                       Dim from = Unique("S")
                        Dim f = Ui.Forms.Settings_SMS_Server
                        f.Show()
-                       f.TXT_SMS_Domain.Text = "http://127.0.0.1:" & Srv.Http & "/sms?"
-                       f.TXT_SMS_User.Text = "ERPT11"
+                       f.TXT_SMS_Domain.Text = "http://127.0.0.1:" & Servers.HttpPort & "/sms?"
+                       f.TXT_SMS_User.Text = from
                        f.TXT_SMS_Auth_Key.Text = "local-sms-key"
                        f.BTN_OK.PerformClick()
                        Assert.Contains("έχει λάνθασμένο αριθμό ψηφίων", f.TXT_SMS_Result.Text)
@@ -537,8 +494,8 @@ Public Class SettingsTests
                        f.BTN_OK.PerformClick()
                        Assert.Contains("Επιτυχημένη Αποστολή", f.TXT_SMS_Result.Text)
                        Assert.True(f.CHK_Enabled.Checked)
-                       Assert.Equal({"True", "http://127.0.0.1:" & Srv.Http & "/sms?", "ERPT11", "local-sms-key"}, SMS_Server_Settings_Load().ToArray())
-                       Dim sms = Directory.GetFiles(Path.Combine(Srv.OutDir, "sms")).Select(Function(p) File.ReadAllText(p)).Where(Function(t) t.Contains("from=ERPT11")).ToList()
+                       Assert.Equal({"True", "http://127.0.0.1:" & Servers.HttpPort & "/sms?", from, "local-sms-key"}, SMS_Server_Settings_Load().ToArray())
+                       Dim sms = Directory.GetFiles(Path.Combine(Servers.OutDir, "sms")).Select(Function(p) File.ReadAllText(p)).Where(Function(t) t.Contains("from=" & from & vbLf)).ToList()
                        Assert.Single(sms)
                        Assert.Contains("to=6912345678", sms(0))
                        Assert.Contains("text=Δοκιμαστικό SMS", sms(0))
@@ -555,11 +512,12 @@ Public Class SettingsTests
     Public Sub Send_history_lists_a_customers_SMS_and_failed_mail()
         Ui.Run(Sub()
                    Db.Connect()
+                   Servers.Start()
                    Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d As New Driver()
                        Dim text = Unique("Υπενθύμιση ")
                        Dim customer = CInt(Db.Scalar("INSERT INTO [PEG_DB].a01 (p19) VALUES (@p0); SELECT LAST_INSERT_ID()", text))
                        Db.Exec("REPLACE INTO [DEM_DB].m0_settings_smsserver (nr01, enabled, server_address, username, authorization_key) VALUES (1, 'True', @p0, 'ERPT11', @p1)",
-                               "http://127.0.0.1:" & Srv.Http & "/sms?", Fr_Encrypt_Me("local-sms-key", 14))
+                               "http://127.0.0.1:" & Servers.HttpPort & "/sms?", Fr_Encrypt_Me("local-sms-key", 14))
                        Assert.Equal("Επιτυχημένη Αποστολή", Mod_SMS_Functions.Send_SMS(customer.ToString, "Pelaths", "6912345678", text))
                        Mod_Mail_Functions.Send_Email(1, customer.ToString, "Pelaths", "", "", text, "", "")
                        Dim f = Ui.Forms.Email_SMS_Result
@@ -588,10 +546,11 @@ Public Class SettingsTests
     Public Sub Tax_number_service_is_set_and_fills_the_lookup_form()
         Ui.Run(Sub()
                    Db.Connect()
+                   Servers.Start()
                    Using keep As New Kept("m0_settings_taxis", "Type = 'Request'"), d As New Driver()
                        Dim s = Ui.Forms.Settings_Taxis
                        s.Show()
-                       s.TXT_Address.Text = "http://127.0.0.1:" & Srv.Http & "/"
+                       s.TXT_Address.Text = "http://127.0.0.1:" & Servers.HttpPort & "/"
                        s.TXT_AFM.Text = "099990016"
                        s.TXT_Username.Text = "taxis-local"
                        s.TXT_Password.Text = "wrong"
@@ -603,7 +562,7 @@ Public Class SettingsTests
                        s.BTN_Check_Connection.PerformClick()
                        Assert.True(d.Saw("Επιτυχής Σύνδεση με Taxis."), d.Seen)
                        s.BTN_OK.PerformClick()
-                       Assert.Equal({"http://127.0.0.1:" & Srv.Http & "/", "099990016", "taxis-local", "taxis-local-pass"},
+                       Assert.Equal({"http://127.0.0.1:" & Servers.HttpPort & "/", "099990016", "taxis-local", "taxis-local-pass"},
                                     Taxis_Settings_Load().Where(Function(v, i) {0, 2, 3, 4}.Contains(i)).ToArray())
                        s.Close()
                        Ui.Forms.MainForm.BAR_BTN_Taxis_AFM.PerformClick()

@@ -132,7 +132,10 @@ Friend Module Servers
                                                                exe, SmtpPort, HttpPort, FtpPort, OutDir, DataFile("update-root"), DataFile("taxis-registry.xml"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         Proc = Process.Start(info)
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not Proc.HasExited Then Proc.Kill()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                            If Not Proc.HasExited Then Proc.Kill()
+                                                            If Directory.Exists(OutDir) Then Directory.Delete(OutDir, True)
+                                                        End Sub
         Do
             Dim line = Proc.StandardOutput.ReadLine()
             If line Is Nothing Then Throw New InvalidOperationException("LocalServers did not start.")
