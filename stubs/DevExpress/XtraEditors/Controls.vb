@@ -274,11 +274,12 @@ Namespace DevExpress.XtraEditors.Controls
         End Function
     End Class
 
-    Public Class RadioGroupItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RadioGroupItem)
+    ''' <summary>An editor's item list that tells its editor when it changes (once for a batch of changes).</summary>
+    Public MustInherit Class ChangeNotifyingCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
 
         Friend Changed As Action
-        Private fUpdate As Integer
+        Protected fUpdate As Integer
 
         Friend Sub NotifyChanged()
             If fUpdate = 0 AndAlso Changed IsNot Nothing Then Changed()
@@ -293,7 +294,7 @@ Namespace DevExpress.XtraEditors.Controls
             NotifyChanged()
         End Sub
 
-        Public Sub AddRange(items As RadioGroupItem())
+        Public Sub AddRange(items As T())
             fUpdate += 1
             Try
                 For Each it In items
@@ -304,6 +305,36 @@ Namespace DevExpress.XtraEditors.Controls
             End Try
             NotifyChanged()
         End Sub
+
+        ''' <summary>Joins an item to this collection when it is put in.</summary>
+        Protected Overridable Sub Attach(item As T)
+        End Sub
+
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            MyBase.InsertItem(index, item)
+            Attach(item)
+            NotifyChanged()
+        End Sub
+
+        Protected Overrides Sub SetItem(index As Integer, item As T)
+            MyBase.SetItem(index, item)
+            Attach(item)
+            NotifyChanged()
+        End Sub
+
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            NotifyChanged()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            NotifyChanged()
+        End Sub
+    End Class
+
+    Public Class RadioGroupItemCollection
+        Inherits ChangeNotifyingCollection(Of RadioGroupItem)
 
         Public Overloads Sub Add(value As Object, description As String)
             Add(New RadioGroupItem(value, description))
@@ -326,50 +357,16 @@ Namespace DevExpress.XtraEditors.Controls
             Return DevExpress.XtraEditors.Repository.DataHelper.KeysEqual(a, b)
         End Function
 
-        Protected Overrides Sub InsertItem(index As Integer, item As RadioGroupItem)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub Attach(item As RadioGroupItem)
             item.Collection = Me
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub SetItem(index As Integer, item As RadioGroupItem)
-            MyBase.SetItem(index, item)
-            item.Collection = Me
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            NotifyChanged()
         End Sub
     End Class
 
     ''' <summary>The items of a ComboBoxEdit (any objects; their ToString is shown).</summary>
     Public Class ComboBoxItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of Object)
+        Inherits ChangeNotifyingCollection(Of Object)
 
-        Friend Changed As Action
-        Private fUpdate As Integer
-
-        Friend Sub NotifyChanged()
-            If fUpdate = 0 AndAlso Changed IsNot Nothing Then Changed()
-        End Sub
-
-        Friend Sub BeginUpdate()
-            fUpdate += 1
-        End Sub
-
-        Friend Sub EndUpdate()
-            If fUpdate > 0 Then fUpdate -= 1
-            NotifyChanged()
-        End Sub
-
-        Public Sub AddRange(items As Object())
+        Public Overloads Sub AddRange(items As ICollection)
             fUpdate += 1
             Try
                 For Each it In items
@@ -378,38 +375,6 @@ Namespace DevExpress.XtraEditors.Controls
             Finally
                 fUpdate -= 1
             End Try
-            NotifyChanged()
-        End Sub
-
-        Public Sub AddRange(items As ICollection)
-            fUpdate += 1
-            Try
-                For Each it In items
-                    Add(it)
-                Next
-            Finally
-                fUpdate -= 1
-            End Try
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As Object)
-            MyBase.InsertItem(index, item)
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub SetItem(index As Integer, item As Object)
-            MyBase.SetItem(index, item)
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
             NotifyChanged()
         End Sub
     End Class
@@ -467,37 +432,9 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class CheckedListBoxItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of CheckedListBoxItem)
+        Inherits ChangeNotifyingCollection(Of CheckedListBoxItem)
 
-        Friend Changed As Action
-        Private fUpdate As Integer
-
-        Friend Sub NotifyChanged()
-            If fUpdate = 0 AndAlso Changed IsNot Nothing Then Changed()
-        End Sub
-
-        Friend Sub BeginUpdate()
-            fUpdate += 1
-        End Sub
-
-        Friend Sub EndUpdate()
-            If fUpdate > 0 Then fUpdate -= 1
-            NotifyChanged()
-        End Sub
-
-        Public Sub AddRange(items As CheckedListBoxItem())
-            fUpdate += 1
-            Try
-                For Each it In items
-                    Add(it)
-                Next
-            Finally
-                fUpdate -= 1
-            End Try
-            NotifyChanged()
-        End Sub
-
-        Public Sub AddRange(values As Object())
+        Public Overloads Sub AddRange(values As Object())
             fUpdate += 1
             Try
                 For Each v In values
@@ -554,26 +491,8 @@ Namespace DevExpress.XtraEditors.Controls
             Return (From it In Me Where it.CheckState = CheckState.Checked Select it.Value).ToList()
         End Function
 
-        Protected Overrides Sub InsertItem(index As Integer, item As CheckedListBoxItem)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub Attach(item As CheckedListBoxItem)
             item.Collection = Me
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub SetItem(index As Integer, item As CheckedListBoxItem)
-            MyBase.SetItem(index, item)
-            item.Collection = Me
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            NotifyChanged()
         End Sub
     End Class
 
