@@ -136,6 +136,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub MainForm_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' Mono raises Shown even when Load has closed the form (Windows does not): the start stops there.
+        If Exit_The_App Then Exit Sub
 
         'Παίρνει την έκδοση από τις ρυθμίσεις (My Project)
         Me.Text += " v" + System.Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString()

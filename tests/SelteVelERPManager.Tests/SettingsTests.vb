@@ -143,7 +143,7 @@ Public Class SettingsTests
                        f.BTN_Create_Database.PerformClick()
                        Assert.True(d.Saw("Η νέα Data Base [" & name & "] κατασκευάστηκε επιτυχώς."), d.Seen)
                        d.Inputs.Enqueue(name) : d.Inputs.Enqueue("Αναζήτηση σε αποθηκευτικό μέσο")
-                       d.Files.Enqueue(Path.Combine(Here, "DB Files", "1.0.0.0.sql"))
+                       d.Files.Enqueue(Path.Combine(Here, "DB Files", "1.0.0.1.sql"))
                        f.BTN_DataBase_Update.PerformClick()
                        Assert.True(d.Saw("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Seen)
                        f.LB_PEG.SelectedItem = "peg_erp00"
@@ -431,9 +431,59 @@ Public Class SettingsTests
                        Assert.True(d.Saw("Δεν βρέθηκε νεότερη έκδοση."), d.Seen)
                        Dim dir = Path.Combine(Path.GetTempPath(), Unique("t11dl"))
                        Assert.Equal("", Download_File_To_Directory(host, "ERP Manager\v1\DB Files", dir, "1.0.0.1.sql"))
-                       Assert.Contains("cur_ver = '1.0.0.1'", File.ReadAllText(Path.Combine(dir, "1.0.0.1.sql")))
+                       Assert.Contains("VALUES (1, '1.0.0.1')", File.ReadAllText(Path.Combine(dir, "1.0.0.1.sql")))
                    End Using
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The start's database check, behind the licence gate. In a domain of its own the program is started as a user
+    ''' starts it (its entry point; unlicensed, it stops at the gate), so the version it reads is its own. There, with
+    ''' the database one version behind and the update server set, MainForm's shown handler asks to upgrade, backs the
+    ''' database up, runs the structure script the update server serves for the next version and goes on to the login.
+    ''' </summary>
+    <Fact>
+    Public Sub Start_upgrades_a_database_one_version_behind_with_the_update_servers_script()
+        Dim program = AppDomain.CreateDomain("program", Nothing, New AppDomainSetup With {
+            .ApplicationBase = Here, .ConfigurationFile = GetType(SettingsTests).Assembly.Location & ".config"})
+        Try
+            Ui.Run(Sub() program.DoCallBack(AddressOf StartThenUpgrade))
+        Finally
+            AppDomain.Unload(program)
+        End Try
+    End Sub
+
+    Private Shared Sub StartThenUpgrade()
+        Try
+            Using watcher As New DialogWatcher()
+                AppDomain.CurrentDomain.ExecuteAssembly(Path.Combine(Here, "ERP Manager.exe"))
+                Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), String.Join(vbLf, watcher.Seen))
+            End Using
+            UpgradeAtStart()
+        Catch ex As Exception
+            Throw New Exception(ex.ToString()) ' the assertions' exceptions do not cross domains
+        End Try
+    End Sub
+
+    Private Shared Sub UpgradeAtStart()
+        Db.Connect()
+        Servers.Start()
+        Dim backup = Path.Combine(Path.GetTempPath(), Unique("t10up") & ".sql")
+        Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d As New Driver()
+            SQL_Server_Settings_Save(New List(Of String) From {"127.0.0.1", Db.Port, "erp", "erp_pass", "peg_erp00", "erp_manager", "False"})
+            Update_Server_Settings_Save(New List(Of String) From {"127.0.0.1:" & Servers.FtpPort, "ERP Manager\v1", "B2B Connector\v1", "updates", "updates-local", "False"})
+            Db.Exec("UPDATE [DEM_DB].a0_ver SET cur_ver = '1.0.0.0' WHERE nr01 = 1")
+            d.Files.Enqueue(backup)
+            d.Dismiss.Add("User_Login")
+            Dim main = Ui.Forms.MainForm
+            main.GetType().GetMethod("MainForm_Shown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty})
+            Assert.Equal("1.0.0.1", Db.Scalar("SELECT cur_ver FROM [DEM_DB].a0_ver WHERE nr01 = 1"))
+            Assert.True(d.Saw("Η έκδοση της Βάσης Δεδομένων [v1.0.0.0], διαφέρει από την έκδοση της Εφαρμογής [v1.0.0.1]"), d.Seen)
+            Assert.True(d.Saw("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Seen)
+            Assert.Contains("User_Login", d.Seen)
+            Assert.Contains("'1.0.0.0'", File.ReadAllText(backup))
+        End Using
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
     End Sub
 
     ''' <summary>

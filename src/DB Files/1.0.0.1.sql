@@ -1,4 +1,4 @@
-/* ERP Manager: structure of the program's own database ([DEM_DB]), version 1.0.0.0. */
+/* ERP Manager: structure of the program's own database ([DEM_DB]), version 1.0.0.1. */
 /* Run by Settings_DataBase_Structure (DB Files/<version>.sql beside the exe) or loaded with the mariadb client */
 /* into the chosen database: the same statements either way, no placeholders. Lines are joined until one ends */
 /* with a semicolon, so every statement ends at the end of a line and comments are of the slash-star form only. */
@@ -1242,7 +1242,7 @@ CREATE TABLE IF NOT EXISTS send_to_logs (
 
 /* Rows the program reads and never inserts. No user, licence or key is seeded. */
 /* a0_ver row 1: the version the startup check compares against the assembly version. */
-INSERT INTO a0_ver (nr01, cur_ver) VALUES (1, '1.0.0.0') ON DUPLICATE KEY UPDATE cur_ver = VALUES(cur_ver);
+INSERT INTO a0_ver (nr01, cur_ver) VALUES (1, '1.0.0.1') ON DUPLICATE KEY UPDATE cur_ver = VALUES(cur_ver);
 
 /* Mail servers 1 and 2 (only ever updated). Disabled and empty; the text fields are kept encrypted by the program. */
 INSERT IGNORE INTO m0_settings_mailserver (nr01, enabled, sender_address, sender_name, username, password, smtp_server_address, smtp_server_port, smtp_server_type) VALUES
