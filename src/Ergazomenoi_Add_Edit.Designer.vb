@@ -262,6 +262,7 @@ Partial Class Ergazomenoi_Add_Edit
         '
         Me.BTN_Check_Taxis.Appearance.BackColor = System.Drawing.SystemColors.Control
         Me.BTN_Check_Taxis.Appearance.Options.UseBackColor = True
+        Me.BTN_Check_Taxis.Enabled = False
         Me.BTN_Check_Taxis.ImageOptions.Image = CType(resources.GetObject("BTN_Check_Taxis.ImageOptions.Image"), System.Drawing.Image)
         Me.BTN_Check_Taxis.Location = New System.Drawing.Point(395, 104)
         Me.BTN_Check_Taxis.Name = "BTN_Check_Taxis"

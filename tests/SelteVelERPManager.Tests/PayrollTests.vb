@@ -106,20 +106,18 @@ Public Class PayrollTests
     End Class
 
     <Fact>
-    Public Sub Employees_are_added_with_the_tax_lookup_edited_and_deleted_from_the_list()
+    Public Sub Employees_are_added_edited_and_deleted_from_the_list()
         Ui.Run(Sub()
                    Start()
-                   Servers.Start()
-                   Db.Exec("UPDATE [DEM_DB].m0_settings_taxis SET Taxis_Address = @p0, Username = 'taxis-local', Password = 'taxis-local-pass' WHERE Type = 'Request'",
-                           "http://127.0.0.1:" & Servers.HttpPort & "/")
                    Dim other = "", store = Db.Scalar("SELECT katasthma_id FROM [DEM_DB].m0_ergazomenoi WHERE nr01 = @p0", NewEmployee(other)).ToString
                    Dim name = "Δοκιμαστής " & Seq
                    Using w As New DialogWatcher()
                        Dim r As New Robot(w)
                        r.On(Of Ergazomenoi_Add_Edit)(Sub(d)
                                                          d.BTN_OK.PerformClick()
-                                                         d.TXT_AFM.Text = "12345" : d.BTN_Check_Taxis.PerformClick()
-                                                         d.TXT_AFM.Text = "099990028" : d.BTN_Check_Taxis.PerformClick()
+                                                         Assert.False(d.BTN_Check_Taxis.Enabled)
+                                                         d.TXT_Epwnymo.Text = "ΥΠΟΘΕΤΙΚΟ ΚΑΤΑΣΤΗΜΑ ΠΕΛΑΤΗ Ο.Ε." : d.TXT_AFM.Text = "099990028"
+                                                         d.TXT_Dieythinsh.Text = "ΛΕΩΦΟΡΟΣ ΠΑΡΑΔΕΙΓΜΑΤΟΣ25" : d.TXT_TK.Text = "99902" : d.TXT_Polh.Text = "ΠΑΡΑΔΕΙΓΜΑΤΟΥΠΟΛΗ"
                                                          d.TXT_Onoma.Text = name
                                                          d.BTN_OK.PerformClick()
                                                          d.LUE_Katasthmata.EditValue = store
@@ -136,8 +134,7 @@ Public Class PayrollTests
                        Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
                        Dim erg = Ui.Forms.Ergazomenoi
                        erg.BTN_Add_Record.PerformClick()
-                       r.Saw("Συμπληρώστε Επώνυμο. Είναι υποχρεωτικό πεδίο.", "Οι χαρακτήρες που έχετε συμπληρώσει δεν αντιστοιχούν σε μορφή Α.Φ.Μ.",
-                             "Στοιχεία: ΥΠΟΘΕΤΙΚΟ ΚΑΤΑΣΤΗΜΑ ΠΕΛΑΤΗ Ο.Ε.", "Συμπληρώστε κατάστημα εξυπηρέτησης. Είναι υποχρεωτικό πεδίο.",
+                       r.Saw("Συμπληρώστε Επώνυμο. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε κατάστημα εξυπηρέτησης. Είναι υποχρεωτικό πεδίο.",
                              "Συμπληρώστε Ημερομηνία Πρόσληψης. Είναι υποχρεωτικό πεδίο.",
                              "Η ημερομηνία απόλυσης είναι υποχρεωτικό πεδίο εφόσον απενεργοποιήσατε τον εργαζόμενο.",
                              "Η ημερομηνία απόλυσης δεν μπορεί να είναι προγενέστερη της πρόσληψης")
