@@ -244,7 +244,7 @@ Public Class Apografh_Apothikhs_Search_Form
             ' variants use them. Serial_Number and Input_String both take the same escaped search
             ' text.
             SqlString = SqlString.Replace("[%%Apografh_ID%%]", Fr_Sql_Escape(Apografh_ID))
-            ' The list is fixed text, so it is inserted unescaped. Checked on the start form, it
+            ' The list is fixed text, so it is inserted unescaped. With Mh_Apografomena set, it
             ' also admits items with p202 = 1. Unchecked, it admits only p202 = 0.
             SqlString = SqlString.Replace("[%%Symmetexei_Se_Apografh%%]", If(Mh_Apografomena, "(0, 1)", "(0)"))
             SqlString = SqlString.Replace("[%%Serial_Number%%]", Fr_Sql_Escape(Input_String))

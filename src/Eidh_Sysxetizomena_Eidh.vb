@@ -1078,9 +1078,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
                 Dim COL_Name As String = GV_List.FocusedColumn.FieldName
                 ' The focused column picks what is deleted. Main-item columns delete every i36 row
                 ' with that p01, which is the main item and all of its links. Related-item columns
-                ' delete the link of that row only (its p01 and p02), so the same item linked under
-                ' another main item keeps that link. Date and user columns match no case, so
-                ' nothing happens and no message is shown.
+                ' delete every i36 row with that p02, under any main item. For example, if item
+                ' 200 is linked under both 100 and 101, deleting from 100's row removes both
+                ' links. Date and user columns match no case, so nothing happens and no message is
+                ' shown.
                 Select Case COL_Name
                     Case "Κωδ. Κύριου Είδους", "Περιγραφή Κύριου Είδους"
 
@@ -1096,7 +1097,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
 
                         If XtraMessageBox.Show("Θέλετε να διαγράψετε το Συσχετιζόμενο Είδος [" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Συσχετιζόμενου Είδους").ToString & " / " & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Περιγραφή Συσχετιζόμενου Είδους").ToString & "] ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                             '/ Διαγραφή από την Database
-                            DATABASE_DELETE("DELETE FROM [PEG_DB].i36 WHERE p02 = '" & EscapeSTR(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Συσχετιζόμενου Είδους").ToString) & "' AND p01 = '" & EscapeSTR(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Κύριου Είδους").ToString) & "'")
+                            DATABASE_DELETE("DELETE FROM [PEG_DB].i36 WHERE p02 = '" & EscapeSTR(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Συσχετιζόμενου Είδους").ToString) & "'")
 
                             '/ Refresh View
                             BTN_Refresh.PerformClick()

@@ -84,12 +84,7 @@ Partial Public Class Syndromes
                                     ' longer count the removed renewal.
                                     If TMP_DataSet.Tables.Contains("Refresh_Katakermatismos_Values") Then
                                         ' Calc_Them takes the service's split item, not the service.
-                                        Dim KWD__Eidous As String
-                                        Using Cn As New MySql.Data.MySqlClient.MySqlConnection(MainForm.DEM_Conn.ConnectionString), Cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT nr01_eidous_katakermatismou FROM m0_syndromes_yphresies WHERE nr01 = @ID", Cn)
-                                            Cmd.Parameters.AddWithValue("@ID", KWD__YPhresias)
-                                            Cn.Open()
-                                            KWD__Eidous = Convert.ToString(Cmd.ExecuteScalar())
-                                        End Using
+                                        Dim KWD__Eidous As String = RETURN_TABLE_PARAMS("SELECT nr01_eidous_katakermatismou FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = @p0", "Eidos", KWD__YPhresias).Rows(0)(0).ToString
                                         For Each Row As DataRow In TMP_DataSet.Tables("Refresh_Katakermatismos_Values").Rows
                                             Calc_Them(KWD__Eidous, Row("Έτος").ToString)
                                         Next
