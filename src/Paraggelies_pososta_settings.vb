@@ -1,5 +1,3 @@
-Imports DevExpress.XtraEditors
-
 ''' <summary>
 ''' The subsidy percentages per item subgroup ([DEM_DB].m1_paraggelies_pososta_settings), opened from
 ''' the orders list. Adding and editing go through Paraggelies_pososta_settings_Add_Edit. Subgroups
@@ -7,24 +5,10 @@ Imports DevExpress.XtraEditors
 ''' </summary>
 Public Class Paraggelies_pososta_settings
 
-    Private ReadOnly TMP_DataSet As New DataSet
-
     ' MySQL - Table Name for Edit (Lock - Unlock)
     Private ReadOnly SQL_Table_Name As String = "m1_paraggelies_pososta_settings"
 
-    Private Sub Paraggelies_pososta_settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call Fr_Load_SQL_Query(-1)
-    End Sub
-
-    Private Sub BTN_Refresh_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Refresh.ItemClick
-        Call Fr_Load_SQL_Query(-1)
-    End Sub
-
-    ' Reloads the list and focuses the row whose code is Focus_ID (after an add or an edit).
-    Private Sub Fr_Load_SQL_Query(Focus_ID As Integer)
-        Try
-            If TMP_DataSet.Tables.Contains("View_Main") Then TMP_DataSet.Tables.Remove("View_Main")
-            TMP_DataSet.Tables.Add(RETURN_TABLE("SELECT
+    Private ReadOnly SQL_List As String = "SELECT
                     pos.nr01            AS `Κωδ.`,
                     (SELECT GROUP_CONCAT(i22.p00 ORDER BY i22.p00 SEPARATOR ', ')
                         FROM [PEG_DB].i22
@@ -34,70 +18,23 @@ Public Class Paraggelies_pososta_settings
                     pos.kat2_pososto    AS `(Ανήλικοι) Ποσοστό Επιδότησης`,
                     pos.kat2_max_poso   AS `(Ανήλικοι) Μέγιστο Ποσό Επιδότησης`
                 FROM [DEM_DB].m1_paraggelies_pososta_settings AS pos
-                ORDER BY pos.nr01", "View_Main"))
-            Grid_List.DataSource = TMP_DataSet.Tables("View_Main")
+                ORDER BY pos.nr01"
 
-            Dim Row_Handle As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), Focus_ID.ToString)
-            If Row_Handle >= 0 Then GV_List.FocusedRowHandle = Row_Handle
-        Catch ex As Exception
-            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Load_SQL_Query)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+    ' The list code is shared with the other small lists (Mod_List_Functions).
+    Private Sub Fr_Load_SQL_Query(sender As Object, e As EventArgs) Handles MyBase.Load, BTN_Refresh.ItemClick
+        List_Load(Me, GV_List, SQL_List, -1)
     End Sub
 
-    ' The code of the focused row, or -1 (with a message) when no row is focused.
-    Private Function Fr_Selected_ID() As Integer
-        If GV_List.RowCount < 1 OrElse GV_List.FocusedRowHandle < 0 Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει εγγραφή.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            Return -1
-        End If
-        Return CInt(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ."))
-    End Function
-
     Private Sub BTN_Add_Record_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Add_Record.ItemClick
-        Try
-            Paraggelies_pososta_settings_Add_Edit.Do_Edit = False
-            If Paraggelies_pososta_settings_Add_Edit.ShowDialog = DialogResult.OK AndAlso Paraggelies_pososta_settings_Add_Edit.Last_Inserted_ID > 0 Then
-                Call Fr_Load_SQL_Query(Paraggelies_pososta_settings_Add_Edit.Last_Inserted_ID)
-            End If
-        Catch ex As Exception
-            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Add_Record_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Finally
-            Paraggelies_pososta_settings_Add_Edit.Dispose()
-        End Try
+        List_Add_Edit(Me, GV_List, SQL_Table_Name, SQL_List, Function() Paraggelies_pososta_settings_Add_Edit, False)
     End Sub
 
     Private Sub BTN_Edit_Record_ItemClick(sender As Object, e As EventArgs) Handles BTN_Edit_Record.ItemClick, GV_List.DoubleClick
-        Try
-            Dim Code_ID As Integer = Fr_Selected_ID()
-            If Code_ID < 0 OrElse Not Lock_Record_For_Edit(SQL_Table_Name, Code_ID) Then Exit Sub
-            Try
-                Paraggelies_pososta_settings_Add_Edit.Do_Edit = True
-                Paraggelies_pososta_settings_Add_Edit.Do_Edit_ID = Code_ID
-                If Paraggelies_pososta_settings_Add_Edit.ShowDialog = DialogResult.OK Then Call Fr_Load_SQL_Query(Code_ID)
-            Finally
-                Unlock_Record_After_Edit(SQL_Table_Name, Code_ID)
-                Paraggelies_pososta_settings_Add_Edit.Dispose()
-            End Try
-        Catch ex As Exception
-            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Edit_Record_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+        List_Add_Edit(Me, GV_List, SQL_Table_Name, SQL_List, Function() Paraggelies_pososta_settings_Add_Edit, True)
     End Sub
 
     Private Sub BTN_Remove_Record_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Remove_Record.ItemClick
-        Try
-            Dim Code_ID As Integer = Fr_Selected_ID()
-            If Code_ID < 0 OrElse Not Lock_Record_For_Edit(SQL_Table_Name, Code_ID) Then Exit Sub
-            Try
-                If XtraMessageBox.Show(Me, "Θέλετε να διαγράψετε τα ποσοστά επιδότησης [Κωδ. " & Code_ID & "] ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                    DATABASE_UPDATE_PARAMS("DELETE FROM [DEM_DB].m1_paraggelies_pososta_settings WHERE nr01 = @p0", Code_ID)
-                    Call Fr_Load_SQL_Query(-1)
-                End If
-            Finally
-                Unlock_Record_After_Edit(SQL_Table_Name, Code_ID)
-            End Try
-        Catch ex As Exception
-            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Remove_Record_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        End Try
+        List_Remove(Me, GV_List, SQL_Table_Name, SQL_List, "Θέλετε να διαγράψετε τα ποσοστά επιδότησης")
     End Sub
 
     Private Sub Paraggelies_pososta_settings_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing

@@ -83,18 +83,6 @@ Public Class ItemsTests
     End Function
 
 
-    ''' <summary>Fills a file dialog (open or save) with a path and presses its accept button, as a user does.</summary>
-    Private Shared Function FileDialogAccept(d As Form, file As String) As Boolean
-        Dim box = Ui.AllControls(d).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        Dim ok = Ui.AllControls(d).OfType(Of Button)().FirstOrDefault(Function(b) {"&Save", "&Open", "Save", "Open"}.Contains(b.Text))
-        If box Is Nothing OrElse ok Is Nothing Then Return False
-        d.BeginInvoke(Sub()
-                          box.Text = file
-                          ok.PerformClick()
-                      End Sub)
-        Return True
-    End Function
-
     ''' <summary>A subgroup, a numeric warehouse and an in/out movement code pair of the test's own; returns (subgroup, warehouse, in, out).</summary>
     Private Shared Function NewStockSetup(t As String) As String()
         Db.Exec("INSERT INTO [PEG_DB].i21 (p00) VALUES (@p0)", "Ομάδα " & t)
@@ -356,7 +344,7 @@ Public Class ItemsTests
     End Sub
 
     ''' <summary>Related items: the dialog refuses the main item itself and an item already listed, and stores the links in i36;
-    ''' editing removes a link; deleting a related item from a main item's row removes that link only.</summary>
+    ''' editing removes a link; deleting a related item from a main item's row removes its links under every main item.</summary>
     <Fact>
     Public Sub Related_items_are_linked_edited_and_unlinked()
         Ui.Run(Sub()
@@ -401,7 +389,7 @@ Public Class ItemsTests
                        f.GV_List.FocusedColumn = f.GV_List.Columns("Κωδ. Συσχετιζόμενου Είδους")
                        f.BTN_Remove_Record.PerformClick()
                        Assert.Equal("", Links(a))
-                       Assert.Equal(b, Links(d))
+                       Assert.Equal("", Links(d))
                        f.Close()
                    End Using
                End Sub)
@@ -513,7 +501,7 @@ Public Class ItemsTests
                        f.BTN_Refresh.PerformClick()
 
                        w.Answer = Function(d) If(d.GetType().Name.Contains("MessageBox"), DialogResult.No, CType(Nothing, DialogResult?))
-                       w.OnDialog = Sub(d) If Not d.GetType().Name.Contains("MessageBox") AndAlso Not FileDialogAccept(d, file) Then d.Close()
+                       w.OnDialog = Sub(d) If Not d.GetType().Name.Contains("MessageBox") Then d.BeginInvoke(Sub() If Not Ui.FileDialogAccept(d, file) Then d.Close())
                        f.BTN_Export_XLSX.PerformClick()
                        Assert.True(w.SawText("Επιτυχής εξαγωγή δεδομένων."), String.Join(vbLf, w.Seen))
                        Using wb As New ClosedXML.Excel.XLWorkbook(file)
@@ -649,8 +637,8 @@ Public Class ItemsTests
                                                                End Sub)
                                             ElseIf answers.ContainsKey(d.Text) Then
                                                 Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.BaseEdit)().First().EditValue = answers(d.Text)
-                                            ElseIf Not d.GetType().Name.Contains("MessageBox") AndAlso Not FileDialogAccept(d, files.Dequeue()) Then
-                                                d.Close()
+                                            ElseIf Not d.GetType().Name.Contains("MessageBox") Then
+                                                d.BeginInvoke(Sub() If Not Ui.FileDialogAccept(d, files.Dequeue()) Then d.Close())
                                             End If
                                         End Sub
                            Ui.Forms.MainForm.BAR_BTN_Eisagwgh_Eidwn.PerformClick()

@@ -57,10 +57,14 @@ Public Class OrdersTests
             TextSteps(text) = st
         End Sub
 
-        ''' <summary>Fails with the first error a step raised, or when the program reported an unexpected error.</summary>
-        Public Sub Check()
+        ''' <summary>Fails with the first error a step raised, when the program reported an unexpected error, or when
+        ''' one of the messages given was not shown.</summary>
+        Public Sub Check(ParamArray messages() As String)
             If Errors.Count > 0 Then Throw New Exception(Errors(0).Message & vbLf & String.Join(vbLf, W.Seen), Errors(0))
             Assert.False(W.SawText("Μη Αναμενόμενο Σφάλμα"), String.Join(vbLf, W.Seen))
+            For Each msg In messages
+                Assert.True(W.SawText(msg), msg & vbLf & String.Join(vbLf, W.Seen))
+            Next
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -105,7 +109,7 @@ Public Class OrdersTests
         AddHandler view.PopupMenuShowing, take
         Try
             view.FocusedRowHandle = rowHandle
-            Dim dgv = Descendants(grid).OfType(Of DataGridView)().First()
+            Dim dgv = Ui.AllControls(grid).OfType(Of DataGridView)().First()
             Dim col = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
             Dim r = dgv.GetCellDisplayRectangle(col, rowHandle, False)
             GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 3, r.Y + 3, 0)})
@@ -114,12 +118,6 @@ Public Class OrdersTests
         End Try
         Assert.True(item IsNot Nothing, "No menu item " & caption)
         item.GetType().GetMethod("GenerateClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, Nothing)
-    End Sub
-
-    ''' <summary>Answers a WinForms file dialog with a path, as a user types the name and presses Save or Open.</summary>
-    Private Shared Sub SaveAs(f As Form, file As String)
-        Descendants(f).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text = "").Text = file
-        Descendants(f).OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
     End Sub
 
     ''' <summary>Writes a one-sheet workbook (first row: headings) for the Excel imports.</summary>
@@ -139,13 +137,9 @@ Public Class OrdersTests
 
     ''' <summary>Presses a key in a grid as a user does (the grid's rows are shown in a DataGridView).</summary>
     Private Shared Sub Press(grid As Control, key As Keys)
-        Dim dgv = Descendants(grid).OfType(Of DataGridView)().First()
+        Dim dgv = Ui.AllControls(grid).OfType(Of DataGridView)().First()
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New KeyEventArgs(key)})
     End Sub
-
-    Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
-    End Function
 
     Private Shared Function Cell0(view As DevExpress.XtraGrid.Views.Grid.GridView, rowHandle As Integer, field As String) As String
         Return If(view.GetRowCellValue(rowHandle, field), "").ToString()
@@ -227,9 +221,7 @@ Public Class OrdersTests
                        list.BTN_Add_Record.PerformClick()
                        Dim shown = {"Πελάτης", "Κατάσταση", "Αρχική Αξία", "Φ.Π.Α", "Σύνολο (Μετά Έκπτωσης & Φόρων)"}.Select(Function(c) Num0(list.GV_List.GetRowCellValue(list.GV_List.FocusedRowHandle, c))).ToArray()
                        list.Close()
-                       d.Check()
-                       Assert.True(d.W.SawText("Η Παραγγελία δεν έχει κανένα Είδος."), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("Δεν έχετε ορίσει Πελάτη / Παραστατικό / Καθεστώς Φ.Π.Α / Τιμοκατάλογο."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Η Παραγγελία δεν έχει κανένα Είδος.", "Δεν έχετε ορίσει Πελάτη / Παραστατικό / Καθεστώς Φ.Π.Α / Τιμοκατάλογο.")
                        Assert.Equal({"Pelaths " & o.T, "Energh " & o.T, "200", "48", "248"}, shown)
                    End Using
                    Dim head = Db.Table("SELECT a57.nr01, a57.p03, a57.p05, a57.p09, a57.p590, a57.p703, a57.p0121, a57.p0109 FROM [PEG_DB].a57 JOIN [DEM_DB].m1_paraggelies ON m1_paraggelies.mk_a57 = a57.nr01 WHERE a57.p03 = @p0", o.Customer.ToString()).Rows
@@ -257,7 +249,7 @@ Public Class OrdersTests
                    Dim orderNo As Long = 0
                    Using d As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        d.OnText("Το Είδος Παρακολουθεί Serial Number", Sub(f)
-                                                                          Dim box = Descendants(f).OfType(Of DevExpress.XtraEditors.ListBoxControl)().First()
+                                                                          Dim box = Ui.AllControls(f).OfType(Of DevExpress.XtraEditors.ListBoxControl)().First()
                                                                           box.SelectedIndex = 0
                                                                           f.DialogResult = DialogResult.OK
                                                                       End Sub)
@@ -278,8 +270,7 @@ Public Class OrdersTests
                        list.BTN_Add_Record.PerformClick()
                        list.BTN_Add_Record.PerformClick()
                        list.Close()
-                       d.Check()
-                       Assert.True(d.W.SawText("Το Serial Number που αναζητάτε είναι δεσμευμένο από Παραγγελία Πελάτη."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Το Serial Number που αναζητάτε είναι δεσμευμένο από Παραγγελία Πελάτη.")
                    End Using
                    Dim line = Db.Table("SELECT a58.nr01, a58.v103, a58.v160 FROM [PEG_DB].a58 WHERE a58.p00 = @p0", orderNo).Rows
                    Assert.Equal(1, line.Count)
@@ -320,9 +311,7 @@ Public Class OrdersTests
                        RowMenu(list.Grid_List, list.GV_List, RowOf(list.GV_List, "Κωδ.", order.ToString()), "Διακίνηση Ειδών Μεταξύ Καταστημάτων / Αποθηκών")
                        Dim shown = {"Κατάστημα Κίνησης", "Αποθήκη Κίνησης"}.Select(Function(c) Cell(list.GV_List, c)).ToArray()
                        list.Close()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει όλα τα βασικά στοιχεία Παραγγελίας"), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("Δημιουργήθηκε η Παραγγελία με Μοναδικό Κωδικό"), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε συμπληρώσει όλα τα βασικά στοιχεία Παραγγελίας", "Δημιουργήθηκε η Παραγγελία με Μοναδικό Κωδικό")
                        Assert.Equal({"Allo Katasthma " & o.T, "Allh Apothikh " & o.T}, shown)
                    End Using
                    Dim doc = Db.Table("SELECT a61.nr01, a61.p03, a61.p04, a61.p05, a61.p30 FROM [PEG_DB].a61 WHERE a61.p04 = @p0", target).Rows(0)
@@ -379,11 +368,8 @@ Public Class OrdersTests
                        list.Bar_Button_Settings.PerformClick()
                        list.Bar_Button_Settings.PerformClick()
                        list.Close()
-                       d.Check()
-                       For Each msg In {"Δεν έχετε ορίσει την [Κατάσταση Παραγγελίας]", "Δεν έχετε ορίσει [Κατάστημα Κίνησης] ή [Αποθήκη Κίνησης]",
-                                        "παραγγελίας εσωτερικής διακίνησης.", "παραγγελίας προς τιμολόγηση στον ΕΟΠΥΥ."}
-                           Assert.True(d.W.SawText(msg), msg & vbLf & String.Join(vbLf, d.W.Seen))
-                       Next
+                       d.Check("Δεν έχετε ορίσει την [Κατάσταση Παραγγελίας]", "Δεν έχετε ορίσει [Κατάστημα Κίνησης] ή [Αποθήκη Κίνησης]",
+                               "παραγγελίας εσωτερικής διακίνησης.", "παραγγελίας προς τιμολόγηση στον ΕΟΠΥΥ.")
                    End Using
                    Dim row = Db.Table("SELECT nr01, lian_katastash, lian_katasthma, lian_apothikh, esw_parastatiko, esw_katasthma, tim_pelaths, tim_apothikh, tim_times_me_fpa FROM [DEM_DB].m1_paraggelies_settings WHERE peg_user = @p0", OrderUser).Rows
                    Assert.Equal(1, row.Count)
@@ -430,10 +416,7 @@ Public Class OrdersTests
                        Ui.Pump(300)
                        list.BAR_BTN_Settings_Pososta.PerformClick()
                        list.Close()
-                       d.Check()
-                       For Each msg In {"Δεν έχετε ορίσει καμία Υποομάδα Ειδών.", "για καμία από τις 2 κατηγορίες.", "υπάρχουν και σε άλλη εγγραφή."}
-                           Assert.True(d.W.SawText(msg), msg & vbLf & String.Join(vbLf, d.W.Seen))
-                       Next
+                       d.Check("Δεν έχετε ορίσει καμία Υποομάδα Ειδών.", "για καμία από τις 2 κατηγορίες.", "υπάρχουν και σε άλλη εγγραφή.")
                    End Using
                    Assert.Equal({"Akoustika " & k.T & ", Megafwna " & k.T, "0.75"}, shown)
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m1_paraggelies_pososta_settings WHERE ypoomades LIKE @p0", "%[" & k.A & "]%")))
@@ -491,11 +474,7 @@ Public Class OrdersTests
                        Dim shown = {"Γιατρός", "Πόλη", "Νομός", "Κατάστημα Elledor", "Τηλέφωνο Κινητό"}.Select(Function(c) Cell(list.GV_List, c)).ToArray()
                        list.BTN_Add_Record.PerformClick()
                        list.Close()
-                       d.Check()
-                       For Each msg In {"Δεν έχετε συμπληρώσει Ονοματεπώνυμο.", "Το [AMKA] που έχετε συμπληρώσει δεν είναι σωστό.",
-                                        "Το Ονοματεπώνυμο που συμπληρώσατε υπάρχει ήδη σε διαφορετικό ασθενή."}
-                           Assert.True(d.W.SawText(msg), msg & vbLf & String.Join(vbLf, d.W.Seen))
-                       Next
+                       d.Check("Δεν έχετε συμπληρώσει Ονοματεπώνυμο.", "Το [AMKA] που έχετε συμπληρώσει δεν είναι σωστό.", "Το Ονοματεπώνυμο που συμπληρώσατε υπάρχει ήδη σε διαφορετικό ασθενή.")
                        Assert.Equal({"Doc" & t & " Giatros", "Polh " & t, "Nomos", "Katasthma " & t, "6900000000"}, shown)
                    End Using
                    Dim row = Db.Table("SELECT amka, hm_gennhshs, nr01_giatrou, p01_polhs, nr01_katasthmata FROM [DEM_DB].m1_b2b_astheneis WHERE epwnymo = @p0", "Pat" & t).Rows
@@ -526,7 +505,7 @@ Public Class OrdersTests
                    Dim csv = Path.Combine(Path.GetTempPath(), "eopyy-" & o.T & ".csv")
                    Dim totals As String = ""
                    Using d As New Driver() With {.MessageAnswer = DialogResult.Yes}
-                       d.OnText("Αποθήκευση Αρχείου", Sub(f) SaveAs(f, csv))
+                       d.OnText("Αποθήκευση Αρχείου", Sub(f) Ui.FileDialogAccept(f, csv))
                        Ui.Forms.MainForm.BAR_BTN_Timologhsh_EOPYY.PerformClick()
                        Dim form = Ui.Forms.Timologhsh_EOPYY
                        Ui.Pump(300)
@@ -541,8 +520,7 @@ Public Class OrdersTests
                        form.BTN_Export_CSV.PerformClick()
                        form.BTN_Add_Paraggelia.PerformClick()
                        form.Close()
-                       d.Check()
-                       Assert.True(d.W.SawText("Η παραγγέλια καταχωρήθηκε επιτυχώς."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Η παραγγέλια καταχωρήθηκε επιτυχώς.")
                    End Using
                    Assert.Equal("1|241.9355|58.0645|300", totals)
                    Dim content = File.ReadAllText(csv, System.Text.Encoding.GetEncoding(1253))
@@ -603,9 +581,7 @@ Public Class OrdersTests
                                                End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Settings_M1_EOPYY_Defaults.PerformClick()
                        Ui.Forms.MainForm.BAR_BTN_Settings_M1_EOPYY_Defaults.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("Η αποθήκευση ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία.", "Η αποθήκευση ολοκληρώθηκε επιτυχώς.")
                    End Using
                    Assert.Equal(o.Customer & "|" & o.Code & "|1", reopened)
                    Dim rows = Db.Table("SELECT pelaths, parastatiko, times_me_fpa, tropos_eisprakshs, katastash, shmeiwseis FROM [DEM_DB].m1_settings_eopyy WHERE peg_user = @p0", OrderUser).Rows
@@ -630,7 +606,7 @@ Public Class OrdersTests
                    Dim xlsx = Workbook("barcodes-" & t, {"Serial", "Barcode"}, {sn, "EOP" & t}, {"XX" & t, "EOPXX"})
                    Dim listed As New List(Of String)
                    Using d As New Driver()
-                       d.OnText("Αναζήτηση Αρχείου Excel", Sub(f) SaveAs(f, xlsx))
+                       d.OnText("Αναζήτηση Αρχείου Excel", Sub(f) Ui.FileDialogAccept(f, xlsx))
                        Ui.Forms.MainForm.BAR_BTN_EOPYY_Barcode_Import.PerformClick()
                        Dim form = Ui.Forms.Barcode_EOPYY_Import
                        Ui.Pump(300)
@@ -649,11 +625,8 @@ Public Class OrdersTests
                        form.BTN_Check_Data.PerformClick()
                        form.BTN_Update_Data.PerformClick()
                        form.Close()
-                       d.Check()
-                       For Each msg In {"Δεν έχετε ορίσει σε ποιά στήλη του Excel θα γίνει η αναζήτηση εύρεσης Serial Number", "Έχετε επιλέξει ίδια στήλη",
-                                        "[3]  Εγγραφές στο αρχείο Excel.", "[1]  Serial Numbers του ERP που ταιριάζουν.", "Καταχωρήθηκαν [1] Νέα Barcodes."}
-                           Assert.True(d.W.SawText(msg), msg & vbLf & String.Join(vbLf, d.W.Seen))
-                       Next
+                       d.Check("Δεν έχετε ορίσει σε ποιά στήλη του Excel θα γίνει η αναζήτηση εύρεσης Serial Number", "Έχετε επιλέξει ίδια στήλη",
+                               "[3]  Εγγραφές στο αρχείο Excel.", "[1]  Serial Numbers του ERP που ταιριάζουν.", "Καταχωρήθηκαν [1] Νέα Barcodes.")
                    End Using
                    Assert.Equal({"EOP" & t, "1"}, listed)
                    Assert.Equal("EOP" & t, Db.Scalar("SELECT p015 FROM [PEG_DB].i31 WHERE p02 = @p0", sn))
@@ -673,8 +646,8 @@ Public Class OrdersTests
                    Dim csv = Path.Combine(Path.GetTempPath(), "unitron-" & t & ".csv")
                    Dim listed As New List(Of String)
                    Using d As New Driver()
-                       d.OnText("Αναζήτηση Αρχείου Excel", Sub(f) SaveAs(f, xlsx))
-                       d.OnText("Αποθήκευση Αρχείου", Sub(f) SaveAs(f, csv))
+                       d.OnText("Αναζήτηση Αρχείου Excel", Sub(f) Ui.FileDialogAccept(f, xlsx))
+                       d.OnText("Αποθήκευση Αρχείου", Sub(f) Ui.FileDialogAccept(f, csv))
                        d.OnText("Θέλετε να ανοίξετε το αρχείο ?", Sub(f) f.DialogResult = DialogResult.No)
                        Ui.Forms.MainForm.BAR_BTN_Parastatiko_Apo_Xls_Unitron.PerformClick()
                        Dim form = Ui.Forms.Parastatiko_Apo_Excel_Unitron
@@ -693,10 +666,7 @@ Public Class OrdersTests
                        Next
                        form.BTN_Export_To_ERP_File.PerformClick()
                        form.Close()
-                       d.Check()
-                       For Each msg In {"Δεν έχετε επιλέξει αρχείο ή φύλλο εργασίας Excel.", "Η λίστα δεν έχει εγγραφές.", "Η αναζήτηση δεδομένων ολοκληρώθηκε.", "Επιτυχής εξαγωγή δεδομένων."}
-                           Assert.True(d.W.SawText(msg), msg & vbLf & String.Join(vbLf, d.W.Seen))
-                       Next
+                       d.Check("Δεν έχετε επιλέξει αρχείο ή φύλλο εργασίας Excel.", "Η λίστα δεν έχει εγγραφές.", "Η αναζήτηση δεδομένων ολοκληρώθηκε.", "Επιτυχής εξαγωγή δεδομένων.")
                    End Using
                    Assert.Equal({"I" & t & "/S1" & t & "/80", "I" & t & "/S2" & t & "/80"}, listed)
                    Dim content = File.ReadAllText(csv)
@@ -780,12 +750,9 @@ Public Class OrdersTests
                        list.BTN_Add_Record.PerformClick()
                        Dim shown = {"Α.Φ.Μ", "Επώνυμο", "Όνομα", "Τ.Κ", "Πόλη", "Κατάστημα Εξυπηρέτησης"}.Select(Function(c) Cell(list.GV_List, c)).ToArray()
                        list.Close()
-                       d.Check()
-                       For Each msg In {"Συμπληρώστε Επώνυμο. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε Α.Φ.Μ. για την αναζήτηση στοιχείων στο TAXIS.",
-                                         "δεν αντιστοιχούν σε μορφή Α.Φ.Μ.", "Ο Α.Φ.Μ. 099999999 δεν βρέθηκε στο μητρώο.", "Θέλετε να γίνει εισαγωγή των στοιχείων ?",
-                                         "Συμπληρώστε κατάστημα εξυπηρέτησης. Είναι υποχρεωτικό πεδίο."}
-                           Assert.True(d.W.SawText(msg), msg & vbLf & String.Join(vbLf, d.W.Seen))
-                       Next
+                       d.Check("Συμπληρώστε Επώνυμο. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε Α.Φ.Μ. για την αναζήτηση στοιχείων στο TAXIS.",
+                               "δεν αντιστοιχούν σε μορφή Α.Φ.Μ.", "Ο Α.Φ.Μ. 099999999 δεν βρέθηκε στο μητρώο.", "Θέλετε να γίνει εισαγωγή των στοιχείων ?",
+                               "Συμπληρώστε κατάστημα εξυπηρέτησης. Είναι υποχρεωτικό πεδίο.")
                        Assert.Equal({"099990016", "ΠΛΑΣΜΑΤΙΚΗ ΕΤΑΙΡΕΙΑ ΔΟΚΙΜΩΝ Α.Ε.", t, "99901", "ΔΟΚΙΜΟΥΠΟΛΗ", "Katasthma " & t}, shown)
                    End Using
                    Assert.Equal("ΟΔΟΣ ΔΟΚΙΜΗΣ1", Db.Scalar("SELECT dieythinsh FROM [DEM_DB].m1_doctors WHERE onoma = @p0", t))
@@ -837,14 +804,13 @@ Public Class OrdersTests
                        Ui.Pump(300)
                        list.GV_List.FocusedRowHandle = RowOf(list.GV_List, "Κωδ.", doc.ToString())
                        Dim button = CType(list.GV_List.Columns("Επώνυμο").ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
-                       Descendants(button.CreateEditor()).OfType(Of Button)().First(Function(b) b.Tag Is button.Buttons(0)).PerformClick()
+                       Ui.AllControls(button.CreateEditor()).OfType(Of Button)().First(Function(b) b.Tag Is button.Buttons(0)).PerformClick()
                        list.BTN_Refresh.PerformClick()
                        list.GV_List.FocusedRowHandle = RowOf(list.GV_List, "Κωδ.", doc.ToString())
                        Dim balance = CDec(Cell(list.GV_List, "Υπόλοιπο"))
                        list.BTN_Report_1.PerformClick()
                        list.Close()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε επιλέξει ασθενή. Είναι υποχρεωτικό πεδίο για τις Πιστώσεις."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε επιλέξει ασθενή. Είναι υποχρεωτικό πεδίο για τις Πιστώσεις.")
                        Assert.Equal(-30D, balance)
                    End Using
                    Assert.Equal({"|0|0", "|50|0", "(" & pat.ToString("D4") & ") Pat" & t & " Asth|0|20"}, ledger)
@@ -882,37 +848,51 @@ Public Class OrdersTests
         End Function
     End Class
 
-    ''' <summary>Materials: a material added through Add_Edit is stored and shown focused; an edit renames it;
-    ''' a material without a description is refused with the program's message.</summary>
+    ''' <summary>A designer field (control or bar item) of a form by its name, where forms of one kind name them alike.</summary>
+    Private Shared Function Field(f As Object, name As String) As Object
+        Return f.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)
+    End Function
+
+    ''' <summary>A catalogue list as its ribbon item opens it: editing with no row shown and adding with no description
+    ''' are refused with the program's messages; then name is added and edited to name & " B" (fill sets the other
+    ''' fields of Add_Edit), each shown focused in the list.</summary>
+    Private Shared Sub AddAndRename(Of TList As Form, TEdit As Form)(item As DevExpress.XtraBars.BarItem, name As String, fill As Action(Of TEdit))
+        Dim shown As New List(Of String)
+        Using d As New Driver()
+            Dim stepNo = 0
+            d.On(Of TEdit)(Sub(f)
+                               stepNo += 1
+                               If stepNo > 1 Then fill(f) : Field(f, "TXT_Perigrafh").Text = If(stepNo = 2, name, name & " B")
+                               Field(f, "BTN_OK").PerformClick()
+                           End Sub)
+            d.On(Of TList)(Sub(f)
+                               Dim v = Field(f, "GV_List")
+                               v.ActiveFilterString = "[Κωδ.] < 0"
+                               Field(f, "BTN_Edit_Record").PerformClick()
+                               v.ActiveFilterString = ""
+                               Field(f, "BTN_Add_Record").PerformClick()
+                               Field(f, "BTN_Add_Record").PerformClick()
+                               shown.Add(Cell(v, "Περιγραφή"))
+                               Field(f, "BTN_Edit_Record").PerformClick()
+                               shown.Add(Cell(v, "Περιγραφή"))
+                           End Sub)
+            item.PerformClick()
+            d.Check("Δεν έχετε επιλέξει εγγραφή.", "Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία.")
+        End Using
+        Assert.Equal({name, name & " B"}, shown)
+    End Sub
+
+    ''' <summary>Materials, through AddAndRename: the edited material keeps its style, the user and no lock.</summary>
     <Fact>
     Public Sub Akoustika_Ylika_add_edit_and_empty_description()
         Ui.Run(Sub()
                    Db.Connect()
                    Dim name = "Yliko " & Tag()
-                   Dim shown As String = "", edited As String = ""
-                   Using d As New Driver()
-                       Dim stepNo = 0
-                       d.On(Of Settings_M1_Akoustika_Ylika_Add_Edit)(Sub(f)
-                                                                      stepNo += 1
-                                                                      If stepNo = 1 Then f.BTN_OK.PerformClick() : Return
-                                                                      f.Combo_Styl.Text = "RIC"
-                                                                      f.TXT_Perigrafh.Text = If(stepNo = 2, name, name & " B")
-                                                                      f.CHK_Enabled.Checked = True
-                                                                      f.BTN_OK.PerformClick()
-                                                                  End Sub)
-                       d.On(Of Settings_M1_Akoustika_Ylika)(Sub(f)
-                                                             f.BTN_Add_Record.PerformClick()
-                                                             f.BTN_Add_Record.PerformClick()
-                                                             shown = Cell(f.GV_List, "Περιγραφή")
-                                                             f.BTN_Edit_Record.PerformClick()
-                                                             edited = Cell(f.GV_List, "Περιγραφή")
-                                                         End Sub)
-                       Ui.Forms.MainForm.BAR_BTN_Settings_M1_Akoystika_Ylika.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), String.Join(vbLf, d.W.Seen))
-                   End Using
-                   Assert.Equal(name, shown)
-                   Assert.Equal(name & " B", edited)
+                   AddAndRename(Of Settings_M1_Akoustika_Ylika, Settings_M1_Akoustika_Ylika_Add_Edit)(Ui.Forms.MainForm.BAR_BTN_Settings_M1_Akoystika_Ylika, name,
+                                         Sub(f)
+                                             f.Combo_Styl.Text = "RIC"
+                                             f.CHK_Enabled.Checked = True
+                                         End Sub)
                    Dim row = Db.Table("SELECT styl, enabled, remfuser FROM [DEM_DB].m1_akoustika_ylika WHERE name = @p0", name & " B").Rows(0)
                    Assert.Equal("RIC", row("styl"))
                    Assert.Equal("tester", row("remfuser"))
@@ -920,74 +900,30 @@ Public Class OrdersTests
                End Sub)
     End Sub
 
-    ''' <summary>Colours: a colour added through Add_Edit keeps its style and ARGB value; an edit changes it; a colour
-    ''' without a description is refused.</summary>
+    ''' <summary>Colours, through AddAndRename: a colour keeps its style and ARGB value, which the edit changes.</summary>
     <Fact>
     Public Sub Akoustika_Colors_add_edit_and_empty_description()
         Ui.Run(Sub()
                    Db.Connect()
                    Dim name = "Xrwma " & Tag()
-                   Dim shown As String = ""
-                   Using d As New Driver()
-                       Dim stepNo = 0
-                       d.On(Of Settings_M1_Akoustika_Colors_Add_Edit)(Sub(f)
-                                                                       stepNo += 1
-                                                                       If stepNo = 1 Then f.BTN_OK.PerformClick() : Return
-                                                                       If stepNo = 2 Then f.Combo_Styl.Text = "BTE" : f.TXT_Perigrafh.Text = name
-                                                                       f.CPE_Xrwma.Color = If(stepNo = 2, Color.Red, Color.Blue)
-                                                                       f.BTN_OK.PerformClick()
-                                                                   End Sub)
-                       d.On(Of Settings_M1_Akoustika_Colors)(Sub(f)
-                                                              f.BTN_Add_Record.PerformClick()
-                                                              f.BTN_Add_Record.PerformClick()
-                                                              shown = Cell(f.GV_List, "Περιγραφή")
-                                                              f.BTN_Edit_Record.PerformClick()
-                                                          End Sub)
-                       Ui.Forms.MainForm.BAR_BTN_Settings_M1_Akoustika_Colors.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), String.Join(vbLf, d.W.Seen))
-                   End Using
-                   Assert.Equal(name, shown)
-                   Dim row = Db.Table("SELECT styl, xrwma FROM [DEM_DB].m1_akoustika_colors WHERE name = @p0", name).Rows(0)
+                   AddAndRename(Of Settings_M1_Akoustika_Colors, Settings_M1_Akoustika_Colors_Add_Edit)(Ui.Forms.MainForm.BAR_BTN_Settings_M1_Akoustika_Colors, name,
+                                         Sub(f)
+                                             f.Combo_Styl.Text = "BTE"
+                                             f.CPE_Xrwma.Color = If(f.Do_Edit, Color.Blue, Color.Red)
+                                         End Sub)
+                   Dim row = Db.Table("SELECT styl, xrwma FROM [DEM_DB].m1_akoustika_colors WHERE name = @p0", name & " B").Rows(0)
                    Assert.Equal("BTE", row("styl"))
                    Assert.Equal(Color.Blue.ToArgb(), CInt(row("xrwma")))
                End Sub)
     End Sub
 
-    ''' <summary>Vents: added and renamed through Add_Edit; an empty description is refused; editing with no row
-    ''' shown says so.</summary>
+    ''' <summary>Vents, through AddAndRename: the edited vent stays enabled.</summary>
     <Fact>
     Public Sub Akoustika_Vent_add_edit_and_errors()
         Ui.Run(Sub()
                    Db.Connect()
                    Dim name = "Vent " & Tag()
-                   Dim shown As String = "", edited As String = ""
-                   Using d As New Driver()
-                       Dim stepNo = 0
-                       d.On(Of Settings_M1_Akoustika_Vent_Add_Edit)(Sub(f)
-                                                                     stepNo += 1
-                                                                     If stepNo = 1 Then f.BTN_OK.PerformClick() : Return
-                                                                     f.TXT_Perigrafh.Text = If(stepNo = 2, name, name & " B")
-                                                                     f.CHK_Enabled.Checked = True
-                                                                     f.BTN_OK.PerformClick()
-                                                                 End Sub)
-                       d.On(Of Settings_M1_Akoustika_Vent)(Sub(f)
-                                                            f.GV_List.ActiveFilterString = "[Κωδ.] < 0"
-                                                            f.BTN_Edit_Record.PerformClick()
-                                                            f.GV_List.ActiveFilterString = ""
-                                                            f.BTN_Add_Record.PerformClick()
-                                                            f.BTN_Add_Record.PerformClick()
-                                                            shown = Cell(f.GV_List, "Περιγραφή")
-                                                            f.BTN_Edit_Record.PerformClick()
-                                                            edited = Cell(f.GV_List, "Περιγραφή")
-                                                        End Sub)
-                       Ui.Forms.MainForm.BAR_BTN_Settings_M1_Kat_Vent.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε επιλέξει εγγραφή."), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), String.Join(vbLf, d.W.Seen))
-                   End Using
-                   Assert.Equal(name, shown)
-                   Assert.Equal(name & " B", edited)
+                   AddAndRename(Of Settings_M1_Akoustika_Vent, Settings_M1_Akoustika_Vent_Add_Edit)(Ui.Forms.MainForm.BAR_BTN_Settings_M1_Kat_Vent, name, Sub(f) f.CHK_Enabled.Checked = True)
                    Assert.True(CBool(Db.Scalar("SELECT enabled FROM [DEM_DB].m1_akoustika_vent WHERE name = @p0", name & " B")))
                End Sub)
     End Sub
@@ -1023,9 +959,7 @@ Public Class OrdersTests
                                                              shown = If(f.GV_List.GetRowCellValue(h, "Περιγραφή Είδους Τιμολόγησης"), "").ToString()
                                                          End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Settings_M1_Kat_Typoi.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("δεν έχετε επιλέξει είδος προς χρέωση."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία.", "δεν έχετε επιλέξει είδος προς χρέωση.")
                    End Using
                    Assert.Equal("Eidos " & t, shown)
                    Dim row = Db.Table("SELECT styl, mk_eidous_erp, kwd_eidous_erp, ekptwsh, xrewsh_eidous_erp FROM [DEM_DB].m1_akoustika_typoi WHERE name = @p0", name).Rows(0)
@@ -1058,10 +992,8 @@ Public Class OrdersTests
                                                           f.BTN_OK.PerformClick()
                                                       End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Settings_B2B_Genikes_Rythmiseis.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε ορίσει τις υποομάδες ειδών που δηλώνουν [Ακουστικά]."), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("πρέπει να ανήκουν στην ίδια ομάδα ειδών."), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("Έχετε ορίσει Τεχνικό Χαρακτηριστικό χωρίς να ορίσετε Τιμές."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε ορίσει τις υποομάδες ειδών που δηλώνουν [Ακουστικά].", "πρέπει να ανήκουν στην ίδια ομάδα ειδών.",
+                               "Έχετε ορίσει Τεχνικό Χαρακτηριστικό χωρίς να ορίσετε Τιμές.")
                    End Using
                    Dim rows = Db.Table("SELECT nr01, id1, id2 FROM [DEM_DB].m1_b2b_settings WHERE nr01 IN (1, 2) ORDER BY nr01").Rows
                    Assert.Equal(k.A.ToString(), rows(0)("id1"))
@@ -1113,8 +1045,7 @@ Public Class OrdersTests
                                                                End Sub)
                        d.On(Of Settings_M1_Akoustika_Typoi)(Sub(f) f.BTN_Parts_RIC_Open_Megafwna.PerformClick())
                        Ui.Forms.MainForm.BAR_BTN_Settings_M1_Kat_Typoi.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("[Προσδιορισμός Part] Δεν έχετε ορίσει υποομάδα Part."), String.Join(vbLf, d.W.Seen))
+                       d.Check("[Προσδιορισμός Part] Δεν έχετε ορίσει υποομάδα Part.")
                    End Using
                    Assert.Equal({k.TA & "/" & k.VA, k.TA & "/" & k.VA, "Xarakthristiko TA" & k.T, "Timh TA" & k.T, "Megafwna " & k.T, "0.100000"}, shown.Select(Function(x) x.Replace(",", ".")).ToArray())
                    Dim part = Db.Table("SELECT type, part_name, part_ypoomada, akoustika_stx2 FROM [DEM_DB].m1_akoustika_typoi_parts ORDER BY nr01 DESC LIMIT 1").Rows(0)
@@ -1141,8 +1072,7 @@ Public Class OrdersTests
                                                                 f.BTN_OK.PerformClick()
                                                             End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Settings_B2B_Diathesimothta.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε ορίσει καμία αποθήκη."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε ορίσει καμία αποθήκη.")
                    End Using
                    Dim row = Db.Table("SELECT apothikes, elaxisto_ypoloipo FROM [DEM_DB].m0_b2b_diathesimothta WHERE nr01 = 1").Rows(0)
                    Assert.Equal("A" & t & ", B" & t, row("apothikes"))
@@ -1181,8 +1111,7 @@ Public Class OrdersTests
                        d.MessageAnswer = DialogResult.Yes
                        list.BTN_Remove_Record.PerformClick()
                        list.Close()
-                       d.Check()
-                       Assert.True(d.W.SawText("Δεν έχετε συμπληρώσει την περιγραφή."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε συμπληρώσει την περιγραφή.")
                        Assert.Contains("Odhgies B2B " & name, loadedText)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m1_b2b_helpfiles WHERE nr01 = @p0", id)))
                    End Using

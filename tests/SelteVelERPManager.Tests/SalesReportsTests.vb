@@ -33,7 +33,7 @@ Public Class SalesReportsTests
                            Return answer(f)
                        End Function
             W.OnDialog = Sub(f)
-                             Dim ed = All(f).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
+                             Dim ed = Ui.AllControls(f).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
                              If TypeOf f Is DevExpress.XtraEditors.XtraMessageBoxForm AndAlso ed IsNot Nothing AndAlso Inputs.Count > 0 Then ed.EditValue = Inputs.Dequeue()
                              Dim st As Action(Of Form) = Nothing
                              If Not Steps.TryGetValue(f.GetType().Name, st) Then Return
@@ -56,10 +56,7 @@ Public Class SalesReportsTests
 
         ''' <summary>Mono's file dialog ("DialogForm") saves to the given path.</summary>
         Public Sub SaveTo(path As String)
-            [On]("DialogForm", Sub(f)
-                                   All(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                                   All(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                               End Sub)
+            [On]("DialogForm", Sub(f) Ui.FileDialogAccept(f, path))
         End Sub
 
         Public ReadOnly Property Seen As String
@@ -73,10 +70,6 @@ Public Class SalesReportsTests
             W.Dispose()
         End Sub
     End Class
-
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(ch) {ch}.Concat(All(ch)))
-    End Function
 
     ''' <summary>What Seed made: a day no other test uses, a customer (in a category of its own) and a supplier, a
     ''' store and warehouse, an item group and subgroup, a sales and a purchase document type, and two items.</summary>
@@ -167,6 +160,37 @@ Public Class SalesReportsTests
         Return Enumerable.Range(0, view.RowCount).Select(Function(h) CDec(view.GetRowCellValue(h, field))).ToArray()
     End Function
 
+    ''' <summary>The movement lists' footer sums: pieces, value, VAT and final value.</summary>
+    Private Shared Function Sums(v As GridView) As Decimal()
+        Return {"Ποσότητα Κίνησης (Τεμαχιακή)", "Αξία Κίνησης (Με Φόρους)", "Φ.Π.Α Κίνησης", "Τελική Αξία Κίνησης"}.Select(Function(c) Sum(v, c)).ToArray()
+    End Function
+
+    ''' <summary>A report opened as its ribbon item opens it and refreshed for the days from .. until (of the customer
+    ''' category cat, when given). The reports name their ribbon editors alike (the designer's fields, by name).</summary>
+    Private Shared Function Open(Of T As Form)(item As DevExpress.XtraBars.BarItem, form As Func(Of T), from As Date, until As Date, Optional cat As String = Nothing) As T
+        item.PerformClick()
+        Ui.Pump(300)
+        Dim f = form()
+        Dim bar = Function(name As String) f.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)
+        If cat IsNot Nothing Then bar("CHK_Kathgories_Pelatwn").EditValue = cat
+        bar("Combo_Date_Apo").EditValue = from
+        bar("Combo_Date_Ews").EditValue = until
+        bar("BTN_Refresh").PerformClick()
+        Return f
+    End Function
+
+    ''' <summary>A statistics form's one year row: net value, final value, pieces and the subgroup's column (the net
+    ''' again); and the net values of its levels per month (the first month with one day), per movement and per item.</summary>
+    Private Shared Sub YearRow(v As GridView, w As World, seen As String, totals As Decimal(), months As Decimal(), moves As Decimal(), items As Decimal())
+        Assert.True(v.RowCount = 1, seen)
+        Assert.Equal(totals, {"Καθαρή Αξία", "Τελική Αξία", "Ποσότητα (Τεμαχιακή)", "Sub " & w.T}.Select(Function(c) CDec(v.GetRowCellValue(0, c))).ToArray())
+        Dim m = Detail(v, "Level_Mhnes")
+        Assert.Equal(months, Col(m, "Καθαρή Αξία"))
+        Assert.Equal(1, Detail(m, "Level_Days").RowCount)
+        Assert.Equal(moves, Col(Detail(v, "Level_Analysis_Kinhsh"), "Καθαρή Αξία"))
+        Assert.Equal(items, Col(Detail(v, "Level_Analysis_Eidos"), "Καθαρή Αξία"))
+    End Sub
+
     ''' <summary>Job 1 (sales movements): Kinhseis_Eidwn_Pwlhseis as its ribbon item opens it lists one row per
     ''' movement of the chosen days' sales documents with the footer sums of quantity, value, VAT and purchase
     ''' value; the XLSX export writes those rows.</summary>
@@ -178,18 +202,10 @@ Public Class SalesReportsTests
                    Doc(w, True, 0, Ln(0, 2, 100, 24), Ln(1, 1, 50, 12))
                    Doc(w, True, 1, Ln(0, 3, 150, 36))
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Kinhseis_Eidwn_Pwlhseis
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day.AddDays(1)
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis, Function() Ui.Forms.Kinhseis_Eidwn_Pwlhseis, w.Day, w.Day.AddDays(1))
                        Dim v = f.GV_List
                        Assert.True(v.RowCount = 3, d.Seen)
-                       Assert.Equal(6D, Sum(v, "Ποσότητα Κίνησης (Τεμαχιακή)"))
-                       Assert.Equal(300D, Sum(v, "Αξία Κίνησης (Με Φόρους)"))
-                       Assert.Equal(72D, Sum(v, "Φ.Π.Α Κίνησης"))
-                       Assert.Equal(372D, Sum(v, "Τελική Αξία Κίνησης"))
+                       Assert.Equal({6D, 300D, 72D, 372D}, Sums(v))
                        Assert.Equal(70D, Sum(v, "Αξιακή Ποσότητα * Τιμή Αγοράς"))
                        Assert.Equal("Cust " & w.T, v.GetRowCellValue(0, "Επωνυμία Πελάτη").ToString())
                        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "j15a_" & w.T & ".xlsx")
@@ -215,18 +231,10 @@ Public Class SalesReportsTests
                    Doc(w, False, 0, Ln(0, 4, 40, 9.6D), Ln(1, 2, 40, 9.6D))
                    Doc(w, True, 0, Ln(0, 1, 99, 1))
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Kinhseis_Eidwn_Agores
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores, Function() Ui.Forms.Kinhseis_Eidwn_Agores, w.Day, w.Day)
                        Dim v = f.GV_List
                        Assert.True(v.RowCount = 2, d.Seen)
-                       Assert.Equal(6D, Sum(v, "Ποσότητα Κίνησης (Τεμαχιακή)"))
-                       Assert.Equal(80D, Sum(v, "Αξία Κίνησης (Με Φόρους)"))
-                       Assert.Equal(19.2D, Sum(v, "Φ.Π.Α Κίνησης"))
-                       Assert.Equal(99.2D, Sum(v, "Τελική Αξία Κίνησης"))
+                       Assert.Equal({6D, 80D, 19.2D, 99.2D}, Sums(v))
                        Assert.Equal("Supp " & w.T, v.GetRowCellValue(0, "Επωνυμία Προμηθευτή").ToString())
                        f.Close()
                    End Using
@@ -243,23 +251,9 @@ Public Class SalesReportsTests
                    Doc(w, True, 0, Ln(0, 2, 100, 24), Ln(1, 1, 50, 12))
                    Doc(w, True, 40, Ln(0, 3, 150, 36))
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis_Statistiko.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Kinhseis_Eidwn_Pwlhseis_Statistiko
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day.AddDays(40)
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis_Statistiko, Function() Ui.Forms.Kinhseis_Eidwn_Pwlhseis_Statistiko, w.Day, w.Day.AddDays(40))
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 1, d.Seen)
-                       Assert.Equal(300D, CDec(v.GetRowCellValue(0, "Καθαρή Αξία")))
-                       Assert.Equal(372D, CDec(v.GetRowCellValue(0, "Τελική Αξία")))
-                       Assert.Equal(6D, CDec(v.GetRowCellValue(0, "Ποσότητα (Τεμαχιακή)")))
-                       Assert.Equal(300D, CDec(v.GetRowCellValue(0, "Sub " & w.T)))
-                       Dim months = Detail(v, "Level_Mhnes")
-                       Assert.Equal({150D, 150D}, Col(months, "Καθαρή Αξία"))
-                       Assert.Equal(1, Detail(months, "Level_Days").RowCount)
-                       Assert.Equal({100D, 50D, 150D}, Col(Detail(v, "Level_Analysis_Kinhsh"), "Καθαρή Αξία"))
-                       Assert.Equal({250D, 50D}, Col(Detail(v, "Level_Analysis_Eidos"), "Καθαρή Αξία"))
+                       YearRow(v, w, d.Seen, {300D, 372D, 6D, 300D}, {150D, 150D}, {100D, 50D, 150D}, {250D, 50D})
                        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "j15c_" & w.T & ".xlsx")
                        d.SaveTo(xlsx)
                        f.BTN_Export_XLSX.PerformClick()
@@ -282,23 +276,9 @@ Public Class SalesReportsTests
                    Doc(w, False, 0, Ln(0, 4, 40, 9.6D), Ln(1, 2, 40, 9.6D))
                    Doc(w, False, 35, Ln(1, 1, 20, 4.8D))
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores_Statistiko.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day.AddDays(35)
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores_Statistiko, Function() Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko, w.Day, w.Day.AddDays(35))
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 1, d.Seen)
-                       Assert.Equal(100D, CDec(v.GetRowCellValue(0, "Καθαρή Αξία")))
-                       Assert.Equal(124D, CDec(v.GetRowCellValue(0, "Τελική Αξία")))
-                       Assert.Equal(7D, CDec(v.GetRowCellValue(0, "Ποσότητα (Τεμαχιακή)")))
-                       Assert.Equal(100D, CDec(v.GetRowCellValue(0, "Sub " & w.T)))
-                       Dim months = Detail(v, "Level_Mhnes")
-                       Assert.Equal({80D, 20D}, Col(months, "Καθαρή Αξία"))
-                       Assert.Equal(1, Detail(months, "Level_Days").RowCount)
-                       Assert.Equal({40D, 40D, 20D}, Col(Detail(v, "Level_Analysis_Kinhsh"), "Καθαρή Αξία"))
-                       Assert.Equal({40D, 60D}, Col(Detail(v, "Level_Analysis_Eidos"), "Καθαρή Αξία"))
+                       YearRow(v, w, d.Seen, {100D, 124D, 7D, 100D}, {80D, 20D}, {40D, 40D, 20D}, {40D, 60D})
                        f.Close()
                    End Using
                End Sub)
@@ -385,19 +365,10 @@ Public Class SalesReportsTests
                    Db.Connect("j15f" & Tag())
                    Dim w = HearingSales()
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Reports_Pwlhseis_Akoustikwn.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Pwlhseis_Akoustikwn
-                       f.CHK_Kathgories_Pelatwn.EditValue = w.Cat
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day.AddDays(1)
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Reports_Pwlhseis_Akoustikwn, Function() Ui.Forms.Pwlhseis_Akoustikwn, w.Day, w.Day.AddDays(1), w.Cat)
                        Dim v = f.GV_List
                        Assert.True(v.RowCount = 3, d.Seen)
-                       Assert.Equal(4D, Sum(v, "Ποσότητα Κίνησης (Τεμαχιακή)"))
-                       Assert.Equal(210D, Sum(v, "Αξία Κίνησης (Με Φόρους)"))
-                       Assert.Equal(48D, Sum(v, "Φ.Π.Α Κίνησης"))
-                       Assert.Equal(258D, Sum(v, "Τελική Αξία Κίνησης"))
+                       Assert.Equal({4D, 210D, 48D, 258D}, Sums(v))
                        Assert.Equal("RIC", v.GetRowCellValue(0, "Στυλ").ToString())
                        Dim docx = IO.Path.Combine(IO.Path.GetTempPath(), "j15f_" & w.T & ".docx")
                        d.SaveTo(docx)
@@ -425,13 +396,7 @@ Public Class SalesReportsTests
                    Db.Connect("j15g" & Tag())
                    Dim w = HearingSales()
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Reports_Pwlhseis_Akoustikwn_Group_Eidos.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Pwlhseis_Akoustikwn_Group_Eidos
-                       f.CHK_Kathgories_Pelatwn.EditValue = w.Cat
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day.AddDays(1)
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Reports_Pwlhseis_Akoustikwn_Group_Eidos, Function() Ui.Forms.Pwlhseis_Akoustikwn_Group_Eidos, w.Day, w.Day.AddDays(1), w.Cat)
                        Dim v = f.GV_List
                        Assert.True(v.RowCount = 2, d.Seen)
                        Assert.Equal({3D, 1D}, Col(v, "Ποσότητα Κίνησης (Τεμαχιακή)"))
@@ -455,13 +420,7 @@ Public Class SalesReportsTests
                    Dim w = HearingSales()
                    Doc(w, True, (w.Day.AddYears(-1) - w.Day).Days, Ln(1, 2, 120, 24))
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Sales_Data.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Statistiko_Pelatwn_Akoustikwn_ana_etos
-                       f.CHK_Kathgories_Pelatwn.EditValue = w.Cat
-                       f.Combo_Date_Apo.EditValue = w.Day.AddYears(-1)
-                       f.Combo_Date_Ews.EditValue = w.Day.AddDays(1)
-                       f.BTN_Refresh.PerformClick()
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Sales_Data, Function() Ui.Forms.Statistiko_Pelatwn_Akoustikwn_ana_etos, w.Day.AddYears(-1), w.Day.AddDays(1), w.Cat)
                        Dim v = f.GV_List
                        Dim row = Function(name As String) Enumerable.Range(0, v.RowCount).First(Function(h) v.GetRowCellValue(h, "Περιγραφή Ανάλυσης").ToString() = name)
                        Dim cell = Function(name As String, year As Integer) Math.Round(CDec(v.GetRowCellValue(row(name), "Year" & year)), 4)
@@ -519,13 +478,8 @@ Public Class SalesReportsTests
                    Doc(w, True, 0, Ln(0, 2, 100, 24), Ln(1, 1, 50, 12))
                    Dim rows = Function() Db.Table("SELECT nr01, Name, Value FROM [DEM_DB].m0_settings_layout_filters WHERE User = @p0 AND Type = 'Filter'", user)
                    Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Kinhseis_Eidwn_Pwlhseis
+                       Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis, Function() Ui.Forms.Kinhseis_Eidwn_Pwlhseis, w.Day, w.Day)
                        Dim v = f.GV_List
-                       f.Combo_Date_Apo.EditValue = w.Day
-                       f.Combo_Date_Ews.EditValue = w.Day
-                       f.BTN_Refresh.PerformClick()
                        f.BTN_Save_Filter.PerformClick()
                        Assert.True(d.W.SawText("Δεν έχετε ορίσει κανένα φίλτρο."), d.Seen)
                        v.ActiveFilterString = "[Κωδικός Είδους Κίνησης] = '" & w.Items(0) & "'"

@@ -49,8 +49,12 @@ Public Class StockTakingTests
             Steps(typeName) = st
         End Sub
 
-        Public Sub Check()
+        ''' <summary>Fails with the first error a step raised, or when one of the messages given was not shown.</summary>
+        Public Sub Check(ParamArray messages() As String)
             If Errors.Count > 0 Then Throw New Exception(Errors(0).ToString() & vbLf & String.Join(vbLf, W.Seen), Errors(0))
+            For Each msg In messages
+                Assert.True(W.SawText(msg), msg & vbLf & String.Join(vbLf, W.Seen))
+            Next
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -74,8 +78,9 @@ Public Class StockTakingTests
         Return wh
     End Function
 
-    ''' <summary>Adds a count through the list's add button and Add_Edit; returns its id.</summary>
-    Private Shared Function NewCount(d As Driver, a As Apografh_Apothikhs, wh As String, name As String, online As Boolean) As Integer
+    ''' <summary>Adds a count through the list's add button and Add_Edit; returns its id. With a cost method, the list's
+    ''' movement types (9141 in, 9142 out) and that method are chosen too.</summary>
+    Private Shared Function NewCount(d As Driver, a As Apografh_Apothikhs, wh As String, name As String, online As Boolean, Optional method As String = Nothing) As Integer
         d.On(Of Apografh_Apothikhs_Add_Edit)(Sub(f)
                                                  f.LUE_Katasthma.EditValue = wh
                                                  f.LUE_Apothikh.EditValue = wh
@@ -85,6 +90,12 @@ Public Class StockTakingTests
                                              End Sub)
         a.BTN_Add_Record.PerformClick()
         d.Check()
+        If method IsNot Nothing Then
+            a.LUE_Kin_Eisagwghs.EditValue = "9141"
+            a.LUE_Kin_Eksagwghs.EditValue = "9142"
+            a.CHK_Ypolog1.Checked = True
+            a.COMBO_Ypolog1.EditValue = method
+        End If
         Return CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_apografh WHERE perigrafh = @p0", name))
     End Function
 
@@ -102,12 +113,6 @@ Public Class StockTakingTests
     Private Shared Function Lines(id As Integer) As DataTable
         Return Db.Table("SELECT e.*, i00.pno FROM [DEM_DB].m0_apografh_eidh e JOIN [PEG_DB].i00 ON i00.nr01 = e.mk_eidous WHERE e.list_id = @p0 ORDER BY i00.pno", id)
     End Function
-
-    ''' <summary>Answers the (Mono) save-file dialog with the given path.</summary>
-    Private Shared Sub SaveAs(f As Form, path As String)
-        Ui.AllControls(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-        Ui.AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-    End Sub
 
     Private Shared Function Nums(t As DataTable, col As String) As Decimal()
         Return t.Rows.Cast(Of DataRow)().Select(Function(r) If(IsDBNull(r(col)), 0D, CDec(r(col)))).ToArray()
@@ -146,7 +151,7 @@ Public Class StockTakingTests
                        Dim a = OpenList()
                        d.On(Of Apografh_Apothikhs_Add_Edit)(Sub(f) f.BTN_OK.PerformClick())
                        a.BTN_Add_Record.PerformClick()
-                       Assert.True(d.W.SawText("Δεν έχετε ορίσει Κατάστημα απογραφής."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε ορίσει Κατάστημα απογραφής.")
                        id = NewCount(d, a, wh, "Count " & t, False)
                        Assert.Equal(id.ToString(), Cell(a.GV_List, "Κωδ."))
                        d.On(Of Apografh_Apothikhs_Add_Edit)(Sub(f)
@@ -162,10 +167,10 @@ Public Class StockTakingTests
                        a.COMBO_Ypolog1.EditValue = "Τιμή Αγοράς (Από Ιδιότητες Είδους)"
                        d.Yes = True
                        a.BTN_Ypologismos_Kostous.PerformClick()
-                       Assert.True(d.W.SawText("Ο υπολογισμός ολοκληρώθηκε επιτυχώς"), String.Join(vbLf, d.W.Seen))
+                       d.Check("Ο υπολογισμός ολοκληρώθηκε επιτυχώς")
                        Assert.Equal(36D, CDec(Cell(a.GV_List, "Κόστος (Αποθήκης)")))
                        Dim xlsx = Path.Combine(Path.GetTempPath(), "j14_" & t & ".xlsx")
-                       d.On("DialogForm", Sub(f) SaveAs(f, xlsx))
+                       d.On("DialogForm", Sub(f) Ui.FileDialogAccept(f, xlsx))
                        a.BTN_Export_XLSX.PerformClick()
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Dim ws = wb.Worksheet("Δεδομένα Λίστας")
@@ -225,14 +230,13 @@ Public Class StockTakingTests
                                                              f.Close()
                                                          End Sub)
                        a.BTN_Apografh_Start.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Για την Αναζήτηση απαιτείται λεκτικό από 3 χαρκτήρες και άνω."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Για την Αναζήτηση απαιτείται λεκτικό από 3 χαρκτήρες και άνω.")
                        Assert.Equal({2D, 0D}, Nums(Lines(id), "pos_fysikh"))
                        a.LUE_Kin_Eisagwghs.EditValue = "9141"
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
                        d.Yes = True
                        a.BTN_Save_To_Peg.PerformClick()
-                       Assert.True(d.W.SawText("Η Καταχώρηση κινήσεων απογραφής στο ERP ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Η Καταχώρηση κινήσεων απογραφής στο ERP ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal("1", Cell(a.GV_List, "Ολοκληρωμένη"))
                        a.Close()
                    End Using
@@ -256,11 +260,7 @@ Public Class StockTakingTests
                    Dim id As Integer
                    Using d As New Driver()
                        Dim a = OpenList()
-                       id = NewCount(d, a, wh, "Online " & t, True)
-                       a.LUE_Kin_Eisagwghs.EditValue = "9141"
-                       a.LUE_Kin_Eksagwghs.EditValue = "9142"
-                       a.CHK_Ypolog1.Checked = True
-                       a.COMBO_Ypolog1.EditValue = "Τιμή Αγοράς (Από Ιδιότητες Είδους)"
+                       id = NewCount(d, a, wh, "Online " & t, True, "Τιμή Αγοράς (Από Ιδιότητες Είδους)")
                        d.On(Of DevExpress.XtraEditors.XtraMessageBoxForm)(Sub(f) CountInPanel(f, 7D))
                        d.On(Of Apografh_Apothikhs_Start_Online)(Sub(f)
                                                                     f.CHK_Search_Barcode.Checked = True
@@ -277,7 +277,7 @@ Public Class StockTakingTests
                        d.Check()
                        d.Yes = True
                        a.BTN_Save_To_Peg.PerformClick()
-                       Assert.True(d.W.SawText("Η Καταχώρηση κινήσεων της απογραφής στο ERP ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Η Καταχώρηση κινήσεων της απογραφής στο ERP ολοκληρώθηκε επιτυχώς.")
                        a.Close()
                    End Using
                    Dim mv = Db.Table("SELECT nr01, p01, p03, p04, p05 FROM [PEG_DB].i01 WHERE p610 = @p0 ORDER BY p01", wh)
@@ -305,11 +305,7 @@ Public Class StockTakingTests
                    Dim id As Integer, found As New List(Of String)
                    Using d As New Driver()
                        Dim a = OpenList()
-                       id = NewCount(d, a, wh, "Search " & t, True)
-                       a.LUE_Kin_Eisagwghs.EditValue = "9141"
-                       a.LUE_Kin_Eksagwghs.EditValue = "9142"
-                       a.CHK_Ypolog1.Checked = True
-                       a.COMBO_Ypolog1.EditValue = "Τιμή Κόστους (Από Ιδιότητες Είδους)"
+                       id = NewCount(d, a, wh, "Search " & t, True, "Τιμή Κόστους (Από Ιδιότητες Είδους)")
                        d.On(Of DevExpress.XtraEditors.XtraMessageBoxForm)(Sub(f) CountInPanel(f, 6D))
                        d.On(Of Apografh_Apothikhs_Search_Form)(Sub(f)
                                                                    For h = 0 To f.GV_List.RowCount - 1
@@ -366,9 +362,7 @@ Public Class StockTakingTests
                                                              f.Close()
                                                          End Sub)
                        a.BTN_Apografh_Start.PerformClick()
-                       d.Check()
-                       Assert.True(d.W.SawText("Έχετε ήδη απογράψει το Serial Number [SA" & wh & "]"), String.Join(vbLf, d.W.Seen))
-                       Assert.True(d.W.SawText("Το είδος ΔΕΝ βρέθηκε στην απογραφή σας. Θέλετε να προστεθεί ?"), String.Join(vbLf, d.W.Seen))
+                       d.Check("Έχετε ήδη απογράψει το Serial Number [SA" & wh & "]", "Το είδος ΔΕΝ βρέθηκε στην απογραφή σας. Θέλετε να προστεθεί ?")
                        a.LUE_Kin_Eisagwghs.EditValue = "9141"
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
                        a.BTN_Save_To_Peg.PerformClick()
@@ -398,11 +392,7 @@ Public Class StockTakingTests
                    Dim id As Integer, qty = 7D, i01 = 0L, p03After As Decimal = 0
                    Using d As New Driver()
                        Dim a = OpenList()
-                       id = NewCount(d, a, wh, "Recount " & t, True)
-                       a.LUE_Kin_Eisagwghs.EditValue = "9141"
-                       a.LUE_Kin_Eksagwghs.EditValue = "9142"
-                       a.CHK_Ypolog1.Checked = True
-                       a.COMBO_Ypolog1.EditValue = "Τιμή Κόστους (Από Ιδιότητες Είδους)"
+                       id = NewCount(d, a, wh, "Recount " & t, True, "Τιμή Κόστους (Από Ιδιότητες Είδους)")
                        d.On(Of DevExpress.XtraEditors.XtraMessageBoxForm)(Sub(f) CountInPanel(f, qty))
                        d.On(Of Apografh_Apothikhs_Start_Online)(Sub(f)
                                                                     f.CHK_Search_Code.Checked = True
@@ -430,7 +420,7 @@ Public Class StockTakingTests
                        Assert.False(CBool(line("changed")))
                        d.Yes = True
                        a.BTN_Remove_Record.PerformClick()
-                       Assert.True(d.W.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        a.Close()
                    End Using
                    Assert.Equal(0, Lines(id).Rows.Count)
@@ -450,19 +440,19 @@ Public Class StockTakingTests
                        Dim a = OpenList()
                        Dim id = NewCount(d, a, wh, "Refusals " & t, True)
                        a.BTN_Apografh_Start.PerformClick()
-                       Assert.True(d.W.SawText("Δεν έχετε επιλέξει καμία μέθοδο υπολογισμού κόστους. Είναι υποχρεωτικό για τις Online απογραφές."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε επιλέξει καμία μέθοδο υπολογισμού κόστους. Είναι υποχρεωτικό για τις Online απογραφές.")
                        a.CHK_Ypolog1.Checked = True
                        a.COMBO_Ypolog1.EditValue = "Τιμή Κόστους (Από Ιδιότητες Είδους)"
                        a.LUE_Kin_Eisagwghs.EditValue = "9141"
                        a.BTN_Apografh_Start.PerformClick()
-                       Assert.True(d.W.SawText("Δεν έχετε επιλέξει τύπους κινήσεων ειδών"), String.Join(vbLf, d.W.Seen))
+                       d.Check("Δεν έχετε επιλέξει τύπους κινήσεων ειδών")
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
                        a.BTN_Save_To_Peg.PerformClick()
-                       Assert.True(d.W.SawText("Έχετε απογράψει [0] από τα [2]."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Έχετε απογράψει [0] από τα [2].")
                        Db.Exec("UPDATE [DEM_DB].m0_apografh_eidh SET changed = 1 WHERE list_id = @p0", id)
                        a.BTN_Save_To_Peg.PerformClick()
                        a.BTN_Save_To_Peg.PerformClick()
-                       Assert.True(d.W.SawText("Η Απογραφή που επιλέξατε είναι ήδη ολοκληρωμένη."), String.Join(vbLf, d.W.Seen))
+                       d.Check("Η Απογραφή που επιλέξατε είναι ήδη ολοκληρωμένη.")
                        Assert.Equal("1", Cell(a.GV_List, "Ολοκληρωμένη"))
                        a.Close()
                    End Using

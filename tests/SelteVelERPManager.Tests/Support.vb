@@ -41,6 +41,17 @@ Friend Module Ui
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
+    ''' <summary>Answers a file dialog (Mono's "DialogForm", open or save) as a user does: types the path into its
+    ''' name box and presses Save or Open. False when d is no file dialog.</summary>
+    Public Function FileDialogAccept(d As Form, file As String) As Boolean
+        Dim box = AllControls(d).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+        Dim ok = AllControls(d).OfType(Of Button)().FirstOrDefault(Function(b) {"&Save", "&Open", "Save", "Open"}.Contains(b.Text))
+        If box Is Nothing OrElse ok Is Nothing Then Return False
+        box.Text = file
+        ok.PerformClick()
+        Return True
+    End Function
+
     ''' <summary>Lets the message loop run for a while (timers, painting, posted events).</summary>
     Public Sub Pump(Optional milliseconds As Integer = 200)
         Dim until = Date.Now.AddMilliseconds(milliseconds)
