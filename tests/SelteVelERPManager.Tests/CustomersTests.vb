@@ -695,4 +695,41 @@ Public Class CustomersTests
                      End Sub
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11" (name As IntPtr) As IntPtr
+    Private Declare Function XDefaultRootWindow Lib "libX11" (display As IntPtr) As IntPtr
+    Private Declare Function XInternAtom Lib "libX11" (display As IntPtr, name As String, onlyIfExists As Boolean) As IntPtr
+    Private Declare Function XChangeProperty Lib "libX11" (display As IntPtr, window As IntPtr, prop As IntPtr, type As IntPtr, format As Integer, mode As Integer, ByRef data As IntPtr, count As Integer) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11" (display As IntPtr) As Integer
+
+    ''' <summary>Types keys into a control as a user does. Xvfb runs no window manager, so the test marks the control's
+    ''' form active as one would (the root window's _NET_ACTIVE_WINDOW, of type WINDOW); Mono's SendKeys then puts the
+    ''' key events in the X event queue of the form's focused control.</summary>
+    Private Shared Sub PressKeys(c As Control, keys As String)
+        Dim d = XOpenDisplay(IntPtr.Zero), h = c.FindForm().Handle
+        XChangeProperty(d, XDefaultRootWindow(d), XInternAtom(d, "_NET_ACTIVE_WINDOW", False), New IntPtr(33), 32, 0, h, 1)
+        XCloseDisplay(d)
+        Ui.Pump(200)
+        c.Focus()
+        SendKeys.SendWait(keys)
+    End Sub
+
+    <Fact>
+    Public Sub Customer_card_previews_on_its_ctrl_o_shortcut_pressed_in_the_grid()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Dim code = CustomerWithLedger("Πελάτης Συντόμευσης")
+                   StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
+                       Dim k = Ui.Forms.Kartela_pelath
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
+                       k.Combo_Epwnymia.EditValue = code
+                       k.BTN_Refresh.PerformClick()
+                       PressKeys(Find(Of DataGridView)(k.Grid_List), "^o")
+                       Assert.True(w.SawText("ReportPreviewForm: Αναλυτική Καρτέλα"))
+                       k.Close()
+                   End Using
+               End Sub)
+    End Sub
+
 End Class

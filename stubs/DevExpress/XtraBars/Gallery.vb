@@ -32,60 +32,26 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class GalleryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GalleryItem)
-        Friend Changed As Action
-        Public Sub AddRange(items As GalleryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As GalleryItem)
-            MyBase.InsertItem(index, item)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            If Changed IsNot Nothing Then Changed()
+        Inherits OwnedCollection(Of GalleryItem)
+        Friend Sub New(changed As Action)
+            MyBase.New(Nothing, changed)
         End Sub
     End Class
 
     Public Class GalleryItemGroup
         Public Sub New()
-            Items.Changed = Sub() If Owner IsNot Nothing Then Owner.OnChanged()
+            Items = New GalleryItemCollection(Sub() If Owner IsNot Nothing Then Owner.OnChanged())
         End Sub
         Public Property Caption As String = ""
         Public Property Visible As Boolean = True
-        Public ReadOnly Property Items As New GalleryItemCollection()
+        Public ReadOnly Property Items As GalleryItemCollection
         Friend Owner As BaseGallery
     End Class
 
     Public Class GalleryItemGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GalleryItemGroup)
-        Private ReadOnly _owner As BaseGallery
+        Inherits OwnedCollection(Of GalleryItemGroup)
         Friend Sub New(owner As BaseGallery)
-            _owner = owner
-        End Sub
-        Public Sub AddRange(groups As GalleryItemGroup())
-            For Each g In groups
-                Add(g)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As GalleryItemGroup)
-            MyBase.InsertItem(index, item)
-            item.Owner = _owner
-            _owner.OnChanged()
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            _owner.OnChanged()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            _owner.OnChanged()
+            MyBase.New(Sub(g, owned) g.Owner = If(owned, owner, Nothing), AddressOf owner.OnChanged)
         End Sub
     End Class
 

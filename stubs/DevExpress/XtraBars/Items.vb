@@ -1,6 +1,7 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars: bar items and their links), written from this program's calls.
 ' Each item is a component; each link of it (in a ribbon group, bar, sub menu or popup menu) is shown as a real
-' WinForms ToolStripItem whose Tag is the BarItemLink. Clicking it (or BarItem.PerformClick) raises ItemClick.
+' WinForms ToolStripItem whose Tag is the BarItemLink. Clicking it, pressing the item's ItemShortcut in its form (see
+' ShortcutFilter in Manager.vb) or BarItem.PerformClick raises ItemClick.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 
@@ -67,18 +68,14 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Link As BarItemLink
     End Class
 
-    ''' <summary>A key combination shown beside an item.</summary>
+    ''' <summary>An item's key combination: shown beside it in menus; pressed in its form, it clicks the item (ShortcutFilter).</summary>
     Public Class BarShortcut
+        Inherits KeyShortcut
         Public Sub New()
         End Sub
         Public Sub New(key As Keys)
-            Me.Key = key
+            MyBase.New(key)
         End Sub
-        Public Property Key As Keys
-        Public Overrides Function ToString() As String
-            If Key = Keys.None Then Return ""
-            Return New KeysConverter().ConvertToString(Key)
-        End Function
     End Class
 
     Public Class BarItemImageOptions
@@ -94,14 +91,6 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Pressed As New AppearanceObject()
         Public ReadOnly Property Disabled As New AppearanceObject()
     End Class
-
-    ''' <summary>What holds a list of links (ribbon group, bar, sub item, popup menu, status bar).</summary>
-    Friend Interface ILinksOwner
-        ReadOnly Property LinksInMenu As Boolean
-        ReadOnly Property LinksVisible As Boolean
-        ReadOnly Property LinksEnabled As Boolean
-        Sub OnLinksChanged()
-    End Interface
 
     ''' <summary>The base of all bar and ribbon commands.</summary>
     <DesignTimeVisible(False), ToolboxItem(False)>
@@ -327,7 +316,7 @@ Namespace DevExpress.XtraBars
 
         Public ReadOnly Property Enabled As Boolean
             Get
-                Return Item.Enabled AndAlso (Owner Is Nothing OrElse Owner.OwnerObject Is Nothing OrElse Owner.OwnerObject.LinksEnabled)
+                Return Item.Enabled AndAlso (Owner Is Nothing OrElse Owner.Enabled())
             End Get
         End Property
 
@@ -336,7 +325,7 @@ Namespace DevExpress.XtraBars
             Get
                 If Not _visible Then Return False
                 If Item.Visibility = BarItemVisibility.Never OrElse Item.Visibility = BarItemVisibility.OnlyInCustomizing Then Return False
-                Return Owner Is Nothing OrElse Owner.OwnerObject Is Nothing OrElse Owner.OwnerObject.LinksVisible
+                Return Owner Is Nothing OrElse Owner.Shown()
             End Get
         End Property
 
@@ -368,7 +357,7 @@ Namespace DevExpress.XtraBars
             Dim shown = IsShown
             Dim changed = TsItem.Available <> shown OrElse (shown AndAlso oldText <> TsItem.Text)
             TsItem.Available = shown
-            If notify AndAlso changed AndAlso Owner IsNot Nothing AndAlso Owner.OwnerObject IsNot Nothing AndAlso Not Owner.OwnerObject.LinksInMenu Then Owner.OwnerObject.OnLinksChanged()
+            If notify AndAlso changed AndAlso Owner IsNot Nothing AndAlso Not Owner.InMenu() Then Owner.NotifyChanged()
         End Sub
 
         Public Overrides Function ToString() As String
@@ -376,15 +365,20 @@ Namespace DevExpress.XtraBars
         End Function
     End Class
 
-    ''' <summary>The links of a container; adding an item creates its link.</summary>
+    ''' <summary>The links of a container (ribbon group, bar, sub menu, popup menu, status bar); adding an item creates
+    ''' its link. The container says whether its links are menu entries and whether it is shown and enabled, and hears
+    ''' of changes to its links.</summary>
     Public Class BarItemLinkCollection
         Implements IEnumerable
 
         Private ReadOnly _list As New List(Of BarItemLink)
-        Friend OwnerObject As ILinksOwner
+        Private ReadOnly _changed As Action
+        Friend InMenu As Func(Of Boolean) = Function() False
+        Friend Shown As Func(Of Boolean) = Function() True
+        Friend Enabled As Func(Of Boolean) = Function() True
 
-        Friend Sub New(owner As ILinksOwner)
-            OwnerObject = owner
+        Friend Sub New(changed As Action)
+            _changed = changed
         End Sub
 
         Public ReadOnly Property Count As Integer
@@ -460,7 +454,7 @@ Namespace DevExpress.XtraBars
         End Function
 
         Friend Sub NotifyChanged()
-            If OwnerObject IsNot Nothing Then OwnerObject.OnLinksChanged()
+            If _changed IsNot Nothing Then _changed()
         End Sub
 
         ''' <summary>Re-applies visibility/enabled state of every link (after the container's own state changed).</summary>
@@ -524,19 +518,9 @@ Namespace DevExpress.XtraBars
 
     ''' <summary>LinksPersistInfo of a bar or sub item: each entry becomes a link at once.</summary>
     Public Class LinksInfo
-        Inherits System.Collections.ObjectModel.Collection(Of LinkPersistInfo)
-        Private ReadOnly _links As BarItemLinkCollection
+        Inherits OwnedCollection(Of LinkPersistInfo)
         Friend Sub New(links As BarItemLinkCollection)
-            _links = links
-        End Sub
-        Public Sub AddRange(infos As LinkPersistInfo())
-            For Each i In infos
-                Add(i)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As LinkPersistInfo)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.ApplyTo(_links)
+            MyBase.New(Sub(i, owned) If owned Then i.ApplyTo(links))
         End Sub
     End Class
 
@@ -667,10 +651,9 @@ Namespace DevExpress.XtraBars
     ''' <summary>A sub menu whose links drop down.</summary>
     Public Class BarSubItem
         Inherits BarItem
-        Implements ILinksOwner
 
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(AddressOf OnLinksChanged) With {.InMenu = Function() True}
             LinksPersistInfo = New LinksInfo(ItemLinks)
         End Sub
 
@@ -694,22 +677,7 @@ Namespace DevExpress.XtraBars
             If dd.DropDownItems.Count = 0 AndAlso ItemLinks.Count > 0 Then ItemLinks.FillToolStrip(dd.DropDownItems, True)
         End Sub
 
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return True
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
+        Private Sub OnLinksChanged()
             For Each l In LinkList
                 Dim dd = TryCast(l.TsItem, ToolStripDropDownItem)
                 If dd Is Nothing Then Continue For
@@ -722,10 +690,9 @@ Namespace DevExpress.XtraBars
     ''' <summary>A set of buttons shown side by side.</summary>
     Public Class BarButtonGroup
         Inherits BarItem
-        Implements ILinksOwner
 
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(AddressOf OnLinksChanged) With {.Shown = Function() Visibility <> BarItemVisibility.Never, .Enabled = Function() Enabled}
         End Sub
 
         Public ReadOnly Property ItemLinks As BarItemLinkCollection
@@ -738,22 +705,7 @@ Namespace DevExpress.XtraBars
             Return res
         End Function
 
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return False
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return Visibility <> BarItemVisibility.Never
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return Enabled
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
+        Private Sub OnLinksChanged()
             For Each l In LinkList
                 If l.Owner IsNot Nothing Then l.Owner.NotifyChanged()
             Next
@@ -903,12 +855,12 @@ Namespace DevExpress.XtraBars
     ''' <summary>A context menu of item links (a real ContextMenuStrip).</summary>
     Public Class PopupMenuBase
         Inherits Component
-        Implements ISupportInitialize, ILinksOwner
+        Implements ISupportInitialize
 
         Private _dropDown As ContextMenuStrip
 
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(AddressOf OnLinksChanged) With {.InMenu = Function() True}
         End Sub
         Public Sub New(container As IContainer)
             Me.New()
@@ -944,22 +896,7 @@ Namespace DevExpress.XtraBars
             Return _dropDown
         End Function
 
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return True
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
+        Private Sub OnLinksChanged()
             If _dropDown Is Nothing Then Return
             _dropDown.Items.Clear()
             ItemLinks.FillToolStrip(_dropDown.Items, True)

@@ -33,39 +33,55 @@ Namespace DevExpress.XtraBars
         Public Property UseWholeRow As Boolean
     End Class
 
-    ''' <summary>The items of a manager (setting each item's Manager).</summary>
-    Public Class BarManagerItems
-        Inherits System.Collections.ObjectModel.Collection(Of BarItem)
-        Private ReadOnly _manager As BarManager
-        Friend Sub New(manager As BarManager)
-            _manager = manager
+    ''' <summary>A collection of a manager, ribbon, page, sub item or gallery: AddRange skips Nothing and entries already
+    ''' in; tie joins an entry to the owner when it is put in and parts it when it is taken out; changed tells the owner
+    ''' of every change.</summary>
+    Public MustInherit Class OwnedCollection(Of T As Class)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+        Private ReadOnly _tie As Action(Of T, Boolean)
+        Private ReadOnly _changed As Action
+        Friend Sub New(tie As Action(Of T, Boolean), Optional changed As Action = Nothing)
+            _tie = tie : _changed = changed
         End Sub
-        Public Sub AddRange(items As BarItem())
+        Public Sub AddRange(items As T())
             For Each it In items
-                If it IsNot Nothing Then Add(it)
+                If it IsNot Nothing AndAlso Not Contains(it) Then Add(it)
             Next
         End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
+        Private Sub Tie(item As T, owned As Boolean)
+            If item IsNot Nothing Then _tie?.Invoke(item, owned)
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
             MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Manager = _manager
+            Tie(item, True)
+            _changed?.Invoke()
+        End Sub
+        Protected Overrides Sub RemoveItem(index As Integer)
+            Tie(Me(index), False)
+            MyBase.RemoveItem(index)
+            _changed?.Invoke()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            For Each it In Me
+                Tie(it, False)
+            Next
+            MyBase.ClearItems()
+            _changed?.Invoke()
+        End Sub
+    End Class
+
+    ''' <summary>The items of a manager (setting each item's Manager).</summary>
+    Public Class BarManagerItems
+        Inherits OwnedCollection(Of BarItem)
+        Friend Sub New(manager As BarManager)
+            MyBase.New(Sub(it, owned) it.Manager = If(owned, manager, Nothing))
         End Sub
     End Class
 
     Public Class Bars
-        Inherits System.Collections.ObjectModel.Collection(Of Bar)
-        Private ReadOnly _manager As BarManager
+        Inherits OwnedCollection(Of Bar)
         Friend Sub New(manager As BarManager)
-            _manager = manager
-        End Sub
-        Public Sub AddRange(bars As Bar())
-            For Each b In bars
-                If b IsNot Nothing Then Add(b)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As Bar)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Manager = _manager
-            _manager.Invalidate()
+            MyBase.New(Sub(b, owned) b.Manager = If(owned, manager, Nothing), AddressOf manager.Invalidate)
         End Sub
         Public Overloads ReadOnly Property Item(name As String) As Bar
             Get
@@ -84,9 +100,12 @@ Namespace DevExpress.XtraBars
         Private _activeEditLink As BarEditItemLink
         Friend Shared LastActiveEditLink As BarEditItemLink
 
+        Private Shared _shortcuts As ShortcutFilter
+
         Public Sub New()
             Items = New BarManagerItems(Me)
             Bars = New Bars(Me)
+            If _shortcuts Is Nothing Then _shortcuts = New ShortcutFilter() : Application.AddMessageFilter(_shortcuts)
         End Sub
         Public Sub New(container As IContainer)
             Me.New()
@@ -199,13 +218,12 @@ Namespace DevExpress.XtraBars
     <DesignTimeVisible(False), ToolboxItem(False)>
     Public Class Bar
         Inherits Component
-        Implements ILinksOwner
 
         Private _strip As ToolStrip
         Private _visible As Boolean = True
 
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(AddressOf OnLinksChanged) With {.InMenu = Function() IsMainMenu}
             LinksPersistInfo = New LinksInfo(ItemLinks)
         End Sub
         Public Sub New(manager As BarManager, name As String)
@@ -260,22 +278,7 @@ Namespace DevExpress.XtraBars
             Return _strip
         End Function
 
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return IsMainMenu
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return True
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
+        Private Sub OnLinksChanged()
             If _strip IsNot Nothing Then
                 _strip.Items.Clear()
                 ItemLinks.FillToolStrip(_strip.Items, IsMainMenu)
@@ -337,6 +340,34 @@ Namespace DevExpress.XtraBars
             If _manager IsNot Nothing Then _manager.EnsureBuilt()
             FitToBars()
         End Sub
+    End Class
+
+    ''' <summary>Item shortcuts (one message filter for the application, added with the first manager): a key pressed in
+    ''' a form raises ItemClick of the enabled, visible item of that form's ribbon or bars whose ItemShortcut it is, and
+    ''' goes no further.</summary>
+    Friend Class ShortcutFilter
+        Implements IMessageFilter
+
+        Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+            If m.Msg <> &H100 AndAlso m.Msg <> &H104 Then Return False ' WM_KEYDOWN, WM_SYSKEYDOWN
+            Dim c = Control.FromChildHandle(m.HWnd)
+            Dim f = If(c Is Nothing, Nothing, c.FindForm())
+            If f Is Nothing Then Return False
+            Dim key = CType(m.WParam.ToInt32() And &HFFFF, Keys) Or Control.ModifierKeys
+            Dim hit = ItemsOf(f).FirstOrDefault(Function(it) it.ItemShortcut IsNot Nothing AndAlso it.ItemShortcut.Key = key AndAlso it.Enabled AndAlso
+                                                    (it.Visibility = BarItemVisibility.Always OrElse it.Visibility = BarItemVisibility.OnlyInRuntime))
+            If hit Is Nothing Then Return False
+            hit.PerformClick()
+            Return True
+        End Function
+
+        ''' <summary>The items of the ribbons and bar managers inside a control.</summary>
+        Private Shared Function ItemsOf(c As Control) As IEnumerable(Of BarItem)
+            Dim own As IEnumerable(Of BarItem) = Enumerable.Empty(Of BarItem)()
+            If TypeOf c Is Ribbon.RibbonControl Then own = DirectCast(c, Ribbon.RibbonControl).Items
+            If TypeOf c Is BarDockControl AndAlso DirectCast(c, BarDockControl).Manager IsNot Nothing Then own = DirectCast(c, BarDockControl).Manager.Items
+            Return own.Concat(c.Controls.Cast(Of Control)().SelectMany(AddressOf ItemsOf))
+        End Function
     End Class
 
     ''' <summary>Form helper component (nothing to do here).</summary>

@@ -64,7 +64,6 @@ Namespace DevExpress.XtraBars.Ribbon
     <DesignTimeVisible(False), ToolboxItem(False)>
     Public Class RibbonPageGroup
         Inherits Component
-        Implements ILinksOwner
 
         Private _text As String = ""
         Private _visible As Boolean = True
@@ -73,7 +72,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Friend View As RibbonGroupView
 
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(AddressOf RequestRelayout) With {.Shown = Function() _visible, .Enabled = Function() _enabled}
         End Sub
         Public Sub New(text As String)
             Me.New()
@@ -131,54 +130,12 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim r = Ribbon
             If r IsNot Nothing Then r.RequestRelayout()
         End Sub
-
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return False
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return _visible
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return _enabled
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
-            RequestRelayout()
-        End Sub
     End Class
 
     Public Class RibbonPageGroupCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPageGroup)
-        Private ReadOnly _page As RibbonPage
+        Inherits OwnedCollection(Of RibbonPageGroup)
         Friend Sub New(page As RibbonPage)
-            _page = page
-        End Sub
-        Public Sub AddRange(groups As RibbonPageGroup())
-            For Each g In groups
-                If g IsNot Nothing Then Add(g)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As RibbonPageGroup)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Page = _page
-            _page.OnGroupsChanged()
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            Me(index).Page = Nothing
-            MyBase.RemoveItem(index)
-            _page.OnGroupsChanged()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            For Each g In Me
-                g.Page = Nothing
-            Next
-            MyBase.ClearItems()
-            _page.OnGroupsChanged()
+            MyBase.New(Sub(g, owned) g.Page = If(owned, page, Nothing), AddressOf page.OnGroupsChanged)
         End Sub
     End Class
 
@@ -235,32 +192,9 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RibbonPage)
-        Private ReadOnly _ribbon As RibbonControl
+        Inherits OwnedCollection(Of RibbonPage)
         Friend Sub New(ribbon As RibbonControl)
-            _ribbon = ribbon
-        End Sub
-        Public Sub AddRange(pages As RibbonPage())
-            For Each p In pages
-                If p IsNot Nothing Then Add(p)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As RibbonPage)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Ribbon = _ribbon
-            _ribbon.OnPagesChanged()
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            Me(index).Ribbon = Nothing
-            MyBase.RemoveItem(index)
-            _ribbon.OnPagesChanged()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            For Each p In Me
-                p.Ribbon = Nothing
-            Next
-            MyBase.ClearItems()
-            _ribbon.OnPagesChanged()
+            MyBase.New(Sub(p, owned) p.Ribbon = If(owned, ribbon, Nothing), AddressOf ribbon.OnPagesChanged)
         End Sub
         Public Overloads ReadOnly Property Item(text As String) As RibbonPage
             Get
@@ -271,19 +205,9 @@ Namespace DevExpress.XtraBars.Ribbon
 
     ''' <summary>The items of a ribbon (each gets the ribbon's manager).</summary>
     Public Class RibbonBarItems
-        Inherits System.Collections.ObjectModel.Collection(Of BarItem)
-        Private ReadOnly _ribbon As RibbonControl
+        Inherits OwnedCollection(Of BarItem)
         Friend Sub New(ribbon As RibbonControl)
-            _ribbon = ribbon
-        End Sub
-        Public Sub AddRange(items As BarItem())
-            For Each it In items
-                If it IsNot Nothing AndAlso Not Contains(it) Then Add(it)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
-            MyBase.InsertItem(index, item)
-            If item IsNot Nothing Then item.Manager = _ribbon.Manager
+            MyBase.New(Sub(it, owned) it.Manager = If(owned, ribbon.Manager, Nothing))
         End Sub
     End Class
 
@@ -317,7 +241,6 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Private ReadOnly _tabs As ToolStrip
         Private ReadOnly _groupArea As FlowLayoutPanel
-        Private ReadOnly _qat As QatOwner
         Private _selectedPage As RibbonPage
         Private _initializing As Boolean
         Private _built As Boolean
@@ -329,8 +252,7 @@ Namespace DevExpress.XtraBars.Ribbon
             Manager = New RibbonBarManager(Me)
             Pages = New RibbonPageCollection(Me)
             Items = New RibbonBarItems(Me)
-            _qat = New QatOwner(Me)
-            QuickToolbarItemLinks = New BarItemLinkCollection(_qat)
+            QuickToolbarItemLinks = New BarItemLinkCollection(AddressOf RequestRelayout)
             ExpandCollapseItem = New BarButtonItem() With {.Name = "ExpandCollapseItem", .Caption = "Minimize the Ribbon"}
             AddHandler ExpandCollapseItem.ItemClick, Sub() Minimized = Not Minimized
             SearchEditItem = New BarEditItem() With {.Name = "SearchEditItem"}
@@ -512,33 +434,6 @@ Namespace DevExpress.XtraBars.Ribbon
             If disposing Then Manager.Dispose()
             MyBase.Dispose(disposing)
         End Sub
-
-        ''' <summary>Owner of the quick-access links (shown at the left of the tab strip).</summary>
-        Private Class QatOwner
-            Implements ILinksOwner
-            Private ReadOnly _r As RibbonControl
-            Public Sub New(r As RibbonControl)
-                _r = r
-            End Sub
-            Public ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-                Get
-                    Return False
-                End Get
-            End Property
-            Public ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-                Get
-                    Return True
-                End Get
-            End Property
-            Public ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-                Get
-                    Return True
-                End Get
-            End Property
-            Public Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
-                _r.RequestRelayout()
-            End Sub
-        End Class
     End Class
 
     ''' <summary>The on-screen frame of one ribbon group: each link's entry sits on its own small ToolStrip; the
@@ -671,10 +566,9 @@ Namespace DevExpress.XtraBars.Ribbon
     ''' <summary>The status bar under a ribbon form: a StatusStrip of item links.</summary>
     Public Class RibbonStatusBar
         Inherits StatusStrip
-        Implements ILinksOwner
 
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(AddressOf OnLinksChanged)
             Dock = DockStyle.Bottom
             SizingGrip = False
             ShowItemToolTips = True
@@ -683,22 +577,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property ItemLinks As BarItemLinkCollection
         Public Property Ribbon As RibbonControl
 
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return False
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return True
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
+        Private Sub OnLinksChanged()
             Items.Clear()
             ItemLinks.FillToolStrip(Items, False)
         End Sub
@@ -721,9 +600,8 @@ Namespace DevExpress.XtraBars.Ribbon
     ''' <summary>A floating mini tool bar (kept as settings; not shown).</summary>
     Public Class RibbonMiniToolbar
         Inherits Component
-        Implements ILinksOwner
         Public Sub New()
-            ItemLinks = New BarItemLinkCollection(Me)
+            ItemLinks = New BarItemLinkCollection(Nothing)
         End Sub
         Public Sub New(container As IContainer)
             Me.New()
@@ -732,23 +610,6 @@ Namespace DevExpress.XtraBars.Ribbon
         Public ReadOnly Property ItemLinks As BarItemLinkCollection
         Public Property ParentControl As Control
         Public Property Alignment As ContentAlignment
-        Private ReadOnly Property LinksInMenu As Boolean Implements ILinksOwner.LinksInMenu
-            Get
-                Return False
-            End Get
-        End Property
-        Private ReadOnly Property LinksVisible As Boolean Implements ILinksOwner.LinksVisible
-            Get
-                Return True
-            End Get
-        End Property
-        Private ReadOnly Property LinksEnabled As Boolean Implements ILinksOwner.LinksEnabled
-            Get
-                Return True
-            End Get
-        End Property
-        Private Sub OnLinksChanged() Implements ILinksOwner.OnLinksChanged
-        End Sub
     End Class
 
     ' ---------------- customization menu ----------------
