@@ -76,8 +76,6 @@ Namespace DevExpress.Data
     Public Class UnboundSource
         Inherits Component
         Implements ISupportInitialize
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub

@@ -16,22 +16,15 @@ Namespace DevExpress.LookAndFeel
 
     ''' <summary>Look-and-feel settings of a control or form (plain properties).</summary>
     Public Class UserLookAndFeel
-        Public Sub New()
-        End Sub
         Public Sub New(owner As Object)
             Me.Owner = owner
         End Sub
         Friend ReadOnly Owner As Object
-        Public Shared ReadOnly Property [Default] As New UserLookAndFeel()
         Friend SkinName As String = "The Bezier"
         Friend UseDefaultLookAndFeel As Boolean = True
 
         Public Sub SetSkinStyle(style As SkinStyle)
             If style IsNot Nothing Then SkinName = style.Name
-            UseDefaultLookAndFeel = False
-        End Sub
-        Public Sub SetSkinStyle(skinName As String)
-            Me.SkinName = skinName
             UseDefaultLookAndFeel = False
         End Sub
     End Class

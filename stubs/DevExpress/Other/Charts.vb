@@ -16,13 +16,7 @@ Namespace DevExpress.XtraCharts
     End Enum
 
     Public Class ValueDataMemberCollection
-        Inherits System.Collections.ObjectModel.Collection(Of String)
-
-        Public Sub AddRange(members As String())
-            For Each m In members
-                Add(m)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of String)
     End Class
 
     Public Class Series

@@ -6,9 +6,6 @@ Namespace DevExpress.DataAccess.Sql
     Public Class SqlDataSource
         Inherits Component
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub

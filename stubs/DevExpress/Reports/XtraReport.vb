@@ -60,10 +60,6 @@ Namespace DevExpress.XtraReports.UI
             End Using
         End Sub
 
-        Public Sub SaveLayout(stream As Stream)
-            SaveLayoutToXml(stream)
-        End Sub
-
         ''' <summary>Writes back the layout bytes given to LoadLayout, or a small XML layout with the parameters.</summary>
         Public Sub SaveLayoutToXml(stream As Stream)
             Dim data = If(fLayout, Encoding.UTF8.GetBytes(NewLayoutXml()))

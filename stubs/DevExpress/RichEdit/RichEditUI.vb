@@ -8,9 +8,6 @@ Namespace DevExpress.XtraRichEdit.UI
         Inherits Component
         Implements ISupportInitialize
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub

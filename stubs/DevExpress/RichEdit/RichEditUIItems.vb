@@ -393,12 +393,10 @@ Namespace DevExpress.XtraRichEdit.Design
 
     Public Class DisplayForReviewModeComboBox
         Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-        Public Property Control As DevExpress.XtraRichEdit.RichEditControl
     End Class
 
     Public Class RepositoryItemFontEditRichEdit
         Inherits DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-        Public Property Control As DevExpress.XtraRichEdit.RichEditControl
     End Class
 
     Public Class RepositoryItemRichEditFontSizeEdit

@@ -68,12 +68,6 @@ Namespace DevExpress.XtraSpreadsheet
             ShowActiveSheet()
         End Sub
 
-        Public Sub LoadDocument(fileName As String)
-            Using fs As New FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-                LoadDocument(fs, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
-            End Using
-        End Sub
-
         Private Sub fBook_Changed(isStructure As Boolean) Handles fBook.Changed
             If isStructure OrElse fBook.Worksheets.ActiveWorksheet IsNot fShown Then
                 ShowActiveSheet()

@@ -27,14 +27,12 @@ Namespace DevExpress.Utils
         None
         Numeric
         DateTime
-        Custom
     End Enum
 
     Public Enum ToolTipType
         [Default]
         Standard
         SuperTip
-        Flyout
     End Enum
 
     Public Enum ToolTipIconType
@@ -45,9 +43,6 @@ Namespace DevExpress.Utils
         Exclamation
         Hand
         Information
-        Question
-        Warning
-        WindLogo
     End Enum
 
     Public Enum ToolTipAnchor
@@ -74,7 +69,6 @@ Namespace DevExpress.Utils
         [Default]
         Title
         Light
-        Card
     End Enum
 
     Public Enum Locations
@@ -82,15 +76,11 @@ Namespace DevExpress.Utils
         Left
         Top
         Right
-        Bottom
     End Enum
 
     Public Enum ImageContentAnimationType
         None
         FadeIn
-        Expand
-        SlideIn
-        Push
     End Enum
 
     ''' <summary>Text layout options of an appearance.</summary>
@@ -207,6 +197,13 @@ Namespace DevExpress.Utils
             Return New Font(Font, Font.Style Or _fontStyleDelta)
         End Function
 
+        ''' <summary>Puts the colours and font this appearance sets on a control.</summary>
+        Friend Sub ApplyTo(c As Control)
+            If Options.UseBackColor Then c.BackColor = BackColor
+            If Options.UseForeColor Then c.ForeColor = ForeColor
+            If Options.UseFont Then c.Font = GetFont()
+        End Sub
+
         Public Overridable Sub Assign(src As AppearanceObject)
             If src Is Nothing Then Return
             _backColor = src._backColor : _foreColor = src._foreColor : _borderColor = src._borderColor
@@ -267,6 +264,17 @@ Namespace DevExpress.Utils
         End Sub
     End Class
 
+    ''' <summary>A list the designer code fills with AddRange (the base of the stand-in's item collections).</summary>
+    Public Class ItemCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+
+        Public Sub AddRange(items As IEnumerable(Of T))
+            For Each it In items
+                Add(it)
+            Next
+        End Sub
+    End Class
+
     ''' <summary>A key combination (only carried, shown as text).</summary>
     Public Class KeyShortcut
         Public Sub New()
@@ -287,14 +295,12 @@ Namespace DevExpress.Utils
         Public Sub New(button As MouseButtons, clicks As Integer, x As Integer, y As Integer, delta As Integer)
             MyBase.New(button, clicks, x, y, delta)
         End Sub
-        Public Property Handled As Boolean
     End Class
 
     ' ---------------- tooltips ----------------
 
     Public Class ToolTipItemImageOptions
         Public Property Image As Image
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
     End Class
 
     Public MustInherit Class BaseToolTipItem
@@ -327,11 +333,6 @@ Namespace DevExpress.Utils
             MyBase.Add(it)
             Return it
         End Function
-        Public Sub AddRange(items As IEnumerable(Of BaseToolTipItem))
-            For Each it In items
-                MyBase.Add(it)
-            Next
-        End Sub
     End Class
 
     ''' <summary>A rich tooltip: its items' texts are joined into the plain tooltip text.</summary>
@@ -355,29 +356,17 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class ToolTipControlInfo
-        Public Sub New()
-        End Sub
         Public Sub New([object] As Object, text As String)
             Me.Object = [object] : Me.Text = text
         End Sub
-        Public Sub New([object] As Object, text As String, title As String)
-            Me.New([object], text)
-            Me.Title = title
-        End Sub
         Public Property [Object] As Object
         Public Property Text As String
-        Public Property Title As String
-        Public Property SuperTip As SuperToolTip
-        Public Property ToolTipType As ToolTipType
         Public Property IconType As ToolTipIconType
         Public Property AllowHtmlText As DefaultBoolean
     End Class
 
     Public Class ToolTipControllerGetActiveObjectInfoEventArgs
         Inherits EventArgs
-        Public Sub New(selectedControl As Control, info As ToolTipControlInfo, controlMousePosition As Point)
-            Me.SelectedControl = selectedControl : Me.Info = info : Me.ControlMousePosition = controlMousePosition
-        End Sub
         Public Property Info As ToolTipControlInfo
         Public ReadOnly Property SelectedControl As Control
         Public ReadOnly Property ControlMousePosition As Point
@@ -385,10 +374,9 @@ Namespace DevExpress.Utils
 
     Public Delegate Sub ToolTipControllerGetActiveObjectInfoEventHandler(sender As Object, e As ToolTipControllerGetActiveObjectInfoEventArgs)
 
-    ''' <summary>Tooltip settings holder; shows tooltips through a WinForms ToolTip where asked.</summary>
+    ''' <summary>Tooltip settings holder (plain properties).</summary>
     Public Class ToolTipController
         Inherits Component
-        Private ReadOnly _tip As New ToolTip()
 
         Public Sub New()
         End Sub
@@ -404,32 +392,9 @@ Namespace DevExpress.Utils
         Public Property AutoPopDelay As Integer = 5000
         Public Property AllowHtmlText As Boolean
         Public Property ToolTipType As ToolTipType
-        Public Property IconType As ToolTipIconType
-        Public ReadOnly Property Appearance As New AppearanceObject()
         Public ReadOnly Property AppearanceTitle As New AppearanceObject()
 
         Public Event GetActiveObjectInfo As ToolTipControllerGetActiveObjectInfoEventHandler
-
-        Protected Friend Sub OnGetActiveObjectInfo(e As ToolTipControllerGetActiveObjectInfoEventArgs)
-            RaiseEvent GetActiveObjectInfo(Me, e)
-        End Sub
-
-        Public Sub SetAllowHtmlText(ctl As Control, v As DefaultBoolean)
-        End Sub
-
-        ''' <summary>Shows a tooltip text next to a screen point (for controls that ask GetActiveObjectInfo).</summary>
-        Friend Sub ShowHint(text As String, location As Point)
-            Dim f = Form.ActiveForm
-            If f IsNot Nothing AndAlso Not String.IsNullOrEmpty(text) Then _tip.Show(text, f, f.PointToClient(location), AutoPopDelay)
-        End Sub
-        Friend Sub ShowHint(info As ToolTipControlInfo)
-            If info IsNot Nothing Then ShowHint(If(info.Text, If(info.SuperTip IsNot Nothing, info.SuperTip.GetText(), "")), Control.MousePosition)
-        End Sub
-
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then _tip.Dispose()
-            MyBase.Dispose(disposing)
-        End Sub
     End Class
 
     ''' <summary>The form-level component that carries the default tooltip settings.</summary>
@@ -456,24 +421,6 @@ Namespace DevExpress.Utils.Svg
     ''' <summary>An SVG image as loaded from resources (kept as data, drawn as nothing).</summary>
     <Serializable>
     Public Class SvgImage
-        Public Sub New()
-        End Sub
-        Public Sub New(stream As IO.Stream)
-            If stream Is Nothing Then Return
-            Using ms As New IO.MemoryStream()
-                stream.CopyTo(ms)
-                Data = ms.ToArray()
-            End Using
-        End Sub
-        Public Property Data As Byte()
-        Public Shared Function FromFile(path As String) As SvgImage
-            Using fs = IO.File.OpenRead(path)
-                Return New SvgImage(fs)
-            End Using
-        End Function
-        Public Shared Function FromStream(stream As IO.Stream) As SvgImage
-            Return New SvgImage(stream)
-        End Function
     End Class
 End Namespace
 
@@ -508,7 +455,6 @@ Namespace DevExpress.Utils.Drawing
         ''' <summary>The summary item whose value is shown (a grid summary item).</summary>
         Public Property SummaryItem As Object
         Public Property Value As Object
-        Public Property AllowColoring As Boolean
     End Class
 End Namespace
 

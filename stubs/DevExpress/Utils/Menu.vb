@@ -16,20 +16,8 @@ Namespace DevExpress.Utils.Menu
             Return List.Add(item)
         End Function
 
-        Public Sub Insert(index As Integer, item As DXMenuItem)
-            List.Insert(index, item)
-        End Sub
-
-        Public Sub Remove(item As DXMenuItem)
-            If List.Contains(item) Then List.Remove(item)
-        End Sub
-
         Public Function Contains(item As DXMenuItem) As Boolean
             Return List.Contains(item)
-        End Function
-
-        Public Function IndexOf(item As DXMenuItem) As Integer
-            Return List.IndexOf(item)
         End Function
     End Class
 
@@ -61,7 +49,6 @@ Namespace DevExpress.Utils.Menu
         Public Property Visible As Boolean = True
         Public Property Tag As Object
         Public Property Shortcut As Shortcut
-        Public ReadOnly Property Appearance As New AppearanceObject()
 
         Public Event Click As EventHandler
 
@@ -92,11 +79,6 @@ Namespace DevExpress.Utils.Menu
         Inherits DXMenuItem
         Private _checked As Boolean
 
-        Public Sub New()
-        End Sub
-        Public Sub New(caption As String)
-            MyBase.New(caption)
-        End Sub
         Public Sub New(caption As String, isChecked As Boolean)
             MyBase.New(caption)
             _checked = isChecked
@@ -186,8 +168,6 @@ Namespace DevExpress.Utils.Menu
         Inherits DXMenuItem
         Private _editValue As Object
 
-        Public Sub New()
-        End Sub
         Public Sub New(caption As String, edit As Object, editValueChanged As EventHandler, image As Image)
             Me.New(caption, edit, editValueChanged, image, Nothing, 0, 0)
         End Sub

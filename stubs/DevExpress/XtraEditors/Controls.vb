@@ -119,13 +119,6 @@ Namespace DevExpress.XtraEditors.Controls
 
         Friend Collection As EditorButtonCollection
 
-        Public ReadOnly Property Index As Integer
-            Get
-                If Collection Is Nothing Then Return -1
-                Return Collection.IndexOf(Me)
-            End Get
-        End Property
-
         Private Sub NotifyOwner()
             If Collection IsNot Nothing Then Collection.NotifyChanged()
         End Sub
@@ -144,40 +137,10 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Inherits System.Collections.ObjectModel.Collection(Of EditorButton)
+        Inherits ChangeNotifyingCollection(Of EditorButton)
 
-        Friend Changed As Action
-
-        Friend Sub NotifyChanged()
-            If Changed IsNot Nothing Then Changed()
-        End Sub
-
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
-
-        Protected Overrides Sub InsertItem(index As Integer, item As EditorButton)
-            MyBase.InsertItem(index, item)
+        Protected Overrides Sub Attach(item As EditorButton)
             item.Collection = Me
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub SetItem(index As Integer, item As EditorButton)
-            MyBase.SetItem(index, item)
-            item.Collection = Me
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            NotifyChanged()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            NotifyChanged()
         End Sub
     End Class
 
@@ -336,10 +299,6 @@ Namespace DevExpress.XtraEditors.Controls
     Public Class RadioGroupItemCollection
         Inherits ChangeNotifyingCollection(Of RadioGroupItem)
 
-        Public Overloads Sub Add(value As Object, description As String)
-            Add(New RadioGroupItem(value, description))
-        End Sub
-
         Friend Function GetItemIndexByValue(value As Object) As Integer
             For i = 0 To Count - 1
                 If ValuesMatch(Me(i).Value, value) Then Return i
@@ -365,18 +324,6 @@ Namespace DevExpress.XtraEditors.Controls
     ''' <summary>The items of a ComboBoxEdit (any objects; their ToString is shown).</summary>
     Public Class ComboBoxItemCollection
         Inherits ChangeNotifyingCollection(Of Object)
-
-        Public Overloads Sub AddRange(items As ICollection)
-            fUpdate += 1
-            Try
-                For Each it In items
-                    Add(it)
-                Next
-            Finally
-                fUpdate -= 1
-            End Try
-            NotifyChanged()
-        End Sub
     End Class
 
     ''' <summary>An item of a checked list (CheckedComboBoxEdit, CheckedListBoxControl).</summary>
@@ -384,16 +331,8 @@ Namespace DevExpress.XtraEditors.Controls
         Private fCheckState As CheckState
         Friend Collection As CheckedListBoxItemCollection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(value As Object)
             Me.Value = value
-        End Sub
-
-        Public Sub New(value As Object, isChecked As Boolean)
-            Me.Value = value
-            fCheckState = If(isChecked, CheckState.Checked, CheckState.Unchecked)
         End Sub
 
         Public Sub New(value As Object, description As String)
@@ -401,20 +340,8 @@ Namespace DevExpress.XtraEditors.Controls
             Me.Description = description
         End Sub
 
-        Public Sub New(value As Object, description As String, checkState As CheckState)
-            Me.New(value, description)
-            fCheckState = checkState
-        End Sub
-
-        Public Sub New(value As Object, description As String, checkState As CheckState, enabled As Boolean)
-            Me.New(value, description, checkState)
-            Me.Enabled = enabled
-        End Sub
-
         Public Property Value As Object
         Public Property Description As String
-        Public Property Enabled As Boolean = True
-        Public Property Tag As Object
 
         Public Property CheckState As CheckState
             Get
@@ -451,18 +378,6 @@ Namespace DevExpress.XtraEditors.Controls
             Add(New CheckedListBoxItem(value))
         End Sub
 
-        Public Overloads Sub Add(value As Object, isChecked As Boolean)
-            Add(New CheckedListBoxItem(value, isChecked))
-        End Sub
-
-        Public Overloads Sub Add(value As Object, description As String)
-            Add(New CheckedListBoxItem(value, description))
-        End Sub
-
-        Public Overloads Sub Add(value As Object, description As String, checkState As CheckState, enabled As Boolean)
-            Add(New CheckedListBoxItem(value, description, checkState, enabled))
-        End Sub
-
         Default Public Overloads ReadOnly Property Item(itemValue As Object) As CheckedListBoxItem
             Get
                 If TypeOf itemValue Is Integer Then Return MyBase.Item(CInt(itemValue))
@@ -472,20 +387,6 @@ Namespace DevExpress.XtraEditors.Controls
                 Return Nothing
             End Get
         End Property
-
-        Public Sub CheckAll()
-            SetAll(CheckState.Checked)
-        End Sub
-
-        Friend Sub UncheckAll()
-            SetAll(CheckState.Unchecked)
-        End Sub
-
-        Private Sub SetAll(st As CheckState)
-            For Each it In Me
-                If it.Enabled Then it.CheckState = st
-            Next
-        End Sub
 
         Friend Function GetCheckedValues() As List(Of Object)
             Return (From it In Me Where it.CheckState = CheckState.Checked Select it.Value).ToList()
@@ -498,29 +399,14 @@ Namespace DevExpress.XtraEditors.Controls
 
     ''' <summary>A column shown in a LookUpEdit's dropdown.</summary>
     Public Class LookUpColumnInfo
-        Public Sub New()
-        End Sub
         Public Sub New(fieldName As String)
             Me.FieldName = fieldName
             Me.Caption = fieldName
-        End Sub
-        Public Sub New(fieldName As String, caption As String)
-            Me.FieldName = fieldName
-            Me.Caption = caption
-        End Sub
-        Public Sub New(fieldName As String, caption As String, width As Integer)
-            Me.New(fieldName, caption)
-            Me.Width = width
-        End Sub
-        Public Sub New(fieldName As String, width As Integer)
-            Me.New(fieldName)
-            Me.Width = width
         End Sub
         Public Property FieldName As String
         Public Property Caption As String
         Public Property Width As Integer = 20
         Public Property Visible As Boolean = True
-        Public Property FormatString As String
         Public Property SortOrder As Object
     End Class
 
@@ -535,12 +421,6 @@ Namespace DevExpress.XtraEditors.Controls
                 Return Nothing
             End Get
         End Property
-
-        Public Sub AddRange(cols As LookUpColumnInfo())
-            For Each c In cols
-                Add(c)
-            Next
-        End Sub
 
     End Class
 

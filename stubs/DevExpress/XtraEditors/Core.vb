@@ -11,14 +11,6 @@ Namespace DevExpress.XtraEditors
         Friend Sub New(form As Form)
             fForm = form
         End Sub
-        Public Property Icon As Icon
-            Get
-                Return fForm.Icon
-            End Get
-            Set(value As Icon)
-                If value IsNot Nothing Then fForm.Icon = value
-            End Set
-        End Property
         Public Property Image As Image
             Get
                 Return fImage
@@ -184,6 +176,17 @@ Namespace DevExpress.XtraEditors
             End Try
         End Sub
 
+        ''' <summary>Whether a change the user made in the inner control may be taken: not while the display is being
+        ''' updated, nor on a read-only editor (whose display is put back).</summary>
+        Protected Function TakesUserChange() As Boolean
+            If fUpdatingDisplay Then Return False
+            If Properties.ReadOnly Then
+                RefreshDisplay()
+                Return False
+            End If
+            Return True
+        End Function
+
         ''' <summary>False until the hosted control exists (WinForms calls some overrides from its own constructor).</summary>
         Protected Overridable ReadOnly Property CanDisplay As Boolean
             Get
@@ -251,10 +254,6 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Public Overridable Sub SelectAll()
-        End Sub
-
-        Public Overridable Sub Reset()
-            EditValue = Nothing
         End Sub
 
         Friend Overridable Sub ClosePopup()
@@ -360,11 +359,6 @@ Namespace DevExpress.XtraEditors.Controls
             Me.OldValue = oldValue
             Me.NewValue = newValue
         End Sub
-        Public Sub New(oldValue As Object, newValue As Object, cancel As Boolean)
-            MyBase.New(cancel)
-            Me.OldValue = oldValue
-            Me.NewValue = newValue
-        End Sub
         Public ReadOnly Property OldValue As Object
         Public Property NewValue As Object
     End Class
@@ -392,11 +386,9 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property Name As String
         Public Property Padding As Padding
-        Public Property Tag As Object
         Public Property AutoHeight As Boolean = True
         Public Property AllowFocused As Boolean = True
         Public Property BorderStyle As BorderStyles
-        Public Property ExportMode As Object
         Public Property EditValueChangedFiringMode As EditValueChangedFiringMode
         Public Property EditValueChangedDelay As Integer
 
@@ -425,15 +417,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Dim n = [GetType]().Name
                 If n.StartsWith("RepositoryItem") Then n = n.Substring(14)
                 Return n
-            End Get
-        End Property
-
-        ''' <summary>The first editor that uses this item (Nothing for an item only held by a grid column or bar item).</summary>
-        <Browsable(False)>
-        Friend ReadOnly Property OwnerEdit As BaseEdit
-            Get
-                If fOwners.Count > 0 Then Return fOwners(0)
-                Return Nothing
             End Get
         End Property
 
@@ -506,14 +489,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Protected Friend Overridable Sub RaiseEditValueChanging(sender As Object, e As ChangingEventArgs)
             RaiseEvent EditValueChanging(sender, e)
-        End Sub
-
-        Public Overridable Sub Assign(item As RepositoryItem)
-            If item Is Nothing Then Return
-            fReadOnly = item.fReadOnly
-            fNullText = item.fNullText
-            AutoHeight = item.AutoHeight
-            NotifyChanged()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

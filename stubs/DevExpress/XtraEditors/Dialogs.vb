@@ -131,20 +131,10 @@ Namespace DevExpress.XtraEditors
     Public Class XtraMessageBoxArgs
         Public Sub New()
         End Sub
-        Public Sub New(owner As IWin32Window, text As String, caption As String, buttons As DialogResult(), icon As Icon, defaultButtonIndex As Integer)
-            Me.Owner = owner
-            Me.Text = text
-            Me.Caption = caption
-            Me.Buttons = buttons
-            Me.Icon = icon
-            Me.DefaultButtonIndex = defaultButtonIndex
-        End Sub
         Public Property Owner As IWin32Window
         Public Property Text As String = ""
         Public Property Caption As String = ""
         Public Property Buttons As DialogResult() = {DialogResult.OK}
-        Public Property Icon As Icon
-        Public Property MessageBoxIcon As MessageBoxIcon
         Public Property DefaultButtonIndex As Integer
         Public Property AllowHtmlText As DefaultBoolean
         Public Property LookAndFeel As UserLookAndFeel
@@ -159,85 +149,23 @@ Namespace DevExpress.XtraEditors
         Private Sub New()
         End Sub
 
-        Public Shared Property AllowHtmlText As Boolean
-        Public Shared Event Showing As XtraMessageShowingEventHandler
-
-        Private Shared Function DefaultIndex(b As MessageBoxDefaultButton) As Integer
-            Select Case b
-                Case MessageBoxDefaultButton.Button2 : Return 1
-                Case MessageBoxDefaultButton.Button3 : Return 2
-            End Select
-            Return 0
-        End Function
-
         Private Shared Function ShowCore(owner As IWin32Window, text As String, caption As String, results As DialogResult(), icon As MessageBoxIcon,
-                                         defaultIndex As Integer, args As XtraMessageBoxArgs) As DialogResult
+                                         defaultIndex As Integer) As DialogResult
             Using f As New XtraMessageBoxForm()
                 f.Text = If(caption, "")
                 f.SetIcon(icon)
                 f.SetText(If(text, ""))
                 f.SetButtons(results, defaultIndex)
-                If args IsNot Nothing Then args.RaiseShowing(f)
-                RaiseEvent Showing(Nothing, New XtraMessageShowingArgs(f))
                 Return f.ShowModal(owner)
             End Using
         End Function
 
-        Public Shared Function Show(text As String) As DialogResult
-            Return ShowCore(Nothing, text, "", {DialogResult.OK}, MessageBoxIcon.None, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(text As String, caption As String) As DialogResult
-            Return ShowCore(Nothing, text, caption, {DialogResult.OK}, MessageBoxIcon.None, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return ShowCore(Nothing, text, caption, XtraMessageBoxForm.ResultsOf(buttons), MessageBoxIcon.None, 0, Nothing)
-        End Function
-
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(Nothing, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon,
-                                    defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return ShowCore(Nothing, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, DefaultIndex(defaultButton), Nothing)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
-            Return ShowCore(owner, text, "", {DialogResult.OK}, MessageBoxIcon.None, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String) As DialogResult
-            Return ShowCore(owner, text, caption, {DialogResult.OK}, MessageBoxIcon.None, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return ShowCore(owner, text, caption, XtraMessageBoxForm.ResultsOf(buttons), MessageBoxIcon.None, 0, Nothing)
+            Return ShowCore(Nothing, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0)
         End Function
 
         Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(owner, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon,
-                                    defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return ShowCore(owner, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, DefaultIndex(defaultButton), Nothing)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon,
-                                    allowHtml As DefaultBoolean) As DialogResult
-            Return ShowCore(owner, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(lookAndFeel As UserLookAndFeel, owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons,
-                                    icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(owner, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0, Nothing)
-        End Function
-
-        Public Shared Function Show(lookAndFeel As UserLookAndFeel, text As String, caption As String, buttons As MessageBoxButtons,
-                                    icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(Nothing, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0, Nothing)
+            Return ShowCore(owner, text, caption, XtraMessageBoxForm.ResultsOf(buttons), icon, 0)
         End Function
 
     End Class
@@ -334,42 +262,12 @@ Namespace DevExpress.XtraEditors
             End Using
         End Function
 
-        Public Shared Function Show(content As Control, caption As String) As DialogResult
-            Return ShowCore(Nothing, content, caption, MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        End Function
-
         Public Shared Function Show(content As Control, caption As String, buttons As MessageBoxButtons) As DialogResult
             Return ShowCore(Nothing, content, caption, buttons, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
         End Function
 
-        Public Shared Function Show(content As Control, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(Nothing, content, caption, buttons, icon, MessageBoxDefaultButton.Button1)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, content As Control, caption As String) As DialogResult
-            Return ShowCore(owner, content, caption, MessageBoxButtons.OKCancel, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, content As Control, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return ShowCore(owner, content, caption, buttons, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        End Function
-
-        Public Shared Function Show(owner As IWin32Window, content As Control, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(owner, content, caption, buttons, icon, MessageBoxDefaultButton.Button1)
-        End Function
-
         Public Shared Function Show(lookAndFeel As UserLookAndFeel, content As Control, caption As String, buttons As MessageBoxButtons) As DialogResult
             Return ShowCore(Nothing, content, caption, buttons, MessageBoxIcon.None, MessageBoxDefaultButton.Button1)
-        End Function
-
-        Public Shared Function Show(lookAndFeel As UserLookAndFeel, content As Control, caption As String, buttons As MessageBoxButtons,
-                                    icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(Nothing, content, caption, buttons, icon, MessageBoxDefaultButton.Button1)
-        End Function
-
-        Public Shared Function Show(lookAndFeel As UserLookAndFeel, owner As IWin32Window, content As Control, caption As String,
-                                    buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return ShowCore(owner, content, caption, buttons, icon, MessageBoxDefaultButton.Button1)
         End Function
     End Class
 
@@ -382,8 +280,6 @@ Namespace DevExpress.XtraEditors
         Public Property InitialDirectory As String = ""
         Public Property RestoreDirectory As Boolean
         Public Property AddExtension As Boolean = True
-        Public Property UseParentFormIcon As Boolean
-        Public Property Tag As Object
 
         Protected MustOverride Function CreateDialog() As FileDialog
 
@@ -409,18 +305,11 @@ Namespace DevExpress.XtraEditors
                 Return r
             End Using
         End Function
-
-        Public Sub Reset()
-            FileName = ""
-        End Sub
     End Class
 
     Public Class XtraSaveFileDialog
         Inherits XtraFileDialogBase
         Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            container?.Add(Me)
         End Sub
         Protected Overrides Function CreateDialog() As FileDialog
             Return New SaveFileDialog()
@@ -431,10 +320,6 @@ Namespace DevExpress.XtraEditors
         Inherits XtraFileDialogBase
         Public Sub New()
         End Sub
-        Public Sub New(container As IContainer)
-            container?.Add(Me)
-        End Sub
-        Public Property Multiselect As Boolean
         Protected Overrides Function CreateDialog() As FileDialog
             Return New OpenFileDialog()
         End Function
@@ -442,8 +327,6 @@ Namespace DevExpress.XtraEditors
 
     Public Class XtraFolderBrowserDialog
         Inherits Component
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub
@@ -451,7 +334,6 @@ Namespace DevExpress.XtraEditors
         Public Property Description As String = ""
         Public Property Title As String = ""
         Public Property UseParentFormIcon As Boolean
-        Public Property RootFolder As Environment.SpecialFolder = Environment.SpecialFolder.Desktop
 
         Public Function ShowDialog() As DialogResult
             Return ShowDialog(Form.ActiveForm)

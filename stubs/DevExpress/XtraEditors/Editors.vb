@@ -141,15 +141,11 @@ Namespace DevExpress.XtraEditors
             fButtonsPanel.Visible = w > 0
         End Sub
 
-        ''' <summary>Raises ButtonPressed and ButtonClick for a button (as a user click does).</summary>
+        ''' <summary>Raises the item's ButtonClick for a button (as a user click does).</summary>
         Friend Overridable Sub PerformButtonClick(button As EditorButton)
             Dim be = TryCast(Properties, RepositoryItemButtonEdit)
             Dim e As New ButtonPressedEventArgs(button)
-            OnButtonClick(e)
             If be IsNot Nothing Then be.RaiseButtonClick(Me, e)
-        End Sub
-
-        Protected Overridable Sub OnButtonClick(e As ButtonPressedEventArgs)
         End Sub
 
         Public Property [ReadOnly] As Boolean
@@ -165,10 +161,6 @@ Namespace DevExpress.XtraEditors
             If Box IsNot Nothing Then Box.SelectAll()
             Dim cb = TryCast(fInner, ComboBox)
             If cb IsNot Nothing Then cb.SelectAll()
-        End Sub
-
-        Public Overloads Sub [Select](start As Integer, length As Integer)
-            If Box IsNot Nothing Then Box.Select(start, length)
         End Sub
 
         Public Property SelectionStart As Integer
@@ -191,10 +183,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub Paste()
             If Box IsNot Nothing Then Box.Paste()
-        End Sub
-
-        Public Sub Undo()
-            If Box IsNot Nothing Then Box.Undo()
         End Sub
     End Class
 
@@ -230,18 +218,10 @@ Namespace DevExpress.XtraEditors
             End If
             MyBase.OnPropertiesChanged()
         End Sub
-
-        Public ReadOnly Property Lines As String()
-            Get
-                Return Box.Lines
-            End Get
-        End Property
     End Class
 
     Public Class ButtonEdit
         Inherits TextEdit
-
-        Public Event ButtonClick As ButtonPressedEventHandler
 
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemButtonEdit()
@@ -252,10 +232,6 @@ Namespace DevExpress.XtraEditors
                 Return CType(MyBase.Properties, RepositoryItemButtonEdit)
             End Get
         End Property
-
-        Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
-            RaiseEvent ButtonClick(Me, e)
-        End Sub
 
         Protected Friend Overrides Sub OnPropertiesChanged()
             Dim tb = TryCast(fInner, TextBox)
@@ -273,9 +249,6 @@ Namespace DevExpress.XtraEditors
     Public Class PopupBaseEdit
         Inherits ButtonEdit
 
-        Public Event Popup As EventHandler
-        Public Event Closed As EventHandler
-
         Protected Overrides Function CreateRepositoryItem() As RepositoryItem
             Return New RepositoryItemPopupBase()
         End Function
@@ -289,24 +262,6 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Function OwnsButton(b As EditorButton) As Boolean
             Return b.Kind = ButtonPredefines.Combo
         End Function
-
-        Friend Overridable ReadOnly Property IsPopupOpen As Boolean
-            Get
-                Dim cb = TryCast(fInner, ComboBox)
-                If cb IsNot Nothing Then Return cb.DroppedDown
-                Return False
-            End Get
-        End Property
-
-        Protected Sub RaisePopup()
-            RaiseEvent Popup(Me, EventArgs.Empty)
-            Properties.RaisePopup(Me)
-        End Sub
-
-        Protected Sub RaiseClosed()
-            RaiseEvent Closed(Me, EventArgs.Empty)
-            Properties.RaiseClosed(Me)
-        End Sub
 
         Friend Overrides Sub ShowPopup()
             Dim cb = TryCast(fInner, ComboBox)
@@ -455,8 +410,6 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Function CreateInner() As Control
             Dim d As New DateTimePicker() With {.Format = DateTimePickerFormat.Custom, .CustomFormat = " "}
             AddHandler d.ValueChanged, AddressOf PickerValueChanged
-            AddHandler d.DropDown, Sub(s, e) RaisePopup()
-            AddHandler d.CloseUp, Sub(s, e) RaiseClosed()
             Return d
         End Function
 
@@ -489,31 +442,35 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Private Sub PickerValueChanged(sender As Object, e As EventArgs)
-            If fUpdatingDisplay Then Return
-            If Properties.ReadOnly Then
-                RefreshDisplay()
-                Return
-            End If
+            If Not TakesUserChange() Then Return
             SetEditValueFromUser(TakeValue(Picker.Value))
             RefreshDisplay()
         End Sub
 
         Protected Overrides Sub UpdateDisplay()
-            Dim v = EditValue
-            If TypeOf v Is String Then
-                Dim d As Date
-                If Date.TryParse(CStr(v), d) Then v = d
-            End If
-            If TypeOf v Is Date Then
-                Dim d = CDate(v)
-                If d < DateTimePicker.MinimumDateTime Then d = DateTimePicker.MinimumDateTime
-                If d > DateTimePicker.MaximumDateTime Then d = DateTimePicker.MaximumDateTime
-                Picker.CustomFormat = PickerFormat()
-                Picker.Value = d
-            Else
-                Picker.CustomFormat = " "
-            End If
+            Dim d = ReadDate(EditValue)
+            If d < DateTimePicker.MinimumDateTime Then d = DateTimePicker.MinimumDateTime
+            If d > DateTimePicker.MaximumDateTime Then d = DateTimePicker.MaximumDateTime
+            ShowInPicker(Picker, d, PickerFormat())
             OnTextChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary> The value as a Date when it is one or a text that reads as one; Nothing otherwise.</summary>
+        Friend Shared Function ReadDate(v As Object) As Date?
+            Dim d As Date
+            If TypeOf v Is String AndAlso Date.TryParse(CStr(v), d) Then Return d
+            If TypeOf v Is Date Then Return CDate(v)
+            Return Nothing
+        End Function
+
+        ''' <summary> Shows the date in the picker with the format; a blank picker when there is none.</summary>
+        Friend Shared Sub ShowInPicker(p As DateTimePicker, d As Date?, format As String)
+            If d.HasValue Then
+                p.CustomFormat = format
+                p.Value = d.Value
+            Else
+                p.CustomFormat = " "
+            End If
         End Sub
 
         Protected Overrides Function GetDisplayTextCore() As String
@@ -522,8 +479,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Sub SetTextCore(value As String)
-            Dim d As Date
-            If Date.TryParse(value, d) Then EditValue = d Else EditValue = Nothing
+            EditValue = DateEdit.ReadDate(value)
         End Sub
 
         ''' <summary>The value as a Date (DateTime.MinValue when empty).</summary>
@@ -597,11 +553,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Private Sub PickerValueChanged(sender As Object, e As EventArgs)
-            If fUpdatingDisplay Then Return
-            If Properties.ReadOnly Then
-                RefreshDisplay()
-                Return
-            End If
+            If Not TakesUserChange() Then Return
             SetEditValueFromUser(Picker.Value)
             RefreshDisplay()
         End Sub
@@ -609,18 +561,9 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub UpdateDisplay()
             Dim v = EditValue
             If TypeOf v Is TimeSpan Then v = Date.Today.Add(CType(v, TimeSpan))
-            If TypeOf v Is String Then
-                Dim d As Date
-                If Date.TryParse(CStr(v), d) Then v = d
-            End If
-            If TypeOf v Is Date Then
-                Dim d = CDate(v)
-                If d < DateTimePicker.MinimumDateTime Then d = Date.Today.Add(d.TimeOfDay)
-                Picker.CustomFormat = PickerFormat()
-                Picker.Value = d
-            Else
-                Picker.CustomFormat = " "
-            End If
+            Dim d = DateEdit.ReadDate(v)
+            If d < DateTimePicker.MinimumDateTime Then d = Date.Today.Add(d.Value.TimeOfDay)
+            DateEdit.ShowInPicker(Picker, d, PickerFormat())
             OnTextChanged(EventArgs.Empty)
         End Sub
 
@@ -630,19 +573,8 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Protected Overrides Sub SetTextCore(value As String)
-            Dim d As Date
-            If Date.TryParse(value, d) Then EditValue = d Else EditValue = Nothing
+            EditValue = DateEdit.ReadDate(value)
         End Sub
-
-        Public Property Time As Date
-            Get
-                If TypeOf EditValue Is Date Then Return CDate(EditValue)
-                Return Date.MinValue
-            End Get
-            Set(value As Date)
-                EditValue = value
-            End Set
-        End Property
     End Class
 
     ''' <summary>A CheckEdit hosting a CheckBox; EditValue follows ValueChecked/ValueUnchecked/ValueGrayed.</summary>
@@ -713,7 +645,6 @@ Namespace DevExpress.XtraEditors
             If st <> fLastState Then
                 fLastState = st
                 RaiseEvent CheckedChanged(Me, EventArgs.Empty)
-                Properties.RaiseCheckedChanged(Me)
             End If
         End Sub
 
@@ -737,19 +668,6 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub SetTextCore(value As String)
             Properties.Caption = value
         End Sub
-
-        Public Overrides Sub Reset()
-            EditValue = Properties.ValueUnchecked
-        End Sub
-
-        Public Property [ReadOnly] As Boolean
-            Get
-                Return Properties.ReadOnly
-            End Get
-            Set(value As Boolean)
-                Properties.ReadOnly = value
-            End Set
-        End Property
     End Class
 
     Public Enum RadioGroupItemsLayout
@@ -857,7 +775,6 @@ Namespace DevExpress.XtraEditors
             If idx <> fLastIndex Then
                 fLastIndex = idx
                 RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-                Properties.RaiseSelectedIndexChanged(Me)
             End If
         End Sub
 
@@ -876,13 +793,10 @@ Namespace DevExpress.XtraEditors
         Private fLastIndex As Integer = -1
 
         Public Event SelectedIndexChanged As EventHandler
-        Public Event SelectedValueChanged As EventHandler
 
         Protected Overrides Function CreateInner() As Control
             Dim cb As New ComboBox() With {.DropDownStyle = ComboBoxStyle.DropDown, .FlatStyle = FlatStyle.Standard}
             AddHandler cb.SelectedIndexChanged, AddressOf ComboIndexChanged
-            AddHandler cb.DropDown, AddressOf ComboDropDown
-            AddHandler cb.DropDownClosed, Sub(s, e) RaiseClosed()
             Return cb
         End Function
 
@@ -902,16 +816,8 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        Private Sub ComboDropDown(sender As Object, e As EventArgs)
-            RaisePopup()
-        End Sub
-
         Private Sub ComboIndexChanged(sender As Object, e As EventArgs)
-            If fUpdatingDisplay Then Return
-            If Properties.ReadOnly Then
-                RefreshDisplay()
-                Return
-            End If
+            If Not TakesUserChange() Then Return
             Dim i = Combo.SelectedIndex
             If i >= 0 AndAlso i < Properties.Items.Count Then SetEditValueFromUser(Properties.Items(i))
         End Sub
@@ -972,8 +878,6 @@ Namespace DevExpress.XtraEditors
             If idx <> fLastIndex Then
                 fLastIndex = idx
                 RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
-                Properties.RaiseSelectedIndexChanged(Me)
-                RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
             End If
         End Sub
 
@@ -987,17 +891,6 @@ Namespace DevExpress.XtraEditors
                 Else
                     EditValue = Properties.Items(value)
                 End If
-            End Set
-        End Property
-
-        Public Property SelectedItem As Object
-            Get
-                Dim i = SelectedIndex
-                If i < 0 Then Return EditValue
-                Return Properties.Items(i)
-            End Get
-            Set(value As Object)
-                EditValue = value
             End Set
         End Property
 

@@ -21,9 +21,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Sub PopulateViewColumns()
             PopupView.PopulateColumns(DataSource)
         End Sub
-
-        Public Property ShowFooter As Boolean
-        Public Property AutoComplete As Boolean
     End Class
 
     Public Class RepositoryItemGridLookUpEdit

@@ -5,10 +5,6 @@ Imports DevExpress.XtraEditors.Controls
 
 Namespace DevExpress.XtraEditors
 
-    Partial Public Class FormIconOptions
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-    End Class
-
     Partial Public Class XtraForm
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
@@ -19,22 +15,10 @@ Namespace DevExpress.XtraEditors
         End Function
     End Class
 
-    Partial Public Class XtraUserControl
-        Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
-    End Class
-
     Partial Public Class BaseEdit
         Public Property SuperTip As SuperToolTip
         Public Property ToolTipController As ToolTipController
         Public Property ToolTipIconType As ToolTipIconType
-        Public Property ToolTipAnchor As ToolTipAnchor
-
-        Public ReadOnly Property LookAndFeel As UserLookAndFeel
-            Get
-                Return Properties.LookAndFeel
-            End Get
-        End Property
 
         Private fLooksBack As Color
         Private fLooksFore As Color
@@ -86,42 +70,22 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    Partial Public Class SimpleButtonImageOptions
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-    End Class
-
     Partial Public Class SimpleButton
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public Property SuperTip As SuperToolTip
         Public Property ToolTipController As ToolTipController
         Public Property ToolTipIconType As ToolTipIconType
         Public Property ShowFocusRectangle As DefaultBoolean
-
-        Private Sub ApplyLooks()
-            If Appearance.Options.UseBackColor Then BackColor = Appearance.BackColor
-            If Appearance.Options.UseForeColor Then ForeColor = Appearance.ForeColor
-            If Appearance.Options.UseFont Then Font = Appearance.GetFont()
-        End Sub
-    End Class
-
-    Partial Public Class LabelControlImageOptions
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
     End Class
 
     Partial Public Class LabelControl
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearancePressed As New AppearanceObject()
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public Property SuperTip As SuperToolTip
         Public Property ToolTipController As ToolTipController
-        Public Property ToolTipIconType As ToolTipIconType
 
         Private Sub ApplyLooks()
-            If Appearance.Options.UseBackColor Then BackColor = Appearance.BackColor
-            If Appearance.Options.UseForeColor Then ForeColor = Appearance.ForeColor
-            If Appearance.Options.UseFont Then Font = Appearance.GetFont()
+            Appearance.ApplyTo(Me)
             If Appearance.Options.UseTextOptions OrElse Appearance.TextOptions.HAlignment <> HorzAlignment.Default Then
                 Dim top = Appearance.TextOptions.VAlignment = VertAlignment.Top
                 Select Case Appearance.TextOptions.HAlignment
@@ -135,14 +99,7 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class PanelControl
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public Property ToolTipController As ToolTipController
-
-        Private Sub ApplyLooks()
-            If Appearance.Options.UseBackColor Then BackColor = Appearance.BackColor
-            If Appearance.Options.UseForeColor Then ForeColor = Appearance.ForeColor
-            If Appearance.Options.UseFont Then Font = Appearance.GetFont()
-        End Sub
     End Class
 
     Partial Public Class PictureEdit
@@ -171,11 +128,6 @@ Namespace DevExpress.XtraEditors
     Partial Public Class SplitContainerControl
         Public ReadOnly Property Appearance As New AppearanceObject()
         Public Property ToolTipController As ToolTipController
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
-    End Class
-
-    Partial Public Class GroupCaptionImageOptions
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
     End Class
 
     Partial Public Class GroupControl
@@ -194,7 +146,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Partial Public Class RepositoryItem
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel(Me)
         Public ReadOnly Property DisplayFormat As New FormatInfo()
         Public ReadOnly Property EditFormat As New FormatInfo()
         Public Property AllowNullInput As DefaultBoolean
@@ -212,8 +163,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class ContextItemImageOptions
         Public Property Image As Image
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property Alignment As Object
     End Class
 
     Partial Public Class RepositoryItemTextEdit
@@ -244,7 +193,6 @@ Namespace DevExpress.XtraEditors.Controls
     Public Class EditorButtonImageOptions
         Public Property Image As Image
         Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
-        Public Property Location As DevExpress.XtraEditors.ImageLocation
         Public Property AllowGlyphSkinning As DefaultBoolean
     End Class
 
@@ -291,7 +239,6 @@ Namespace DevExpress.XtraEditors.Popup
 
     Partial Public Class LookUpCustomDrawCellArgs
         Public ReadOnly Property Appearance As New AppearanceObject()
-        Public Property Cache As DevExpress.Utils.Drawing.GraphicsCache
     End Class
 
 End Namespace

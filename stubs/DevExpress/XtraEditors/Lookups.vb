@@ -30,7 +30,6 @@ Namespace DevExpress.XtraEditors
             Dim cb As New ComboBox() With {.DropDownStyle = ComboBoxStyle.DropDownList, .FlatStyle = FlatStyle.Standard}
             AddHandler cb.SelectedIndexChanged, AddressOf ComboIndexChanged
             AddHandler cb.DropDown, AddressOf ComboDropDown
-            AddHandler cb.DropDownClosed, Sub(s, e) RaiseClosed()
             Return cb
         End Function
 
@@ -52,7 +51,6 @@ Namespace DevExpress.XtraEditors
 
         Private Sub ComboDropDown(sender As Object, e As EventArgs)
             RebuildItems()
-            RaisePopup()
         End Sub
 
         ''' <summary>Fills the list with the display text of each data source row.</summary>
@@ -89,11 +87,7 @@ Namespace DevExpress.XtraEditors
         End Function
 
         Private Sub ComboIndexChanged(sender As Object, e As EventArgs)
-            If fUpdatingDisplay Then Return
-            If Properties.ReadOnly Then
-                RefreshDisplay()
-                Return
-            End If
+            If Not TakesUserChange() Then Return
             Dim i = Combo.SelectedIndex
             If i >= 0 AndAlso i < fKeys.Count Then SetEditValueFromUser(fKeys(i))
         End Sub
@@ -171,11 +165,6 @@ Namespace DevExpress.XtraEditors
                 Return CType(MyBase.Properties, RepositoryItemLookUpEdit)
             End Get
         End Property
-
-        Protected Overridable Sub OnCustomDrawCell(e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs)
-            RaiseEvent CustomDrawCell(Me, e)
-            Properties.RaiseCustomDrawCell(Me, e)
-        End Sub
     End Class
 
     ''' <summary>Shows a control in a drop-down below an editor.</summary>
@@ -245,7 +234,6 @@ Namespace DevExpress.XtraEditors
 
         Private Sub PopupClosed(sender As Object, e As EventArgs)
             OnPopupClosed()
-            RaiseClosed()
         End Sub
 
         Friend Overrides Sub ShowPopup()
@@ -253,18 +241,11 @@ Namespace DevExpress.XtraEditors
             Dim c = GetPopupContent()
             If c Is Nothing Then Return
             fPopup.Show(Me, c, Width)
-            RaisePopup()
         End Sub
 
         Friend Overrides Sub ClosePopup()
             fPopup.Close()
         End Sub
-
-        Friend Overrides ReadOnly Property IsPopupOpen As Boolean
-            Get
-                Return fPopup.IsOpen
-            End Get
-        End Property
 
         Protected Overrides Function ParseEditText(text As String) As Object
             Return EditValue
@@ -357,17 +338,6 @@ Namespace DevExpress.XtraEditors
             Properties.CheckByEditValue(EditValue)
             MyBase.UpdateDisplay()
         End Sub
-
-        Public Sub CheckAll()
-            Properties.GetItems().CheckAll()
-            ApplyCheckedItems()
-        End Sub
-
-        Public Sub UnCheckAll()
-            Properties.GetItems().UncheckAll()
-            ApplyCheckedItems()
-        End Sub
-
     End Class
 
     ''' <summary>An editor whose popup shows a PopupContainerControl.</summary>
@@ -407,8 +377,6 @@ Namespace DevExpress.XtraEditors
             Visible = False
         End Sub
 
-        Public Property OwnerEdit As PopupContainerEdit
-
         Friend Sub RaiseLeave()
             OnLeave(EventArgs.Empty)
         End Sub
@@ -432,7 +400,6 @@ Namespace DevExpress.XtraEditors
                 Return Not IsGet
             End Get
         End Property
-        Public Property Handled As Boolean
     End Class
 
     Public Delegate Sub ConvertCheckValueEventHandler(sender As Object, e As ConvertCheckValueEventArgs)
@@ -451,14 +418,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-        Public Function GetItemValue(index As Integer) As Object
-            Return DataHelper.GetField(Items(index), ValueMember)
-        End Function
-        Public ReadOnly Property ItemCount As Integer
-            Get
-                Return Items.Count
-            End Get
-        End Property
     End Class
 
     ''' <summary>A checked list over a data source; the check state of each row lives in its CheckMember field.</summary>
@@ -686,19 +645,10 @@ Namespace DevExpress.XtraEditors.Popup
 
     Partial Public Class LookUpCustomDrawCellArgs
         Inherits EventArgs
-        Public Sub New(rowIndex As Integer, column As LookUpColumnInfo, displayText As String, isRowSelected As Boolean)
-            Me.RowIndex = rowIndex
-            Me.Column = column
-            Me.DisplayText = displayText
-            Me.IsRowSelected = isRowSelected
-        End Sub
         Public ReadOnly Property RowIndex As Integer
         Public ReadOnly Property Column As LookUpColumnInfo
         Public Property DisplayText As String
         Public ReadOnly Property IsRowSelected As Boolean
-        Public Property Handled As Boolean
-        Public Property Bounds As Rectangle
-        Public Property Graphics As Graphics
     End Class
 
     Public Delegate Sub LookUpCustomDrawCellEventHandler(sender As Object, e As LookUpCustomDrawCellArgs)

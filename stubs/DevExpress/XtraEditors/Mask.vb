@@ -11,10 +11,6 @@ Namespace DevExpress.XtraEditors.Mask
     Public Class MaskProperties
         Public Property EditMask As String = ""
         Public Property MaskType As MaskType
-        Public Property UseMaskAsDisplayFormat As Boolean
-        Public Property BeepOnError As Boolean
-        Public Property AutoComplete As Object
-        Public Property Culture As Globalization.CultureInfo
     End Class
 
     ''' <summary>The newer mask settings (Properties.MaskSettings): named values set with Set("mask", "n2").</summary>
@@ -39,17 +35,6 @@ Namespace DevExpress.XtraEditors.Mask
                 [Set]("mask", value)
             End Set
         End Property
-
-        Public Property MaskManagerType As Type
-            Get
-                Return TryCast([Get]("MaskManagerType"), Type)
-            End Get
-            Set(value As Type)
-                [Set]("MaskManagerType", value)
-            End Set
-        End Property
-
-        Public Property UseMaskAsDisplayFormat As Boolean
 
         ''' <summary>Lets the caller fill a typed settings object (its MaskExpression is kept).</summary>
         Public Sub Configure(Of T As New)(configure As Action(Of T))

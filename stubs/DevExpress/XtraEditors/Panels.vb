@@ -79,7 +79,6 @@ Namespace DevExpress.XtraEditors
                 End If
             End Set
         End Property
-        Public Property AllowGlyphSkinning As Boolean
     End Class
 
     Partial Public Class SimpleButton
@@ -96,23 +95,10 @@ Namespace DevExpress.XtraEditors
         Public Property PaintStyle As PaintStyles
         Public Property ToolTip As String
         Public Property ToolTipTitle As String
-        Public Property ButtonStyle As BorderStyles
-
-        Public Shadows Property ImageLocation As ImageLocation
-            Get
-                Return ImageOptions.Location
-            End Get
-            Set(value As ImageLocation)
-                ImageOptions.Location = value
-            End Set
-        End Property
-
-        Partial Private Sub ApplyLooks()
-        End Sub
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
-            ApplyLooks()
+            Appearance.ApplyTo(Me)
         End Sub
     End Class
 
@@ -177,7 +163,6 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property ToolTip As String
-        Public Property ToolTipTitle As String
 
         Private Sub FitHeight()
             If fAutoSizeMode <> LabelAutoSizeMode.Vertical OrElse Width <= 0 Then Return
@@ -217,20 +202,15 @@ Namespace DevExpress.XtraEditors
         Inherits Panel
         Implements ISupportInitialize
 
-        Public Shadows Property BorderStyle As BorderStyles
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        Partial Private Sub ApplyLooks()
-        End Sub
-
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
-            ApplyLooks()
+            Appearance.ApplyTo(Me)
         End Sub
     End Class
 
@@ -323,7 +303,6 @@ Namespace DevExpress.XtraEditors
 
     Partial Public Class GroupCaptionImageOptions
         Public Property Image As Image
-        Public Property Location As Object
     End Class
 
     ''' <summary>One side of a SplitContainerControl.</summary>
@@ -409,9 +388,7 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property ShowCaption As Boolean
         Public Property ShowSplitGlyph As DevExpress.Utils.DefaultBoolean
-        Public Shadows Property BorderStyle As BorderStyles
 
         Private Sub ApplyLayout()
             If fInit > 0 OrElse fApplying Then Return
@@ -482,10 +459,6 @@ Namespace DevExpress.XtraEditors
 
         Public Sub PerformStep()
             Position = Math.Min(Properties.Maximum, Position + Properties.Step)
-        End Sub
-
-        Public Sub Increment(value As Integer)
-            Position = Math.Min(Properties.Maximum, Position + value)
         End Sub
 
         Protected Overrides Sub UpdateDisplay()
@@ -731,13 +704,10 @@ Namespace DevExpress.XtraEditors
     Public Class FormatConditionRuleDataBar
         Inherits FormatConditionRuleBase
         Public Property PredefinedName As String
-        Public Property Minimum As Decimal
-        Public Property Maximum As Decimal
     End Class
 
     Public Class FormatConditionIcon
         Public Property PredefinedName As String
-        Public Property Icon As Image
     End Class
 
     Public Class FormatConditionIconSetIcon
@@ -747,18 +717,11 @@ Namespace DevExpress.XtraEditors
     End Class
 
     Public Class FormatConditionIconSetIconCollection
-        Inherits System.Collections.ObjectModel.Collection(Of FormatConditionIconSetIcon)
-        Public Sub AddRange(icons As FormatConditionIconSetIcon())
-            For Each i In icons
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of FormatConditionIconSetIcon)
     End Class
 
     Public Class FormatConditionIconSet
         Public Property Name As String
-        Public Property Category As String
-        Public Property Title As String
         Public Property ValueType As FormatConditionValueType
         Public ReadOnly Property Icons As New FormatConditionIconSetIconCollection()
     End Class
@@ -790,15 +753,12 @@ Namespace DevExpress.XtraEditors.Camera
 
     Public Class TakePictureDialogShowingEventArgs
         Inherits EventArgs
-        Public Property Handled As Boolean
     End Class
 
     Public Delegate Sub TakePictureDialogShowingEventHandler(sender As Object, e As TakePictureDialogShowingEventArgs)
 
     Public Class TakePictureDialogClosedEventArgs
         Inherits EventArgs
-        Public Property Image As Image
-        Public Property Result As DialogResult
     End Class
 
     Public Delegate Sub TakePictureDialogClosedEventHandler(sender As Object, e As TakePictureDialogClosedEventArgs)

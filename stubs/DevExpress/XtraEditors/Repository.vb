@@ -241,25 +241,13 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemPopupBase
         Inherits RepositoryItemButtonEdit
-        Public Event Popup As EventHandler
-        Public Event Closed As EventHandler
         Public Property PopupFormMinSize As Size
         Public Property PopupSizeable As Boolean = True
-
-        Friend Sub RaisePopup(sender As Object)
-            RaiseEvent Popup(sender, EventArgs.Empty)
-        End Sub
-
-        Friend Sub RaiseClosed(sender As Object)
-            RaiseEvent Closed(sender, EventArgs.Empty)
-        End Sub
     End Class
 
     Public Class RepositoryItemComboBox
         Inherits RepositoryItemPopupBase
         Private ReadOnly fItems As New ComboBoxItemCollection()
-
-        Public Event SelectedIndexChanged As EventHandler
 
         Public Sub New()
             fItems.Changed = AddressOf NotifyChanged
@@ -273,10 +261,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property DropDownRows As Integer = 7
         Public Property Sorted As Boolean
-
-        Friend Sub RaiseSelectedIndexChanged(sender As Object)
-            RaiseEvent SelectedIndexChanged(sender, EventArgs.Empty)
-        End Sub
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New ComboBoxEdit()
@@ -296,7 +280,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Get
             Set(value As Object)
                 fDataSource = value
-                OnDataSourceChanged()
                 NotifyChanged()
             End Set
         End Property
@@ -325,21 +308,12 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property SearchMode As SearchMode
         Public Property PopupWidth As Integer
 
-        Protected Overridable Sub OnDataSourceChanged()
-        End Sub
-
         ''' <summary>The rows of the data source (DataRowView for tables).</summary>
         Friend Function GetRows() As IList
             Dim l = DataHelper.GetList(fDataSource)
             If l Is Nothing Then Return New ArrayList()
             Return l
         End Function
-
-        Public ReadOnly Property ItemCount As Integer
-            Get
-                Return GetRows().Count
-            End Get
-        End Property
 
         Friend Function GetKeyValue(index As Integer) As Object
             Dim rows = GetRows()
@@ -383,10 +357,6 @@ Namespace DevExpress.XtraEditors.Repository
             Return rows(index)
         End Function
 
-        Friend Function GetKeyValueByDisplayValue(displayValue As Object) As Object
-            Return DataHelper.GetField(GetDataSourceRowByDisplayValue(displayValue), fValueMember)
-        End Function
-
         Public Function GetDisplayTextByKeyValue(keyValue As Object) As String
             Return GetDisplayText(keyValue)
         End Function
@@ -424,7 +394,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Public Property AutoSearchColumnIndex As Integer
         Public Property ShowHeader As Boolean = True
-        Public Property ShowFooter As Boolean = True
         Public Property DropDownRows As Integer = 7
 
         ''' <summary>Makes one column per field of the data source.</summary>
@@ -433,10 +402,6 @@ Namespace DevExpress.XtraEditors.Repository
             For Each n In DataHelper.GetFieldNames(DataSource)
                 fColumns.Add(New LookUpColumnInfo(n))
             Next
-        End Sub
-
-        Friend Sub RaiseCustomDrawCell(sender As Object, e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs)
-            RaiseEvent CustomDrawCell(sender, e)
         End Sub
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
@@ -657,9 +622,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Get
         End Property
 
-        Public Property MinValue As Date
-        Public Property MaxValue As Date
-
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New DateEdit()
         End Function
@@ -673,8 +635,6 @@ Namespace DevExpress.XtraEditors.Repository
         Private fValueGrayed As Object = Nothing
         Private fAllowGrayed As Boolean
         Private fCheckBoxOptions As CheckBoxOptions
-
-        Public Event CheckedChanged As EventHandler
 
         Public Property Caption As String
             Get
@@ -770,10 +730,6 @@ Namespace DevExpress.XtraEditors.Repository
             End Select
         End Function
 
-        Friend Sub RaiseCheckedChanged(sender As Object)
-            RaiseEvent CheckedChanged(sender, EventArgs.Empty)
-        End Sub
-
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New CheckEdit()
         End Function
@@ -797,8 +753,6 @@ Namespace DevExpress.XtraEditors.Repository
         Private ReadOnly fItems As New RadioGroupItemCollection()
         Private fColumns As Integer
         Private fItemsLayout As RadioGroupItemsLayout
-
-        Public Event SelectedIndexChanged As EventHandler
 
         Public Sub New()
             fItems.Changed = AddressOf NotifyChanged
@@ -837,10 +791,6 @@ Namespace DevExpress.XtraEditors.Repository
             If it Is Nothing Then Return ""
             Return it.Description
         End Function
-
-        Friend Sub RaiseSelectedIndexChanged(sender As Object)
-            RaiseEvent SelectedIndexChanged(sender, EventArgs.Empty)
-        End Sub
 
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New RadioGroup()
@@ -928,13 +878,11 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemTokenEdit
         Inherits RepositoryItemTextEdit
-        Public Property Separators As New List(Of String)
     End Class
 
     Public Class RepositoryItemSearchControl
         Inherits RepositoryItemButtonEdit
         Public Property Client As Object
-        Public Property AllowGlyphSkinning As Boolean
         Protected Overrides Function CreateEditorInstance() As BaseEdit
             Return New SearchControl()
         End Function
@@ -955,13 +903,7 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
 
     Public Class RepositoryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RepositoryItem)
-
-        Public Sub AddRange(items As RepositoryItem())
-            For Each it In items
-                Add(it)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.ItemCollection(Of RepositoryItem)
 
         Default Public Overloads ReadOnly Property Item(name As String) As RepositoryItem
             Get

@@ -10,7 +10,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property DocumentFormat As DevExpress.XtraRichEdit.DocumentFormat
         Public ReadOnly Property OptionsExport As New DevExpress.XtraRichEdit.Export.RichTextEditDocumentExportOptions()
         Public Property ShowCaretInReadOnly As Boolean = True
-        Public Property Encoding As System.Text.Encoding
 
         Public Overrides Function GetDisplayText(editValue As Object) As String
             If editValue Is Nothing OrElse TypeOf editValue Is DBNull Then Return NullText

@@ -55,10 +55,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _initCount > 0 Then _initCount -= 1
-            If _initCount = 0 Then OnEndInit()
-        End Sub
-
-        Protected Overridable Sub OnEndInit()
         End Sub
 
         Public Overridable Sub BeginUpdate()
@@ -119,20 +115,12 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         ' ---- export (visible columns and rows in the current order and filter) ----
 
-        Public Sub ExportToXlsx(filePath As String)
-            DevExpress.XtraGrid.GridExporter.ExportXlsx(Me, filePath, Nothing)
-        End Sub
-
         Public Sub ExportToXlsx(filePath As String, options As DevExpress.XtraPrinting.XlsxExportOptions)
             DevExpress.XtraGrid.GridExporter.ExportXlsx(Me, filePath, options)
         End Sub
 
         Public Sub ExportToPdf(filePath As String)
             DevExpress.XtraGrid.GridExporter.ExportPdf(Me, filePath)
-        End Sub
-
-        Public Sub ExportToDocx(filePath As String)
-            DevExpress.XtraGrid.GridExporter.ExportDocx(Me, filePath, Nothing)
         End Sub
 
         Public Sub ExportToDocx(filePath As String, options As DevExpress.XtraPrinting.DocxExportOptions)
@@ -1000,10 +988,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return ReadBound(li, col.FieldName)
         End Function
 
-        Public Function GetListSourceRowCellValue(listSourceRowIndex As Integer, col As GridColumn) As Object
-            Return GetListValue(listSourceRowIndex, col)
-        End Function
-
         Public Function GetListSourceRowCellValue(listSourceRowIndex As Integer, fieldName As String) As Object
             Return GetListValueByField(listSourceRowIndex, fieldName)
         End Function
@@ -1191,10 +1175,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Sub MakeRowVisible(rowHandle As Integer)
             If _grid IsNot Nothing Then _grid.MakeRowVisible(Me, rowHandle)
-        End Sub
-
-        Public Sub MakeRowVisible(rowHandle As Integer, invalidate As Boolean)
-            MakeRowVisible(rowHandle)
         End Sub
 
         Friend ReadOnly Property IsMultiSelect As Boolean

@@ -222,7 +222,7 @@ Namespace DevExpress.XtraGrid.Columns
 
     ''' <summary>The columns of a view, reachable by index or by field name.</summary>
     Public Class GridColumnCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridColumn)
+        Inherits DevExpress.Utils.ItemCollection(Of GridColumn)
         Private ReadOnly _view As ColumnView
 
         Public Sub New(view As ColumnView)
@@ -249,12 +249,6 @@ Namespace DevExpress.XtraGrid.Columns
             Next
             Return Nothing
         End Function
-
-        Public Sub AddRange(columns As IEnumerable(Of GridColumn))
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
             If item Is Nothing OrElse Contains(item) Then Return
@@ -402,9 +396,6 @@ Namespace DevExpress.XtraGrid
         Public Sub New(summaryType As SummaryItemType, fieldName As String, displayFormat As String)
             MyBase.New(summaryType, fieldName, displayFormat)
         End Sub
-        Public Sub New(summaryType As SummaryItemType)
-            MyBase.New(summaryType, "", "")
-        End Sub
         Public Sub New(summaryType As SummaryItemType, fieldName As String, displayFormat As String, tag As Object)
             MyBase.New(summaryType, fieldName, displayFormat)
             Me.Tag = tag
@@ -449,12 +440,6 @@ Namespace DevExpress.XtraGrid
             Add(it)
             Return it
         End Function
-
-        Public Sub AddRange(items As IEnumerable(Of GridColumnSummaryItem))
-            For Each it In items
-                Add(it)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As GridColumnSummaryItem)
             If item Is Nothing Then Return

@@ -143,11 +143,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property ListSourceRowIndex As Integer
         Public Property Value As Object
         Public ReadOnly Property IsGetData As Boolean
-        Public ReadOnly Property IsSetData As Boolean
-            Get
-                Return Not IsGetData
-            End Get
-        End Property
     End Class
 
     Public Class RowFilterEventArgs
@@ -232,18 +227,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class CellMergeEventArgs
         Inherits EventArgs
-        Public Sub New(rowHandle1 As Integer, rowHandle2 As Integer, column As GridColumn, cellValue1 As Object, cellValue2 As Object)
-            Me.RowHandle1 = rowHandle1
-            Me.RowHandle2 = rowHandle2
-            Me.Column = column
-            Me.CellValue1 = cellValue1
-            Me.CellValue2 = cellValue2
-        End Sub
         Public ReadOnly Property RowHandle1 As Integer
         Public ReadOnly Property RowHandle2 As Integer
         Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property CellValue1 As Object
-        Public ReadOnly Property CellValue2 As Object
         Public Property Merge As Boolean
         Public Property Handled As Boolean
     End Class
@@ -410,11 +396,6 @@ End Namespace
 Namespace DevExpress.XtraGrid.Views.Layout.Events
     Public Class FieldValueClickEventArgs
         Inherits EventArgs
-        Public Sub New(rowHandle As Integer, column As GridColumn, button As MouseButtons)
-            Me.RowHandle = rowHandle
-            Me.Column = column
-            Me.Button = button
-        End Sub
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Column As GridColumn
         Public ReadOnly Property Button As MouseButtons

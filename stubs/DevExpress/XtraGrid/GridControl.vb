@@ -37,15 +37,10 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class GridLevelNodeCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridLevelNode)
+        Inherits DevExpress.Utils.ItemCollection(Of GridLevelNode)
         Private ReadOnly _owner As GridLevelNode
         Friend Sub New(owner As GridLevelNode)
             _owner = owner
-        End Sub
-        Public Sub AddRange(nodes As IEnumerable(Of GridLevelNode))
-            For Each n In nodes
-                Add(n)
-            Next
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As GridLevelNode)
             MyBase.InsertItem(index, item)
@@ -59,15 +54,10 @@ Namespace DevExpress.XtraGrid
 
     ''' <summary>The views a grid owns (the designer's ViewCollection).</summary>
     Public Class ViewRepositoryCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BaseView)
+        Inherits DevExpress.Utils.ItemCollection(Of BaseView)
         Private ReadOnly _grid As GridControl
         Friend Sub New(grid As GridControl)
             _grid = grid
-        End Sub
-        Public Sub AddRange(views As IEnumerable(Of BaseView))
-            For Each v In views
-                Add(v)
-            Next
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As BaseView)
             If item Is Nothing OrElse Contains(item) Then Return

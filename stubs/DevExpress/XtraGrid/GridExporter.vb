@@ -45,7 +45,6 @@ Namespace DevExpress.XtraGrid
     Friend Class ExportTable
         Public Columns As New List(Of ExportColumn)
         Public Rows As New List(Of ExportRow)
-        Public Title As String = ""
 
         Public ReadOnly Property MaxColumns As Integer
             Get

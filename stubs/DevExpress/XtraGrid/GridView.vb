@@ -163,10 +163,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return _grid.CalcHitInfo(Me, pt)
         End Function
 
-        Public Function CalcHitInfo(x As Integer, y As Integer) As GridHitInfo
-            Return CalcHitInfo(New Point(x, y))
-        End Function
-
         ' ---- appearance ----
 
         Public Sub BestFitColumns()
@@ -239,10 +235,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return GetMasterRowExpanded(rowHandle)
         End Function
 
-        Public Sub SetMasterRowExpanded(rowHandle As Integer, expand As Boolean)
-            SetMasterRowExpanded(rowHandle, 0, expand)
-        End Sub
-
         Public Sub SetMasterRowExpanded(rowHandle As Integer, relationIndex As Integer, expand As Boolean)
             Dim li = ListIndexOf(rowHandle)
             If li < 0 Then Return
@@ -260,10 +252,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub SetMasterRowExpanded(rowHandle As Integer, relationName As String, expand As Boolean)
             Dim idx = RelationIndexOf(rowHandle, relationName)
             If idx >= 0 Then SetMasterRowExpanded(rowHandle, idx, expand)
-        End Sub
-
-        Public Sub ExpandMasterRow(rowHandle As Integer)
-            SetMasterRowExpanded(rowHandle, 0, True)
         End Sub
 
         Public Sub ExpandMasterRow(rowHandle As Integer, relationIndex As Integer)
@@ -426,7 +414,6 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
 
     Public Class GridBandImageOptions
         Public Property Image As Image
-        Public Property ImageIndex As Integer = -1
     End Class
 
     ''' <summary>A band: a captioned group of columns shown above their headers.</summary>
@@ -513,12 +500,6 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
             _band = band
         End Sub
 
-        Public Sub AddRange(columns As IEnumerable(Of BandedGridColumn))
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
-
         ''' <summary>The band's column of that name (Nothing when none).</summary>
         Default Public Overloads ReadOnly Property Item(name As String) As BandedGridColumn
             Get
@@ -553,7 +534,7 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
     End Class
 
     Public Class GridBandCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridBand)
+        Inherits DevExpress.Utils.ItemCollection(Of GridBand)
         Private ReadOnly _view As BandedGridView
 
         Friend Sub New(view As BandedGridView)
@@ -565,12 +546,6 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
                 Return Me.FirstOrDefault(Function(b) b.Name = name)
             End Get
         End Property
-
-        Public Sub AddRange(bands As IEnumerable(Of GridBand))
-            For Each b In bands
-                Add(b)
-            Next
-        End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As GridBand)
             If item Is Nothing OrElse Contains(item) Then Return
@@ -774,10 +749,6 @@ Namespace DevExpress.XtraGrid.Views.Layout
         Friend Overrides Function CreateColumn() As GridColumn
             Return New LayoutViewColumn()
         End Function
-
-        Friend Sub OnFieldValueClick(e As Events.FieldValueClickEventArgs)
-            RaiseEvent FieldValueClick(Me, e)
-        End Sub
     End Class
 
 End Namespace

@@ -7,8 +7,6 @@ Namespace DevExpress.XtraLayout
     Public Enum SizeConstraintsType
         [Default]
         Custom
-        SupportHorzAlignment
-        SupportVertAlignment
     End Enum
 
     Public Class OptionsItemText
@@ -32,9 +30,6 @@ Namespace DevExpress.XtraLayout
         Public Property TextVisible As Boolean = True
         Public Property TextLocation As Locations
         Public Property TextSize As Size
-        Public Property Tag As Object
-        Public Property Visibility As Object
-        Public Property Padding As Padding
         Public Property Id As Integer
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject()
         Public Property Parent As LayoutControlGroup
@@ -47,15 +42,10 @@ Namespace DevExpress.XtraLayout
     End Class
 
     Public Class LayoutItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BaseLayoutItem)
+        Inherits DevExpress.Utils.ItemCollection(Of BaseLayoutItem)
         Private ReadOnly fOwner As LayoutControlGroup
         Friend Sub New(owner As LayoutControlGroup)
             fOwner = owner
-        End Sub
-        Public Sub AddRange(items As BaseLayoutItem())
-            For Each it In items
-                Add(it)
-            Next
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As BaseLayoutItem)
             MyBase.InsertItem(index, item)
@@ -92,15 +82,8 @@ Namespace DevExpress.XtraLayout
 
         Public Property GroupBordersVisible As Boolean = True
         Public Property HeaderButtonsLocation As GroupElementLocation
-        Public Property Expanded As Boolean = True
         Public ReadOnly Property AppearanceGroup As New AppearanceObject()
         Public ReadOnly Property OptionsItemText As New OptionsItemText()
-
-        Public Function AddItem() As LayoutControlItem
-            Dim it As New LayoutControlItem()
-            fItems.Add(it)
-            Return it
-        End Function
 
         Public Function AddItem(text As String, control As Control) As LayoutControlItem
             Dim it As New LayoutControlItem() With {.Text = If(text, ""), .Control = control, .TextVisible = Not String.IsNullOrEmpty(text)}
@@ -139,15 +122,6 @@ Namespace DevExpress.XtraLayout
             End Get
         End Property
 
-        Public ReadOnly Property Items As LayoutItemCollection
-            Get
-                Return fRoot.Items
-            End Get
-        End Property
-
-        Public Property OptionsView As Object
-        Public Property MenuManager As Object
-
         ''' <summary>Adds a control with a caption (no caption when text is empty).</summary>
         Public Function AddItem(text As String, control As Control) As LayoutControlItem
             Dim it = fRoot.AddItem(text, control)
@@ -161,10 +135,6 @@ Namespace DevExpress.XtraLayout
             End If
             PerformLayout()
             Return it
-        End Function
-
-        Public Function AddItem() As LayoutControlItem
-            Return fRoot.AddItem()
         End Function
 
         Private Shared Function PreferredHeight(c As Control, width As Integer) As Integer

@@ -46,13 +46,6 @@ Namespace DevExpress.XtraSplashScreen
         Private fForm As SplashFormBase
         Private fVisible As Boolean
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(container As IContainer)
-            container?.Add(Me)
-        End Sub
-
         Public Sub New(parentForm As Form, splashFormType As Type, useFadeIn As Boolean, useFadeOut As Boolean)
             fParent = parentForm
             fFormType = splashFormType
@@ -63,7 +56,6 @@ Namespace DevExpress.XtraSplashScreen
         End Sub
 
         Public Property ClosingDelay As Integer
-        Public Property Properties As Object
 
         ''' <summary>The manager of the last form shown by ShowForm (or by a manager's ShowWaitForm).</summary>
         Public Shared Property [Default] As SplashScreenManager
@@ -164,18 +156,6 @@ Namespace DevExpress.XtraSplashScreen
             m.ShowCore(type)
         End Sub
 
-        Public Shared Sub ShowForm(parentForm As Form, type As Type, useFadeIn As Boolean, useFadeOut As Boolean)
-            ShowForm(parentForm, type, useFadeIn, useFadeOut, False)
-        End Sub
-
-        Public Shared Sub ShowForm(type As Type)
-            ShowForm(Nothing, type, False, False, False)
-        End Sub
-
-        Public Shared Sub CloseForm()
-            CloseForm(False)
-        End Sub
-
         Public Shared Sub CloseForm(throwExceptionIfAlreadyClosed As Boolean)
             If sDefault IsNot Nothing Then sDefault.CloseCore()
         End Sub
@@ -237,7 +217,6 @@ Namespace DevExpress.XtraWaitForm
         Public ReadOnly Property AppearanceDescription As New AppearanceObject()
         Public Property ImageHorzOffset As Integer
         Public Property WaitAnimationType As Object
-        Public Property ContentAlignment As Object
         Public Property BarAnimationMotionType As Object
         Public Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
         Public Property ToolTipIconType As ToolTipIconType

@@ -18,7 +18,6 @@ Namespace DevExpress.XtraTab
                 fPage.SetImage(value)
             End Set
         End Property
-        Public Property SvgImage As DevExpress.Utils.Svg.SvgImage
     End Class
 
     Public Class PageAppearance
@@ -39,7 +38,6 @@ Namespace DevExpress.XtraTab
 
         Public ReadOnly Property Appearance As New PageAppearance()
         Public Property ScrollBarSmallChange As Integer
-        Public Property Tooltip As String
 
         Public Property PageEnabled As Boolean
             Get

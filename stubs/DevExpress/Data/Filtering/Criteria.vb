@@ -470,31 +470,36 @@ Namespace DevExpress.Data.Filtering
 
         ' ---------------- grammar ----------------
         Private Function ParseOr() As CriteriaNode
-            Dim left = ParseAnd()
-            If IsWord("Or") OrElse (_tokKind = "op" AndAlso _tokText = "||") Then
-                Dim n As New CriteriaNode With {.Kind = CriteriaKind.Or}
-                n.Args.Add(left)
-                While IsWord("Or") OrElse (_tokKind = "op" AndAlso _tokText = "||")
-                    [Next]()
-                    n.Args.Add(ParseAnd())
-                End While
-                Return n
-            End If
-            Return left
+            Return ParseChain("Or", "||", CriteriaKind.Or, AddressOf ParseAnd)
         End Function
 
         Private Function ParseAnd() As CriteriaNode
-            Dim left = ParseNot()
-            If IsWord("And") OrElse (_tokKind = "op" AndAlso _tokText = "&&") Then
-                Dim n As New CriteriaNode With {.Kind = CriteriaKind.And}
-                n.Args.Add(left)
-                While IsWord("And") OrElse (_tokKind = "op" AndAlso _tokText = "&&")
+            Return ParseChain("And", "&&", CriteriaKind.And, AddressOf ParseNot)
+        End Function
+
+        ''' <summary>Reads the comma-separated operands up to the closing parenthesis into the node.</summary>
+        Private Sub ParseArgs(n As CriteriaNode)
+            If _tokKind <> ")" Then
+                n.Args.Add(ParseOr())
+                While _tokKind = ","
                     [Next]()
-                    n.Args.Add(ParseNot())
+                    n.Args.Add(ParseOr())
                 End While
-                Return n
             End If
-            Return left
+            Expect(")")
+        End Sub
+
+        ''' <summary>Operands joined by one operator, written as a word or a symbol; a single operand stands alone.</summary>
+        Private Function ParseChain(word As String, symbol As String, kind As CriteriaKind, operand As Func(Of CriteriaNode)) As CriteriaNode
+            Dim left = operand()
+            If Not (IsWord(word) OrElse (_tokKind = "op" AndAlso _tokText = symbol)) Then Return left
+            Dim n As New CriteriaNode With {.Kind = kind}
+            n.Args.Add(left)
+            While IsWord(word) OrElse (_tokKind = "op" AndAlso _tokText = symbol)
+                [Next]()
+                n.Args.Add(operand())
+            End While
+            Return n
         End Function
 
         Private Function ParseNot() As CriteriaNode
@@ -534,14 +539,7 @@ Namespace DevExpress.Data.Filtering
                     Expect("(")
                     Dim n As New CriteriaNode With {.Kind = CriteriaKind.In}
                     n.Args.Add(left)
-                    If _tokKind <> ")" Then
-                        n.Args.Add(ParseOr())
-                        While _tokKind = ","
-                            [Next]()
-                            n.Args.Add(ParseOr())
-                        End While
-                    End If
-                    Expect(")")
+                    ParseArgs(n)
                     left = n
                 ElseIf IsWord("Is") Then
                     [Next]()
@@ -671,14 +669,7 @@ Namespace DevExpress.Data.Filtering
                     If _tokKind = "(" Then
                         [Next]()
                         Dim n As New CriteriaNode With {.Kind = CriteriaKind.Function, .Name = w.ToUpperInvariant()}
-                        If _tokKind <> ")" Then
-                            n.Args.Add(ParseOr())
-                            While _tokKind = ","
-                                [Next]()
-                                n.Args.Add(ParseOr())
-                            End While
-                        End If
-                        Expect(")")
+                        ParseArgs(n)
                         If n.Name = "ISNULL" AndAlso n.Args.Count = 1 Then
                             Dim isn As New CriteriaNode With {.Kind = CriteriaKind.IsNull}
                             isn.Args.Add(n.Args(0))
