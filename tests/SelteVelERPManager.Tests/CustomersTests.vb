@@ -58,7 +58,7 @@ Public Class CustomersTests
                        Assert.Equal("D" & Seq, r("pc22"))
                        Assert.Equal("7" & Seq, r("p04"))
                        Assert.True(CBool(r("p0400")), "inactive is stored as p0400 = 1")
-                       Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), w.Log)
                        pel.CHK_Enable_Edit.Checked = False
                        pel.RDG_Energa.EditValue = "3"
                        pel.BTN_Refresh.PerformClick()
@@ -77,14 +77,14 @@ Public Class CustomersTests
                    afm &= ((Enumerable.Range(0, 8).Sum(Function(i) CInt(afm(i).ToString) << (8 - i)) Mod 11) Mod 10).ToString
                    Db.Exec("UPDATE [PEG_DB].a01 SET p20 = @p1 WHERE nr01 = @p0", other, afm)
                    Dim code = NewCustomer("Πελάτης Διπλού ΑΦΜ")
-                   Using w As New DialogWatcher()
+                   Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
                        Dim pel = Ui.Forms.Pelates
                        pel.BTN_Refresh.PerformClick()
                        Dim h = Row(pel.GV_List, "Κωδικός", code)
                        pel.CHK_Enable_Edit.Checked = True
                        Edit(pel.GV_List, h, "Α.Φ.Μ", "123456789")
-                       Assert.True(w.SawText("δεν αντιστοιχεί σε σωστό Ελληνικό Α.Φ.Μ. Θέλετε να γίνει παράβλεψη ελέγχου ?"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("δεν αντιστοιχεί σε σωστό Ελληνικό Α.Φ.Μ. Θέλετε να γίνει παράβλεψη ελέγχου ?"), w.Log)
                        Assert.Equal("0", pel.TXT_Changed_Values.EditValue.ToString)
                        Escape(pel.GV_List)
                        Edit(pel.GV_List, h, "Όριο Πίστωσης", 10000000000D)
@@ -93,11 +93,11 @@ Public Class CustomersTests
                        Edit(pel.GV_List, h, "Α.Φ.Μ", afm)
                        Assert.Equal("1", pel.TXT_Changed_Values.EditValue.ToString)
                        pel.BTN_Save_To_DB.PerformClick()
-                       Assert.True(w.SawText("υπάρχει ήδη στον πελάτη με κωδικό [" & other & "]"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("υπάρχει ήδη στον πελάτη με κωδικό [" & other & "]"), w.Log)
                        Assert.Equal("", Db.Scalar("SELECT p20 FROM [PEG_DB].a01 WHERE nr01 = @p0", code))
                        Assert.Equal("", pel.GV_List.GetRowCellValue(h, "Α.Φ.Μ").ToString)
                        Edit(pel.GV_List, h, "Επώνυμο", "Αλλαγή")
-                       w.Answer = Function(f) If(f.GetType().Name.Contains("MessageBox"), DialogResult.Yes, DialogResult.Cancel)
+                       w.MessageAnswer = DialogResult.Yes
                        pel.BTN_Undo_All.PerformClick()
                        Assert.Equal("0", pel.TXT_Changed_Values.EditValue.ToString)
                        Assert.Equal("", pel.GV_List.GetRowCellValue(h, "Επώνυμο").ToString)
@@ -114,7 +114,7 @@ Public Class CustomersTests
                    Dim code = NewCustomer("Πελάτης Φίλτρου")
                    Dim name = "Πελάτης Φίλτρου " & Seq
                    Dim filterName = "Φίλτρο " & Seq
-                   Using w As New DialogWatcher()
+                   Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
                        Dim pel = Ui.Forms.Pelates
                        pel.BTN_Refresh.PerformClick()
@@ -124,9 +124,9 @@ Public Class CustomersTests
                        pel.BTN_Delete_Filter.PerformClick()
                        Assert.True(w.SawText("Δεν έχετε επιλέξει φίλτρο προς διαγραφή"))
                        pel.GV_List.ActiveFilterString = "[Επωνυμία] = '" & name & "'"
-                       w.OnDialog = Sub(f) If f.Text = "Νέο Φίλτρο" Then Find(Of DevExpress.XtraEditors.TextEdit)(f).EditValue = filterName
+                       w.Inputs.Enqueue(filterName)
                        pel.BTN_Save_Filter.PerformClick()
-                       Assert.True(w.SawText("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς."), w.Log)
                        Dim id = Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_settings_layout_filters WHERE user = 't12_user_a' AND form_name = 'Pelates' AND name = @p0 AND value = @p1", filterName, "[Επωνυμία] = '" & name & "'")
                        Assert.NotNull(id)
                        pel.LUE_Row_Filter.EditValue = Nothing
@@ -134,7 +134,7 @@ Public Class CustomersTests
                        pel.LUE_Row_Filter.EditValue = CULng(id)
                        Assert.Equal(1, pel.GV_List.RowCount)
                        Assert.Equal(code, CInt(pel.GV_List.GetRowCellValue(0, "Κωδικός")))
-                       w.OnDialog = Sub(f) If f.Text = "Μετονομασία Φίλτρου" Then Find(Of DevExpress.XtraEditors.TextEdit)(f).EditValue = filterName & " Β"
+                       w.Inputs.Enqueue(filterName & " Β")
                        pel.BTN_Rename_Filter.PerformClick()
                        pel.GV_List.ActiveFilterString = "[Κωδικός] = " & code
                        pel.BTN_Update_Filter.PerformClick()
@@ -151,7 +151,7 @@ Public Class CustomersTests
                        pel = Ui.Forms.Pelates
                        pel.Chk_Show_Row_Filters.Checked = True
                        pel.LUE_Row_Filter.EditValue = CULng(id)
-                       w.Answer = Function(f) If(f.GetType().Name.Contains("MessageBox"), If(DialogWatcher.AllTexts(f).Contains("&Yes") OrElse DialogWatcher.AllTexts(f).Contains("Yes"), DialogResult.Yes, DialogResult.OK), DialogResult.Cancel)
+                       w.YesTo = ""
                        pel.BTN_Delete_Filter.PerformClick()
                        Assert.True(w.SawText("Θέλετε να διαγράψετε το φίλτρο [" & filterName & "] ?"))
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_settings_layout_filters WHERE nr01 = @p0", id)))
@@ -204,7 +204,7 @@ Public Class CustomersTests
         Ui.Run(Sub()
                    Db.Connect()
                    Dim code = CustomerWithLedger("Πελάτης Καρτέλας")
-                   Using w As New DialogWatcher()
+                   Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
                        Dim k = Ui.Forms.Kartela_pelath
                        k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
@@ -217,7 +217,7 @@ Public Class CustomersTests
                        Assert.Equal(Euro(200), k.TLS_Item_Ypoloipo_Periodou.Text)
                        Assert.Equal(Euro(250), k.TLS_Item_Ypoloipo_Synoliko.Text)
                        Dim file = Path.Combine(Path.GetTempPath(), "t12_card_" & Seq & ".xlsx")
-                       SaveAs(w, file)
+                       w.Files.Enqueue(file)
                        k.BTN_Export_XLSX.PerformClick()
                        Using book As New ClosedXML.Excel.XLWorkbook(file)
                            Dim head = book.Worksheet(1).CellsUsed().First(Function(c) c.GetString() = "Προοδευτικό Υπόλοιπο")
@@ -416,7 +416,7 @@ Public Class CustomersTests
                    Db.Connect()
                    UseLocalServers()
                    Dim code = CustomerInDebt("Πελάτης Υπολοίπων")
-                   Using w As New DialogWatcher()
+                   Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
                        Dim y = Ui.Forms.Ypoloipa_pelatwn
                        Dim h = Row(y.GV_List, "Κωδ.", code)
@@ -426,7 +426,7 @@ Public Class CustomersTests
                        Edit(y.GV_List, h, "Send Email", "T")
                        y.BTN_Mass_Send_Selected.PerformClick()
                        Assert.Equal("Pending", y.GV_List.GetRowCellValue(h, "SMS Result"))
-                       w.Answer = Function(f) If(f.GetType().Name.Contains("MessageBox"), DialogResult.Yes, DialogResult.Cancel)
+                       w.MessageAnswer = DialogResult.Yes
                        y.BTN_Mass_Send_Selected.PerformClick()
                        Assert.Equal("T", y.GV_List.GetRowCellValue(h, "SMS Result"))
                        Assert.Equal("T", y.GV_List.GetRowCellValue(h, "Email Result"))
@@ -457,14 +457,14 @@ Public Class CustomersTests
                                         End If
                                     End Sub
                        PressCellButton(y.GV_List, h, "Email Λογιστηρίου", "Αποστολή Οικονομικής Καρτέλας PDF")
-                       Assert.True(sent, String.Join(vbLf, w.Seen))
+                       Assert.True(sent, w.Log)
                        Assert.Equal("T", y.GV_List.GetRowCellValue(h, "Email Result"))
                        Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", Mails(code).Single())
                        y.RDG_Typos_Analyshs.EditValue = "Συνοπτική"
                        PressCellButton(y.GV_List, h, "Email Λογιστηρίου", "Προβολή Οικονομικής Καρτέλας PDF")
-                       Assert.True(w.SawText("ReportPreviewForm: Συνοπτική Καρτέλα"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("ReportPreviewForm: Συνοπτική Καρτέλα"), w.Log)
                        PressCellButton(y.GV_List, h, "Τηλέφωνο Λογιστηρίου", "Προβολή Μηνύματος")
-                       Assert.True(w.SawText("Υπέρβαση " & 350D.ToString("F2") & " ΑΦΜ AFM" & Seq), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Υπέρβαση " & 350D.ToString("F2") & " ΑΦΜ AFM" & Seq), w.Log)
                        My.Computer.Registry.SetValue(Ui.Forms.MainForm.Reg_Path & "\Apostoles\Oikonomikh Kartela Pelath", "SMS Enabled", "False")
                        y.Close()
                        Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
@@ -654,7 +654,7 @@ Public Class CustomersTests
                    Dim name = "Πελάτης Εξαγωγής " & Seq
                    Dim dir = Path.Combine(Path.GetTempPath(), "t12_export_" & Seq)
                    Directory.CreateDirectory(dir)
-                   Using w As New DialogWatcher()
+                   Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Pelates.PerformClick()
                        Dim pel = Ui.Forms.Pelates
                        pel.BTN_Refresh.PerformClick()
@@ -662,11 +662,11 @@ Public Class CustomersTests
                        pel.Find_Type.EditValue = "2"
                        pel.GV_List.FindFilterText = name
                        Assert.Equal(1, pel.GV_List.RowCount)
-                       SaveAs(w, Path.Combine(dir, "list.xlsx"))
+                       w.Files.Enqueue(Path.Combine(dir, "list.xlsx"))
                        pel.BTN_Export_XLS.PerformClick()
-                       SaveAs(w, Path.Combine(dir, "list.docx"))
+                       w.Files.Enqueue(Path.Combine(dir, "list.docx"))
                        pel.BTN_Export_DOC.PerformClick()
-                       SaveAs(w, Path.Combine(dir, "list.pdf"))
+                       w.Files.Enqueue(Path.Combine(dir, "list.pdf"))
                        pel.BTN_Export_PDF.PerformClick()
                        Assert.Equal(3, w.Seen.Where(Function(x) x.Contains("Επιτυχής εξαγωγή δεδομένων.")).Count)
                        pel.Close()
@@ -683,16 +683,6 @@ Public Class CustomersTests
                    End Using
                    Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(File.ReadAllBytes(Path.Combine(dir, "list.pdf")), 0, 4))
                End Sub)
-    End Sub
-
-    ''' <summary>Answers the next file dialog as a user does: types the path into the file name box and presses Save.</summary>
-    Private Shared Sub SaveAs(w As DialogWatcher, file As String)
-        w.OnDialog = Sub(f)
-                         If f.GetType().Name <> "DialogForm" Then Return
-                         Dim box = f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso Not c.GetType().Name.Contains("Dir"))
-                         box.Text = file
-                         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                     End Sub
     End Sub
 
     Private Declare Function XOpenDisplay Lib "libX11" (name As IntPtr) As IntPtr

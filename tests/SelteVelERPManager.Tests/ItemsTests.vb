@@ -124,7 +124,7 @@ Public Class ItemsTests
                        Dim f = Ui.Forms.Eidh_Apothikhs
                        f.BTN_Refresh.PerformClick()
                        Dim h = Row(f.GV_List, "Κωδικός", pno)
-                       Assert.True(h >= 0, "item not listed " & String.Join(vbLf, w.Seen))
+                       Assert.True(h >= 0, "item not listed " & w.Log)
                        Assert.Equal(7D, CDec(f.GV_List.GetRowCellValue(h, "Υπόλοιπο Αποθηκών")))
                        f.CHK_Enable_Edit.Checked = True
                        Edit(f.GV_List, h, "Περιγραφή", "Νέα Περιγραφή " & pno)
@@ -140,7 +140,7 @@ Public Class ItemsTests
                        Assert.True(CBool(r("p203")))
                        Assert.Equal("", r("p01").ToString)
                        Assert.Equal("tester", r("remuser").ToString)
-                       Assert.True(w.SawText("Δεν ολοκληρώθηκε επιτυχώς η αποθήκευση όλων των τιμών."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν ολοκληρώθηκε επιτυχώς η αποθήκευση όλων των τιμών."), w.Log)
                        Assert.Equal("1", f.TXT_Changed_Values.EditValue.ToString)
 
                        w.Answer = Function(d) If(d.GetType().Name.Contains("MessageBox"), DialogResult.No, DialogResult.Cancel)
@@ -186,18 +186,18 @@ Public Class ItemsTests
                        Dim f = Ui.Forms.Eidh_Texn_Xar
                        f.BTN_Refresh.PerformClick()
                        Ui.Pump(300)
-                       Assert.True(w.SawText("Δεν έχετε επιλέξει Υποομάδα Ειδών"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε επιλέξει Υποομάδα Ειδών"), w.Log)
                        f.CHK_Omades_Eidwn.EditValue = grp.ToString
                        f.LUE_Ypoomades_Eidwn.EditValue = sub1
                        f.BTN_Refresh.PerformClick()
                        Dim h = Row(f.GV_List, "Κωδικός", pno)
-                       Assert.True(h >= 0, "item not listed " & String.Join(vbLf, w.Seen))
+                       Assert.True(h >= 0, "item not listed " & w.Log)
                        f.CHK_Enable_Edit.Checked = True
                        Edit(f.GV_List, h, "Ισχύς " & pno, vals(0))
                        Edit(f.GV_List, h, "Χρώμα " & pno, vals(1))
                        f.BTN_Save_To_DB.PerformClick()
                        Ui.Pump(300)
-                       Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), w.Log)
                        Dim rows = Db.Table("SELECT p01, p07, p08 FROM [PEG_DB].i39 WHERE i00 = @p0 ORDER BY p08", id)
                        Assert.Equal(2, rows.Rows.Count)
                        Assert.Equal({pno, pno}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r("p01").ToString))
@@ -246,12 +246,12 @@ Public Class ItemsTests
                                                        End Sub)
                                     End Sub
                        f.BTN_Rythmish_Markup.PerformClick()
-                       Assert.True(w.SawText("Η Τιμή 2 πρέπει να είναι μεγαλύτερη από την Τιμή 1"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η Τιμή 2 πρέπει να είναι μεγαλύτερη από την Τιμή 1"), w.Log)
                        Dim st0 = Db.Table("SELECT markup, max_price_1, max_price_2, pedio_timhs_agoras FROM [DEM_DB].m0_eidh_markup_settings WHERE type = 'Λιανική'").Rows(0)
                        Assert.Equal({20D, 100D, 1000D}, {CDec(st0("markup")), CDec(st0("max_price_1")), CDec(st0("max_price_2"))})
                        w.Answer = Function(d) DialogResult.OK
                        Dim h = Row(f.GV_List, "Κωδικός", pno)
-                       Assert.True(h >= 0, "item not listed " & String.Join(vbLf, w.Seen))
+                       Assert.True(h >= 0, "item not listed " & w.Log)
                        f.CHK_Enable_Edit.Checked = True
                        Edit(f.GV_List, h, "Υπολογισμός Τιμών από Markup", "1")
                        Assert.Equal(17.86D, CDec(f.GV_List.GetRowCellValue(h, "Νέα Τιμή Λιανικής")))
@@ -321,7 +321,7 @@ Public Class ItemsTests
 
                        f.GV_List.FocusedRowHandle = Row(f.GV_List, "Κωδικός", other)
                        f.BTN_Code_add.PerformClick()
-                       Assert.True(w.SawText("Ο Ειδικός Κωδικός υπάρχει ήδη στο είδος με κωδικό [" & pno & "]."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Ο Ειδικός Κωδικός υπάρχει ήδη στο είδος με κωδικό [" & pno & "]."), w.Log)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i08 WHERE pe01 = @p0", other)))
 
                        typed = special & "E"
@@ -335,8 +335,8 @@ Public Class ItemsTests
                        Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i08 WHERE nr01 = @p0", id)))
                        w.Answer = Function(d) DialogResult.Yes
                        f.BTN_Code_Delete.PerformClick()
-                       Assert.False(w.SawText("Η εγγραφή βρίσκεται σε επεξεργασία"), String.Join(vbLf, w.Seen))
-                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.False(w.SawText("Η εγγραφή βρίσκεται σε επεξεργασία"), w.Log)
+                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), w.Log)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i08 WHERE nr01 = @p0", id)))
                        f.Close()
                    End Using
@@ -372,8 +372,8 @@ Public Class ItemsTests
                                   ae.BTN_OK.PerformClick()
                               End Sub
                        f.BTN_Add_Record.PerformClick()
-                       Assert.True(w.SawText("Το Είδος που επιλέξατε ως Συσχετιζόμενο, είναι ίδιο με το Κύριο."), String.Join(vbLf, w.Seen))
-                       Assert.True(w.SawText("Το Είδος που επιλέξατε για προσθήκη, υπάρχει ήδη στην λίστα."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Το Είδος που επιλέξατε ως Συσχετιζόμενο, είναι ίδιο με το Κύριο."), w.Log)
+                       Assert.True(w.SawText("Το Είδος που επιλέξατε για προσθήκη, υπάρχει ήδη στην λίστα."), w.Log)
                        Assert.Equal(b & "," & c, Links(a))
 
                        fill = Sub(ae)
@@ -438,7 +438,7 @@ Public Class ItemsTests
                               End Sub
                        f.BTN_Add_Record.PerformClick()
                        For Each msg In {"Συμπληρώστε Πέριγραφή. Είναι υποχρεωτικό πεδίο.", "Δεν έχετε επιλέξει εικόνα"}
-                           Assert.True(w.SawText(msg), String.Join(vbLf, w.Seen))
+                           Assert.True(w.SawText(msg), w.Log)
                        Next
                        Dim r = Db.Table("SELECT nr01, category, width, height, pic FROM [DEM_DB].m0_image_gallery WHERE name = @p0", name).Rows(0)
                        Assert.Equal({cat.ToString, "64", "48"}, {r("category").ToString, r("width").ToString, r("height").ToString})
@@ -491,7 +491,7 @@ Public Class ItemsTests
                        f.DT_Hmeromhnia.EditValue = Date.Today
                        f.BTN_Refresh.PerformClick()
                        Dim h = Row(f.GV_List, "Κωδικός", pno)
-                       Assert.True(h >= 0, "item not listed " & String.Join(vbLf, w.Seen))
+                       Assert.True(h >= 0, "item not listed " & w.Log)
                        Assert.Equal(7D, CDec(f.GV_List.GetRowCellValue(h, "Υπόλοιπο Αποθήκης")))
 
                        f.CHK_Thetiko.Checked = False
@@ -503,7 +503,7 @@ Public Class ItemsTests
                        w.Answer = Function(d) If(d.GetType().Name.Contains("MessageBox"), DialogResult.No, CType(Nothing, DialogResult?))
                        w.OnDialog = Sub(d) If Not d.GetType().Name.Contains("MessageBox") Then d.BeginInvoke(Sub() If Not Ui.FileDialogAccept(d, file) Then d.Close())
                        f.BTN_Export_XLSX.PerformClick()
-                       Assert.True(w.SawText("Επιτυχής εξαγωγή δεδομένων."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Επιτυχής εξαγωγή δεδομένων."), w.Log)
                        Using wb As New ClosedXML.Excel.XLWorkbook(file)
                            Dim ws = wb.Worksheet(1)
                            Dim head = ws.RowsUsed().First(Function(x) x.CellsUsed().Any(Function(c) c.GetString() = "Κωδικός"))
@@ -540,7 +540,7 @@ Public Class ItemsTests
                        f.RDG_Diathesimothta.EditValue = "1"
                        f.BTN_Refresh.PerformClick()
                        Dim h = Row(f.GV_List, "Serial Number", sn1)
-                       Assert.True(h >= 0, "serial not listed " & String.Join(vbLf, w.Seen))
+                       Assert.True(h >= 0, "serial not listed " & w.Log)
                        Assert.Equal(1D, CDec(f.GV_List.GetRowCellValue(h, "Τεμάχια")))
                        Assert.Equal(pno, f.GV_List.GetRowCellValue(h, "Κωδικός").ToString)
                        Assert.Equal("Αποθήκη " & st(1), f.GV_List.GetRowCellValue(h, "Αποθήκη").ToString)
@@ -644,10 +644,10 @@ Public Class ItemsTests
                            Ui.Forms.MainForm.BAR_BTN_Eisagwgh_Eidwn.PerformClick()
                            Dim f = Ui.Forms.Apothikh_Eidh_Import
                            f.BTN_Check_Data.PerformClick()
-                           Assert.True(w.SawText("Δεν έχετε φορτώσει αρχείο Excel."), String.Join(vbLf, w.Seen))
+                           Assert.True(w.SawText("Δεν έχετε φορτώσει αρχείο Excel."), w.Log)
 
                            f.BTN_Maketes_Edit.PerformClick()
-                           Assert.True(w.SawText("Απαιτείται προσθήκη του πεδίου [Υποομάδα]. Προστέθηκε αυτόματα."), String.Join(vbLf, w.Seen))
+                           Assert.True(w.SawText("Απαιτείται προσθήκη του πεδίου [Υποομάδα]. Προστέθηκε αυτόματα."), w.Log)
                            Dim setId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_pegasus_import_sets WHERE name = @p0", template))
                            Assert.Equal(7, CInt(Db.Scalar("SELECT omada_stx FROM [DEM_DB].m0_pegasus_import_sets WHERE nr01 = @p0", setId)))
                            Assert.Equal("name,p01,p9901,p9902", String.Join(",", Db.Table("SELECT dbcol FROM [DEM_DB].m0_pegasus_import_cols WHERE import_set = @p0 ORDER BY nr01", setId).Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString)))
@@ -673,10 +673,10 @@ Public Class ItemsTests
                                f.LUE_Maketes.EditValue = setId
                                f.BTN_Check_Data.PerformClick()
                            Next
-                           Assert.True(w.SawText("Εντοπίστηκαν σφάλματα στις στήλες. Η διαδικασία διακόπτεται."), String.Join(vbLf, w.Seen))
-                           Assert.True(f.BTN_Update_Data.Enabled, f.Memo_Errors.Text & String.Join(vbLf, w.Seen))
+                           Assert.True(w.SawText("Εντοπίστηκαν σφάλματα στις στήλες. Η διαδικασία διακόπτεται."), w.Log)
+                           Assert.True(f.BTN_Update_Data.Enabled, f.Memo_Errors.Text & w.Log)
                            f.BTN_Update_Data.PerformClick()
-                           Assert.True(w.SawText("Η καταχώρηση ολοκληρώθηκε επιτυχώς."), f.Memo_Errors.Text & String.Join(vbLf, w.Seen))
+                           Assert.True(w.SawText("Η καταχώρηση ολοκληρώθηκε επιτυχώς."), f.Memo_Errors.Text & w.Log)
                            Dim items = Db.Table("SELECT nr01, pno, name, p01, p9901, p9902 FROM " & company & ".i00 WHERE pno <> '000100' ORDER BY pno")
                            Assert.Equal({"000101", "000102"}, items.Rows.Cast(Of DataRow)().Select(Function(r) r("pno").ToString))
                            Assert.Equal({"Νέο 0 " & t, "BC0" & t, "5", "6"}, {items.Rows(0)("name").ToString, items.Rows(0)("p01").ToString, items.Rows(0)("p9901").ToString, items.Rows(0)("p9902").ToString})

@@ -9,69 +9,6 @@ Public Class OrdersTests
         Return "J" & (Date.Now.Ticks \ 10000 Mod 100000000).ToString()
     End Function
 
-    ''' <summary>
-    ''' Drives the modal dialogs the program opens: the step given for a dialog's type runs once it is open,
-    ''' posted to the message loop so that the dialogs it opens in turn are answered too. The dialog stays open
-    ''' until its step ends; then the watcher's default answer closes it, unless the step did.
-    ''' </summary>
-    Private NotInheritable Class Driver
-        Implements IDisposable
-        Public ReadOnly W As New DialogWatcher()
-        Private ReadOnly Errors As New List(Of Exception)
-        Private ReadOnly Steps As New Dictionary(Of String, Action(Of Form))
-        Private ReadOnly TextSteps As New Dictionary(Of String, Action(Of Form))
-        Private ReadOnly Busy As New HashSet(Of Form)
-
-        ''' <summary>The answer to the program's message boxes (Yes to confirm a deletion).</summary>
-        Public MessageAnswer As DialogResult = DialogResult.OK
-
-        Public Sub New()
-            Dim answer = W.Answer
-            W.Answer = Function(f) If(Busy.Contains(f), New DialogResult?(), If(f.GetType().Name.Contains("MessageBox"), MessageAnswer, answer(f)))
-            W.OnDialog = Sub(f)
-                             Dim st As Action(Of Form) = Nothing
-                             If Not Steps.TryGetValue(f.GetType().Name, st) Then
-                                 Dim key = TextSteps.Keys.FirstOrDefault(Function(k) f.Text.Contains(k) OrElse DialogWatcher.AllTexts(f).Any(Function(x) x.Contains(k)))
-                                 If key Is Nothing Then Return
-                                 st = TextSteps(key)
-                             End If
-                             Busy.Add(f)
-                             f.BeginInvoke(New Action(Sub()
-                                                          Try
-                                                              st(f)
-                                                          Catch ex As Exception
-                                                              Errors.Add(ex)
-                                                          Finally
-                                                              Busy.Remove(f)
-                                                          End Try
-                                                      End Sub))
-                         End Sub
-        End Sub
-
-        Public Sub [On](Of T As Form)(st As Action(Of T))
-            Steps(GetType(T).Name) = Sub(f) st(DirectCast(f, T))
-        End Sub
-
-        ''' <summary>A step for the dialog (a message box or an XtraDialog) whose texts contain the given text.</summary>
-        Public Sub OnText(text As String, st As Action(Of Form))
-            TextSteps(text) = st
-        End Sub
-
-        ''' <summary>Fails with the first error a step raised, when the program reported an unexpected error, or when
-        ''' one of the messages given was not shown.</summary>
-        Public Sub Check(ParamArray messages() As String)
-            If Errors.Count > 0 Then Throw New Exception(Errors(0).Message & vbLf & String.Join(vbLf, W.Seen), Errors(0))
-            Assert.False(W.SawText("Μη Αναμενόμενο Σφάλμα"), String.Join(vbLf, W.Seen))
-            For Each msg In messages
-                Assert.True(W.SawText(msg), msg & vbLf & String.Join(vbLf, W.Seen))
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            W.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>The handle of the first row whose field shows the value, or -1.</summary>
     Private Shared Function RowOf(view As DevExpress.XtraGrid.Views.Grid.GridView, field As String, value As String) As Integer
         For h = 0 To view.RowCount - 1
@@ -510,7 +447,7 @@ Public Class OrdersTests
                        Dim form = Ui.Forms.Timologhsh_EOPYY
                        Ui.Pump(300)
                        Dim h = RowOf(form.GV_List, "ΜΚ Κίνησης Είδους", line.ToString())
-                       Assert.True(h >= 0, String.Join(vbLf, d.W.Seen))
+                       Assert.True(h >= 0, d.Log)
                        form.GV_List.SetRowCellValue(h, "Επιλογή", "T")
                        Using bmp As New Bitmap(form.Grid_List.Width, form.Grid_List.Height)
                            form.Grid_List.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
@@ -543,7 +480,7 @@ Public Class OrdersTests
                        Ui.Pump(300)
                        Dim locked = form.BTN_Add_Paraggelia.Links.Count >= 0 AndAlso Not form.RibbonPage_Epeksergasia.Groups.Cast(Of DevExpress.XtraBars.Ribbon.RibbonPageGroup)().Any(Function(g) g.Enabled)
                        form.Close()
-                       Assert.True(d.W.SawText("Δεν βρέθηκαν ρυθμίσεις για τον χρήστη"), String.Join(vbLf, d.W.Seen))
+                       Assert.True(d.SawText("Δεν βρέθηκαν ρυθμίσεις για τον χρήστη"), d.Log)
                        Assert.True(locked)
                    End Using
                End Sub)
@@ -699,7 +636,7 @@ Public Class OrdersTests
                        Dim view = Ui.Forms.B2B_Incomming
                        Ui.Pump(300)
                        Dim h = RowOf(view.GV_List, "Κωδ.", order.ToString())
-                       Assert.True(h >= 0, String.Join(vbLf, d.W.Seen))
+                       Assert.True(h >= 0, d.Log)
                        view.GV_List.FocusedRowHandle = h
                        Assert.Equal({"Pat" & t & " Asth", "Doc" & t & " Giatros", "7"}, {"Όνομα Ασθενούς", "Γιατρός Ασθενούς", "Α/Α Παραγγελίας Πελάτη"}.Select(Function(c) Cell(view.GV_List, c)).ToArray())
                        view.GV_List.ExpandMasterRow(h, 0)
@@ -710,7 +647,7 @@ Public Class OrdersTests
                        Dim details = CType(lines.GetDetailView(0, 0), DevExpress.XtraGrid.Views.Grid.GridView)
                        Assert.Equal({"Yliko B2B", "Yliko " & t}, {"Υλικό (Από Παραγγελία)", "Υλικό (Από Ρυθμίσεις)"}.Select(Function(c) details.GetRowCellValue(0, c).ToString()).ToArray())
                        view.Close()
-                       Assert.Empty(d.W.Seen)
+                       Assert.Empty(d.Seen)
                    End Using
                End Sub)
     End Sub

@@ -53,66 +53,13 @@ Public Class PayrollTests
         Return CDec(view.GetRowCellValue(Row(view, field, value), column))
     End Function
 
-    ''' <summary>Drives the program's dialogs as a user does: the steps for a dialog type run when one opens, outside
-    ''' the watcher's tick (so that the message boxes the steps raise are answered too), and while they run the dialog
-    ''' stays open; afterwards a dialog still open is cancelled. Message boxes get Answer.</summary>
-    Private Class Robot
-        Private ReadOnly W As DialogWatcher
-        Private ReadOnly Steps As New Dictionary(Of String, Action(Of Form))
-        Private ReadOnly Busy As New HashSet(Of Form)
-        Public Answer As DialogResult = DialogResult.Yes
-
-        Public Sub New(w As DialogWatcher)
-            Me.W = w
-            w.Answer = Function(f) If(Busy.Contains(f), New DialogResult?(), If(f.GetType().Name.Contains("MessageBox"), Answer, DialogResult.Cancel))
-            w.OnDialog = Sub(f)
-                             Dim st As Action(Of Form) = Nothing
-                             If Not Steps.TryGetValue(f.GetType().Name, st) Then Return
-                             Busy.Add(f)
-                             f.BeginInvoke(New Action(Sub()
-                                                          Try
-                                                              st(f)
-                                                          Catch ex As Exception
-                                                              w.Seen.Add("STEP FAILED: " & ex.ToString)
-                                                          Finally
-                                                              Busy.Remove(f)
-                                                          End Try
-                                                      End Sub))
-                         End Sub
-        End Sub
-
-        Public Sub [On](Of T As Form)(st As Action(Of T))
-            Steps(GetType(T).Name) = Sub(f) st(DirectCast(f, T))
-        End Sub
-
-        ''' <summary>Mono's file dialog ("DialogForm") saves to the given path.</summary>
-        Public Sub SaveTo(path As String)
-            Steps("DialogForm") = Sub(f)
-                                      Dim all = Ui.AllControls(f)
-                                      all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                                      all.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                                  End Sub
-        End Sub
-
-
-        ''' <summary>Asserts the program showed the text, and that no step failed and no unexpected error was shown.</summary>
-        Public Sub Saw(ParamArray texts() As String)
-            Dim all = String.Join(vbLf, W.Seen)
-            Assert.False(all.Contains("STEP FAILED") OrElse all.Contains("Μη Αναμενόμενο Σφάλμα"), all)
-            For Each t In texts
-                Assert.True(W.SawText(t), "not shown: " & t & vbLf & all)
-            Next
-        End Sub
-    End Class
-
     <Fact>
     Public Sub Employees_are_added_edited_and_deleted_from_the_list()
         Ui.Run(Sub()
                    Start()
                    Dim other = "", store = Db.Scalar("SELECT katasthma_id FROM [DEM_DB].m0_ergazomenoi WHERE nr01 = @p0", NewEmployee(other)).ToString
                    Dim name = "Δοκιμαστής " & Seq
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w)
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        r.On(Of Ergazomenoi_Add_Edit)(Sub(d)
                                                          d.BTN_OK.PerformClick()
                                                          Assert.False(d.BTN_Check_Taxis.Enabled)
@@ -134,10 +81,10 @@ Public Class PayrollTests
                        Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
                        Dim erg = Ui.Forms.Ergazomenoi
                        erg.BTN_Add_Record.PerformClick()
-                       r.Saw("Συμπληρώστε Επώνυμο. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε κατάστημα εξυπηρέτησης. Είναι υποχρεωτικό πεδίο.",
-                             "Συμπληρώστε Ημερομηνία Πρόσληψης. Είναι υποχρεωτικό πεδίο.",
-                             "Η ημερομηνία απόλυσης είναι υποχρεωτικό πεδίο εφόσον απενεργοποιήσατε τον εργαζόμενο.",
-                             "Η ημερομηνία απόλυσης δεν μπορεί να είναι προγενέστερη της πρόσληψης")
+                       r.Check("Συμπληρώστε Επώνυμο. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε κατάστημα εξυπηρέτησης. Είναι υποχρεωτικό πεδίο.",
+                               "Συμπληρώστε Ημερομηνία Πρόσληψης. Είναι υποχρεωτικό πεδίο.",
+                               "Η ημερομηνία απόλυσης είναι υποχρεωτικό πεδίο εφόσον απενεργοποιήσατε τον εργαζόμενο.",
+                               "Η ημερομηνία απόλυσης δεν μπορεί να είναι προγενέστερη της πρόσληψης")
                        Dim id = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_ergazomenoi WHERE onoma = @p0", name))
                        Dim e = Db.Table("SELECT epwnymo, afm, dieythinsh, tk, polh, katasthma_id, enabled, hm_proslhpshs, info, remfuser FROM [DEM_DB].m0_ergazomenoi WHERE nr01 = @p0", id).Rows(0)
                        Assert.Equal("ΥΠΟΘΕΤΙΚΟ ΚΑΤΑΣΤΗΜΑ ΠΕΛΑΤΗ Ο.Ε.|099990028|ΛΕΩΦΟΡΟΣ ΠΑΡΑΔΕΙΓΜΑΤΟΣ25|99902|ΠΑΡΑΔΕΙΓΜΑΤΟΥΠΟΛΗ|" & store & "|True|" & User,
@@ -156,7 +103,7 @@ Public Class PayrollTests
                                                      End Sub)
                        erg.GV_List.FocusedRowHandle = h
                        erg.BTN_Edit_Record.PerformClick()
-                       r.Saw()
+                       r.Check()
                        Assert.Equal("False|2021-05-31|6900000000", String.Join("|", Db.Table("SELECT enabled, DATE_FORMAT(hm_apolyshs, '%Y-%m-%d'), kinhto1 FROM [DEM_DB].m0_ergazomenoi WHERE nr01 = @p0", id).Rows(0).ItemArray))
                        Assert.Equal("F|6900000000", erg.GV_List.GetRowCellValue(h, "Ενεργός").ToString & "|" & erg.GV_List.GetRowCellValue(h, "Κινητό (1)").ToString)
                        erg.BTN_Refresh.PerformClick()
@@ -167,7 +114,7 @@ Public Class PayrollTests
 
                        erg.GV_List.FocusedRowHandle = h
                        erg.BTN_Remove_Record.PerformClick()
-                       r.Saw("Θέλετε να διαγράψετε τα στοιχεία του εργαζόμενου [Κωδ. " & id & "]", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                       r.Check("Θέλετε να διαγράψετε τα στοιχεία του εργαζόμενου [Κωδ. " & id & "]", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi WHERE nr01 = @p0", id)))
                        Assert.Equal(-1, Row(erg.GV_List, "Κωδ.", id))
                        erg.Close()
@@ -182,8 +129,7 @@ Public Class PayrollTests
                    Dim name = "", emp = NewEmployee(name)
                    Dim labels = Db.Table("SELECT paroxh1, paroxh2, paroxh3 FROM [DEM_DB].m0_ergazomenoi_misthos_paroxes WHERE nr01 = 1").Rows(0).ItemArray
                    Try
-                       Using w As New DialogWatcher()
-                           Dim r As New Robot(w)
+                       Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
                            r.On(Of Paroxes_Edit)(Sub(d)
                                                      d.Chk_Paroxh1.Checked = True : d.TXT_Paroxh1.Text = "Κάρτα " & Seq
                                                      d.Chk_Paroxh2.Checked = False
@@ -192,7 +138,7 @@ Public Class PayrollTests
                            Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
                            Dim erg = Ui.Forms.Ergazomenoi
                            erg.BTN_Rythmish_Paroxwn.PerformClick()
-                           r.Saw()
+                           r.Check()
                            Assert.Equal("Κάρτα " & Seq & "|", String.Join("|", Db.Table("SELECT paroxh1, paroxh2 FROM [DEM_DB].m0_ergazomenoi_misthos_paroxes WHERE nr01 = 1").Rows(0).ItemArray))
 
                            Dim costs As String = Nothing, caption As String = Nothing, listed As Object() = Nothing
@@ -212,7 +158,7 @@ Public Class PayrollTests
                                                             m.BTN_Add_Record.PerformClick()
                                                         End Sub)
                            erg.BTN_Rythmish_Misthwn.PerformClick()
-                           r.Saw("Υπάρχει ήδη ρύθμιση μισθού για τον συγκεκριμένο εργαζόμενο")
+                           r.Check("Υπάρχει ήδη ρύθμιση μισθού για τον συγκεκριμένο εργαζόμενο")
                            Assert.Equal("Παροχή 1 - Κάρτα " & Seq & ":", caption)
                            ' 50 x 12 + (1100 + 500) x 14 = 23000 a year; 23000 / 12 = 1916.67 a month; / 160 hours = 11.98.
                            Assert.Equal("1650|23000|1916,67|11,98", costs)
@@ -227,7 +173,7 @@ Public Class PayrollTests
                            r.On(Of Ergazomenoi_Add_Edit)(Sub(d) d.BTN_Settings_Misthos.PerformClick())
                            erg.GV_List.FocusedRowHandle = Row(erg.GV_List, "Κωδ.", emp)
                            erg.BTN_Edit_Record.PerformClick()
-                           r.Saw()
+                           r.Check()
                            Assert.Equal(1100D, CDec(Db.Scalar("SELECT misthos FROM [DEM_DB].m0_ergazomenoi_misthos WHERE ergazomenos_nr01 = @p0", emp)))
 
                            Dim setting = Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_ergazomenoi_misthos WHERE ergazomenos_nr01 = @p0", emp)
@@ -236,7 +182,7 @@ Public Class PayrollTests
                                                             m.BTN_Remove_Record.PerformClick()
                                                         End Sub)
                            erg.BTN_Rythmish_Misthwn.PerformClick()
-                           r.Saw("[Κωδ. " & setting.ToString & "] και όλες τις συχετισμένες κινήσεις ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                           r.Check("[Κωδ. " & setting.ToString & "] και όλες τις συχετισμένες κινήσεις ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                            Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthos WHERE nr01 = @p0", setting)))
                            erg.Close()
                        End Using
@@ -251,8 +197,8 @@ Public Class PayrollTests
                    Start()
                    Dim name = "", emp = NewEmployee(name)
                    NewSalary(emp)
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w), typos = 0, shown As New List(Of String)
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
+                       Dim typos = 0, shown As New List(Of String)
                        r.On(Of Misthodosia_Add_Edit)(Sub(d)
                                                          If typos = 0 Then d.BTN_OK.PerformClick()
                                                          d.Spin_Year.EditValue = 1994 : d.Combo_Month.SelectedIndex = 2
@@ -269,8 +215,8 @@ Public Class PayrollTests
                        For Each typos In {0, 0, 2, 4}
                            m.BTN_Add_Record.PerformClick()
                        Next
-                       r.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία", "Υπάρχει υφιστάμενη καταχώρηση για τον τύπο μισθοδοσίας που επιλέξατε στον εργαζόμενο.",
-                             "Το σύνολο του μισθού είναι μηδενικό.")
+                       r.Check("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία", "Υπάρχει υφιστάμενη καταχώρηση για τον τύπο μισθοδοσίας που επιλέξατε στον εργαζόμενο.",
+                               "Το σύνολο του μισθού είναι μηδενικό.")
                        ' Regular pay takes the defaults, Easter gift half of salary, bonus and contributions without EFKA, a bonus nothing.
                        Assert.Equal({"50|100|1000|150|250|20|80|1650", "50|100|1000|150|250|20|80|1650", "0|50|500|75|125|0|40|790", "0|0|0|0|0|0|0|0"}, shown.ToArray)
                        Dim rows = Db.Table("SELECT nr01, typos, month, month_name, misthos, bonus, efka FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE ergazomenos_nr01 = @p0 ORDER BY nr01", emp)
@@ -295,20 +241,20 @@ Public Class PayrollTests
                        Assert.Equal(550D, Cell(m.GV_List, "Κωδ.", gift, "Μισθός"))
 
                        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "jobs18_" & Seq & ".xlsx")
-                       r.SaveTo(xlsx) : r.Answer = DialogResult.No
+                       r.Files.Enqueue(xlsx) : r.MessageAnswer = DialogResult.No
                        m.BTN_Export_XLSX.PerformClick()
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Assert.Equal(3, wb.Worksheet("Δεδομένα Λίστας").CellsUsed().Count(Function(c) c.GetString() = name & " Α"))
                        End Using
-                       r.Answer = DialogResult.Yes
+                       r.MessageAnswer = DialogResult.Yes
                        m.GV_List.FocusedRowHandle = Row(m.GV_List, "Κωδ.", bonus)
                        m.BTN_Remove_Record.PerformClick()
-                       r.Saw("Θέλετε να διαγράψετε την κίνηση μισθοδοσίας με [Κωδ. " & bonus.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                       r.Check("Θέλετε να διαγράψετε την κίνηση μισθοδοσίας με [Κωδ. " & bonus.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE nr01 = @p0", bonus)))
                        m.REP_Combo_Typos.Items(0).CheckState = CheckState.Unchecked
                        m.BTN_Refresh.PerformClick()
                        Assert.Equal("-1 " & gift.ToString, Row(m.GV_List, "Κωδ.", pay) & " " & m.GV_List.GetRowCellValue(Row(m.GV_List, "ID Εργαζόμενου", emp), "Κωδ.").ToString)
-                       r.Saw()
+                       r.Check()
                        m.Close()
                    End Using
                End Sub)
@@ -323,8 +269,8 @@ Public Class PayrollTests
                    NewSalary(a) : NewSalary(b)
                    ' The mass entry lists every active employee: the ones earlier tests left are retired first.
                    Db.Exec("UPDATE [DEM_DB].m0_ergazomenoi SET enabled = 0 WHERE nr01 NOT IN (@p0, @p1, @p2)", a, b, c)
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w), listed As String = Nothing, round = 0
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
+                       Dim listed As String = Nothing, round = 0
                        r.On(Of Misthodosia_Add_Mass)(Sub(d)
                                                          round += 1
                                                          d.Spin_Year.EditValue = 1995 : d.Combo_Month.EditValue = MonthName(3)
@@ -341,8 +287,8 @@ Public Class PayrollTests
                        Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
                        Ui.Forms.Ergazomenoi.BTN_Misthodosia.PerformClick()
                        Ui.Forms.Misthodosia.BTN_Add_Mass.PerformClick()
-                       r.Saw("Ο μισθός του εργαζόμενου [" & nc & " Α] είναι μηδενικός.", "Θέλετε να διαγράψετε την εγγραφή μισθοδοσίας του Εργαζόμενου [" & nc & " Α] ?",
-                             "Καταχωρήθηκε επιτυχώς, [Μισθοδοσία] για [2] εργαζόμενους.")
+                       r.Check("Ο μισθός του εργαζόμενου [" & nc & " Α] είναι μηδενικός.", "Θέλετε να διαγράψετε την εγγραφή μισθοδοσίας του Εργαζόμενου [" & nc & " Α] ?",
+                               "Καταχωρήθηκε επιτυχώς, [Μισθοδοσία] για [2] εργαζόμενους.")
                        Assert.Equal(a & ":T " & b & ":T " & c & ":T 1850", listed)
                        Assert.Equal(a & "|Μισθοδοσία|1000,00 " & b & "|Μισθοδοσία|1200,00",
                                     String.Join(" ", Db.Table("SELECT ergazomenos_nr01, typos, misthos FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE year = 1995 AND month = 3 AND ergazomenos_nr01 IN (@p0, @p1, @p2) ORDER BY ergazomenos_nr01", a, b, c).Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
@@ -350,7 +296,7 @@ Public Class PayrollTests
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes WHERE ergazomenos_nr01 = @p0", b)))
 
                        Ui.Forms.Misthodosia.BTN_Add_Mass.PerformClick()
-                       r.Saw("Βρέθηκε καταχωρημένη μισθοδοσία για τον εγαζόμενο [" & na & " Α].")
+                       r.Check("Βρέθηκε καταχωρημένη μισθοδοσία για τον εγαζόμενο [" & na & " Α].")
                        Assert.Equal(2L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE ergazomenos_nr01 IN (@p0, @p1)", a, b)))
                        Ui.Forms.Misthodosia.Close()
                    End Using
@@ -364,8 +310,7 @@ Public Class PayrollTests
                    Db.Exec("INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia (ergazomenos_nr01, year, month, typos, bonus, misthos, paroxh1, paroxh2, paroxh3, ika_ergazomenou, ika_ergodoth, efka, fmy, info) VALUES " &
                            "(@p0, 1995, 12, 'Μισθοδοσία', 0, 1000, 0, 0, 0, 0, 0, 0, 0, ''), (@p0, 1996, 1, 'Μισθοδοσία', 100, 1000, 0, 0, 0, 0, 0, 0, 0, ''), (@p0, 1996, 2, 'Μισθοδοσία', 0, 1000, 0, 0, 0, 0, 0, 0, 0, '');" &
                            "INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes (ergazomenos_nr01, hmeromhnia, wra, poso, sxolia) VALUES (@p0, '1995-12-31', '10:00', 600, '')", emp)
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w)
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        r.On(Of Ergazomenoi_Economics_Add_Edit)(Sub(d)
                                                                    d.DT_Hmeromhnia.EditValue = Nothing
                                                                    d.BTN_OK.PerformClick()
@@ -381,7 +326,7 @@ Public Class PayrollTests
                        card.DT_Date_Apo.EditValue = New Date(1996, 1, 1) : card.DT_Date_Ews.EditValue = New Date(1996, 12, 31)
                        card.BTN_Refresh.PerformClick()
                        card.BTN_Add_Record.PerformClick()
-                       r.Saw("Συμπληρώστε [Ημερομηνία] και [Ώρα]. Είναι υποχρεωτικά πεδία.")
+                       r.Check("Συμπληρώστε [Ημερομηνία] και [Ώρα]. Είναι υποχρεωτικά πεδία.")
                        Dim pay = Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes WHERE ergazomenos_nr01 = @p0 AND hmeromhnia = '1996-02-15' AND poso = 400 AND sxolia = 'Προκαταβολή'", emp)
                        Assert.NotNull(pay)
                        ' Carried: 600 paid less 1000 due = -400; then January's 1100 due, the 400 paid, February's 1000 due.
@@ -407,19 +352,19 @@ Public Class PayrollTests
                        Dim january = card.GV_List.GetRowCellValue(1, "Κωδ.").ToString
                        card.GV_List.FocusedRowHandle = 1
                        card.BTN_Edit_Record.PerformClick()
-                       r.Saw()
+                       r.Check()
                        Assert.Equal(150D, CDec(Db.Scalar("SELECT bonus FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE nr01 = @p0", january.Substring(2))))
                        Assert.Equal(1150D, Cell(card.GV_List, "Κωδ.", january, "Πίστωση (Σύνολο)"))
                        card.GV_List.FocusedRowHandle = Row(card.GV_List, "Τύπος", "Μισθοδοσία")
                        card.BTN_Remove_Record.PerformClick()
                        card.GV_List.FocusedRowHandle = Row(card.GV_List, "Κωδ.", pay)
                        card.BTN_Remove_Record.PerformClick()
-                       r.Saw("Μπορείτε να διαγράψετε μόνο [Πληρωμές]. Η επιλεγμένη κίνηση δεν είναι [Πληρωμή].", "Θέλετε να διαγράψετε την κίνηση [Πληρωμής] [Κωδ. " & pay.ToString & "] ?",
-                             "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                       r.Check("Μπορείτε να διαγράψετε μόνο [Πληρωμές]. Η επιλεγμένη κίνηση δεν είναι [Πληρωμή].", "Θέλετε να διαγράψετε την κίνηση [Πληρωμής] [Κωδ. " & pay.ToString & "] ?",
+                               "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes WHERE nr01 = @p0", pay)))
                        card.Close()
                        erg.BTN_Refresh.PerformClick()
-                       r.Saw()
+                       r.Check()
                        Assert.Equal("3150|600|2550", String.Join("|", {"Μισθοί", "Πληρωμές", "Υπόλοιπο Προς Πληρωμή"}.Select(Function(c) Cell(erg.GV_List, "Κωδ.", emp, c).ToString("0.##"))))
                        erg.Close()
                    End Using
@@ -436,8 +381,8 @@ Public Class PayrollTests
                    ' Sales of 1000 and purchases of 400 at 24% in February 1992: VAT 240 less 96 = 144 to pay.
                    Dim sale = Insert("INSERT INTO [PEG_DB].a55 (p01) VALUES ('1992-02-10')"), buy = Insert("INSERT INTO [PEG_DB].a56 (p01) VALUES ('1992-02-20')")
                    Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, fp011) VALUES (@p0, 2, 'J18S', 1000, 0.24), (@p1, 1, 'J18P', 400, 0.24)", sale, buy)
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w), round = 0
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
+                       Dim round = 0
                        r.On(Of Fpa_Economics_Add_Edit)(Sub(d)
                                                            round += 1
                                                            d.DT_Hmeromhnia.EditValue = New Date(1992, 4 + round, 10)
@@ -467,8 +412,8 @@ Public Class PayrollTests
                            f.BTN_Add_Record.PerformClick()
                        Next
                        Dim first = Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_fpa_apodosh WHERE periodos_apo = '1992-01-01'")
-                       r.Saw("Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.", "Η περίοδος λήξης είναι μικρότερη της περιόδου έναρξης.",
-                             "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & first.ToString & "].")
+                       r.Check("Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.", "Η περίοδος λήξης είναι μικρότερη της περιόδου έναρξης.",
+                               "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & first.ToString & "].")
                        Assert.Equal("1992-01-01|1992-03-31|1|500,00 1992-04-01|1992-06-30|1|200,00 0100-01-01|0100-01-01|2|300,00",
                                     String.Join(" ", Db.Table("SELECT DATE_FORMAT(periodos_apo, '%Y-%m-%d'), DATE_FORMAT(periodos_ews, '%Y-%m-%d'), typos, poso FROM [DEM_DB].m0_fpa_apodosh WHERE YEAR(hmeromhnia) = 1992 ORDER BY hmeromhnia").Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
                        Assert.Equal("240|96|144", String.Join("|", {"Φ.Π.Α Πωλήσεων", "Φ.Π.Α Αγορών", "Φ.Π.Α Απόδοσης"}.Select(Function(c) Cell(f.GV_List, "Κωδ.", first, c).ToString("0.##"))))
@@ -480,7 +425,7 @@ Public Class PayrollTests
                                                        End Sub)
                        f.GV_List.FocusedRowHandle = Row(f.GV_List, "Κωδ.", first)
                        f.BTN_Edit_Record.PerformClick()
-                       r.Saw()
+                       r.Check()
                        Assert.Equal("1992-01-01|1992-03-31|550,00", String.Join("|", Db.Table("SELECT DATE_FORMAT(periodos_apo, '%Y-%m-%d'), DATE_FORMAT(periodos_ews, '%Y-%m-%d'), poso FROM [DEM_DB].m0_fpa_apodosh WHERE nr01 = @p0", first).Rows(0).ItemArray))
 
                        f.DT_Date_Apo.EditValue = New Date(1992, 6, 1)
@@ -490,7 +435,7 @@ Public Class PayrollTests
                        Dim second = f.GV_List.GetRowCellValue(1, "Κωδ.")
                        f.GV_List.FocusedRowHandle = 1
                        f.BTN_Remove_Record.PerformClick()
-                       r.Saw("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & second.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                       r.Check("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & second.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_fpa_apodosh WHERE nr01 = @p0", second)))
                        f.Close()
                    End Using
@@ -502,8 +447,8 @@ Public Class PayrollTests
         Ui.Run(Sub()
                    Start()
                    Db.Exec("DELETE FROM [DEM_DB].m0_foros_apodosh WHERE YEAR(hmeromhnia) = 1993")
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w), round = 0
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
+                       Dim round = 0
                        r.On(Of Foros_Economics_Add_Edit)(Sub(d)
                                                              round += 1
                                                              d.DT_Hmeromhnia.EditValue = New Date(1993, 3 + round, 5)
@@ -523,7 +468,7 @@ Public Class PayrollTests
                        f.BTN_Refresh.PerformClick()
                        f.BTN_Add_Record.PerformClick()
                        f.BTN_Add_Record.PerformClick()
-                       r.Saw("Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.")
+                       r.Check("Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.")
                        Assert.Equal("1993-01-01|1|800,00|Φόρος 'Α' τριμήνου 0100-01-01|2|500,00|",
                                     String.Join(" ", Db.Table("SELECT DATE_FORMAT(periodos_apo, '%Y-%m-%d'), typos, poso, sxolia FROM [DEM_DB].m0_foros_apodosh WHERE YEAR(hmeromhnia) = 1993 ORDER BY hmeromhnia").Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
                        Assert.Equal("-300,00 €", f.TLS_Item_Ypoloipo_Synoliko.Text)
@@ -531,7 +476,7 @@ Public Class PayrollTests
                        f.BTN_Refresh.PerformClick()
                        Assert.Equal("Υπόλοιπο Από Μεταφορά|-800", f.GV_List.GetRowCellValue(0, "Τύπος").ToString & "|" & CDec(f.GV_List.GetRowCellValue(0, "Προοδευτικό Υπόλοιπο")).ToString("0.##"))
                        Assert.Equal("-300,00 €", f.TLS_Item_Ypoloipo_Synoliko.Text)
-                       r.Saw()
+                       r.Check()
                        f.Close()
                    End Using
                End Sub)
@@ -545,8 +490,7 @@ Public Class PayrollTests
                    Dim name = "", emp = NewEmployee(name)
                    Db.Exec("INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia (ergazomenos_nr01, year, month, typos, misthos, ika_ergazomenou, ika_ergodoth, efka, fmy) VALUES " &
                            "(@p0, 1991, 1, 'Μισθοδοσία', 1000, 100, 200, 30, 50), (@p0, 1991, 2, 'Μισθοδοσία', 1000, 100, 200, 30, 50)", emp)
-                   Using w As New DialogWatcher()
-                       Dim r As New Robot(w)
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        r.On(Of Tameia_Economics_Add_Edit)(Sub(d)
                                                               d.DT_Hmeromhnia.EditValue = New Date(1991, 2, 10)
                                                               d.Spin_Poso.EditValue = 300
@@ -562,7 +506,7 @@ Public Class PayrollTests
                        f.DT_Date_Apo.EditValue = New Date(1991, 1, 1) : f.DT_Date_Ews.EditValue = New Date(1991, 12, 31)
                        f.BTN_Refresh.PerformClick()
                        f.BTN_Add_Record.PerformClick()
-                       r.Saw("Συμπληρώστε Κατηγορίας Πληρωμής. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.")
+                       r.Check("Συμπληρώστε Κατηγορίας Πληρωμής. Είναι υποχρεωτικό πεδίο.", "Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.")
                        Assert.Equal("1|300,00", String.Join("|", Db.Table("SELECT typos, poso FROM [DEM_DB].m0_asfalistika_tameia_apodosh WHERE YEAR(hmeromhnia) = 1991").Rows(0).ItemArray))
                        ' Two payroll months owe 300 IKA + 30 EFKA + 50 FMY each; 300 was paid to IKA.
                        Dim lines = Function() String.Join(" ", Enumerable.Range(0, f.GV_List.RowCount).Select(Function(i) f.GV_List.GetRowCellValue(i, "Τύπος").ToString & ":" & CDec(f.GV_List.GetRowCellValue(i, "Προοδευτικό Υπόλοιπο")).ToString("0.##")))
@@ -586,7 +530,7 @@ Public Class PayrollTests
                        Assert.Equal("2|30,00", String.Join("|", Db.Table("SELECT typos, poso FROM [DEM_DB].m0_asfalistika_tameia_apodosh WHERE nr01 = @p0", paid).Rows(0).ItemArray))
                        Assert.Equal("Πληρωμή Ε.Φ.Κ.Α", f.GV_List.GetRowCellValue(1, "Τύπος"))
                        f.BTN_Remove_Record.PerformClick()
-                       r.Saw("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & paid.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                       r.Check("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & paid.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_asfalistika_tameia_apodosh WHERE nr01 = @p0", paid)))
                        f.Close()
                    End Using

@@ -12,65 +12,6 @@ Public Class SalesReportsTests
         Return CInt(Date.Now.Ticks \ 10000 Mod 90000000) + 10000000
     End Function
 
-    ''' <summary>Answers dialogs: the step given for a dialog's type name runs once it is open (posted, so the dialogs
-    ''' it opens are answered too); others get the watcher's default answer.</summary>
-    Private NotInheritable Class Driver
-        Implements IDisposable
-        Public ReadOnly W As New DialogWatcher()
-        ''' <summary>Values typed into the input boxes, in turn; questions holding YesTo are answered Yes.</summary>
-        Public ReadOnly Inputs As New Queue(Of Object)
-        Public YesTo As String = Nothing
-        Private ReadOnly Steps As New Dictionary(Of String, Action(Of Form))
-        Private ReadOnly Busy As New HashSet(Of Form)
-        Private ReadOnly Errors As New List(Of Exception)
-
-        Public Sub New()
-            Dim answer = W.Answer
-            W.Answer = Function(f)
-                           If Busy.Contains(f) Then Return Nothing
-                           Dim mb = TryCast(f, DevExpress.XtraEditors.XtraMessageBoxForm)
-                           If mb IsNot Nothing AndAlso YesTo IsNot Nothing AndAlso mb.Message.Contains(YesTo) Then Return DialogResult.Yes
-                           Return answer(f)
-                       End Function
-            W.OnDialog = Sub(f)
-                             Dim ed = Ui.AllControls(f).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
-                             If TypeOf f Is DevExpress.XtraEditors.XtraMessageBoxForm AndAlso ed IsNot Nothing AndAlso Inputs.Count > 0 Then ed.EditValue = Inputs.Dequeue()
-                             Dim st As Action(Of Form) = Nothing
-                             If Not Steps.TryGetValue(f.GetType().Name, st) Then Return
-                             Busy.Add(f)
-                             f.BeginInvoke(New Action(Sub()
-                                                          Try
-                                                              st(f)
-                                                          Catch ex As Exception
-                                                              Errors.Add(ex)
-                                                          Finally
-                                                              Busy.Remove(f)
-                                                          End Try
-                                                      End Sub))
-                         End Sub
-        End Sub
-
-        Public Sub [On](typeName As String, st As Action(Of Form))
-            Steps(typeName) = st
-        End Sub
-
-        ''' <summary>Mono's file dialog ("DialogForm") saves to the given path.</summary>
-        Public Sub SaveTo(path As String)
-            [On]("DialogForm", Sub(f) Ui.FileDialogAccept(f, path))
-        End Sub
-
-        Public ReadOnly Property Seen As String
-            Get
-                If Errors.Count > 0 Then Return Errors(0).ToString() & vbLf & String.Join(vbLf, W.Seen)
-                Return String.Join(vbLf, W.Seen)
-            End Get
-        End Property
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            W.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>What Seed made: a day no other test uses, a customer (in a category of its own) and a supplier, a
     ''' store and warehouse, an item group and subgroup, a sales and a purchase document type, and two items.</summary>
     Private NotInheritable Class World
@@ -204,14 +145,14 @@ Public Class SalesReportsTests
                    Using d As New Driver()
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis, Function() Ui.Forms.Kinhseis_Eidwn_Pwlhseis, w.Day, w.Day.AddDays(1))
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 3, d.Seen)
+                       Assert.True(v.RowCount = 3, d.Log)
                        Assert.Equal({6D, 300D, 72D, 372D}, Sums(v))
                        Assert.Equal(70D, Sum(v, "Αξιακή Ποσότητα * Τιμή Αγοράς"))
                        Assert.Equal("Cust " & w.T, v.GetRowCellValue(0, "Επωνυμία Πελάτη").ToString())
                        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "j15a_" & w.T & ".xlsx")
-                       d.SaveTo(xlsx)
+                       d.Files.Enqueue(xlsx)
                        f.BTN_Export_XLSX.PerformClick()
-                       Assert.True(IO.File.Exists(xlsx), d.Seen)
+                       Assert.True(IO.File.Exists(xlsx), d.Log)
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Dim ws = wb.Worksheet("Δεδομένα Λίστας")
                            Assert.Equal(3, ws.CellsUsed().Count(Function(c) c.GetString() = "Cust " & w.T))
@@ -233,7 +174,7 @@ Public Class SalesReportsTests
                    Using d As New Driver()
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores, Function() Ui.Forms.Kinhseis_Eidwn_Agores, w.Day, w.Day)
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 2, d.Seen)
+                       Assert.True(v.RowCount = 2, d.Log)
                        Assert.Equal({6D, 80D, 19.2D, 99.2D}, Sums(v))
                        Assert.Equal("Supp " & w.T, v.GetRowCellValue(0, "Επωνυμία Προμηθευτή").ToString())
                        f.Close()
@@ -253,11 +194,11 @@ Public Class SalesReportsTests
                    Using d As New Driver()
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis_Statistiko, Function() Ui.Forms.Kinhseis_Eidwn_Pwlhseis_Statistiko, w.Day, w.Day.AddDays(40))
                        Dim v = f.GV_List
-                       YearRow(v, w, d.Seen, {300D, 372D, 6D, 300D}, {150D, 150D}, {100D, 50D, 150D}, {250D, 50D})
+                       YearRow(v, w, d.Log, {300D, 372D, 6D, 300D}, {150D, 150D}, {100D, 50D, 150D}, {250D, 50D})
                        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "j15c_" & w.T & ".xlsx")
-                       d.SaveTo(xlsx)
+                       d.Files.Enqueue(xlsx)
                        f.BTN_Export_XLSX.PerformClick()
-                       Assert.True(d.W.SawText("Εντοπίστηκαν Θυγατρικές Λίστες") AndAlso IO.File.Exists(xlsx), d.Seen)
+                       Assert.True(d.SawText("Εντοπίστηκαν Θυγατρικές Λίστες") AndAlso IO.File.Exists(xlsx), d.Log)
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Assert.Contains(wb.Worksheets.First().CellsUsed(), Function(c) c.GetString() = "Sub " & w.T)
                        End Using
@@ -278,7 +219,7 @@ Public Class SalesReportsTests
                    Using d As New Driver()
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores_Statistiko, Function() Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko, w.Day, w.Day.AddDays(35))
                        Dim v = f.GV_List
-                       YearRow(v, w, d.Seen, {100D, 124D, 7D, 100D}, {80D, 20D}, {40D, 40D, 20D}, {40D, 60D})
+                       YearRow(v, w, d.Log, {100D, 124D, 7D, 100D}, {80D, 20D}, {40D, 40D, 20D}, {40D, 60D})
                        f.Close()
                    End Using
                End Sub)
@@ -298,7 +239,7 @@ Public Class SalesReportsTests
                    Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "j15e_" & w.T & ".xlsx")
                    Dim got As New List(Of Object)
                    Using d As New Driver()
-                       d.SaveTo(xlsx)
+                       d.Files.Enqueue(xlsx)
                        d.On("Agores_Pwlhseis", Sub(o)
                                                    Dim f = DirectCast(o, Agores_Pwlhseis)
                                                    Dim v = f.GV_Reports
@@ -308,7 +249,7 @@ Public Class SalesReportsTests
                                                    f.BTN_Refresh.PerformClick()
                                                    got.AddRange({v.RowCount, Sum(v, "Σύνολο Παραστατικού"), Sum(v, "Ποσότητα Κίνησης (Τεμαχιακή)"), Sum(v, "Αξία Κίνησης (Με φόρους)"), Sum(v, "ΦΠΑ Κίνησης")})
                                                    f.BTN_Export_XLSX.PerformClick()
-                                                   d.SaveTo(IO.Path.ChangeExtension(xlsx, ".pdf"))
+                                                   d.Files.Enqueue(IO.Path.ChangeExtension(xlsx, ".pdf"))
                                                    f.BarButtonItem1.PerformClick()
                                                    f.RADIO_Group_Analyze_Type.EditValue = 1
                                                    f.BTN_Refresh.PerformClick()
@@ -326,7 +267,7 @@ Public Class SalesReportsTests
                                                    got.AddRange({v.RowCount, Sum(v, "Σύνολο Παραστατικού")})
                                                End Sub)
                        Ui.Forms.MainForm.BAR_ΒΤΝ_Agores_Pwlhseis.PerformClick()
-                       Assert.True(got.Count = 9, d.Seen)
+                       Assert.True(got.Count = 9, d.Log)
                    End Using
                    Assert.Equal(New Object() {2, 382D, 6D, 310D, 72D, 3, "A" & w.T & "=5|B" & w.T & "=1", 1, 99.2D}, got.ToArray())
                    Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
@@ -367,17 +308,17 @@ Public Class SalesReportsTests
                    Using d As New Driver()
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Reports_Pwlhseis_Akoustikwn, Function() Ui.Forms.Pwlhseis_Akoustikwn, w.Day, w.Day.AddDays(1), w.Cat)
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 3, d.Seen)
+                       Assert.True(v.RowCount = 3, d.Log)
                        Assert.Equal({4D, 210D, 48D, 258D}, Sums(v))
                        Assert.Equal("RIC", v.GetRowCellValue(0, "Στυλ").ToString())
                        Dim docx = IO.Path.Combine(IO.Path.GetTempPath(), "j15f_" & w.T & ".docx")
-                       d.SaveTo(docx)
+                       d.Files.Enqueue(docx)
                        f.BTN_Export_DOCX.PerformClick()
                        Using doc = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(docx, False)
                            Assert.Contains("Cust " & w.T, doc.MainDocumentPart.Document.Body.InnerText)
                        End Using
                        Dim pdf = IO.Path.ChangeExtension(docx, ".pdf")
-                       d.SaveTo(pdf)
+                       d.Files.Enqueue(pdf)
                        f.BTN_Export_PDF.PerformClick()
                        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf))
                        InPopup(f.PopupContainerControl_Pelates, Sub() f.BTN_Pelates_Uncheck.PerformClick())
@@ -398,7 +339,7 @@ Public Class SalesReportsTests
                    Using d As New Driver()
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Reports_Pwlhseis_Akoustikwn_Group_Eidos, Function() Ui.Forms.Pwlhseis_Akoustikwn_Group_Eidos, w.Day, w.Day.AddDays(1), w.Cat)
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 2, d.Seen)
+                       Assert.True(v.RowCount = 2, d.Log)
                        Assert.Equal({3D, 1D}, Col(v, "Ποσότητα Κίνησης (Τεμαχιακή)"))
                        Assert.Equal({186D, 72D}, Col(v, "Τελική Αξία Κίνησης"))
                        v.SetMasterRowExpanded(0, "Analysh_Ana_Pelath", True)
@@ -424,7 +365,7 @@ Public Class SalesReportsTests
                        Dim v = f.GV_List
                        Dim row = Function(name As String) Enumerable.Range(0, v.RowCount).First(Function(h) v.GetRowCellValue(h, "Περιγραφή Ανάλυσης").ToString() = name)
                        Dim cell = Function(name As String, year As Integer) Math.Round(CDec(v.GetRowCellValue(row(name), "Year" & year)), 4)
-                       Assert.True(v.RowCount > 8, d.Seen)
+                       Assert.True(v.RowCount > 8, d.Log)
                        Assert.Equal(4D, cell("Τεμάχια", 1))
                        Assert.Equal(2D, cell("Τεμάχια", 2))
                        Assert.Equal(258D, cell("Κόστος Πωληθέντων (Actual)", 1))
@@ -453,7 +394,7 @@ Public Class SalesReportsTests
                        f.DT_Hm_Ews.EditValue = w.Day.AddDays(1)
                        f.BTN_Refresh.PerformClick()
                        Dim v = f.GV_List
-                       Assert.True(v.RowCount = 2, d.Seen)
+                       Assert.True(v.RowCount = 2, d.Log)
                        Assert.Equal({3D, 1D}, Col(v, "Τιμολογημένα Τεμάχια"))
                        Assert.Equal(140D, Sum(v, "Τεμάχια x Τιμή Υπερχονδρικής"))
                        Dim i = Enumerable.Range(0, f.CHK_LB_Pelates.ItemCount).First(Function(k) f.CHK_LB_Pelates.GetItemValue(k).ToString() = w.Cust.ToString())
@@ -481,7 +422,7 @@ Public Class SalesReportsTests
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Pwlhseis, Function() Ui.Forms.Kinhseis_Eidwn_Pwlhseis, w.Day, w.Day)
                        Dim v = f.GV_List
                        f.BTN_Save_Filter.PerformClick()
-                       Assert.True(d.W.SawText("Δεν έχετε ορίσει κανένα φίλτρο."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε ορίσει κανένα φίλτρο."), d.Log)
                        v.ActiveFilterString = "[Κωδικός Είδους Κίνησης] = '" & w.Items(0) & "'"
                        d.Inputs.Enqueue("F" & w.T)
                        f.BTN_Save_Filter.PerformClick()
@@ -492,7 +433,7 @@ Public Class SalesReportsTests
                        f.LUE_Row_Filter.EditValue = Nothing
                        Assert.Equal(2, v.RowCount)
                        f.LUE_Row_Filter.EditValue = CULng(rows().Rows(0)("nr01"))
-                       Assert.True(v.RowCount = 1, d.Seen & v.ActiveFilterString)
+                       Assert.True(v.RowCount = 1, d.Log & v.ActiveFilterString)
                        d.YesTo = "Θέλετε να διαγράψετε το φίλτρο [G" & w.T & "]"
                        f.BTN_Delete_Filter.PerformClick()
                        Assert.Equal(0, rows().Rows.Count)
@@ -525,11 +466,11 @@ Public Class SalesReportsTests
                        Dim f = Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko
                        InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Uncheck.PerformClick())
                        f.BTN_Refresh.PerformClick()
-                       Assert.True(d.W.SawText("Δεν έχετε επιλέξει κανένα κατάστημα"), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει κανένα κατάστημα"), d.Log)
                        InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Check.PerformClick())
                        InPopup(f.PopupContainerControl_Apothikes, Sub() f.BTN_Apothikes_Uncheck.PerformClick())
                        f.BTN_Refresh.PerformClick()
-                       Assert.True(d.W.SawText("Δεν έχετε επιλέξει καμία αποθήκη"), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει καμία αποθήκη"), d.Log)
                        f.Close()
                    End Using
                End Sub)

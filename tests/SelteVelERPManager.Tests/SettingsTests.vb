@@ -1,84 +1,11 @@
-Imports DevExpress.XtraEditors
-
 ''' <summary>Settings, users and administration (issue 11), through the program's own forms and modules.</summary>
 Public Class SettingsTests
 
-    ' Answers the program's dialogs as a user would: an input box gets the next of Inputs, a file dialog the next of
-    ' Files, a question Yes, a message OK. A program form shown modally is given
-    ' to its handler in Forms (posted to its own message loop), which fills it and closes it; a form named in Dismiss
-    ' is cancelled.
-    Private Class Driver
-        Implements IDisposable
-        Public ReadOnly W As New DialogWatcher()
-        Public ReadOnly Inputs As New Queue(Of Object)
-        Public ReadOnly Files As New Queue(Of String)
-        Public ReadOnly Forms As New Dictionary(Of String, Action(Of Form))
-        Public ReadOnly Dismiss As New List(Of String)
-        Private ReadOnly Chosen As New HashSet(Of Form)
-        Private ReadOnly Drawn As New List(Of String)
-
-        Public Sub New(ParamArray inputValues() As Object)
-            For Each v In inputValues
-                Inputs.Enqueue(v)
-            Next
-            W.OnDialog = AddressOf Fill
-            W.Answer = AddressOf Decide
-        End Sub
-
-        Private Sub Fill(f As Form)
-            Dim ed = All(f).OfType(Of BaseEdit).FirstOrDefault()
-            If TypeOf f Is XtraMessageBoxForm Then
-                If ed IsNot Nothing AndAlso Inputs.Count > 0 Then ed.EditValue = Inputs.Dequeue()
-            ElseIf f.GetType().Name = "DialogForm" AndAlso Files.Count > 0 Then
-                ' Mono's file dialog: the file name goes in its editable combo box, then Open/Save is pressed.
-                All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Files.Dequeue()
-                Chosen.Add(f)
-            ElseIf f.GetType().Name = "MessageBoxForm" Then
-                ' Mono's MessageBox (the program's MsgBox) draws its text itself: it is read from the form's fields.
-                Drawn.Add(String.Join(" | ", f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                                      Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) fi.GetValue(f))))
-            ElseIf Forms.ContainsKey(f.GetType().Name) Then
-                f.BeginInvoke(New Action(Sub()
-                                             Try
-                                                 Forms(f.GetType().Name)(f)
-                                             Catch ex As Exception
-                                                 Drawn.Add("Handler of " & f.GetType().Name & " failed: " & ex.ToString())
-                                                 f.Close()
-                                             End Try
-                                         End Sub))
-            End If
-        End Sub
-
-        Private Function Decide(f As Form) As DialogResult?
-            If Chosen.Remove(f) Then
-                Dim ok = All(f).OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save")
-                f.BeginInvoke(New Action(AddressOf ok.PerformClick))
-                Return Nothing
-            End If
-            If f.GetType().Name = "MessageBoxForm" Then Return DialogResult.OK
-            If Dismiss.Contains(f.GetType().Name) Then Return DialogResult.Cancel
-            If Not TypeOf f Is XtraMessageBoxForm Then Return Nothing
-            Return If(f.Controls.Find("btnYes", True).Any(), DialogResult.Yes, DialogResult.OK)
-        End Function
-
-        Public Shared Function All(c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control).SelectMany(Function(ch) {ch}.Concat(All(ch)))
-        End Function
-
-        Public Function Saw(part As String) As Boolean
-            Return W.SawText(part) OrElse Drawn.Any(Function(t) t.Contains(part))
-        End Function
-
-        Public ReadOnly Property Seen As String
-            Get
-                Return String.Join(vbLf, W.Seen.Concat(Drawn))
-            End Get
-        End Property
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            W.Dispose()
-        End Sub
-    End Class
+    ' Answers the program's dialogs as a user would: a question Yes, a message OK; a program form shown modally is
+    ' left open for its step to fill and close (or to close itself), unless named in Dismiss.
+    Private Shared Function Drive(ParamArray inputs() As Object) As Driver
+        Return New Driver(inputs) With {.YesTo = "", .LeaveOpen = True}
+    End Function
 
     ' The folder of the built program (and of this test assembly); under xunit the entry assembly is the runner.
     Private Shared ReadOnly Here As String = Path.GetDirectoryName(GetType(SettingsTests).Assembly.Location)
@@ -131,7 +58,7 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Dim name = Unique("t11db")
-                   Using d As New Driver(name)
+                   Using d = Drive(name)
                        Dim f = Ui.Forms.Settings_DataBase
                        f.Show()
                        f.TXT_DB_Host.Text = "127.0.0.1"
@@ -141,15 +68,15 @@ Public Class SettingsTests
                        f.BTN_Check_Connection.PerformClick()
                        Assert.Contains("peg_erp00", f.LB_PEG.Items.Cast(Of Object).Select(Function(o) o.ToString))
                        f.BTN_Create_Database.PerformClick()
-                       Assert.True(d.Saw("Η νέα Data Base [" & name & "] κατασκευάστηκε επιτυχώς."), d.Seen)
+                       Assert.True(d.SawText("Η νέα Data Base [" & name & "] κατασκευάστηκε επιτυχώς."), d.Log)
                        d.Inputs.Enqueue(name) : d.Inputs.Enqueue("Αναζήτηση σε αποθηκευτικό μέσο")
                        d.Files.Enqueue(Path.Combine(Here, "DB Files", "1.0.0.1.sql"))
                        f.BTN_DataBase_Update.PerformClick()
-                       Assert.True(d.Saw("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Seen)
+                       Assert.True(d.SawText("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Log)
                        f.LB_PEG.SelectedItem = "peg_erp00"
                        f.LB_DEM.SelectedItem = name
                        f.BTN_Check_Base.PerformClick()
-                       Assert.True(d.Saw("Επιτυχής αναγνώριση DataBase."), d.Seen)
+                       Assert.True(d.SawText("Επιτυχής αναγνώριση DataBase."), d.Log)
                        f.BTN_OK.PerformClick()
                        Assert.Equal({"127.0.0.1", Db.Port, "erp", "erp_pass", "peg_erp00", name}, SQL_Server_Settings_Load().Take(6).ToArray())
                        f = Ui.Forms.Settings_DataBase
@@ -158,10 +85,10 @@ Public Class SettingsTests
                        Dim dump = Path.Combine(Path.GetTempPath(), name & "_Backup.sql")
                        d.Inputs.Enqueue(name) : d.Files.Enqueue(dump)
                        f.BTN_Backup.PerformClick()
-                       Assert.True(d.Saw("Το Backup της DataBase [" & name & "] Ολοκληρώθηκε επιτυχώς"), d.Seen)
+                       Assert.True(d.SawText("Το Backup της DataBase [" & name & "] Ολοκληρώθηκε επιτυχώς"), d.Log)
                        d.Inputs.Enqueue(name)
                        f.BTN_Drop_Database.PerformClick()
-                       Assert.True(d.Saw("Η διαγραφή της Data Base [" & name & "] ολοκληρώθηκε επιτυχώς."), d.Seen)
+                       Assert.True(d.SawText("Η διαγραφή της Data Base [" & name & "] ολοκληρώθηκε επιτυχώς."), d.Log)
                        Assert.Null(Db.Scalar("SELECT SCHEMA_NAME FROM information_schema.SCHEMATA WHERE SCHEMA_NAME = @p0", name))
                        f.Close()
                        Using cn As New MySqlConnection(Db.ConnectionString(""))
@@ -184,24 +111,24 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
-                   Using d As New Driver("erp_manager")
+                   Using d = Drive("erp_manager")
                        Dim f = Ui.Forms.Settings_DataBase
                        f.Show()
                        f.BTN_Create_Database.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε κάνει σύνδεση με τον MySQL Server."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε κάνει σύνδεση με τον MySQL Server."), d.Log)
                        f.TXT_DB_Host.Text = "127.0.0.1"
                        f.TXT_DB_Port.Text = Db.Port
                        f.TXT_DB_User.Text = "erp"
                        f.TXT_DB_Pass.Text = "wrong"
                        f.BTN_Check_Connection.PerformClick()
-                       Assert.True(d.Saw("Αδύνατη επικοινωνία."), d.Seen)
+                       Assert.True(d.SawText("Αδύνατη επικοινωνία."), d.Log)
                        Assert.Equal(0, f.LB_DEM.Items.Count)
                        f.TXT_DB_Pass.Text = "erp_pass"
                        f.BTN_Check_Connection.PerformClick()
                        f.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Αποθήκευση μη επιτρεπτή."), d.Seen)
+                       Assert.True(d.SawText("Αποθήκευση μη επιτρεπτή."), d.Log)
                        f.BTN_Drop_Database.PerformClick()
-                       Assert.True(d.Saw("χρησιμοποιείται. Δεν μπορείτε να την διαγράψετε."), d.Seen)
+                       Assert.True(d.SawText("χρησιμοποιείται. Δεν μπορείτε να την διαγράψετε."), d.Log)
                        Assert.Equal("erp_manager", CStr(Db.Scalar("SELECT SCHEMA_NAME FROM information_schema.SCHEMATA WHERE SCHEMA_NAME = 'erp_manager'")))
                        f.Close()
                    End Using
@@ -220,30 +147,30 @@ Public Class SettingsTests
                    Dim main = Ui.Forms.MainForm
                    Dim user = Unique("u11")
                    Dim pegId = CInt(Db.Scalar("INSERT INTO [PEG_DB].us0 (p01, p100, pp01, remdate, remtime) VALUES (@p0, @p1, 'pw1', CURDATE(), CURTIME()); SELECT LAST_INSERT_ID()", user, "Χρήστης " & user))
-                   Using d As New Driver()
+                   Using d = Drive()
                        Dim listed As List(Of String) = Nothing
-                       d.Forms("Settings_Users") = Sub(f)
-                                                       listed = GridValues(CType(f, Settings_Users).GV_List, "Όνομα Χρήστη")
-                                                       f.Close()
-                                                   End Sub
+                       d.On(Of Settings_Users)(Sub(f)
+                                                   listed = GridValues(f.GV_List, "Όνομα Χρήστη")
+                                                   f.Close()
+                                               End Sub)
                        Dim login = Ui.Forms.User_Login
                        login.Show()
                        Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users WHERE peg_nr01 = @p0 AND username = @p1", pegId, user)))
                        login.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει Στοιχεία Χρήστη."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε συμπληρώσει Στοιχεία Χρήστη."), d.Log)
                        login.TXT_User.Text = user & "x"
                        login.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Ο Χρήστης δεν βρέθηκε."), d.Seen)
+                       Assert.True(d.SawText("Ο Χρήστης δεν βρέθηκε."), d.Log)
                        login.TXT_User.Text = user
                        login.TXT_Password.Text = "wrong"
                        login.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Ο Κωδικός Χρήστη δεν είναι σωστός."), d.Seen)
+                       Assert.True(d.SawText("Ο Κωδικός Χρήστη δεν είναι σωστός."), d.Log)
                        login.TXT_Password.Text = "pw1"
                        login.BTN_Users_Settings.PerformClick()
-                       Assert.True(d.Saw("Ο Χρήστης δεν έχει δικαιώματα Admin"), d.Seen)
+                       Assert.True(d.SawText("Ο Χρήστης δεν έχει δικαιώματα Admin"), d.Log)
                        Db.Exec("UPDATE [DEM_DB].m0_users SET admin = 1 WHERE peg_nr01 = @p0", pegId)
                        login.BTN_Users_Settings.PerformClick()
-                       Assert.True(listed IsNot Nothing AndAlso listed.Contains(user), d.Seen)
+                       Assert.True(listed IsNot Nothing AndAlso listed.Contains(user), d.Log)
                        login.BTN_OK.PerformClick()
                        Assert.Equal(DialogResult.OK, login.DialogResult)
                        Assert.Equal(user, main.Username)
@@ -278,28 +205,27 @@ Public Class SettingsTests
                    ' The modules a licensed start reads from the serial number (MainForm.Modules): accounting (C).
                    main.Serial_Number_Modules.Add("C")
                    Try
-                       Using d As New Driver()
+                       Using d = Drive()
                            Ui.Forms.User_Login.Show()
                            Ui.Forms.User_Login.Close()
                            Db.Connect(user)
                            main.BAR_BTN_Ergazomenoi.PerformClick()
-                           Assert.True(d.Saw("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή."), d.Seen)
-                           d.Forms("Settings_Users_Add_Edit") = Sub(x)
-                                                                    Dim e = CType(x, Settings_Users_Add_Edit)
-                                                                    e.TXT_Password.Text = ""
-                                                                    e.BTN_OK.PerformClick()
-                                                                    e.TXT_Password.Text = "pw2"
-                                                                    e.CHK_Admin.Checked = True
-                                                                    e.LISTBOX_Kathgories.SelectedIndex = 0
-                                                                    e.CHKED_LISTBOX_Access.SetItemChecked(0, True)
-                                                                    e.BTN_Save_Access_Settings.PerformClick()
-                                                                    e.BTN_OK.PerformClick()
-                                                                End Sub
+                           Assert.True(d.SawText("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή."), d.Log)
+                           d.On(Of Settings_Users_Add_Edit)(Sub(e)
+                                                               e.TXT_Password.Text = ""
+                                                               e.BTN_OK.PerformClick()
+                                                               e.TXT_Password.Text = "pw2"
+                                                               e.CHK_Admin.Checked = True
+                                                               e.LISTBOX_Kathgories.SelectedIndex = 0
+                                                               e.CHKED_LISTBOX_Access.SetItemChecked(0, True)
+                                                               e.BTN_Save_Access_Settings.PerformClick()
+                                                               e.BTN_OK.PerformClick()
+                                                           End Sub)
                            Dim f = Ui.Forms.Settings_Users
                            f.Show()
                            f.GV_List.FocusedRowHandle = GridValues(f.GV_List, "Όνομα Χρήστη").IndexOf(user)
                            f.BTN_Edit_Record.PerformClick()
-                           Assert.True(d.Saw("Συμπληρώστε Κωδικό. Είναι υποχρεωτικό πεδίο."), d.Seen)
+                           Assert.True(d.SawText("Συμπληρώστε Κωδικό. Είναι υποχρεωτικό πεδίο."), d.Log)
                            Dim row = Db.Table("SELECT admin, password FROM [DEM_DB].m0_users WHERE peg_nr01 = @p0", pegId).Rows(0)
                            Assert.True(CBool(row("admin")))
                            Assert.Equal("pw2", Mod_Encrypt.Fr_Decrypt_me(row("password").ToString, 4 + pegId))
@@ -327,42 +253,41 @@ Public Class SettingsTests
                    Dim user = Unique("u11")
                    Dim dept = Unique("Τμήμα ")
                    Db.Exec("INSERT INTO [PEG_DB].us0 (p01, p100, pp01, remdate, remtime) VALUES (@p0, @p1, 'pw', CURDATE(), CURTIME())", user, "Χρήστης " & user)
-                   Using d As New Driver()
+                   Using d = Drive()
                        Ui.Forms.User_Login.Show()
                        Ui.Forms.User_Login.Close()
                        Dim userId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_users WHERE username = @p0", user))
-                       d.Forms("Settings_Tmhmata_Add_Edit") = Sub(x)
-                                                                  Dim e = CType(x, Settings_Tmhmata_Add_Edit)
-                                                                  If Not e.Do_Edit Then
-                                                                      e.BTN_OK.PerformClick()
-                                                                      e.TXT_Perigrafh.Text = dept
-                                                                      e.CPE_Xrwma.Color = Color.Red
-                                                                      e.CHK_List_Xrhstes.SetItemChecked(Enumerable.Range(0, e.CHK_List_Xrhstes.ItemCount).First(Function(k) CInt(e.CHK_List_Xrhstes.GetItemValue(k)) = userId), True)
-                                                                  Else
-                                                                      e.TXT_Perigrafh.Text = dept & " Β"
-                                                                      e.CHK_List_Xrhstes.UnCheckAll()
-                                                                  End If
-                                                                  e.BTN_OK.PerformClick()
-                                                              End Sub
+                       d.On(Of Settings_Tmhmata_Add_Edit)(Sub(e)
+                                                             If Not e.Do_Edit Then
+                                                                 e.BTN_OK.PerformClick()
+                                                                 e.TXT_Perigrafh.Text = dept
+                                                                 e.CPE_Xrwma.Color = Color.Red
+                                                                 e.CHK_List_Xrhstes.SetItemChecked(Enumerable.Range(0, e.CHK_List_Xrhstes.ItemCount).First(Function(k) CInt(e.CHK_List_Xrhstes.GetItemValue(k)) = userId), True)
+                                                             Else
+                                                                 e.TXT_Perigrafh.Text = dept & " Β"
+                                                                 e.CHK_List_Xrhstes.UnCheckAll()
+                                                             End If
+                                                             e.BTN_OK.PerformClick()
+                                                         End Sub)
                        Dim users = Ui.Forms.Settings_Users
                        users.Show()
                        users.BTN_Tmhmata.PerformClick()
                        Dim f = Ui.Forms.Settings_Tmhmata
                        f.BTN_Add_Record.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), d.Log)
                        Dim id = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_users_tmhmata WHERE perigrafh = @p0", dept))
                        Assert.Equal(Color.Red.ToArgb.ToString, Db.Scalar("SELECT xrwma FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id).ToString)
                        Assert.Equal(userId, CInt(Db.Scalar("SELECT m0_users_nr01 FROM [DEM_DB].m0_users_per_tmhma WHERE m0_tmhmata_nr01 = @p0", id)))
                        Assert.Equal("Χρήστης " & user, f.GV_List.GetRowCellValue(f.GV_List.FocusedRowHandle, "Χρήστες Τμήματος"))
                        Db.Exec("INSERT INTO [DEM_DB].m0_locked_recs (table_name, user, rec_num) VALUES ('m0_users_tmhmata', 'other', @p0)", id)
                        f.BTN_Edit_Record.PerformClick()
-                       Assert.True(d.Saw("Η εγγραφή βρίσκεται σε επεξεργασία από τον Χρήστη"), d.Seen)
+                       Assert.True(d.SawText("Η εγγραφή βρίσκεται σε επεξεργασία από τον Χρήστη"), d.Log)
                        Db.Exec("DELETE FROM [DEM_DB].m0_locked_recs WHERE user = 'other'")
                        f.BTN_Edit_Record.PerformClick()
                        Assert.Equal(dept & " Β", Db.Scalar("SELECT perigrafh FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id))
                        Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users_per_tmhma WHERE m0_tmhmata_nr01 = @p0", id)))
                        f.BTN_Remove_Record.PerformClick()
-                       Assert.True(d.Saw("Η διαγραφή ολοκληρώθηκε επιτυχώς."), d.Seen)
+                       Assert.True(d.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), d.Log)
                        Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id)))
                        f.Close()
                        users.Close()
@@ -378,20 +303,19 @@ Public Class SettingsTests
     Public Sub Activation_is_refused_without_the_licence_server()
         Ui.Run(Sub()
                    Db.Connect()
-                   Using d As New Driver()
+                   Using d = Drive()
                        Dim appId As String = Nothing, canActivate As Boolean = True
-                       d.Forms("Activate_Software") = Sub(x)
-                                                          Dim f = CType(x, Activate_Software)
-                                                          appId = f.TXT_App_ID.Text
-                                                          f.TXT_SN.Text = "SN-T11-0001"
-                                                          f.TXT_Installation_Text.Text = "Δοκιμή"
-                                                          f.BTN_Check_SN.PerformClick()
-                                                          canActivate = f.BTN_Energopoihsh.Enabled
-                                                          f.Close()
-                                                      End Sub
+                       d.On(Of Activate_Software)(Sub(f)
+                                                     appId = f.TXT_App_ID.Text
+                                                     f.TXT_SN.Text = "SN-T11-0001"
+                                                     f.TXT_Installation_Text.Text = "Δοκιμή"
+                                                     f.BTN_Check_SN.PerformClick()
+                                                     canActivate = f.BTN_Energopoihsh.Enabled
+                                                     f.Close()
+                                                 End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Settings_Serial_Number.PerformClick()
                        Assert.Equal(Ui.Forms.MainForm.AppID, appId)
-                       Assert.True(d.Saw("Μη Αναμενόμενο Σφάλμα (BTN_Check_SN_Click)."), d.Seen)
+                       Assert.True(d.SawText("Μη Αναμενόμενο Σφάλμα (BTN_Check_SN_Click)."), d.Log)
                        Assert.False(canActivate)
                        Assert.Equal("False", Fr_Check_Serial_Number()(0))
                        Assert.Equal("", Fn_Load_Registry_SN_Values().Skip(4).DefaultIfEmpty("").First())
@@ -409,7 +333,7 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Servers.Start()
-                   Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d As New Driver()
+                   Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d = Drive()
                        Dim host = "127.0.0.1:" & Servers.FtpPort
                        Dim f = Ui.Forms.Settings_Update_Server
                        f.Show()
@@ -419,16 +343,16 @@ Public Class SettingsTests
                        f.TXT_Srv_User.Text = "updates"
                        f.TXT_Srv_Pass.Text = "wrong"
                        f.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Δεν επιτρέπεται η αποθήκευση. Εκτελέστε έλεγχο ρυθμίσεων."), d.Seen)
+                       Assert.True(d.SawText("Δεν επιτρέπεται η αποθήκευση. Εκτελέστε έλεγχο ρυθμίσεων."), d.Log)
                        f.BTN_Check_Connection.PerformClick()
-                       Assert.True(d.Saw("Αποτυχία Σύνδεσης με Update Server."), d.Seen)
+                       Assert.True(d.SawText("Αποτυχία Σύνδεσης με Update Server."), d.Log)
                        f.TXT_Srv_Pass.Text = "updates-local"
                        f.BTN_Check_Connection.PerformClick()
-                       Assert.True(d.Saw("Επιτυχής Σύνδεση με Update Server."), d.Seen)
+                       Assert.True(d.SawText("Επιτυχής Σύνδεση με Update Server."), d.Log)
                        f.BTN_OK.PerformClick()
                        Assert.Equal({host, "ERP Manager\v1", "B2B Connector\v1", "updates", "updates-local", "False"}, Update_Server_Settings_Load().ToArray())
                        Ui.Forms.MainForm.BAR_BTN_Live_Update.PerformClick()
-                       Assert.True(d.Saw("Δεν βρέθηκε νεότερη έκδοση."), d.Seen)
+                       Assert.True(d.SawText("Δεν βρέθηκε νεότερη έκδοση."), d.Log)
                        Dim dir = Path.Combine(Path.GetTempPath(), Unique("t11dl"))
                        Assert.Equal("", Download_File_To_Directory(host, "ERP Manager\v1\DB Files", dir, "1.0.0.1.sql"))
                        Assert.Contains("VALUES (1, '1.0.0.1')", File.ReadAllText(Path.Combine(dir, "1.0.0.1.sql")))
@@ -457,7 +381,7 @@ Public Class SettingsTests
         Try
             Using watcher As New DialogWatcher()
                 AppDomain.CurrentDomain.ExecuteAssembly(Path.Combine(Here, "ERP Manager.exe"))
-                Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), String.Join(vbLf, watcher.Seen))
+                Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), watcher.Log)
             End Using
             UpgradeAtStart()
         Catch ex As Exception
@@ -469,7 +393,7 @@ Public Class SettingsTests
         Db.Connect()
         Servers.Start()
         Dim backup = Path.Combine(Path.GetTempPath(), Unique("t10up") & ".sql")
-        Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d As New Driver()
+        Using keep As New Kept("m0_settings_updateserver", "nr01 = 1"), d = Drive()
             SQL_Server_Settings_Save(New List(Of String) From {"127.0.0.1", Db.Port, "erp", "erp_pass", "peg_erp00", "erp_manager", "False"})
             Update_Server_Settings_Save(New List(Of String) From {"127.0.0.1:" & Servers.FtpPort, "ERP Manager\v1", "B2B Connector\v1", "updates", "updates-local", "False"})
             Db.Exec("UPDATE [DEM_DB].a0_ver SET cur_ver = '1.0.0.0' WHERE nr01 = 1")
@@ -478,9 +402,9 @@ Public Class SettingsTests
             Dim main = Ui.Forms.MainForm
             main.GetType().GetMethod("MainForm_Shown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty})
             Assert.Equal("1.0.0.1", Db.Scalar("SELECT cur_ver FROM [DEM_DB].a0_ver WHERE nr01 = 1"))
-            Assert.True(d.Saw("Η έκδοση της Βάσης Δεδομένων [v1.0.0.0], διαφέρει από την έκδοση της Εφαρμογής [v1.0.0.1]"), d.Seen)
-            Assert.True(d.Saw("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Seen)
-            Assert.Contains("User_Login", d.Seen)
+            Assert.True(d.SawText("Η έκδοση της Βάσης Δεδομένων [v1.0.0.0], διαφέρει από την έκδοση της Εφαρμογής [v1.0.0.1]"), d.Log)
+            Assert.True(d.SawText("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Log)
+            Assert.Contains("User_Login", d.Log)
             Assert.Contains("'1.0.0.0'", File.ReadAllText(backup))
         End Using
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
@@ -495,13 +419,13 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Servers.Start()
-                   Using keep As New Kept("m0_settings_mailserver", "nr01 = 1"), d As New Driver()
+                   Using keep As New Kept("m0_settings_mailserver", "nr01 = 1"), d = Drive()
                        Dim sender = Unique("erp") & "@local.test"
                        Dim f = Ui.Forms.Settings_Mail_Server
                        f.Show()
                        f.TXT_Email_Sender_Address.Text = ""
                        f.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία."), d.Log)
                        f.TXT_Email_Sender_Address.Text = sender
                        f.TXT_Email_Sender_Name.Text = "ERP Manager"
                        f.TXT_Email_Sender_Username.Text = "erp"
@@ -531,7 +455,7 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Servers.Start()
-                   Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d As New Driver("691234", "6912345678")
+                   Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d = Drive("691234", "6912345678")
                        Dim from = Unique("S")
                        Dim f = Ui.Forms.Settings_SMS_Server
                        f.Show()
@@ -563,7 +487,7 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Servers.Start()
-                   Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d As New Driver()
+                   Using keep As New Kept("m0_settings_smsserver", "nr01 = 1"), d = Drive()
                        Dim text = Unique("Υπενθύμιση ")
                        Dim customer = CInt(Db.Scalar("INSERT INTO [PEG_DB].a01 (p19) VALUES (@p0); SELECT LAST_INSERT_ID()", text))
                        Db.Exec("REPLACE INTO [DEM_DB].m0_settings_smsserver (nr01, enabled, server_address, username, authorization_key) VALUES (1, 'True', @p0, 'ERPT11', @p1)",
@@ -597,7 +521,7 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Servers.Start()
-                   Using keep As New Kept("m0_settings_taxis", "Type = 'Request'"), d As New Driver()
+                   Using keep As New Kept("m0_settings_taxis", "Type = 'Request'"), d = Drive()
                        Dim s = Ui.Forms.Settings_Taxis
                        s.Show()
                        s.TXT_Address.Text = "http://127.0.0.1:" & Servers.HttpPort & "/"
@@ -605,12 +529,12 @@ Public Class SettingsTests
                        s.TXT_Username.Text = "taxis-local"
                        s.TXT_Password.Text = "wrong"
                        s.BTN_Check_Connection.PerformClick()
-                       Assert.True(d.Saw("Αποτυχία πιστοποίησης"), d.Seen)
+                       Assert.True(d.SawText("Αποτυχία πιστοποίησης"), d.Log)
                        s.BTN_OK.PerformClick()
-                       Assert.True(d.Saw("Δεν επιτρέπεται η αποθήκευση. Εκτελέστε έλεγχο ρυθμίσεων."), d.Seen)
+                       Assert.True(d.SawText("Δεν επιτρέπεται η αποθήκευση. Εκτελέστε έλεγχο ρυθμίσεων."), d.Log)
                        s.TXT_Password.Text = "taxis-local-pass"
                        s.BTN_Check_Connection.PerformClick()
-                       Assert.True(d.Saw("Επιτυχής Σύνδεση με Taxis."), d.Seen)
+                       Assert.True(d.SawText("Επιτυχής Σύνδεση με Taxis."), d.Log)
                        s.BTN_OK.PerformClick()
                        Assert.Equal({"http://127.0.0.1:" & Servers.HttpPort & "/", "099990016", "taxis-local", "taxis-local-pass"},
                                     Taxis_Settings_Load().Where(Function(v, i) {0, 2, 3, 4}.Contains(i)).ToArray())
@@ -618,13 +542,13 @@ Public Class SettingsTests
                        Ui.Forms.MainForm.BAR_BTN_Taxis_AFM.PerformClick()
                        Dim f = Ui.Forms.Taxis_Request_Form
                        f.BTN_Check.PerformClick()
-                       Assert.True(d.Saw("Συμπληρώστε Α.Φ.Μ. για την αναζήτηση στοιχείων στο TAXIS."), d.Seen)
+                       Assert.True(d.SawText("Συμπληρώστε Α.Φ.Μ. για την αναζήτηση στοιχείων στο TAXIS."), d.Log)
                        f.TXT_Request_AFM.Text = "09999A016"
                        f.BTN_Check.PerformClick()
-                       Assert.True(d.Saw("δεν αντιστοιχούν σε μορφή Α.Φ.Μ."), d.Seen)
+                       Assert.True(d.SawText("δεν αντιστοιχούν σε μορφή Α.Φ.Μ."), d.Log)
                        f.TXT_Request_AFM.Text = "099999999"
                        f.BTN_Check.PerformClick()
-                       Assert.True(d.Saw("δεν βρέθηκε στο μητρώο"), d.Seen)
+                       Assert.True(d.SawText("δεν βρέθηκε στο μητρώο"), d.Log)
                        f.TXT_Request_AFM.Text = "099990028"
                        f.BTN_Check.PerformClick()
                        Assert.Equal("099990028", f.TXT_AFM.Text)
@@ -643,15 +567,14 @@ Public Class SettingsTests
     Public Sub Sending_settings_store_fields_texts_and_the_message_document()
         Ui.Run(Sub()
                    Db.Connect()
-                   Using k1 As New Kept("m0_settings_pedia_apostolwn", "nr01 = 1"), k2 As New Kept("m0_settings_apostoles_email_sms", "nr01 IN (1, 2)"), d As New Driver()
+                   Using k1 As New Kept("m0_settings_pedia_apostolwn", "nr01 = 1"), k2 As New Kept("m0_settings_apostoles_email_sms", "nr01 IN (1, 2)"), d = Drive()
                        Db.Exec("DELETE FROM [DEM_DB].m0_settings_apostoles_email_sms WHERE nr01 = 1")
                        Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET email_kartela_synoptikh = NULL WHERE nr01 = 2")
                        Dim subject = Unique("Καρτέλα ")
-                       d.Forms("Settings_Editor_DOCX") = Sub(x)
-                                                             Dim e = CType(x, Settings_Editor_DOCX)
-                                                             e.RichEditControl1.Text = "Αγαπητέ πελάτη, " & subject
-                                                             e.BTN_OK.PerformClick()
-                                                         End Sub
+                       d.On(Of Settings_Editor_DOCX)(Sub(e)
+                                                        e.RichEditControl1.Text = "Αγαπητέ πελάτη, " & subject
+                                                        e.BTN_OK.PerformClick()
+                                                    End Sub)
                        d.Dismiss.Add("PrintPreviewDialog")
                        Dim f = Ui.Forms.Settings_Apostoles
                        f.Show()
@@ -666,8 +589,8 @@ Public Class SettingsTests
                        f.XtraTabControl1.SelectedTabPage = f.XtraTabPage1
                        f.BTN_Mail_Message_Edit.PerformClick()
                        f.BTN_Report_Kartela_Synoptikh_Edit.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε σχεδιάσει καμία μακέτα."), d.Seen)
-                       Assert.True(d.Saw("Δεν βρέθηκε προεγκατεστημένη μακέτα."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε σχεδιάσει καμία μακέτα."), d.Log)
+                       Assert.True(d.SawText("Δεν βρέθηκε προεγκατεστημένη μακέτα."), d.Log)
                        f.BTN_Mail_Message_Preview.PerformClick()
                        Assert.Contains("Αγαπητέ πελάτη, " & subject, Ui.Forms.Settings_Editor_DOCX.RichEditControl1.Text)
                        f.BTN_OK.PerformClick()
@@ -691,29 +614,27 @@ Public Class SettingsTests
                    Dim city = Unique("Πόλη ")
                    Db.Exec("INSERT INTO [DEM_DB].m0_pinakes_poleis (perigrafh) VALUES (@p0)", city)
                    Dim typeId = CInt(Db.Scalar("INSERT INTO [DEM_DB].m0_labels_types (name, table_name) VALUES (@p0, '[DEM_DB].m0_pinakes_poleis'); SELECT LAST_INSERT_ID()", name))
-                   Using d As New Driver("perigrafh", "Πόλη", name & " Β")
+                   Using d = Drive("perigrafh", "Πόλη", name & " Β")
                        Dim rows As New List(Of String)
-                       d.Forms("Settings_Labels_Add") = Sub(x)
-                                                            Dim e = CType(x, Settings_Labels_Add)
-                                                            e.BTN_OK.PerformClick()
-                                                            e.TXT_Report_Name.Text = name
-                                                            e.BTN_OK.PerformClick()
-                                                        End Sub
-                       d.Forms("Settings_Report_Designer") = Sub(x)
-                                                                 Dim e = CType(x, Settings_Report_Designer)
-                                                                 rows = GridValues(e.GV_Data, "Πόλη")
-                                                                 e.BTN_Design.PerformClick()
-                                                                 e.Close()
-                                                             End Sub
-                       d.Forms("Form") = Sub(x) x.DialogResult = DialogResult.OK
+                       d.On(Of Settings_Labels_Add)(Sub(e)
+                                                       e.BTN_OK.PerformClick()
+                                                       e.TXT_Report_Name.Text = name
+                                                       e.BTN_OK.PerformClick()
+                                                   End Sub)
+                       d.On(Of Settings_Report_Designer)(Sub(e)
+                                                            rows = GridValues(e.GV_Data, "Πόλη")
+                                                            e.BTN_Design.PerformClick()
+                                                            e.Close()
+                                                        End Sub)
+                       d.On("Form", Sub(x) x.DialogResult = DialogResult.OK)
                        Dim f = Ui.Forms.Settings_Labels
                        f.Show()
                        Assert.Equal(Ui.Forms.MainForm.Username, Db.Scalar("SELECT user FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_Labels'"))
                        f.LUE_Pinakas_Dedomenwn.EditValue = typeId
                        f.BTN_Add_New_Col.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε επιλέξει Μακέτα."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει Μακέτα."), d.Log)
                        f.BTN_Add_Report.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει το όνομα της μακέτας."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε συμπληρώσει το όνομα της μακέτας."), d.Log)
                        Dim labelId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_labels WHERE label_name = @p0 AND label_type = @p1", name, typeId))
                        Assert.Equal(labelId, CInt(f.LUE_Maketes.EditValue))
                        f.BTN_Add_New_Col.PerformClick()
@@ -743,17 +664,16 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Dim name = Unique("Πόλη ")
-                   Using d As New Driver()
-                       d.Forms("Pinakes_Poleis_Add_Edit") = Sub(x)
-                                                                Dim e = CType(x, Pinakes_Poleis_Add_Edit)
-                                                                If Not e.Do_Edit Then e.BTN_OK.PerformClick()
-                                                                e.TXT_Onoma.Text = If(e.Do_Edit, name & " Β", name)
-                                                                e.BTN_OK.PerformClick()
-                                                            End Sub
+                   Using d = Drive()
+                       d.On(Of Pinakes_Poleis_Add_Edit)(Sub(e)
+                                                           If Not e.Do_Edit Then e.BTN_OK.PerformClick()
+                                                           e.TXT_Onoma.Text = If(e.Do_Edit, name & " Β", name)
+                                                           e.BTN_OK.PerformClick()
+                                                       End Sub)
                        Dim f = Ui.Forms.Pinakes_poleis
                        f.Show()
                        f.BTN_Add_Record.PerformClick()
-                       Assert.True(d.Saw("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία."), d.Seen)
+                       Assert.True(d.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία."), d.Log)
                        Dim id = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_pinakes_poleis WHERE perigrafh = @p0", name))
                        Assert.Equal(id, CInt(f.GV_List.GetRowCellValue(f.GV_List.FocusedRowHandle, "Κωδ.")))
                        f.BTN_Edit_Record.PerformClick()

@@ -11,9 +11,9 @@ Public Class StartTests
                        Dim main = Ui.Forms.MainForm
                        main.Show()
                        Ui.Pump(500)
-                       Assert.True(watcher.SawText("Η εφαρμογή δεν είναι ενεργή."), String.Join(vbLf, watcher.Seen))
+                       Assert.True(watcher.SawText("Η εφαρμογή δεν είναι ενεργή."), watcher.Log)
                        Assert.Contains(watcher.Seen, Function(s) s.StartsWith("Activate_Software:"))
-                       Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), String.Join(vbLf, watcher.Seen))
+                       Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), watcher.Log)
                        Assert.True(main.IsDisposed OrElse Not main.Visible)
                    End Using
                End Sub)

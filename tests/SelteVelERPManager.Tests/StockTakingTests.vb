@@ -10,58 +10,6 @@ Public Class StockTakingTests
         Return CInt(Date.Now.Ticks \ 10000 Mod 90000000) + 10000000
     End Function
 
-    ''' <summary>Drives the modal dialogs: the step given for a dialog's type runs once it is open, posted to the
-    ''' message loop so the dialogs it opens in turn are answered too.</summary>
-    Private NotInheritable Class Driver
-        Implements IDisposable
-        Public ReadOnly W As New DialogWatcher()
-        Private ReadOnly Errors As New List(Of Exception)
-        Private ReadOnly Steps As New Dictionary(Of String, Action(Of Form))
-        Private ReadOnly Busy As New HashSet(Of Form)
-        ''' <summary>Answer message boxes Yes (the questions the program asks) instead of OK.</summary>
-        Public Yes As Boolean
-
-        Public Sub New()
-            Dim answer = W.Answer
-            W.Answer = Function(f) If(Busy.Contains(f), New DialogResult?(), If(Yes AndAlso TypeOf f Is DevExpress.XtraEditors.XtraMessageBoxForm, DialogResult.Yes, answer(f)))
-            W.OnDialog = Sub(f)
-                             Dim st As Action(Of Form) = Nothing
-                             If Not Steps.TryGetValue(f.GetType().Name, st) Then Return
-                             Busy.Add(f)
-                             f.BeginInvoke(New Action(Sub()
-                                                          Try
-                                                              st(f)
-                                                          Catch ex As Exception
-                                                              Errors.Add(ex)
-                                                          Finally
-                                                              Busy.Remove(f)
-                                                          End Try
-                                                      End Sub))
-                         End Sub
-        End Sub
-
-        Public Sub [On](Of T As Form)(st As Action(Of T))
-            Steps(GetType(T).Name) = Sub(f) st(DirectCast(f, T))
-        End Sub
-
-        ''' <summary>A step for a dialog type of the runtime (e.g. Mono's file dialog form, "DialogForm").</summary>
-        Public Sub [On](typeName As String, st As Action(Of Form))
-            Steps(typeName) = st
-        End Sub
-
-        ''' <summary>Fails with the first error a step raised, or when one of the messages given was not shown.</summary>
-        Public Sub Check(ParamArray messages() As String)
-            If Errors.Count > 0 Then Throw New Exception(Errors(0).ToString() & vbLf & String.Join(vbLf, W.Seen), Errors(0))
-            For Each msg In messages
-                Assert.True(W.SawText(msg), msg & vbLf & String.Join(vbLf, W.Seen))
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            W.Dispose()
-        End Sub
-    End Class
-
     ''' <summary>A store, a warehouse and items with stock in it, the two movement types; returns the warehouse code.</summary>
     Private Shared Function Seed(t As Integer, ParamArray stock() As Double) As String
         Dim wh = t.ToString()
@@ -165,12 +113,12 @@ Public Class StockTakingTests
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
                        a.CHK_Ypolog1.Checked = True
                        a.COMBO_Ypolog1.EditValue = "Τιμή Αγοράς (Από Ιδιότητες Είδους)"
-                       d.Yes = True
+                       d.YesTo = ""
                        a.BTN_Ypologismos_Kostous.PerformClick()
                        d.Check("Ο υπολογισμός ολοκληρώθηκε επιτυχώς")
                        Assert.Equal(36D, CDec(Cell(a.GV_List, "Κόστος (Αποθήκης)")))
                        Dim xlsx = Path.Combine(Path.GetTempPath(), "j14_" & t & ".xlsx")
-                       d.On("DialogForm", Sub(f) Ui.FileDialogAccept(f, xlsx))
+                       d.Files.Enqueue(xlsx)
                        a.BTN_Export_XLSX.PerformClick()
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Dim ws = wb.Worksheet("Δεδομένα Λίστας")
@@ -234,7 +182,7 @@ Public Class StockTakingTests
                        Assert.Equal({2D, 0D}, Nums(Lines(id), "pos_fysikh"))
                        a.LUE_Kin_Eisagwghs.EditValue = "9141"
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
-                       d.Yes = True
+                       d.YesTo = ""
                        a.BTN_Save_To_Peg.PerformClick()
                        d.Check("Η Καταχώρηση κινήσεων απογραφής στο ERP ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal("1", Cell(a.GV_List, "Ολοκληρωμένη"))
@@ -275,7 +223,7 @@ Public Class StockTakingTests
                                                                 End Sub)
                        a.BTN_Apografh_Start.PerformClick()
                        d.Check()
-                       d.Yes = True
+                       d.YesTo = ""
                        a.BTN_Save_To_Peg.PerformClick()
                        d.Check("Η Καταχώρηση κινήσεων της απογραφής στο ERP ολοκληρώθηκε επιτυχώς.")
                        a.Close()
@@ -352,7 +300,7 @@ Public Class StockTakingTests
                    Using d As New Driver()
                        Dim a = OpenList()
                        id = NewCount(d, a, wh, "Serials " & t, False)
-                       d.Yes = True
+                       d.YesTo = ""
                        d.On(Of Apografh_Apothikhs_start)(Sub(f)
                                                              f.CHK_Search_SN.Checked = True
                                                              For Each sn In {"SA", "SA", "SB"}
@@ -402,11 +350,11 @@ Public Class StockTakingTests
                                                                     qty = 4D
                                                                     f.BTN_Eidos_Search.PerformClick()
                                                                     p03After = CDec(Db.Scalar("SELECT p03 FROM [PEG_DB].i01 WHERE nr01 = @p0", i01))
-                                                                    d.Yes = True
+                                                                    d.YesTo = ""
                                                                     f.GV_List.FocusedRowHandle = 0
                                                                     f.GV_List.SelectRow(0)
                                                                     f.BTN_Epanafora_Posothtas.PerformClick()
-                                                                    d.Yes = False
+                                                                    d.YesTo = Nothing
                                                                     f.Close()
                                                                 End Sub)
                        a.BTN_Apografh_Start.PerformClick()
@@ -418,7 +366,7 @@ Public Class StockTakingTests
                        Dim line = Lines(id).Rows(0)
                        Assert.Equal({-1D, 0D}, {CDec(line("i01_nr01")), CDec(line("pos_fysikh"))})
                        Assert.False(CBool(line("changed")))
-                       d.Yes = True
+                       d.YesTo = ""
                        a.BTN_Remove_Record.PerformClick()
                        d.Check("Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        a.Close()

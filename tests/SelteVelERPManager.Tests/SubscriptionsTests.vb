@@ -46,26 +46,9 @@ Public Class SubscriptionsTests
     ''' and hands each other dialog once to drive, which fills it and presses its button; a dialog still open when drive
     ''' is done is cancelled.
     ''' </summary>
-    Private Shared Function Watch(Optional drive As Action(Of Form) = Nothing) As DialogWatcher
-        Dim w As New DialogWatcher()
-        Dim driven As New HashSet(Of Form), done As New HashSet(Of Form)
-        w.Answer = Function(f)
-                       Dim mb = TryCast(f, XtraMessageBoxForm)
-                       If mb IsNot Nothing AndAlso TryCast(mb.CancelButton, Button)?.DialogResult = DialogResult.No Then Return If(mb.Message.Contains("ανοίξετε το αρχείο"), DialogResult.No, DialogResult.Yes)
-                       If mb IsNot Nothing Then Return DialogResult.OK
-                       If drive IsNot Nothing AndAlso driven.Add(f) Then
-                           ' Posted, so that the dialogs it opens are not shown inside the watcher's tick.
-                           f.BeginInvoke(New MethodInvoker(Sub()
-                                                               Try
-                                                                   drive(f)
-                                                               Catch ex As Exception
-                                                                   w.Seen.Add("drive failed: " & ex.ToString)
-                                                               End Try
-                                                               done.Add(f)
-                                                           End Sub))
-                       End If
-                       Return If(drive Is Nothing OrElse done.Contains(f), DialogResult.Cancel, CType(Nothing, DialogResult?))
-                   End Function
+    Private Shared Function Watch(Optional drive As Action(Of Form) = Nothing) As Driver
+        Dim w As New Driver() With {.YesTo = "", .Other = drive}
+        w.OnText("ανοίξετε το αρχείο", Sub(f) f.DialogResult = DialogResult.No)
         Return w
     End Function
 
@@ -120,7 +103,7 @@ Public Class SubscriptionsTests
                                        ae.BTN_OK.PerformClick()
                                    End Sub)
                        f.BTN_Syndromh_add.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία"), w.Log)
                    End Using
                    Dim id = CInt(Db.Scalar("SELECT MAX(nr01) FROM [DEM_DB].m0_syndromes WHERE nr01_pelath = @p0 AND nr01_yphresias = @p1 AND timh_agoras = 10 AND timh_pwlhshs = 20 AND energh = 1", customer, service))
                    Focus(f.GV_List, id)
@@ -131,14 +114,14 @@ Public Class SubscriptionsTests
                                        ae.BTN_OK.PerformClick()
                                    End Sub)
                        f.BTN_Syndromh_Edit.PerformClick()
-                       Assert.False(w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Assert.Equal("σχόλιο " & id, Db.Scalar("SELECT sxolia FROM [DEM_DB].m0_syndromes WHERE nr01 = @p0", id))
 
                    Using w = Watch()
                        Focus(f.GV_List, id)
                        f.BTN_Syndromh_Delete.PerformClick()
-                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), w.Log)
                    End Using
                    Assert.Equal(0L, Convert.ToInt64(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_syndromes WHERE nr01 = @p0", id)))
                    f.Close()
@@ -175,7 +158,7 @@ Public Class SubscriptionsTests
                                        o.BTN_OK.PerformClick()
                                    End Sub)
                        f.BTN_Paraggelies_Settings.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε ορίσει όλα τα απαραίτητα στοιχεία"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε ορίσει όλα τα απαραίτητα στοιχεία"), w.Log)
                    End Using
                    Dim row = Db.Table("SELECT parastatiko, tropos_eisprakshs, katastash, apo, pros, katasthma, apothikh, shmeiwseis FROM [DEM_DB].m0_syndromes_paraggelies_settings WHERE peg_user = @p0", U)
                    Assert.Equal(1, row.Rows.Count)
@@ -218,11 +201,9 @@ Public Class SubscriptionsTests
                                        a.RDG_Paraggelia.EditValue = "1"
                                        a.BTN_OK.PerformClick()
                                    End Sub)
-                       w.OnDialog = Sub(d)
-                                        If TypeOf d Is XtraMessageBoxForm Then Ui.AllControls(d).OfType(Of SpinEdit)().Single().Value = 30
-                                    End Sub
+                       w.On(Of XtraMessageBoxForm)(Sub(d) Ui.AllControls(d).OfType(Of SpinEdit)().Single().Value = 30)
                        f.BTN_Ananewsh_Syndromhs.PerformClick()
-                       Assert.False(w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Dim r = Db.Table("SELECT hm_ananewshs, hm_lhkshs, posothta, timh_pwlhshs, synolo_pwlhshs, synolo_agoras, typos_ananewshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0", id)
                    Assert.Equal(1, r.Rows.Count)
@@ -263,7 +244,7 @@ Public Class SubscriptionsTests
                                            a.BTN_OK.PerformClick()
                                        End Sub)
                            f.BTN_Ananewsh_Syndromhs.PerformClick()
-                           If choice = "2" Then Assert.True(w.SawText("Να γίνει Καταχώρηση στην Παραγγελία") AndAlso w.SawText("δεν μπορεί να είναι προγενέστερη"), String.Join(vbLf, w.Seen))
+                           If choice = "2" Then Assert.True(w.SawText("Να γίνει Καταχώρηση στην Παραγγελία") AndAlso w.SawText("δεν μπορεί να είναι προγενέστερη"), w.Log)
                        End Using
                    Next
                    Dim r = Db.Table("SELECT nr01, hm_ananewshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0 ORDER BY nr01", id)
@@ -282,8 +263,8 @@ Public Class SubscriptionsTests
                        Focus(dv, CInt(r.Rows(0)(0)))
                        f.BTN_Ananewsh_Edit.PerformClick()
                        f.BTN_Ananewsh_Delete.PerformClick()
-                       Assert.True(w.SawText("Δεν επιτρέπεται τροποποίηση, παρά μόνο στην τελευταία ανανέωση"), String.Join(vbLf, w.Seen))
-                       Assert.True(w.SawText("Δεν επιτρέπεται διαγραφή, παρά μόνο στην τελευταία ανανέωση"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν επιτρέπεται τροποποίηση, παρά μόνο στην τελευταία ανανέωση"), w.Log)
+                       Assert.True(w.SawText("Δεν επιτρέπεται διαγραφή, παρά μόνο στην τελευταία ανανέωση"), w.Log)
                    End Using
                    Using w = Watch(Sub(d)
                                        Dim a = DirectCast(d, Syndromes_Ananewsh)
@@ -292,13 +273,13 @@ Public Class SubscriptionsTests
                                    End Sub)
                        Focus(dv, CInt(r.Rows(1)(0)))
                        f.BTN_Ananewsh_Edit.PerformClick()
-                       Assert.False(w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Assert.Equal("διόρθωση", Db.Scalar("SELECT sxolia FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01 = @p0", r.Rows(1)(0)))
                    Using w = Watch()
                        Focus(dv, CInt(r.Rows(1)(0)))
                        f.BTN_Ananewsh_Delete.PerformClick()
-                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), w.Log)
                    End Using
                    Assert.Equal(1L, Convert.ToInt64(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0", id)))
                    f.Close()
@@ -336,7 +317,7 @@ Public Class SubscriptionsTests
                    Using w = Watch()
                        f.GV_List.FocusedRowHandle = h
                        f.BTN_Syndromh_Delete.PerformClick()
-                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), w.Log)
                    End Using
                    Assert.Equal(0L, Convert.ToInt64(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_syndromes WHERE nr01 = @p0", id)))
                    f.Close()
@@ -390,7 +371,7 @@ Public Class SubscriptionsTests
                                            result = a.DialogResult
                                        End Sub)
                            f.BTN_Rythmish.PerformClick()
-                           Assert.True(w.SawText("Το αρχείο εκτέλεσης του ERP Manager Syndromes Automation δεν βρέθηκε."), String.Join(vbLf, w.Seen))
+                           Assert.True(w.SawText("Το αρχείο εκτέλεσης του ERP Manager Syndromes Automation δεν βρέθηκε."), w.Log)
                        End Using
                        Assert.Contains("Επιτυχημένη Αποστολή", report)
                        Assert.Single(Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Where(Function(m) File.ReadAllText(m).Contains("X-Envelope-To: notices@example.test")))
@@ -451,8 +432,8 @@ Public Class SubscriptionsTests
                                        End If
                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία"), String.Join(vbLf, w.Seen))
-                       Assert.False(w.SawText("drive failed"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία"), w.Log)
+                       Assert.False(w.SawText("STEP FAILED"), w.Log)
                    End Using
                    Assert.Equal(desc & " (β)", edited)
                    Assert.Equal({"6x  Μήνες", code, "12", "30"}, listed.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture).Replace(".00", "")))
@@ -515,8 +496,8 @@ Public Class SubscriptionsTests
                                        End If
                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε συμπληρώσει τιμή αγοράς."), String.Join(vbLf, w.Seen))
-                       Assert.False(w.SawText("drive failed") OrElse w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε συμπληρώσει τιμή αγοράς."), w.Log)
+                       Assert.False(w.SawText("STEP FAILED") OrElse w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Assert.Equal(CLng(split), Convert.ToInt64(Db.Scalar("SELECT nr01_eidous_katakermatismou FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = @p0 AND katakermatismos_enabled = 1", service)))
                    Assert.Equal("2026-03-01 1200.00", Db.Scalar("SELECT CONCAT(hm_agoras, ' ', timh_agoras) FROM [DEM_DB].m0_syndromes_eidh_katakermatismou_agores WHERE nr01_eidous = @p0", split))
@@ -564,8 +545,8 @@ Public Class SubscriptionsTests
                                        y.Close()
                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε επιλέξει καμία Υπηρεσία"), String.Join(vbLf, w.Seen))
-                       Assert.False(w.SawText("drive failed") OrElse w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε επιλέξει καμία Υπηρεσία"), w.Log)
+                       Assert.False(w.SawText("STEP FAILED") OrElse w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Assert.Equal({"2025 1 1 40.00 100.00 60.00", "2026 1 1 40.00 100.00 60.00"},
                                 rows.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Take(6).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))))
@@ -590,22 +571,16 @@ Public Class SubscriptionsTests
                    Dim xlsx = Path.Combine(Path.GetTempPath(), "jobs17-" & Guid.NewGuid().ToString("N") & ".xlsx")
                    Dim f = OpenSyndromes()
                    Using w = Watch()
-                       w.OnDialog = Sub(d)
-                                        Dim input = Ui.AllControls(d).OfType(Of TextEdit)().FirstOrDefault()
-                                        If TypeOf d Is XtraMessageBoxForm AndAlso input IsNot Nothing Then input.Text = "Φίλτρο " & id
-                                        If d.GetType().Name = "DialogForm" Then
-                                            Ui.AllControls(d).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = xlsx
-                                            Ui.AllControls(d).OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
-                                        End If
-                                    End Sub
+                       w.Inputs.Enqueue("Φίλτρο " & id)
+                       w.Files.Enqueue(xlsx)
                        f.Chk_Show_Row_Filters.Checked = True
                        f.GV_List.ActiveFilterString = "[Κωδ.] = " & id
                        f.BTN_Save_Filter.PerformClick()
                        f.BTN_Export_XLS.PerformClick()
                        f.BTN_Restore_Layout.PerformClick()
-                       Assert.True(w.SawText("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς."), String.Join(vbLf, w.Seen))
-                       Assert.True(w.SawText("Επιτυχής εξαγωγή δεδομένων."), String.Join(vbLf, w.Seen))
-                       Assert.False(w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς."), w.Log)
+                       Assert.True(w.SawText("Επιτυχής εξαγωγή δεδομένων."), w.Log)
+                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
                        Focus(f.GV_List, id)
                    End Using
                    Assert.Equal("[Κωδ.] = " & id, Db.Scalar("SELECT value FROM [DEM_DB].m0_settings_layout_filters WHERE user = @p0 AND form_name = 'Syndromes' AND type = 'Filter' AND name = @p1", User, "Φίλτρο " & id))
@@ -647,15 +622,15 @@ Public Class SubscriptionsTests
                                            a.BTN_Cancel.PerformClick()
                                        End If
                                    End Sub)
-                       w.OnDialog = Sub(d)
-                                        If Not Ui.AllControls(d).OfType(Of Yphresies_Add_Edit.Set_Prices_Layout)().Any() Then Return
-                                        Dim spins = Ui.AllControls(d).OfType(Of SpinEdit)().ToList()
-                                        spins(0).Value = 15
-                                        spins(1).Value = 35
-                                        Ui.AllControls(d).OfType(Of CheckedComboBoxEdit)().Single().EditValue = subs(0) & ", " & subs(2)
-                                    End Sub
+                       w.On(Of XtraMessageBoxForm)(Sub(d)
+                                                       If Not Ui.AllControls(d).OfType(Of Yphresies_Add_Edit.Set_Prices_Layout)().Any() Then Return
+                                                       Dim spins = Ui.AllControls(d).OfType(Of SpinEdit)().ToList()
+                                                       spins(0).Value = 15
+                                                       spins(1).Value = 35
+                                                       Ui.AllControls(d).OfType(Of CheckedComboBoxEdit)().Single().EditValue = subs(0) & ", " & subs(2)
+                                                   End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
-                       Assert.True(w.SawText("Η αλλαγή τιμών ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η αλλαγή τιμών ολοκληρώθηκε επιτυχώς."), w.Log)
                    End Using
                    Assert.Equal(3, listed)
                    Assert.Equal({"15.00/35.00", "10.00/20.00", "15.00/35.00"}, subs.Select(Function(id) CStr(Db.Scalar("SELECT CONCAT(timh_agoras, '/', timh_pwlhshs) FROM [DEM_DB].m0_syndromes WHERE nr01 = @p0", id))))
@@ -681,7 +656,7 @@ Public Class SubscriptionsTests
                    Dim id = Insert("INSERT INTO [DEM_DB].m0_syndromes (energh, nr01_pelath, nr01_ypokatasthmatos, nr01_yphresias, timh_agoras, timh_pwlhshs) VALUES (1, @p0, '-1', @p1, 10, 20)", customer, service)
                    Using w = Watch()
                        Ui.Forms.MainForm.BAR_BTN_Syndromhtikes_Yphresies.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή."), w.Log)
                    End Using
                    Grant(U, "Συνδρομητικές Υπηρεσίες", "Πρόσβαση στη Φόρμα")
                    Dim f = OpenSyndromes()
@@ -694,7 +669,7 @@ Public Class SubscriptionsTests
                        Assert.Equal(5, w.Seen.Where(Function(x) x.Contains("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή.")).Count)
                        Grant(U, "Συνδρομητικές Υπηρεσίες", "Ανανέωση Συνδρομής")
                        f.BTN_Ananewsh_Syndromhs.PerformClick()
-                       Assert.True(w.SawText("Δεν έχετε ρυθμίσει τις προεπιλεγμένες τιμές παραγγελίας."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Δεν έχετε ρυθμίσει τις προεπιλεγμένες τιμές παραγγελίας."), w.Log)
                    End Using
                    Assert.Equal(0L, Convert.ToInt64(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0", id)))
                    Grant(U, "Συνδρομητικές Υπηρεσίες", "Διαχείριση Συνδρομής")
@@ -739,7 +714,7 @@ Public Class SubscriptionsTests
                    Focus(dv, renewal)
                    Using w = Watch()
                        f.BTN_Ananewsh_Delete.PerformClick()
-                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), String.Join(vbLf, w.Seen))
+                       Assert.True(w.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), w.Log)
                    End Using
                    Assert.Equal("1200.00 1", Db.Scalar("SELECT CONCAT(kostos_tem, ' ', ananewseis) FROM [DEM_DB].m0_syndromes_eidh_katakermatismou_times_etous WHERE nr01_eidous = @p0 AND etos = 2026", split))
                    f.Close()
@@ -772,7 +747,7 @@ Public Class SubscriptionsTests
                                        a.BTN_OK.PerformClick()
                                    End Sub)
                        f.BTN_Ananewsh_Syndromhs.PerformClick()
-                       Assert.False(w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Dim r = Db.Table("SELECT posothta, hm_lhkshs, synolo_pwlhshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0 AND typos_ananewshs = 'Πίστωση'", id)
                    Assert.Equal(1, r.Rows.Count)
@@ -827,7 +802,7 @@ Public Class SubscriptionsTests
                                        y.Close()
                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
-                       Assert.False(w.SawText("drive failed") OrElse w.SawText("Σφάλμα:"), String.Join(vbLf, w.Seen))
+                       Assert.False(w.SawText("STEP FAILED") OrElse w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Assert.Equal("2026:600.00", afterEdit)
                    Assert.Equal("", cost())

@@ -89,7 +89,7 @@ Public Class DialogWatcher
         Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
         For Each f In open
             If Handled.Add(f) Then
-                Seen.Add(f.GetType().Name & ": " & f.Text & " | " & String.Join(" | ", AllTexts(f)))
+                Seen.Add(Describe(f))
                 OnDialog?.Invoke(f)
             End If
         Next
@@ -106,6 +106,17 @@ Public Class DialogWatcher
         End If
     End Sub
 
+    ''' <summary>What a dialog shows: its type, title and texts. Mono's MessageBox (the program's MsgBox) draws its
+    ''' text itself, so that is read from the form's fields.</summary>
+    Public Shared Function Describe(f As Form) As String
+        Dim texts = AllTexts(f)
+        If f.GetType().Name = "MessageBoxForm" Then
+            texts = texts.Concat(f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                 Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f))))
+        End If
+        Return f.GetType().Name & ": " & f.Text & " | " & String.Join(" | ", texts)
+    End Function
+
     Public Shared Function AllTexts(c As Control) As IEnumerable(Of String)
         Dim l As New List(Of String)
         For Each ch As Control In c.Controls
@@ -119,9 +130,104 @@ Public Class DialogWatcher
         Return Seen.Any(Function(s) s.Contains(part))
     End Function
 
+    ''' <summary>All that was seen, a line a dialog (for the message of a failed assertion).</summary>
+    Public ReadOnly Property Log As String
+        Get
+            Return String.Join(vbLf, Seen)
+        End Get
+    End Property
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Timer.Stop()
         Timer.Dispose()
+    End Sub
+End Class
+
+''' <summary>
+''' A DialogWatcher that drives the dialogs as the test tells it. The step given for a dialog (by its type name or a
+''' text it shows; Other for any other dialog but a message box) runs once the dialog is open, posted to the message
+''' loop so that the dialogs it opens in turn are answered too; the dialog stays open while its step runs. As they
+''' open, input boxes get the next of Inputs and Mono's file dialogs the next of Files. Then a message box gets
+''' MessageAnswer, or Yes if it asks a question (has a Yes button) whose text holds YesTo ("" for every question);
+''' any other dialog still open is cancelled, or with LeaveOpen left open (for its step or itself to close) unless
+''' its type is named in Dismiss. A step that fails is recorded as "STEP FAILED: ..." and closes its dialog.
+''' </summary>
+Public Class Driver
+    Inherits DialogWatcher
+
+    Public ReadOnly Inputs As New Queue(Of Object)
+    Public ReadOnly Files As New Queue(Of String)
+    Public MessageAnswer As DialogResult = DialogResult.OK
+    Public YesTo As String
+    Public LeaveOpen As Boolean
+    Public ReadOnly Dismiss As New List(Of String)
+    Public Other As Action(Of Form)
+    Private ReadOnly Steps As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly TextSteps As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly Busy As New HashSet(Of Form)
+
+    Public Sub New(ParamArray inputs() As Object)
+        For Each v In inputs
+            Me.Inputs.Enqueue(v)
+        Next
+        Answer = AddressOf Decide
+        OnDialog = AddressOf Opened
+    End Sub
+
+    Public Sub [On](Of T As Form)(st As Action(Of T))
+        Steps(GetType(T).Name) = Sub(f) st(DirectCast(f, T))
+    End Sub
+
+    Public Sub [On](typeName As String, st As Action(Of Form))
+        Steps(typeName) = st
+    End Sub
+
+    Public Sub OnText(text As String, st As Action(Of Form))
+        TextSteps(text) = st
+    End Sub
+
+    Private Shared Function IsMessageBox(f As Form) As Boolean
+        Return f.GetType().Name.Contains("MessageBox")
+    End Function
+
+    Private Sub Opened(f As Form)
+        Dim ed = Ui.AllControls(f).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
+        If TypeOf f Is DevExpress.XtraEditors.XtraMessageBoxForm AndAlso ed IsNot Nothing AndAlso Inputs.Count > 0 Then ed.EditValue = Inputs.Dequeue()
+        Dim st As Action(Of Form) = Nothing
+        If f.GetType().Name = "DialogForm" AndAlso Files.Count > 0 Then
+            Dim file = Files.Dequeue()
+            st = Sub(d) Ui.FileDialogAccept(d, file)
+        ElseIf Not Steps.TryGetValue(f.GetType().Name, st) Then
+            Dim key = TextSteps.Keys.FirstOrDefault(Function(k) Describe(f).Contains(k))
+            st = If(key IsNot Nothing, TextSteps(key), If(IsMessageBox(f), Nothing, Other))
+        End If
+        If st Is Nothing Then Return
+        Busy.Add(f)
+        f.BeginInvoke(New Action(Sub()
+                                     Try
+                                         st(f)
+                                     Catch ex As Exception
+                                         Seen.Add("STEP FAILED: " & ex.ToString())
+                                         f.Close()
+                                     Finally
+                                         Busy.Remove(f)
+                                     End Try
+                                 End Sub))
+    End Sub
+
+    Private Function Decide(f As Form) As DialogResult?
+        If Busy.Contains(f) Then Return Nothing
+        If Not IsMessageBox(f) Then Return If(LeaveOpen AndAlso Not Dismiss.Contains(f.GetType().Name), New DialogResult?(), DialogResult.Cancel)
+        Dim question = Ui.AllControls(f).OfType(Of Button)().Any(Function(b) b.Text.Replace("&", "") = "Yes")
+        Return If(question AndAlso YesTo IsNot Nothing AndAlso Describe(f).Contains(YesTo), DialogResult.Yes, MessageAnswer)
+    End Function
+
+    ''' <summary>Asserts that no step failed, that the program showed no unexpected error, and each of the messages.</summary>
+    Public Sub Check(ParamArray messages() As String)
+        Assert.False(SawText("STEP FAILED") OrElse SawText("Μη Αναμενόμενο Σφάλμα"), Log)
+        For Each m In messages
+            Assert.True(SawText(m), m & vbLf & Log)
+        Next
     End Sub
 End Class
 
