@@ -364,7 +364,8 @@ Public Class SettingsTests
     ''' The start's database check, behind the licence gate. In a domain of its own the program is started as a user
     ''' starts it (its entry point; unlicensed, it stops at the gate), so the version it reads is its own. There, with
     ''' the database one version behind and the update server set, MainForm's shown handler asks to upgrade, backs the
-    ''' database up, runs the structure script the update server serves for the next version and goes on to the login.
+    ''' database up, runs the structure script the update server serves for the next version and goes on to the login;
+    ''' a new database is then built by the script the update server serves for the program's version.
     ''' </summary>
     <Fact>
     Public Sub Start_upgrades_a_database_one_version_behind_with_the_update_servers_script()
@@ -406,6 +407,19 @@ Public Class SettingsTests
             Assert.True(d.SawText("Η Εργασία ολοκληρώθηκε επιτυχώς."), d.Log)
             Assert.Contains("User_Login", d.Log)
             Assert.Contains("'1.0.0.0'", File.ReadAllText(backup))
+            ' Settings_DataBase's restructure from the update server (its first choice) runs the script of this version.
+            Db.Connect()
+            Dim name = Unique("t10db")
+            Db.Exec("CREATE DATABASE `" & name & "`")
+            Dim f = Ui.Forms.Settings_DataBase
+            f.Show()
+            f.TXT_DB_Host.Text = "127.0.0.1" : f.TXT_DB_Port.Text = Db.Port : f.TXT_DB_User.Text = "erp" : f.TXT_DB_Pass.Text = "erp_pass"
+            f.BTN_Check_Connection.PerformClick()
+            d.Inputs.Enqueue(name) : d.Inputs.Enqueue("Λήψη από Update Server")
+            f.BTN_DataBase_Update.PerformClick()
+            Assert.True(d.SawText("Η λήψη αρχείου ολοκληρώθηκε επιτυχώς."), d.Log)
+            Assert.Equal("1.0.0.1", Db.Scalar("SELECT cur_ver FROM `" & name & "`.a0_ver WHERE nr01 = 1"))
+            Db.Exec("DROP DATABASE `" & name & "`")
         End Using
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
     End Sub
