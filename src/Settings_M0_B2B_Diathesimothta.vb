@@ -47,8 +47,9 @@ Public Class Settings_M0_B2B_Diathesimothta
 
             DATABASE_UPDATE_PARAMS("INSERT INTO [DEM_DB].m0_b2b_diathesimothta (
                     nr01, apothikes, elaxisto_ypoloipo,
-                    remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (1, @p0, @p1, " & GET_REM_For_ERP_Insert() & ")
-                ON DUPLICATE KEY UPDATE apothikes = @p0, elaxisto_ypoloipo = @p1, " & GET_REM_For_ERP_Update(), Apothikes, SPIN_Elaxisto_Ypoloipo.Value)
+                    remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (1, @p0, @p1, @p2, @p3, @p4, @p2, @p3, @p4)
+                ON DUPLICATE KEY UPDATE apothikes = @p0, elaxisto_ypoloipo = @p1, remdate = @p2, remtime = @p3, remuser = @p4",
+                Apothikes, SPIN_Elaxisto_Ypoloipo.Value, Date.Today.ToString("yyyy-MM-dd"), Date.Now.ToString("HH:mm:ss"), MainForm.Username)
 
             ' Reached only when the save did not throw; on an error the dialog stays open.
             DialogResult = DialogResult.OK

@@ -58,11 +58,12 @@ Partial Public Class Settings_M1_HelpFiles_Add_Edit
                 DATABASE_UPDATE_PARAMS("UPDATE [DEM_DB].m1_b2b_helpfiles SET
                         perigrafh = @p0,
                         helpfile  = @p1,
-                        " & GET_REM_For_ERP_Update() & "WHERE nr01 = @p2", TXT_Perigrafh.Text.Trim, Doc_Bytes, Do_Edit_ID)
+                        remdate = @p2, remtime = @p3, remuser = @p4
+                    WHERE nr01 = @p5", TXT_Perigrafh.Text.Trim, Doc_Bytes, Date.Today.ToString("yyyy-MM-dd"), Date.Now.ToString("HH:mm:ss"), MainForm.Username, Do_Edit_ID)
             Else
                 Last_Inserted_ID = DATABASE_UPDATE_PARAMS("INSERT INTO [DEM_DB].m1_b2b_helpfiles (
                         perigrafh, helpfile,
-                        remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (@p0, @p1, " & GET_REM_For_ERP_Insert() & ")", TXT_Perigrafh.Text.Trim, Doc_Bytes)
+                        remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (@p0, @p1, @p2, @p3, @p4, @p2, @p3, @p4)", TXT_Perigrafh.Text.Trim, Doc_Bytes, Date.Today.ToString("yyyy-MM-dd"), Date.Now.ToString("HH:mm:ss"), MainForm.Username)
             End If
 
             ' Reached only when the save did not throw; on an error the dialog stays open.

@@ -11,11 +11,6 @@ Public Class WaitForm_Common
         InitializeComponent()
     End Sub
 
-    Public Overrides Sub SetCaption(caption As String)
-        MyBase.SetCaption(caption)
-        Me.progressPanel1.Caption = caption
-    End Sub
-
     Public Overrides Sub SetDescription(description As String)
         MyBase.SetDescription(description)
         Me.progressPanel1.Description = description
