@@ -252,20 +252,21 @@ Public Class CustomersTests
                                       Dim k = TryCast(f, Kartela_pelath)
                                       If k Is Nothing Then Return answer(f)
                                       If k.GV_List.RowCount = 0 Then Return Nothing
-                                      card = {k.Combo_Epwnymia.EditValue, k.GV_List.RowCount, k.RDG_Provolh.EditValue}
+                                      card = {k.Combo_Epwnymia.EditValue, k.RDG_Provolh.EditValue}
                                       Return DialogResult.Cancel
                                   End Function
                        Dim reports = menu.Items.OfType(Of DevExpress.Utils.Menu.DXSubMenuItem)().First(Function(m) m.Caption = "Αναφορές")
                        Click(reports.Items.OfType(Of DevExpress.Utils.Menu.DXMenuItem)().First(Function(m) m.Caption = "Οικονομική Καρτέλα"))
                        Assert.NotNull(card)
                        Assert.Equal(code, CInt(card(0)))
-                       Assert.True(CInt(card(1)) >= 1)
-                       Assert.Equal("Αναλυτική", card(2))
+                       Assert.Equal("Αναλυτική", card(1))
                        pel.Close()
                    End Using
                End Sub)
     End Sub
 
+    ''' <summary>The card's preview without a stored layout says so; with one, reached by its Ctrl+O shortcut pressed in the
+    ''' grid, it fills the layout's parameters and rows.</summary>
     <Fact>
     Public Sub Customer_card_prints_through_the_stored_report_layout()
         Ui.Run(Sub()
@@ -292,7 +293,7 @@ Public Class CustomersTests
                                         Next
                                         rows = Find(Of DataGridView)(f).Rows.Count
                                     End Sub
-                       k.BTN_Preview.PerformClick()
+                       PressKeys(Find(Of DataGridView)(k.Grid_List), "^o")
                        Assert.Equal("Πελάτης Εκτύπωσης " & Seq, shown("Stoixeia_Epwnymia"))
                        Assert.Equal(code.ToString, shown("Stoixeia_Kwdikos"))
                        Assert.Equal(250.ToString("N2"), shown("Footer_Ypoloipo_Synolo"))
@@ -701,25 +702,6 @@ Public Class CustomersTests
         Ui.Pump(200)
         c.Focus()
         SendKeys.SendWait(keys)
-    End Sub
-
-    <Fact>
-    Public Sub Customer_card_previews_on_its_ctrl_o_shortcut_pressed_in_the_grid()
-        Ui.Run(Sub()
-                   Db.Connect()
-                   Dim code = CustomerWithLedger("Πελάτης Συντόμευσης")
-                   StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
-                   Using w As New DialogWatcher()
-                       Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
-                       Dim k = Ui.Forms.Kartela_pelath
-                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
-                       k.Combo_Epwnymia.EditValue = code
-                       k.BTN_Refresh.PerformClick()
-                       PressKeys(Find(Of DataGridView)(k.Grid_List), "^o")
-                       Assert.True(w.SawText("ReportPreviewForm: Αναλυτική Καρτέλα"))
-                       k.Close()
-                   End Using
-               End Sub)
     End Sub
 
 End Class

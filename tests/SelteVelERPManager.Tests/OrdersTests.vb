@@ -428,11 +428,12 @@ Public Class OrdersTests
     ''' <summary>EOPYY invoicing: a subsidised retail sale line of the user's retail document type and store is listed;
     ''' marking it sets its EOPYY amounts (the subsidy, split by its VAT rate), which the grid's footer totals; the
     ''' export writes them as a Windows-1253 CSV, and the new order for the health fund (the user's insurer
-    ''' defaults) carries the totals and a line linked to the sale line.</summary>
+    ''' defaults) carries the totals and a line linked to the sale line. For a user without order defaults it says so and
+    ''' locks its editing tools.</summary>
     <Fact>
     Public Sub Timologhsh_EOPYY_marks_line_exports_csv_and_orders()
         Ui.Run(Sub()
-                   Db.Connect(OrderUser)
+                   Db.Connect("nodefaults16")
                    Dim o As New Orders()
                    Dim patient = NewId("INSERT INTO [PEG_DB].a01 (p19, p190, p20, p804, p0400) VALUES (@p0, '', '', '05038512348', 0)", "Asthenhs " & o.T)
                    Dim doc = NewId("INSERT INTO [PEG_DB].a55 (p01, p05, p03, p0121, p701, p06) VALUES (CURDATE(), @p0, @p1, @p0, 'Α', '17')", o.Code, patient)
@@ -443,6 +444,11 @@ Public Class OrdersTests
                    Dim totals As String = ""
                    Using d As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        d.OnText("Αποθήκευση Αρχείου", Sub(f) Ui.FileDialogAccept(f, csv))
+                       Ui.Forms.MainForm.BAR_BTN_Timologhsh_EOPYY.PerformClick()
+                       Ui.Pump(300)
+                       Assert.False(Ui.Forms.Timologhsh_EOPYY.RibbonPage_Epeksergasia.Groups.Cast(Of DevExpress.XtraBars.Ribbon.RibbonPageGroup)().Any(Function(g) g.Enabled))
+                       Ui.Forms.Timologhsh_EOPYY.Close()
+                       Db.Connect(OrderUser)
                        Ui.Forms.MainForm.BAR_BTN_Timologhsh_EOPYY.PerformClick()
                        Dim form = Ui.Forms.Timologhsh_EOPYY
                        Ui.Pump(300)
@@ -457,7 +463,7 @@ Public Class OrdersTests
                        form.BTN_Export_CSV.PerformClick()
                        form.BTN_Add_Paraggelia.PerformClick()
                        form.Close()
-                       d.Check("Η παραγγέλια καταχωρήθηκε επιτυχώς.")
+                       d.Check("Δεν βρέθηκαν ρυθμίσεις για τον χρήστη", "Η παραγγέλια καταχωρήθηκε επιτυχώς.")
                    End Using
                    Assert.Equal("1|241.9355|58.0645|300", totals)
                    Dim content = File.ReadAllText(csv, System.Text.Encoding.GetEncoding(1253))
@@ -466,23 +472,6 @@ Public Class OrdersTests
                    Dim head = Db.Table("SELECT nr01, p05, p09, p0100, p0105, p0109, p703 FROM [PEG_DB].a57 WHERE p03 = @p0 ORDER BY nr01 DESC LIMIT 1", o.Customer.ToString()).Rows(0)
                    Assert.Equal({o.Code, o.Code, "241.94", "58.06", "300", o.Code}, head.ItemArray.Skip(1).Select(Function(x) Num0(x)).ToArray())
                    Assert.Equal({o.Item, "241.94", line.ToString()}, Db.Table("SELECT v101, v107, v306 FROM [PEG_DB].a58 WHERE p00 = @p0", head("nr01")).Rows(0).ItemArray.Select(Function(x) Num0(x)).ToArray())
-               End Sub)
-    End Sub
-
-    ''' <summary>Without order defaults for the user, EOPYY invoicing says so and locks its editing tools.</summary>
-    <Fact>
-    Public Sub Timologhsh_EOPYY_without_user_defaults()
-        Ui.Run(Sub()
-                   Db.Connect("nodefaults16")
-                   Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Timologhsh_EOPYY.PerformClick()
-                       Dim form = Ui.Forms.Timologhsh_EOPYY
-                       Ui.Pump(300)
-                       Dim locked = form.BTN_Add_Paraggelia.Links.Count >= 0 AndAlso Not form.RibbonPage_Epeksergasia.Groups.Cast(Of DevExpress.XtraBars.Ribbon.RibbonPageGroup)().Any(Function(g) g.Enabled)
-                       form.Close()
-                       Assert.True(d.SawText("Δεν βρέθηκαν ρυθμίσεις για τον χρήστη"), d.Log)
-                       Assert.True(locked)
-                   End Using
                End Sub)
     End Sub
 

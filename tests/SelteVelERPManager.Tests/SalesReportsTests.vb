@@ -208,7 +208,8 @@ Public Class SalesReportsTests
     End Sub
 
     ''' <summary>Job 4 (purchase statistics): Kinhseis_Eidwn_Agores_Statistiko, the same breakdown over purchase
-    ''' documents.</summary>
+    ''' documents; it refreshes only with a store and a warehouse chosen: unchecking all stores, then all warehouses,
+    ''' gives the program's messages.</summary>
     <Fact>
     Public Sub Purchase_statistics_by_year_month_movement_item()
         Ui.Run(Sub()
@@ -220,6 +221,13 @@ Public Class SalesReportsTests
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores_Statistiko, Function() Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko, w.Day, w.Day.AddDays(35))
                        Dim v = f.GV_List
                        YearRow(v, w, d.Log, {100D, 124D, 7D, 100D}, {80D, 20D}, {40D, 40D, 20D}, {40D, 60D})
+                       InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Uncheck.PerformClick())
+                       f.BTN_Refresh.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει κανένα κατάστημα"), d.Log)
+                       InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Check.PerformClick())
+                       InPopup(f.PopupContainerControl_Apothikes, Sub() f.BTN_Apothikes_Uncheck.PerformClick())
+                       f.BTN_Refresh.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει καμία αποθήκη"), d.Log)
                        f.Close()
                    End Using
                End Sub)
@@ -449,29 +457,6 @@ Public Class SalesReportsTests
                        Assert.True(f.GV_List.Columns("Επωνυμία Πελάτη").Visible)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_settings_layout_filters WHERE User = @p0 AND Type = 'Layout'", user)))
                        f.Dispose()
-                   End Using
-               End Sub)
-    End Sub
-
-    ''' <summary>The statistics refresh only with a store and a warehouse chosen: unchecking all stores, then all
-    ''' warehouses, gives the program's messages (Kinhseis_Eidwn_Agores_Statistiko).</summary>
-    <Fact>
-    Public Sub Statistics_need_a_store_and_a_warehouse()
-        Ui.Run(Sub()
-                   Db.Connect("j15k" & Tag())
-                   Seed()
-                   Using d As New Driver()
-                       Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores_Statistiko.PerformClick()
-                       Ui.Pump(300)
-                       Dim f = Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko
-                       InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Uncheck.PerformClick())
-                       f.BTN_Refresh.PerformClick()
-                       Assert.True(d.SawText("Δεν έχετε επιλέξει κανένα κατάστημα"), d.Log)
-                       InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Check.PerformClick())
-                       InPopup(f.PopupContainerControl_Apothikes, Sub() f.BTN_Apothikes_Uncheck.PerformClick())
-                       f.BTN_Refresh.PerformClick()
-                       Assert.True(d.SawText("Δεν έχετε επιλέξει καμία αποθήκη"), d.Log)
-                       f.Close()
                    End Using
                End Sub)
     End Sub

@@ -192,11 +192,11 @@ Public Class SettingsTests
 
     ''' <summary>
     ''' Settings_Users (opened from the login's users settings) edits a user in Settings_Users_Add_Edit: the
-    ''' password, the admin flag and the access rights of a category, which Check_User_Access then grants; a user
-    ''' without the right is refused the accounting menu item. An empty password is refused.
+    ''' password, the admin flag and the access rights of a category, which Check_User_Access then grants (the menus
+    ''' it gates refuse a user without the right: PayrollTests). An empty password is refused.
     ''' </summary>
     <Fact>
-    Public Sub Users_editor_sets_password_admin_and_rights_that_gate_the_menus()
+    Public Sub Users_editor_sets_password_admin_and_the_access_rights()
         Ui.Run(Sub()
                    Db.Connect()
                    Dim main = Ui.Forms.MainForm
@@ -208,9 +208,6 @@ Public Class SettingsTests
                        Using d = Drive()
                            Ui.Forms.User_Login.Show()
                            Ui.Forms.User_Login.Close()
-                           Db.Connect(user)
-                           main.BAR_BTN_Ergazomenoi.PerformClick()
-                           Assert.True(d.SawText("Δεν έχετε δικαίωμα να χρησιμοποιήσετε αυτή την επιλογή."), d.Log)
                            d.On(Of Settings_Users_Add_Edit)(Sub(e)
                                                                e.TXT_Password.Text = ""
                                                                e.BTN_OK.PerformClick()

@@ -182,51 +182,13 @@ Public Class SubscriptionsTests
     ''' <summary>
     ''' Renewal: with the user's order defaults, renewing a yearly subscription into a new order, its sale price set from
     ''' a total of 30.00, stores the renewal (start today, end a year later less a day, quantity 1, 30.00) and the ERP
-    ''' order a57 (net 30.00, VAT 7.20, total 37.20) with its line a58 for the service's item.
+    ''' order a57 with its line a58 for the service's item (30.00, VAT 7.20). A second renewal starts the day after the
+    ''' first ends (an earlier start is corrected with the program's message) and, added to the existing order at the
+    ''' subscription's price of 20.00, makes it two lines with the totals recomputed; only the latest renewal may be
+    ''' edited (and is) or deleted.
     ''' </summary>
     <Fact>
-    Public Sub Renewal_creates_erp_order()
-        Ui.Run(Sub()
-                   Db.Connect(User)
-                   GrantAll()
-                   OrderDefaults(User)
-                   Dim customer, item As Integer
-                   Dim service = NewService(10D, 20D, customer, item)
-                   Dim id = Insert("INSERT INTO [DEM_DB].m0_syndromes (energh, nr01_pelath, nr01_ypokatasthmatos, nr01_yphresias, timh_agoras, timh_pwlhshs) VALUES (1, @p0, '-1', @p1, 10, 20)", customer, service)
-                   Dim f = OpenSyndromes()
-                   Focus(f.GV_List, id)
-                   Using w = Watch(Sub(d)
-                                       Dim a = DirectCast(d, Syndromes_Ananewsh)
-                                       a.BTN_Pwlhsh_Apo_Synolo.PerformClick()
-                                       a.RDG_Paraggelia.EditValue = "1"
-                                       a.BTN_OK.PerformClick()
-                                   End Sub)
-                       w.On(Of XtraMessageBoxForm)(Sub(d) Ui.AllControls(d).OfType(Of SpinEdit)().Single().Value = 30)
-                       f.BTN_Ananewsh_Syndromhs.PerformClick()
-                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
-                   End Using
-                   Dim r = Db.Table("SELECT hm_ananewshs, hm_lhkshs, posothta, timh_pwlhshs, synolo_pwlhshs, synolo_agoras, typos_ananewshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0", id)
-                   Assert.Equal(1, r.Rows.Count)
-                   Assert.Equal(Date.Today, CDate(r.Rows(0)(0)))
-                   Assert.Equal(Date.Today.AddYears(1).AddDays(-1), CDate(r.Rows(0)(1)))
-                   Assert.Equal({"1", "30.000", "30.00", "10.00", "Ανανέωση"}, r.Rows(0).ItemArray.Skip(2).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
-                   Dim o = Db.Table("SELECT nr01, p05, p0100, p0105, p0109, p590 FROM [PEG_DB].a57 WHERE p03 = @p0", customer)
-                   Assert.Equal(1, o.Rows.Count)
-                   Assert.Equal({"1701", "30.00", "7.20", "37.20", "1701"}, o.Rows(0).ItemArray.Skip(1).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
-                   Dim l = Db.Table("SELECT v101, v103, v104, v107, v105a FROM [PEG_DB].a58 WHERE p00 = @p0", o.Rows(0)(0))
-                   Assert.Equal(1, l.Rows.Count)
-                   Assert.Equal({Db.Scalar("SELECT pno FROM [PEG_DB].i00 WHERE nr01 = @p0", item).ToString, "1.00", "30.00", "30.00", "7.20"}, l.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
-                   f.Close()
-               End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Renewal rules: a second renewal starts the day after the first ends (an earlier start is corrected with the
-    ''' program's message) and, added to the existing order, makes it two lines with the totals recomputed; only the
-    ''' latest renewal may be edited (and is) or deleted.
-    ''' </summary>
-    <Fact>
-    Public Sub Renewal_merge_and_latest_only_rules()
+    Public Sub Renewal_creates_erp_order_then_merges_and_keeps_latest_only_rules()
         Ui.Run(Sub()
                    Db.Connect(User)
                    GrantAll()
@@ -239,21 +201,26 @@ Public Class SubscriptionsTests
                        Focus(f.GV_List, id)
                        Using w = Watch(Sub(d)
                                            Dim a = DirectCast(d, Syndromes_Ananewsh)
-                                           If choice = "2" Then a.DT_Enarkshs.DateTime = Date.Today
+                                           If choice = "1" Then a.BTN_Pwlhsh_Apo_Synolo.PerformClick() Else a.DT_Enarkshs.DateTime = Date.Today
                                            a.RDG_Paraggelia.EditValue = choice
                                            a.BTN_OK.PerformClick()
                                        End Sub)
+                           If choice = "1" Then w.On(Of XtraMessageBoxForm)(Sub(d) Ui.AllControls(d).OfType(Of SpinEdit)().Single().Value = 30)
                            f.BTN_Ananewsh_Syndromhs.PerformClick()
+                           Assert.False(w.SawText("Σφάλμα:"), w.Log)
                            If choice = "2" Then Assert.True(w.SawText("Να γίνει Καταχώρηση στην Παραγγελία") AndAlso w.SawText("δεν μπορεί να είναι προγενέστερη"), w.Log)
                        End Using
                    Next
-                   Dim r = Db.Table("SELECT nr01, hm_ananewshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0 ORDER BY nr01", id)
+                   Dim r = Db.Table("SELECT nr01, hm_ananewshs, hm_lhkshs, posothta, timh_pwlhshs, synolo_pwlhshs, synolo_agoras, typos_ananewshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0 ORDER BY nr01", id)
                    Assert.Equal(2, r.Rows.Count)
-                   Assert.Equal(Date.Today.AddYears(1), CDate(r.Rows(1)(1)))
-                   Dim o = Db.Table("SELECT nr01, p0100, p0105, p0109 FROM [PEG_DB].a57 WHERE p03 = @p0", customer)
+                   Assert.Equal({Date.Today, Date.Today.AddYears(1).AddDays(-1), Date.Today.AddYears(1)}, {CDate(r.Rows(0)(1)), CDate(r.Rows(0)(2)), CDate(r.Rows(1)(1))})
+                   Assert.Equal({"1", "30.000", "30.00", "10.00", "Ανανέωση"}, r.Rows(0).ItemArray.Skip(3).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
+                   Dim o = Db.Table("SELECT nr01, p05, p0100, p0105, p0109, p590 FROM [PEG_DB].a57 WHERE p03 = @p0", customer)
                    Assert.Equal(1, o.Rows.Count)
-                   Assert.Equal({"40.00", "9.60", "49.60"}, o.Rows(0).ItemArray.Skip(1).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
-                   Assert.Equal("1,2", Db.Scalar("SELECT GROUP_CONCAT(vd100 ORDER BY nr01) FROM [PEG_DB].a58 WHERE p00 = @p0", o.Rows(0)(0)))
+                   Assert.Equal({"1701", "50.00", "12.00", "62.00", "1701"}, o.Rows(0).ItemArray.Skip(1).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
+                   Dim l = Db.Table("SELECT vd100, v101, v103, v104, v107, v105a FROM [PEG_DB].a58 WHERE p00 = @p0 ORDER BY nr01", o.Rows(0)(0))
+                   Assert.Equal({"1", Db.Scalar("SELECT pno FROM [PEG_DB].i00 WHERE nr01 = @p0", item).ToString, "1.00", "30.00", "30.00", "7.20", "2"},
+                                l.Rows(0).ItemArray.Concat({l.Rows(1)(0)}).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
 
                    Dim h = f.GV_List.LocateByDisplayText(0, f.GV_List.Columns("Κωδ."), id.ToString)
                    f.GV_List.ExpandMasterRow(h, 0)
