@@ -2,7 +2,8 @@ Public Class StartTests
 
     ''' <summary>
     ''' The start as My.Application makes it: MainForm shown runs its own checks (regional settings, application
-    ''' ID, licence). With no licence it says the program is not active, offers the activation form, and closes.
+    ''' ID, licence). With no licence it says the program is not active, offers the activation form, and closes: it never
+    ''' reaches the SQL-server check or the login.
     ''' </summary>
     <Fact>
     Public Sub Unlicensed_start_offers_activation_and_goes_no_further()
@@ -15,6 +16,7 @@ Public Class StartTests
                        Assert.Contains(watcher.Seen, Function(s) s.StartsWith("Activate_Software:"))
                        Assert.True(watcher.SawText("Η λειτουργία της εφαρμογής θα τερματιστεί."), watcher.Log)
                        Assert.True(main.IsDisposed OrElse Not main.Visible)
+                       Assert.DoesNotContain(watcher.Seen, Function(s) s.StartsWith("Settings_DataBase:") OrElse s.StartsWith("User_Login:"))
                    End Using
                End Sub)
     End Sub
