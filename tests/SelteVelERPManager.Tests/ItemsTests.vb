@@ -143,7 +143,7 @@ Public Class ItemsTests
                        Assert.True(w.SawText("Δεν ολοκληρώθηκε επιτυχώς η αποθήκευση όλων των τιμών."), w.Log)
                        Assert.Equal("1", f.TXT_Changed_Values.EditValue.ToString)
 
-                       w.Answer = Function(d) If(d.GetType().Name.Contains("MessageBox"), DialogResult.No, DialogResult.Cancel)
+                       w.Answer = Function(d) If(DialogWatcher.IsMessageBox(d), DialogResult.No, DialogResult.Cancel)
                        f.CHK_Enable_Edit.Checked = False
                        Ui.Pump(300)
                        PickImage(w, gal.Item1, gal.Item2)
@@ -500,8 +500,8 @@ Public Class ItemsTests
                        f.CHK_Thetiko.Checked = True
                        f.BTN_Refresh.PerformClick()
 
-                       w.Answer = Function(d) If(d.GetType().Name.Contains("MessageBox"), DialogResult.No, CType(Nothing, DialogResult?))
-                       w.OnDialog = Sub(d) If Not d.GetType().Name.Contains("MessageBox") Then d.BeginInvoke(Sub() If Not Ui.FileDialogAccept(d, file) Then d.Close())
+                       w.Answer = Function(d) If(DialogWatcher.IsMessageBox(d), DialogResult.No, CType(Nothing, DialogResult?))
+                       w.OnDialog = Sub(d) If Not DialogWatcher.IsMessageBox(d) Then d.BeginInvoke(Sub() If Not Ui.FileDialogAccept(d, file) Then d.Close())
                        f.BTN_Export_XLSX.PerformClick()
                        Assert.True(w.SawText("Επιτυχής εξαγωγή δεδομένων."), w.Log)
                        Using wb As New ClosedXML.Excel.XLWorkbook(file)
@@ -625,7 +625,7 @@ Public Class ItemsTests
                        Dim answers As New Dictionary(Of String, Object) From {{"Προσθήκη Μακέτας", template}, {"Προσθήκη Πεδίου στην Μακέτα", "p01"}, {"Επιλογή Ομάδας Συγκριτικών Τεχνικών Χαρακτηριστικών", 7}}
                        Dim files As New Queue(Of String)
                        Using w As New DialogWatcher()
-                           w.Answer = Function(d) If(TypeOf d Is Apothikh_Eidh_Import_Maketes, CType(Nothing, DialogResult?), If(d.GetType().Name.Contains("MessageBox"), DialogResult.OK, CType(Nothing, DialogResult?)))
+                           w.Answer = Function(d) If(TypeOf d Is Apothikh_Eidh_Import_Maketes, CType(Nothing, DialogResult?), If(DialogWatcher.IsMessageBox(d), DialogResult.OK, CType(Nothing, DialogResult?)))
                            w.OnDialog = Sub(d)
                                             Dim mk = TryCast(d, Apothikh_Eidh_Import_Maketes)
                                             If mk IsNot Nothing Then
@@ -637,7 +637,7 @@ Public Class ItemsTests
                                                                End Sub)
                                             ElseIf answers.ContainsKey(d.Text) Then
                                                 Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.BaseEdit)().First().EditValue = answers(d.Text)
-                                            ElseIf Not d.GetType().Name.Contains("MessageBox") Then
+                                            ElseIf Not DialogWatcher.IsMessageBox(d) Then
                                                 d.BeginInvoke(Sub() If Not Ui.FileDialogAccept(d, files.Dequeue()) Then d.Close())
                                             End If
                                         End Sub

@@ -7,9 +7,6 @@ Public Class SettingsTests
         Return New Driver(inputs) With {.YesTo = "", .LeaveOpen = True}
     End Function
 
-    ' The folder of the built program (and of this test assembly); under xunit the entry assembly is the runner.
-    Private Shared ReadOnly Here As String = Path.GetDirectoryName(GetType(SettingsTests).Assembly.Location)
-
     ' The program's SQL-server settings in the registry (MainForm.Reg_Path\SQL Server).
     Private Shared ReadOnly Property SqlKey As String
         Get

@@ -36,6 +36,10 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>The folder of the test assembly and the built program (the runner's own folder is the AppDomain's
+    ''' base, and under xunit the entry assembly is the runner).</summary>
+    Public ReadOnly Here As String = Path.GetDirectoryName(GetType(Ui).Assembly.Location)
+
     ''' <summary>Every control inside c, depth first.</summary>
     Public Function AllControls(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
@@ -73,7 +77,7 @@ Public Class DialogWatcher
     Public ReadOnly Seen As New List(Of String)
     ''' <summary>Given the dialog, return the DialogResult to close it with, or Nothing to leave it open. By default a
     ''' message box is answered OK and any other dialog is cancelled.</summary>
-    Public Answer As Func(Of Form, DialogResult?) = Function(f) If(f.GetType().Name.Contains("MessageBox"), DialogResult.OK, DialogResult.Cancel)
+    Public Answer As Func(Of Form, DialogResult?) = Function(f) If(IsMessageBox(f), DialogResult.OK, DialogResult.Cancel)
     ''' <summary>Called once for each newly seen dialog before it is answered (e.g. to fill an editor).</summary>
     Public OnDialog As Action(Of Form)
     Private ReadOnly Timer As New System.Windows.Forms.Timer With {.Interval = 150}
@@ -118,12 +122,12 @@ Public Class DialogWatcher
     End Function
 
     Public Shared Function AllTexts(c As Control) As IEnumerable(Of String)
-        Dim l As New List(Of String)
-        For Each ch As Control In c.Controls
-            If Not String.IsNullOrWhiteSpace(ch.Text) Then l.Add(ch.Text)
-            l.AddRange(AllTexts(ch))
-        Next
-        Return l
+        Return Ui.AllControls(c).Select(Function(x) x.Text).Where(Function(t) Not String.IsNullOrWhiteSpace(t))
+    End Function
+
+    ''' <summary>A message box: the program's XtraMessageBox or Mono's own (MsgBox).</summary>
+    Public Shared Function IsMessageBox(f As Form) As Boolean
+        Return f.GetType().Name.Contains("MessageBox")
     End Function
 
     Public Function SawText(part As String) As Boolean
@@ -185,10 +189,6 @@ Public Class Driver
     Public Sub OnText(text As String, st As Action(Of Form))
         TextSteps(text) = st
     End Sub
-
-    Private Shared Function IsMessageBox(f As Form) As Boolean
-        Return f.GetType().Name.Contains("MessageBox")
-    End Function
 
     Private Sub Opened(f As Form)
         Dim ed = Ui.AllControls(f).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
@@ -271,10 +271,6 @@ Friend Module Servers
         Return Path.Combine(dir, "stubs", "LocalServers", name)
     End Function
 
-    ''' <summary>The folder of the test assembly (the runner's own folder is the AppDomain's base).</summary>
-    Private Function Here() As String
-        Return Path.GetDirectoryName(GetType(Servers).Assembly.Location)
-    End Function
 
     Private Function FreePort() As Integer
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
