@@ -126,6 +126,9 @@ Public Class ItemsTests
                        Dim h = Row(f.GV_List, "Κωδικός", pno)
                        Assert.True(h >= 0, "item not listed " & w.Log)
                        Assert.Equal(7D, CDec(f.GV_List.GetRowCellValue(h, "Υπόλοιπο Αποθηκών")))
+                       Dim dgv = Ui.AllControls(f.Grid_List).OfType(Of DataGridView)().First()
+                       Ui.Pump(200)
+                       Assert.Equal(True, dgv(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Ενεργό").Index, h).Value)
                        f.CHK_Enable_Edit.Checked = True
                        Edit(f.GV_List, h, "Περιγραφή", "Νέα Περιγραφή " & pno)
                        Edit(f.GV_List, h, "Τιμή Λιανικής", 25.5)

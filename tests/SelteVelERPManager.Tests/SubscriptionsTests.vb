@@ -107,6 +107,7 @@ Public Class SubscriptionsTests
                    End Using
                    Dim id = CInt(Db.Scalar("SELECT MAX(nr01) FROM [DEM_DB].m0_syndromes WHERE nr01_pelath = @p0 AND nr01_yphresias = @p1 AND timh_agoras = 10 AND timh_pwlhshs = 20 AND energh = 1", customer, service))
                    Focus(f.GV_List, id)
+                   Assert.True(f.BTN_Syndromh_Edit.Enabled AndAlso f.BTN_Syndromh_Delete.Enabled)
 
                    Using w = Watch(Sub(d)
                                        Dim ae = DirectCast(d, Syndromes_Add_Edit)

@@ -177,7 +177,7 @@ Namespace DevExpress.XtraGrid
                 _focusedView = value
                 _uiDirty = True
                 QueueSync()
-                If oldFocus IsNot value Then RaiseEvent FocusedViewChanged(Me, New ViewFocusEventArgs(oldFocus, value))
+                If oldFocus IsNot value AndAlso IsHandleCreated Then RaiseEvent FocusedViewChanged(Me, New ViewFocusEventArgs(oldFocus, value))
             End Set
         End Property
 
@@ -1105,7 +1105,7 @@ Namespace DevExpress.XtraGrid
                     Case "picture"
                         e.Value = ToImage(_shown.GetRowCellValue(e.RowIndex, c))
                     Case "check"
-                        Dim item As Object = c.ColumnEdit
+                        Dim item = DirectCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit)
                         e.Value = item.GetCheckStateByValue(_shown.GetRowCellValue(e.RowIndex, c)) = CheckState.Checked
                     Case Else
                         e.Value = _shown.GetRowCellDisplayText(e.RowIndex, c)
