@@ -463,6 +463,12 @@ Partial Public Class Astheneis
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     Private Sub GV_List_ShowCustomizationForm(sender As Object, e As EventArgs) Handles GV_List.ShowCustomizationForm
         GV_List.CustomizationForm.BackColor = Color.LightYellow
         GV_List.CustomizationForm.Text = "Διαχείριση Στηλών"
@@ -509,6 +515,20 @@ Partial Public Class Astheneis
 
         Catch ex As Exception
             ' NOTHING TO NOTIFY
+        End Try
+    End Sub
+
+    Private Sub GV_List_CustomColumnDisplayText(sender As Object, e As CustomColumnDisplayTextEventArgs) Handles GV_List.CustomColumnDisplayText
+        Try
+            ' Only the birth date and the age computed from it are touched.
+            If Not {"Ημ. Γέννησης", "Ηλικία"}.Contains(e.Column.FieldName) Then Exit Sub
+            If e.Value Is Nothing OrElse e.ListSourceRowIndex < 0 Then Exit Sub
+
+            ' A patient saved with an empty date field carries the empty date (year 1), so both
+            ' cells show empty instead of 01/01/0001 and an age of some 2000 years.
+            Dim Hm_Gennhshs As Object = GV_List.GetListSourceRowCellValue(e.ListSourceRowIndex, "Ημ. Γέννησης")
+            If IsDate(Hm_Gennhshs) AndAlso CDate(Hm_Gennhshs).Year < 1900 Then e.DisplayText = ""
+        Catch ex As Exception
         End Try
     End Sub
 

@@ -99,6 +99,12 @@ Partial Public Class B2B_Incomming
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel, View_Eggrafes.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles View_Eggrafes.PopupMenuShowing, View_Akoustika.PopupMenuShowing, GV_List.PopupMenuShowing, View_Ekmageia.PopupMenuShowing
         Dim GridView_View As GridView = TryCast(sender, GridView)
         Try

@@ -18,6 +18,12 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
         Catch ex As Exception
         End Try
     End Sub
+
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel, View_Analysis_Eidos.CustomDrawFilterPanel, View_Analysis_Kinhsh.CustomDrawFilterPanel, View_Days.CustomDrawFilterPanel, View_Mhnes.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
     Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing, View_Days.PopupMenuShowing, View_Mhnes.PopupMenuShowing, View_Analysis_Eidos.PopupMenuShowing, View_Analysis_Kinhsh.PopupMenuShowing
         Dim View As GridView = TryCast(sender, GridView)
 

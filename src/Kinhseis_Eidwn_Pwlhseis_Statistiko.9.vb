@@ -338,4 +338,10 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel, View_Analysis_Eidos.CustomDrawFilterPanel, View_Analysis_Kinhsh.CustomDrawFilterPanel, View_Days.CustomDrawFilterPanel, View_Mhnes.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
 End Class

@@ -210,6 +210,12 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     Private Sub GV_Serials_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         Try
             ' Only the column-header menu loses these items; row and footer menus are untouched.

@@ -82,6 +82,15 @@ Taxis_Address  = '" & MySqlHelper.EscapeString(TXT_Address.Text) & "',
         TXT_Address.Text = "https://www1.gsis.gr/wsaade/RgWsPublic2/RgWsPublic2"
     End Sub
 
+    ' As with BTN_Show_Pass, the pressed state shows only while the button is held down.
+    Private Sub BTN_AutoAdd_Address_MouseDown(sender As Object, e As MouseEventArgs) Handles BTN_AutoAdd_Address.MouseDown
+        BTN_AutoAdd_Address.Appearance.BackColor = SystemColors.ControlDark
+    End Sub
+
+    Private Sub BTN_AutoAdd_Address_MouseUp(sender As Object, e As MouseEventArgs) Handles BTN_AutoAdd_Address.MouseUp
+        BTN_AutoAdd_Address.Appearance.BackColor = SystemColors.Control
+    End Sub
+
     Private Sub TXT_Address_EditValueChanged(sender As Object, e As EventArgs) Handles TXT_Address.EditValueChanged, TXT_Username.EditValueChanged, TXT_Password.EditValueChanged, TXT_AFM.EditValueChanged
         'Ολα αυτά σημαίνουν ότι κάτι άλλαξε, οπότε για να πράξει πρέπει να αποθηκευτούν αυτά πρώτα ως δεδομένα που είναι δοκιμασμένα να τρέχουν.
         Success_Connection = False

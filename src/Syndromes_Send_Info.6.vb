@@ -194,6 +194,12 @@ Partial Public Class Syndromes_Send_Info
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel, GV_Ananewseis.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     '----------------------------------------------
 
     Private Sub GV_List_PopupMenuShowing(ByVal sender As Object, ByVal e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing, GV_Ananewseis.PopupMenuShowing

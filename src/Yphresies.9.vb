@@ -98,6 +98,12 @@ Partial Public Class Yphresies
         End Try
     End Sub
 
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs) Handles GV_List.CustomDrawFilterPanel, GV_Agores.CustomDrawFilterPanel, GV_Katakermatismenes_Yphresies.CustomDrawFilterPanel, GV_Yphresies_Ana_Etos.CustomDrawFilterPanel
+        ' The filter panel shows only while the list is filtered; these colours make that stand out.
+        e.Appearance.BackColor = Color.LightYellow
+        e.Appearance.ForeColor = Color.Blue
+    End Sub
+
     'Αντιγραφή Δεδομένων Πινακα με Κεφαλίδες Μενού Δεξιού Κλικ
     Private Sub GV_List_PopupMenuShowing(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing, GV_Yphresies_Ana_Etos.PopupMenuShowing, GV_Katakermatismenes_Yphresies.PopupMenuShowing, GV_Agores.PopupMenuShowing
         Try
