@@ -421,6 +421,29 @@ Public Class OrdersTests
                End Sub)
     End Sub
 
+    ''' <summary>The patients list filtered shows its filter panel in the list's own colours; a patient saved with the
+    ''' empty date (what the editor writes for an empty birth date) shows no birth date and no age.</summary>
+    <Fact>
+    Public Sub Astheneis_filter_panel_and_empty_birth_date()
+        Ui.Run(Sub()
+                   Db.Connect("t22_filter") ' a user of its own: the list keeps its filter in the user's saved layout
+                   Dim t = Tag()
+                   Db.Exec("INSERT INTO [DEM_DB].m1_b2b_astheneis (epwnymo, onoma, hm_gennhshs, enabled) VALUES (@p0, 'Onoma', '0001-01-01', 1)", "Pat" & t)
+                   Ui.Forms.MainForm.BAR_BTN_Astheneis.PerformClick()
+                   Dim list = Ui.Forms.Astheneis
+                   Ui.Pump(300)
+                   list.GV_List.ActiveFilterString = "[Επώνυμο] = 'Pat" & t & "'"
+                   Ui.Pump(100)
+                   Assert.Equal(1, list.GV_List.RowCount)
+                   Assert.Equal({"", ""}, {list.GV_List.GetRowCellDisplayText(0, "Ημ. Γέννησης"), list.GV_List.GetRowCellDisplayText(0, "Ηλικία")})
+                   Using bmp As New Bitmap(list.Grid_List.Width, list.Grid_List.Height)
+                       list.Grid_List.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                       Assert.Equal(Color.LightYellow.ToArgb(), bmp.GetPixel(bmp.Width - 30, bmp.Height - 6).ToArgb())
+                   End Using
+                   list.Close()
+               End Sub)
+    End Sub
+
 #End Region
 
 #Region "Health-fund (EOPYY) invoicing"

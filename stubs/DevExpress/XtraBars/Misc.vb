@@ -187,7 +187,7 @@ Namespace DevExpress.XtraBars.Localization
 
         Public Overridable Function GetLocalizedString(id As BarString) As String
             Select Case id
-                Case BarString.AddToQuickAccessToolbarMenuItem : Return "Add to Quick Access Toolbar"
+                Case BarString.AddToQuickAccessToolbarMenuItem, BarString.AddCommandToToolBar : Return "Add to Quick Access Toolbar"
                 Case BarString.RibbonContextMenuAddGalleryToToolbar : Return "Add Gallery to Quick Access Toolbar"
                 Case BarString.MinimizeRibbon, BarString.Minimize : Return "Minimize the Ribbon"
             End Select

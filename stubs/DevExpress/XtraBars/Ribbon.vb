@@ -261,6 +261,8 @@ Namespace DevExpress.XtraBars.Ribbon
             _groupArea = New FlowLayoutPanel() With {.Dock = DockStyle.Fill, .AutoScroll = True, .WrapContents = True, .Name = "RibbonGroups", .Padding = New Padding(2)}
             Controls.Add(_groupArea)
             Controls.Add(_tabs)
+            AddHandler _tabs.MouseUp, AddressOf OnRightClick
+            AddHandler _groupArea.MouseUp, AddressOf OnRightClick
             Dock = DockStyle.Top
             Height = 150
             _expandedHeight = 150
@@ -282,7 +284,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property ShowToolbarCustomizeItem As Boolean = True
         Public Property ToolTipController As ToolTipController
 
-        ''' <summary>Raised for the ribbon's own customization menu (which this stand-in does not show).</summary>
+        ''' <summary>Raised by a right-click on the ribbon, before its customization menu shows (see OnRightClick).</summary>
         Public Event ShowCustomizationMenu As RibbonCustomizationMenuEventHandler
         Public Event MinimizedChanged As EventHandler
 
@@ -317,6 +319,45 @@ Namespace DevExpress.XtraBars.Ribbon
                 RaiseEvent MinimizedChanged(Me, EventArgs.Empty)
             End Set
         End Property
+
+        ''' <summary>A right-click on the ribbon (tabs, groups, items): its customization menu holds "add to the quick-access
+        ''' toolbar" for an item and "minimize the ribbon"; ShowCustomizationMenu may change or cancel it before it shows.</summary>
+        Friend Shared Sub OnRightClick(sender As Object, e As MouseEventArgs)
+            If e.Button <> MouseButtons.Right Then Return
+            Dim c = DirectCast(sender, Control), r = c.Parent
+            Do Until r Is Nothing OrElse TypeOf r Is RibbonControl
+                r = r.Parent
+            Loop
+            If r IsNot Nothing Then DirectCast(r, RibbonControl).ShowMenu(c, e.Location)
+        End Sub
+
+        Private Sub ShowMenu(c As Control, pt As Point)
+            Dim tsi = If(TypeOf c Is ToolStrip, DirectCast(c, ToolStrip).GetItemAt(pt), Nothing)
+            Dim hit As New RibbonHitInfo With {.HitTest = ViewInfo.RibbonHitTest.GroupCaption, .Item = TryCast(tsi?.Tag, BarItemLink), .Page = If(TryCast(tsi?.Tag, RibbonPage), _selectedPage)}
+            If c Is _tabs Then
+                hit.HitTest = If(hit.Item IsNot Nothing, ViewInfo.RibbonHitTest.ToolbarItem, ViewInfo.RibbonHitTest.PageHeader)
+            ElseIf c Is _groupArea Then
+                hit.HitTest = ViewInfo.RibbonHitTest.ItemsPanel
+            ElseIf hit.Item IsNot Nothing Then
+                hit.HitTest = ViewInfo.RibbonHitTest.Item
+            End If
+            Dim menu As New PopupMenu() With {.Ribbon = Me}
+            If hit.HitTest = ViewInfo.RibbonHitTest.Item Then
+                Dim add As New BarButtonItem() With {.Caption = Localization.BarLocalizer.Active.GetLocalizedString(Localization.BarString.AddToQuickAccessToolbarMenuItem)}
+                Dim item = hit.Item.Item
+                AddHandler add.ItemClick, Sub() QuickToolbarItemLinks.Add(item)
+                menu.AddItem(add)
+            End If
+            Dim min As New BarButtonItem() With {.Caption = Localization.BarLocalizer.Active.GetLocalizedString(Localization.BarString.MinimizeRibbon)}
+            AddHandler min.ItemClick, Sub() Minimized = Not Minimized
+            menu.AddItem(min)
+            Dim e As New RibbonCustomizationMenuEventArgs(hit, menu)
+            RaiseEvent ShowCustomizationMenu(Me, e)
+            If Not e.ShowCustomizationMenu Then menu.Dispose() : Return
+            Dim dd = menu.GetDropDown()
+            AddHandler dd.Closed, Sub() BeginInvoke(New MethodInvoker(AddressOf menu.Dispose))
+            dd.Show(c, pt)
+        End Sub
 
         Friend Sub CloseMenus()
             BarManager.CloseDropDowns(_tabs)
@@ -453,6 +494,8 @@ Namespace DevExpress.XtraBars.Ribbon
             Margin = New Padding(2)
             _caption = New Label() With {.Dock = DockStyle.Bottom, .TextAlign = ContentAlignment.MiddleCenter, .ForeColor = SystemColors.GrayText, .AutoSize = False, .Height = 16}
             Controls.Add(_caption)
+            AddHandler MouseUp, AddressOf RibbonControl.OnRightClick
+            AddHandler _caption.MouseUp, AddressOf RibbonControl.OnRightClick
             UpdateCaption()
         End Sub
 
@@ -480,6 +523,7 @@ Namespace DevExpress.XtraBars.Ribbon
                 For Each tsi In l.Item.GetToolStripItems(l, False)
                     Dim st As New ToolStrip() With {.GripStyle = ToolStripGripStyle.Hidden, .Dock = DockStyle.None, .AutoSize = True, .CanOverflow = False, .ShowItemToolTips = True, .Tag = l, .Name = Group.Name, .Padding = Padding.Empty, .Margin = Padding.Empty}
                     st.Items.Add(tsi)
+                    AddHandler st.MouseUp, AddressOf RibbonControl.OnRightClick
                     Controls.Add(st)
                 Next
             Next
