@@ -219,6 +219,9 @@ Partial Public Class Kartela_pelath
 			TMP_DataSet.Tables.Add(RETURN_TABLE(SQL_Query, "View_Main"))
 			Grid_List.DataSource = TMP_DataSet.Tables("View_Main")
 
+			' The carried balance (Stoixeia_Pelath) is read again, so it follows the start date.
+			Combo_Epwnymia_EditValueChanged(Combo_Epwnymia, EventArgs.Empty)
+
 			' Footer totals are read from the newly bound table, so this must follow the binding.
 			Fr_Updates_Footer_Texts()
 

@@ -88,6 +88,15 @@ Partial Public Class Kartela_pelath
             Return False
         End Try
     End Function
+
+    ''' <summary>The report of Fr_Load_Report exported to a PDF file in the temp folder, for the e-mail; "" when the report
+    ''' cannot be loaded (the user has been told).</summary>
+    Friend Function Fr_Export_Report_PDF() As String
+        If Not Fr_Load_Report() Then Return ""
+        Dim File_Name As String = Path.Combine(Path.GetTempPath(), "Kartela_" & TMP_DataSet.Tables("Stoixeia_Pelath").Rows(0).Item("Κωδικός").ToString & ".pdf")
+        Report.ExportToPdf(File_Name)
+        Return File_Name
+    End Function
 #End Region
 
     '########################################################################################### Στείλε Καρτέλα με mail
@@ -111,6 +120,9 @@ Partial Public Class Kartela_pelath
                 Exit Sub
             End If
 
+            Dim PDF_File As String = Fr_Export_Report_PDF()
+            If PDF_File = "" Then Exit Sub
+
             '----------------------------------Στέλνει τον Παραλήπτη
             Send_Email.ΤΧΤ_Email_SendTo_Address.Text = TMP_DataSet.Tables("Stoixeia_Pelath").Rows(0).Item("E-mail").ToString
             '----------------------------------Στέλνει το CC
@@ -119,6 +131,8 @@ Partial Public Class Kartela_pelath
             Send_Email.TXT_Email_SendTo_Subject.Text = List_Apostoles_Oikonomikh_Kartela_Pelath.Item(1).ToString
             '----------------------------------Στέλνει το Όνομα του Αρχείου
             Send_Email.TXT_Body_FileName.Text = List_Apostoles_Oikonomikh_Kartela_Pelath.Item(2).ToString
+            '----------------------------------Στέλνει την Καρτέλα σε PDF
+            Send_Email.TXT_Attachment_FileName.Text = PDF_File
             '----------------------------------Στέλνει του Αριθμό Καρτέλας
             Send_Email.Synallassomenos_ID = TMP_DataSet.Tables("Stoixeia_Pelath").Rows(0).Item("Κωδικός").ToString
             '----------------------------------Στέλνει του Τύπο Συναλασσόμενου

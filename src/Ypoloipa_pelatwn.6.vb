@@ -45,7 +45,10 @@ Partial Public Class Ypoloipa_pelatwn
 
                     Kartela_pelath.Show()
                     Kartela_pelath.Hide()
+                    Dim PDF_File As String = Kartela_pelath.Fr_Export_Report_PDF()
+                    If PDF_File = "" Then Exit Sub
 
+                    Send_Email.TXT_Attachment_FileName.Text = PDF_File
                     Send_Email.ΤΧΤ_Email_SendTo_Address.Text = GV_List.GetRowCellValue(Curr_V_Row, "Email Λογιστηρίου").ToString
                     Send_Email.ΤΧΤ_Email_SendTo_Address_CC.Text = List_Apostoles_Euresh_Stoixeiwn_ERP(4).ToString
 
@@ -322,12 +325,14 @@ Partial Public Class Ypoloipa_pelatwn
                     ' on screen.
                     Kartela_pelath.Show()
                     Kartela_pelath.Hide()
+                    ' The card stays loaded from the first customer on, so it is refreshed for this one.
+                    Kartela_pelath.BTN_Refresh.PerformClick()
                     ' In bulk the e-mail goes out directly, as the SMS below does, without the Send_Email
                     ' dialog: with what the row's send button puts into that dialog.
                     Send_Result = Mod_Mail_Functions.Send_Email(1, GV_List.GetRowCellValue(Rowhandle_int, "Κωδ.").ToString, "Pelaths",
                                                                 GV_List.GetRowCellValue(Rowhandle_int, "Email Λογιστηρίου").ToString, List_Apostoles_Euresh_Stoixeiwn_ERP(4).ToString,
                                                                 List_Apostoles_Oikonomikh_Kartela_Pelath(1).ToString,
-                                                                List_Apostoles_Oikonomikh_Kartela_Pelath(If(GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T", 2, 7)).ToString, "")
+                                                                List_Apostoles_Oikonomikh_Kartela_Pelath(If(GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T", 2, 7)).ToString, Kartela_pelath.Fr_Export_Report_PDF())
                     If Not Send_Result = "Pending" Then
                         GV_List.SetRowCellValue(Rowhandle_int, "Email Result", If(Send_Result.Contains("Επιτυχημένη Αποστολή"), "T", "F"))
                         Mail_Result_Array(index_NEW) = DateTime.Now.ToString("H:mm:ss")

@@ -223,6 +223,10 @@ Public Class CustomersTests
                            Dim head = book.Worksheet(1).CellsUsed().First(Function(c) c.GetString() = "Προοδευτικό Υπόλοιπο")
                            Assert.Equal({50D, 350D, 250D}, Enumerable.Range(1, 3).Select(Function(i) head.CellBelow(i).GetValue(Of Decimal)()).ToArray())
                        End Using
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-20)
+                       k.BTN_Refresh.PerformClick()
+                       Assert.Equal(350D, CDbl(k.GV_List.GetRowCellValue(0, "Προοδευτικό Υπόλοιπο")))
+                       Assert.Equal({Euro(350), Euro(-100), Euro(250)}, {k.TLS_Item_Ypoloipo_Apo_Metafora.Text, k.TLS_Item_Ypoloipo_Periodou.Text, k.TLS_Item_Ypoloipo_Synoliko.Text})
                        k.CHK_View_Loipes_Kinhseis.Checked = False
                        Assert.Equal(1, k.GV_List.RowCount)
                        Assert.Equal(Euro(0), k.TLS_Item_Ypoloipo_Periodou.Text)
@@ -336,11 +340,20 @@ Public Class CustomersTests
     End Function
 
     Private Shared Function Mails(code As Integer) As List(Of String)
-        Return Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains("c" & Seq & "@test.local")).ToList()
+        Dim address = "X-Envelope-To: " & Db.Scalar("SELECT p01 FROM [PEG_DB].a01 WHERE nr01 = @p0", code).ToString
+        Return Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(address)).ToList()
     End Function
 
     Private Shared Function Texts() As List(Of String)
         Return Directory.GetFiles(Path.Combine(Servers.OutDir, "sms")).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains("AFM" & Seq)).ToList()
+    End Function
+
+    ''' <summary>The text of the PDF attached to a kept mail, a line a printed line.</summary>
+    Private Shared Function PdfText(mail As String) As String
+        Dim part = Text.RegularExpressions.Regex.Match(mail, "name=""?[^""\r\n]+\.pdf""?\r?\n(?:\S[^\r\n]*\r?\n)*\r?\n([A-Za-z0-9+/=\r\n]+)")
+        Using pdf = UglyToad.PdfPig.PdfDocument.Open(Convert.FromBase64String(part.Groups(1).Value))
+            Return String.Join(vbLf, pdf.GetPages().SelectMany(Function(p) p.GetWords().GroupBy(Function(x) Math.Round(x.BoundingBox.Bottom)).Select(Function(l) String.Join(" ", l.Select(Function(x) x.Text)))))
+        End Using
     End Function
 
     <Fact>
@@ -349,11 +362,13 @@ Public Class CustomersTests
                    Db.Connect()
                    UseLocalServers()
                    Dim code = CustomerToContact("Πελάτης Αποστολής")
+                   StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
                        Dim k = Ui.Forms.Kartela_pelath
                        k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
                        k.Combo_Epwnymia.EditValue = code
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-20)
                        k.BTN_Refresh.PerformClick()
                        Mod_Check_Settings.Mail_Server_Settings_Save(1, "False", "", "", "", "", "", "", "")
                        k.BTN_Mail_PDF.PerformClick()
@@ -367,6 +382,8 @@ Public Class CustomersTests
                        k.BTN_SMS.PerformClick()
                        Dim mail = Mails(code).Single()
                        Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", mail)
+                       Assert.Contains("Stoixeia_Epwnymia: Πελάτης Αποστολής " & Seq, PdfText(mail))
+                       Assert.Contains("Footer_Ypoloipo_Synolo: " & 250.ToString("N2"), PdfText(mail))
                        Dim sms = Texts().Single()
                        Assert.Contains("to=69" & (Seq Mod 100000000).ToString("00000000"), sms)
                        Assert.Contains("text=Υπόλοιπο " & Euro(250).Replace(" ", "") & " ΑΦΜ AFM" & Seq, sms)
@@ -416,10 +433,13 @@ Public Class CustomersTests
         Ui.Run(Sub()
                    Db.Connect()
                    UseLocalServers()
+                   StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
+                   Dim other = CustomerToContact("Πελάτης Υπολοίπων")
                    Dim code = CustomerInDebt("Πελάτης Υπολοίπων")
                    Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
                        Dim y = Ui.Forms.Ypoloipa_pelatwn
+                       Edit(y.GV_List, Row(y.GV_List, "Κωδ.", other), "Send Email", "T")
                        Dim h = Row(y.GV_List, "Κωδ.", code)
                        Assert.Equal({350D, 300D, 0D, 0D, 50D}, {"Σύνολο", "Περίοδος 1", "Περίοδος 2", "Περίοδος 3", "Περίοδος 4"}.Select(Function(c) CDec(y.GV_List.GetRowCellValue(h, c))).ToArray())
                        Assert.Equal("c" & Seq & "@test.local", y.GV_List.GetRowCellValue(h, "Email Λογιστηρίου"))
@@ -432,6 +452,9 @@ Public Class CustomersTests
                        Assert.Equal("T", y.GV_List.GetRowCellValue(h, "SMS Result"))
                        Assert.Equal("T", y.GV_List.GetRowCellValue(h, "Email Result"))
                        Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", Mails(code).Single())
+                       Assert.Contains("Stoixeia_Epwnymia: Πελάτης Υπολοίπων " & Seq & vbLf, PdfText(Mails(code).Single()))
+                       Assert.Contains("Footer_Ypoloipo_Synolo: " & 350.ToString("N2"), PdfText(Mails(code).Single()))
+                       Assert.Contains("Footer_Ypoloipo_Synolo: " & 250.ToString("N2"), PdfText(Mails(other).Single()))
                        Assert.Contains("text=Υπέρβαση " & 350D.ToString("F2") & " ΑΦΜ AFM" & Seq, Texts().Single())
                        Assert.Equal("Επιτυχημένη Αποστολή", Db.Scalar("SELECT sms_result FROM [DEM_DB].send_to_logs WHERE type = 2 AND ID_Synallasomenou = @p0", code.ToString))
                        y.Close()
@@ -445,6 +468,7 @@ Public Class CustomersTests
                    Db.Connect()
                    UseLocalServers()
                    Dim code = CustomerInDebt("Πελάτης Καρτέλας Email")
+                   StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
                    StoreLayout("email_kartela_synoptikh", "Συνοπτική Καρτέλα")
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
@@ -461,6 +485,8 @@ Public Class CustomersTests
                        Assert.True(sent, w.Log)
                        Assert.Equal("T", y.GV_List.GetRowCellValue(h, "Email Result"))
                        Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", Mails(code).Single())
+                       Assert.Contains("Stoixeia_Epwnymia: Πελάτης Καρτέλας Email " & Seq, PdfText(Mails(code).Single()))
+                       Assert.Contains("Footer_Ypoloipo_Synolo: " & 350.ToString("N2"), PdfText(Mails(code).Single()))
                        y.RDG_Typos_Analyshs.EditValue = "Συνοπτική"
                        PressCellButton(y.GV_List, h, "Email Λογιστηρίου", "Προβολή Οικονομικής Καρτέλας PDF")
                        Assert.True(w.SawText("ReportPreviewForm: Συνοπτική Καρτέλα"), w.Log)

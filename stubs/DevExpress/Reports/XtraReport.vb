@@ -1,6 +1,6 @@
 ' Stand-in for the DevExpress WinForms suite (DevExpress.XtraReports: XtraReport, parameters, print and design tools), written from this program's calls.
 ' No served package renders REPX layouts: the report keeps the layout bytes it is given (LoadLayout / SaveLayoutToXml
-' round-trip), the parameters the layout declares, and its data; the preview shows the parameters and the data rows.
+' round-trip), the parameters the layout declares, and its data; the preview and the PDF export (PDFsharp, through the grid export's writer) show the parameters and the data rows.
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 Imports System.IO
@@ -139,6 +139,38 @@ Namespace DevExpress.XtraReports.UI
             Return New XDeclaration("1.0", "utf-8", "yes").ToString() & vbCrLf & root.ToString()
         End Function
 
+        ''' <summary>What the report prints above its rows: its title, then each parameter with its value.</summary>
+        Friend Function HeaderLines() As List(Of String)
+            Dim lines = Parameters.Select(Function(p) p.Name & ": " & ReportPrintTool.FormatValue(p.Value)).ToList()
+            If DisplayName <> "" Then lines.Insert(0, DisplayName)
+            Return lines
+        End Function
+
+        ''' <summary>Writes the report to a PDF file through the grid export's PDF writer (PDFsharp): the header lines, then
+        ''' the rows under the columns' captions.</summary>
+        Public Sub ExportToPdf(path As String)
+            Dim table = PrintTable()
+            Dim t As New DevExpress.XtraGrid.ExportTable()
+            Dim head As New DevExpress.XtraGrid.ExportRow With {.Kind = DevExpress.XtraGrid.ExportRowKind.Header}
+            For Each c As DataColumn In table.Columns
+                t.Columns.Add(New DevExpress.XtraGrid.ExportColumn With {.Caption = c.ColumnName, .Width = 100})
+                head.Cells.Add(New DevExpress.XtraGrid.ExportCell With {.Text = c.ColumnName})
+            Next
+            For Each line In HeaderLines()
+                Dim r As New DevExpress.XtraGrid.ExportRow With {.Kind = DevExpress.XtraGrid.ExportRowKind.Data}
+                r.Cells.Add(New DevExpress.XtraGrid.ExportCell With {.Text = line})
+                r.Spans.Add(Math.Max(table.Columns.Count, 1))
+                t.Rows.Add(r)
+            Next
+            t.Rows.Add(head)
+            For Each row As DataRow In table.Rows
+                Dim r As New DevExpress.XtraGrid.ExportRow With {.Kind = DevExpress.XtraGrid.ExportRowKind.Data}
+                r.Cells.AddRange(row.ItemArray.Select(Function(v) New DevExpress.XtraGrid.ExportCell With {.Text = ReportPrintTool.FormatValue(v), .Value = v}))
+                t.Rows.Add(r)
+            Next
+            DevExpress.XtraGrid.GridExporter.WritePdf(t, path)
+        End Sub
+
         ''' <summary>The rows to print: the data source's rows that pass FilterString, in the report's columns.</summary>
         Friend Function PrintTable() As DataTable
             Dim source As DataTable = Nothing
@@ -267,11 +299,7 @@ Namespace DevExpress.XtraReports.UI
 
         Friend Function CreateDocument() As PrintDocument
             Dim table = fReport.PrintTable()
-            Dim header As New List(Of String)
-            If fReport.DisplayName <> "" Then header.Add(fReport.DisplayName)
-            For Each p In fReport.Parameters
-                header.Add(p.Name & ": " & FormatValue(p.Value))
-            Next
+            Dim header = fReport.HeaderLines()
             Dim doc As New PrintDocument() With {.PrinterSettings = PrinterSettings, .DocumentName = If(fReport.DisplayName, "Report")}
             Dim rowIndex = 0
             Dim firstPage = True

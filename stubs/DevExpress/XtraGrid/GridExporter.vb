@@ -326,7 +326,11 @@ Namespace DevExpress.XtraGrid
         ' ---------------- pdf ----------------
 
         Public Shared Sub ExportPdf(view As ColumnView, path As String)
-            Dim t = ExportTable.Build(view)
+            WritePdf(ExportTable.Build(view), path)
+        End Sub
+
+        ''' <summary>Draws the rows on A4 landscape pages; the column headers are drawn again on each new page.</summary>
+        Friend Shared Sub WritePdf(t As ExportTable, path As String)
             PdfFonts.EnsureResolver()
             Dim doc As New PdfSharp.Pdf.PdfDocument()
             Dim font As New PdfSharp.Drawing.XFont(PdfFonts.Family, 7, PdfSharp.Drawing.XFontStyleEx.Regular)
@@ -341,7 +345,7 @@ Namespace DevExpress.XtraGrid
             For i = 0 To ncols - 1
                 widths(i) = If(i < t.Columns.Count, Math.Max(t.Columns(i).Width, 30), 60)
             Next
-            Dim headerRows = t.Rows.TakeWhile(Function(r) r.Kind <> ExportRowKind.Data AndAlso r.Level = 0).ToList()
+            Dim headerRows = t.Rows.Where(Function(r) r.Level = 0 AndAlso (r.Kind = ExportRowKind.Header OrElse r.Kind = ExportRowKind.BandHeader)).ToList()
             Dim newPage = Sub()
                               If g IsNot Nothing Then g.Dispose()
                               page = doc.AddPage()
