@@ -50,7 +50,7 @@ Partial Public Class Esoda_Eksoda
             Me.REP_Combo.SelectAllItemCaption = "(Επιλογή Όλων)"
             ' Items are appended, not replaced, so calling this method a second time would
             ' duplicate the list. It is only called from Load.
-            Me.REP_Combo.Items.AddRange(New String() _
+            Me.REP_Combo.Items.AddRange(New Object() _
                                        {"Έσοδα Κινήσεις",
                                         "Έσοδα Καθαρά",
                                         "Έσοδα Σύνολο",
@@ -63,14 +63,14 @@ Partial Public Class Esoda_Eksoda
                                         "Έξοδα Τελικό Σύνολο",
                                         "Κέρδος (Καθαρά)",
                                         "Κέρδος (Με ΦΠΑ)",
-                                        "Εισπράξεις",
-                                        "Πληρωμές",
-                                        "Διαφορά"})
+                                        New DevExpress.XtraEditors.Controls.CheckedListBoxItem("Εισπράξεις (Πωλήσεις)", "Εισπράξεις"),
+                                        New DevExpress.XtraEditors.Controls.CheckedListBoxItem("Πληρωμές (Σύνολο)", "Πληρωμές"),
+                                        New DevExpress.XtraEditors.Controls.CheckedListBoxItem("Ισοζύγιο", "Διαφορά")})
 
 
-            ' The captions in this string and the indices 4, 9, 12 and 13 must match the list
+            ' The values in this string and the indices 4, 9, 12 and 13 must match the list
             ' above. Reordering the list checks the wrong series.
-            Me.Combo_Chk_Edit.EditValue = "Έσοδα Τελικό Σύνολο, Έξοδα Τελικό Σύνολο, Εισπράξεις, Πληρωμές"
+            Me.Combo_Chk_Edit.EditValue = "Έσοδα Τελικό Σύνολο, Έξοδα Τελικό Σύνολο, Εισπράξεις (Πωλήσεις), Πληρωμές (Σύνολο)"
             Me.REP_Combo.Items(4).CheckState = CheckState.Checked
             Me.REP_Combo.Items(9).CheckState = CheckState.Checked
             Me.REP_Combo.Items(12).CheckState = CheckState.Checked

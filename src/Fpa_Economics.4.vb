@@ -31,7 +31,7 @@ Partial Public Class Fpa_Economics
             ' quantity-by-rate products for documents dated inside the entry's period and rounds
             ' to 2 decimals. With no matching documents a subquery yields NULL, and the outer
             ' IFNULL shows 0. The return VAT is sales minus purchases, for example 240.00 - 90.50
-            ' = 149.50, and it becomes 0 when either side is NULL.
+            ' = 149.50, a NULL side counting as 0.
             Query_GV_List = "SET SESSION group_concat_max_len = 1000000;
 				SELECT
 					`Κωδ.`,
@@ -44,7 +44,7 @@ Partial Public Class Fpa_Economics
 					IFNULL(`Προοδευτικό Υπόλοιπο`, 0)				AS `Προοδευτικό Υπόλοιπο`,
 					IFNULL(`Φ.Π.Α Πωλήσεων`, 0)						AS `Φ.Π.Α Πωλήσεων`,
 					IFNULL(`Φ.Π.Α Αγορών`, 0)						AS `Φ.Π.Α Αγορών`,
-					IFNULL(`Φ.Π.Α Πωλήσεων` - `Φ.Π.Α Αγορών`, 0)	AS `Φ.Π.Α Απόδοσης`,
+					IFNULL(`Φ.Π.Α Πωλήσεων`, 0) - IFNULL(`Φ.Π.Α Αγορών`, 0)	AS `Φ.Π.Α Απόδοσης`,
 					`Σχόλια Κίνησης`,
 					`Ημ. Καταχώρησης`,
 					`Χρήστης Καταχώρησης`,

@@ -129,9 +129,10 @@ Module Mod_Check_Settings
         Try
             ' Returned_Data() = {True/False, EndDate, Serial_Number, Installation_Text, Key}
             Dim Path As String = MainForm.Reg_Path & "\Serial Number"
-            ' Registry.GetValue returns Nothing when the key itself does not exist. ToString then
-            ' throws, so a missing key yields {"False"} and callers must check item 0 before
+            ' A missing key yields {"False"} (GetValue may give the default "" for it rather than
+            ' Nothing, so the key itself is looked up), and callers must check item 0 before
             ' reading others.
+            If My.Computer.Registry.CurrentUser.OpenSubKey(Path.Replace("HKEY_CURRENT_USER\", "")) Is Nothing Then Return {"False"}
             Dim Enddate As String = My.Computer.Registry.GetValue(Path, "End Date", "").ToString
             Dim Serial_Number As String = My.Computer.Registry.GetValue(Path, "Serial Number", "").ToString
             Dim Installation_Text As String = My.Computer.Registry.GetValue(Path, "Installation Text", "").ToString

@@ -531,7 +531,7 @@ Public Class CustomersTests
                    Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, p022, fp011, p03) VALUES (LAST_INSERT_ID(), 2, 'T12S', 1, 100, 24, 1)")
                    Db.Exec("INSERT INTO [PEG_DB].a56 (p01) VALUES (MAKEDATE(@p0, 95))", Y)
                    Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, p022, fp011, p03) VALUES (LAST_INSERT_ID(), 1, 'T12S', 1, 40, 9.6, 1)")
-                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p302) VALUES ('30-T12', MAKEDATE(@p0, 79), 0, 124, 0), ('50-T12', MAKEDATE(@p0, 110), 49.6, 0, 0)", Y)
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p302) VALUES ('30-T12', MAKEDATE(@p0, 79), 0, 124, 0), ('50-T12', MAKEDATE(@p0, 80), 49.6, 0, 0)", Y)
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Esoda_Eksoda.PerformClick()
                        Dim f = Ui.Forms.Esoda_Eksoda
@@ -541,7 +541,7 @@ Public Class CustomersTests
                        Dim h = Row(f.GV_List, "Έτη", Y)
                        Assert.Equal({124D, 49.6D, 60D, 124D, 49.6D, 74.4D}, {"Έσοδα Τελικό Σύνολο", "Έξοδα Τελικό Σύνολο", "Κέρδος (Καθαρά)", "Εισπράξεις (Πωλήσεις)", "Πληρωμές (Αγορές)", "Ισοζύγιο"}.Select(Function(c) CDec(f.GV_List.GetRowCellValue(h, c))).ToArray())
                        f.Chk_Chart.Checked = True
-                       Assert.Equal({"Έσοδα Τελικό Σύνολο", "Έξοδα Τελικό Σύνολο", "Εισπράξεις", "Πληρωμές"}, f.Chart_Eth.Series.Cast(Of DevExpress.XtraCharts.Series)().Select(Function(x) x.Name).ToArray())
+                       Assert.Equal({"Έσοδα Τελικό Σύνολο", "Έξοδα Τελικό Σύνολο", "Εισπράξεις (Πωλήσεις)", "Πληρωμές (Σύνολο)"}, f.Chart_Eth.Series.Cast(Of DevExpress.XtraCharts.Series)().Select(Function(x) x.Name).ToArray())
                        f.GV_List.FocusedRowHandle = h
                        f.GV_List.SetMasterRowExpanded(h, 0, True)
                        Dim months = CType(f.GV_List.GetDetailView(h, 0), DevExpress.XtraGrid.Views.Grid.GridView)
@@ -549,9 +549,8 @@ Public Class CustomersTests
                        Ui.Pump(300)
                        Dim monthGrid = FindAll(Of DevExpress.XtraGrid.GridControl)(f.Grid_List).Single()
                        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Find(Of DataGridView)(monthGrid), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                       Dim byMonth = CType(f.Chart_Eth.Series(0).DataSource, DataView)
-                       Assert.Equal(2, byMonth.Count)
-                       Assert.Equal(124D, CDec(byMonth(0)("Έσοδα Τελικό Σύνολο")))
+                       ' Each default line of the month chart reads its values from its own column of the two month rows.
+                       Assert.Equal({124D, 0D, 0D, 49.6D, 124D, 0D, 49.6D, 0D}, f.Chart_Eth.Series.Cast(Of DevExpress.XtraCharts.Series)().SelectMany(Function(x) CType(x.DataSource, DataView).Cast(Of DataRowView)().Select(Function(r) CDec(r(x.ValueDataMembers(0))))).ToArray())
                        f.Close()
                    End Using
                End Sub)

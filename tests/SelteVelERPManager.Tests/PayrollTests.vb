@@ -380,7 +380,9 @@ Public Class PayrollTests
                            "DELETE FROM [PEG_DB].i15 WHERE p01 IN ('J18S', 'J18P'); INSERT INTO [PEG_DB].i15 (p01, p05, p06) VALUES ('J18S', 0, 1), ('J18P', 1, 0)")
                    ' Sales of 1000 and purchases of 400 at 24% in February 1992: VAT 240 less 96 = 144 to pay.
                    Dim sale = Insert("INSERT INTO [PEG_DB].a55 (p01) VALUES ('1992-02-10')"), buy = Insert("INSERT INTO [PEG_DB].a56 (p01) VALUES ('1992-02-20')")
-                   Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, fp011) VALUES (@p0, 2, 'J18S', 1000, 0.24), (@p1, 1, 'J18P', 400, 0.24)", sale, buy)
+                   ' Sales of 1000 in May 1992 and no purchases: all 240 is due.
+                   Dim may = Insert("INSERT INTO [PEG_DB].a55 (p01) VALUES ('1992-05-10')")
+                   Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, fp011) VALUES (@p0, 2, 'J18S', 1000, 0.24), (@p1, 1, 'J18P', 400, 0.24), (@p2, 2, 'J18S', 1000, 0.24)", sale, buy, may)
                    Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        Dim round = 0
                        r.On(Of Fpa_Economics_Add_Edit)(Sub(d)
@@ -417,6 +419,7 @@ Public Class PayrollTests
                        Assert.Equal("1992-01-01|1992-03-31|1|500,00 1992-04-01|1992-06-30|1|200,00 0100-01-01|0100-01-01|2|300,00",
                                     String.Join(" ", Db.Table("SELECT DATE_FORMAT(periodos_apo, '%Y-%m-%d'), DATE_FORMAT(periodos_ews, '%Y-%m-%d'), typos, poso FROM [DEM_DB].m0_fpa_apodosh WHERE YEAR(hmeromhnia) = 1992 ORDER BY hmeromhnia").Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
                        Assert.Equal("240|96|144", String.Join("|", {"Φ.Π.Α Πωλήσεων", "Φ.Π.Α Αγορών", "Φ.Π.Α Απόδοσης"}.Select(Function(c) Cell(f.GV_List, "Κωδ.", first, c).ToString("0.##"))))
+                       Assert.Equal(240D, Cell(f.GV_List, "Κωδ.", Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_fpa_apodosh WHERE periodos_apo = '1992-04-01'"), "Φ.Π.Α Απόδοσης"))
                        Assert.Equal("-400,00 €", f.TLS_Item_Ypoloipo_Periodou.Text)
 
                        r.On(Of Fpa_Economics_Add_Edit)(Sub(d)
