@@ -440,6 +440,27 @@ Public Class CustomersTests
     End Sub
 
     <Fact>
+    Public Sub Customer_balances_ribbon_lays_each_group_out_in_its_rows()
+        Ui.Run(Sub()
+                   Db.Connect()
+                   Using w As New DialogWatcher()
+                       Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
+                       Dim y = Ui.Forms.Ypoloipa_pelatwn
+                       Ui.Pump()
+                       Dim strips = Ui.AllControls(y.RibbonControl1).OfType(Of ToolStrip)().ToList()
+                       Dim caption = strips.Single(Function(s) s.Items(0).Text = "Διάστημα (Μήνες):")
+                       Dim beside = strips.Where(Function(s) s.Parent Is caption.Parent AndAlso s.Top = caption.Top AndAlso s.Left > caption.Left).OrderBy(Function(s) s.Left).First()
+                       Assert.Same(y.Spin_Month_Apo, CType(beside.Tag, DevExpress.XtraBars.BarItemLink).Item)
+                       For Each item In {y.Spin_Month_Apo, y.Spin_Num1, y.Spin_Num2, y.Spin_Num3, y.Spin_Num4_Dummy1, y.RDG_Typos_Analyshs}
+                           Dim ed = CType(item.Links(0), DevExpress.XtraBars.BarEditItemLink).ActiveEditor
+                           Assert.True(Ui.SeenWhole(If(Ui.AllControls(ed).OfType(Of TextBox)().SingleOrDefault(), ed)), item.Name)
+                       Next
+                       y.Close()
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Customer_balances_mail_and_preview_the_statement_of_a_row()
         Ui.Run(Sub()
                    Db.Connect()

@@ -45,6 +45,17 @@ Friend Module Ui
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
+    ''' <summary>Each parent up to the form shows c's area inside its client area, and no sibling above covers it.</summary>
+    Public Function SeenWhole(c As Control) As Boolean
+        Dim r = c.RectangleToScreen(c.ClientRectangle)
+        Do Until TypeOf c Is Form
+            Dim p = c.Parent, i = p.Controls.GetChildIndex(c)
+            If Not p.RectangleToScreen(p.ClientRectangle).Contains(r) OrElse p.Controls.Cast(Of Control)().Any(Function(s) s.Visible AndAlso p.Controls.GetChildIndex(s) < i AndAlso p.RectangleToScreen(s.Bounds).IntersectsWith(r)) Then Return False
+            c = p
+        Loop
+        Return True
+    End Function
+
     ''' <summary>Answers a file dialog (Mono's "DialogForm", open or save) as a user does: types the path into its
     ''' name box and presses Save or Open. False when d is no file dialog.</summary>
     Public Function FileDialogAccept(d As Form, file As String) As Boolean

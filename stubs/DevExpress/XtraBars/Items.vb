@@ -803,7 +803,7 @@ Namespace DevExpress.XtraBars
 
         Private Sub LayoutHost(host As Panel, lb As Label, ed As Control)
             lb.Visible = lb.Text <> ""
-            ed.Left = If(lb.Visible, lb.PreferredWidth + 4 + CaptionToEditorIndent, 0)
+            ed.Left = If(lb.Text <> "", lb.PreferredWidth + 4 + CaptionToEditorIndent, 0)
             ed.Top = 1
             host.Size = New Size(ed.Right + 2, Math.Max(ed.Height + 2, lb.PreferredHeight + 4))
             For Each l In LinkList

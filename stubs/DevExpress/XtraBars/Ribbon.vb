@@ -428,6 +428,19 @@ Namespace DevExpress.XtraBars.Ribbon
                 Next
             End If
             _groupArea.ResumeLayout(True)
+            FitHeight()
+        End Sub
+
+        ''' <summary>Sizes the ribbon to its tab strip and the rows the group area wraps the groups into.</summary>
+        Friend Sub FitHeight()
+            If _minimized OrElse Not _built OrElse _groupArea.Controls.Count = 0 Then Return
+            Dim h = _tabs.Height + _groupArea.GetPreferredSize(New Size(_groupArea.ClientSize.Width, 0)).Height
+            If h <> Height Then Height = h
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            FitHeight()
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
@@ -499,7 +512,7 @@ Namespace DevExpress.XtraBars.Ribbon
             End Select
             Dim shown = Strips.ToList()
             Dim sizes As New List(Of Size)
-            Dim colHeight = rows * RowHeight
+            Dim colHeight = 0, rowH = RowHeight
             For Each st In shown
                 Dim it = st.Items(0)
                 st.Visible = it.Available
@@ -507,7 +520,9 @@ Namespace DevExpress.XtraBars.Ribbon
                 If TypeOf it Is ToolStripControlHost Then ps = New Size(it.Width + st.Padding.Horizontal + 4, Math.Max(ps.Height, it.Height + 4))
                 sizes.Add(ps)
                 If st.Visible Then colHeight = Math.Max(colHeight, ps.Height)
+                If st.Visible AndAlso ps.Height <= RowHeight + 8 Then rowH = Math.Max(rowH, ps.Height)
             Next
+            colHeight = Math.Max(colHeight, rows * rowH)
             Dim x = 2, y = 2, colW = 0, inCol = 0, right = 2
             For i = 0 To shown.Count - 1
                 Dim st = shown(i)
@@ -519,7 +534,7 @@ Namespace DevExpress.XtraBars.Ribbon
                     x += colW + 4 : y = 2 : colW = 0 : inCol = 0
                 End If
                 st.Bounds = New Rectangle(x, y, ps.Width, ps.Height)
-                y += ps.Height
+                y += If(tall, ps.Height, rowH)
                 colW = Math.Max(colW, ps.Width)
                 inCol += If(tall, rows, 1)
                 right = x + colW
@@ -527,6 +542,7 @@ Namespace DevExpress.XtraBars.Ribbon
             _caption.Height = _caption.Font.Height + 4
             Dim w = Math.Max(right + 2, If(_caption.Visible, TextRenderer.MeasureText(Group.Text, _caption.Font).Width + 8, 20))
             Size = New Size(w + 2, colHeight + 4 + If(_caption.Visible, _caption.Height, 0) + 2)
+            Group.Ribbon?.FitHeight()
         End Sub
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)

@@ -288,6 +288,8 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Function CreateInner() As Control
             Dim n As New NumericUpDown() With {.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, .Minimum = -1000000000000D,
                 .Maximum = 1000000000000D, .TextAlign = HorizontalAlignment.Right}
+            ' Mono docks the text box before its spinner, so it fills the whole box and right-aligned text sits under the spinner.
+            n.Controls.OfType(Of TextBox)().First().BringToFront()
             AddHandler n.ValueChanged, AddressOf SpinValueChanged
             Return n
         End Function
