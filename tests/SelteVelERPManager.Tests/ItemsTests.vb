@@ -214,7 +214,8 @@ Public Class ItemsTests
 
     ''' <summary>Markup pricing: the settings dialog refuses a second price band below the first and stores the retail list's
     ''' markup; an item's own markup typed in the grid is saved to m0_eidh_markup, the proposed retail price follows
-    ''' (cost + markup) with VAT, and saving the new prices writes it to i00. The price-list picker returns the chosen list.</summary>
+    ''' (cost + markup) with VAT, and saving the new prices writes it to i00. The price-list picker returns the chosen list.
+    ''' The settings dialog lays its editors out apart, each whole.</summary>
     <Fact>
     Public Sub Markup_settings_and_item_markup_give_the_new_retail_price()
         Ui.Run(Sub()
@@ -227,10 +228,12 @@ Public Class ItemsTests
                        Ui.Forms.MainForm.BAR_BTN_Eidh_Markup.PerformClick()
                        Dim f = Ui.Forms.Eidh_markup
                        w.Answer = Function(d) If(TypeOf d Is Eidh_Markup_Settings, CType(Nothing, DialogResult?), DialogResult.OK)
+                       Dim laidOut = False
                        w.OnDialog = Sub(d)
                                         Dim st = TryCast(d, Eidh_Markup_Settings)
                                         If st Is Nothing Then Return
                                         st.BeginInvoke(Sub()
+                                                           laidOut = Ui.AllControls(st).OfType(Of DevExpress.XtraEditors.BaseEdit)().All(AddressOf Ui.SeenWhole)
                                                            st.LUE_List.EditValue = 1
                                                            st.LUE_Timh_Bashs.EditValue = "i00.p610"
                                                            st.SPIN_Markup.EditValue = 20D
@@ -246,6 +249,7 @@ Public Class ItemsTests
                                                        End Sub)
                                     End Sub
                        f.BTN_Rythmish_Markup.PerformClick()
+                       Assert.True(laidOut, "the settings dialog's editors are not laid out apart")
                        Assert.True(w.SawText("Η Τιμή 2 πρέπει να είναι μεγαλύτερη από την Τιμή 1"), w.Log)
                        Dim st0 = Db.Table("SELECT markup, max_price_1, max_price_2, pedio_timhs_agoras FROM [DEM_DB].m0_eidh_markup_settings WHERE type = 'Λιανική'").Rows(0)
                        Assert.Equal({20D, 100D, 1000D}, {CDec(st0("markup")), CDec(st0("max_price_1")), CDec(st0("max_price_2"))})
