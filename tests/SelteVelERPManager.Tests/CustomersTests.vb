@@ -265,15 +265,15 @@ Public Class CustomersTests
                End Sub)
     End Sub
 
-    ''' <summary>The card's preview without a stored layout says so; with one, reached by its Ctrl+O shortcut pressed in the
-    ''' grid, it fills the layout's parameters and rows.</summary>
+    ''' <summary>The card's preview without a stored layout says so; once Settings_Apostoles restores the structure script's
+    ''' preinstalled layouts, the analytic one, reached by its Ctrl+O shortcut pressed in the grid, fills its parameters and
+    ''' rows, and the summary one previews.</summary>
     <Fact>
     Public Sub Customer_card_prints_through_the_stored_report_layout()
         Ui.Run(Sub()
                    Db.Connect()
                    Dim code = CustomerWithLedger("Πελάτης Εκτύπωσης")
-                   Db.Exec("INSERT IGNORE INTO [DEM_DB].m0_settings_apostoles_email_sms (nr01) VALUES (2)")
-                   Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET email_kartela_analytikh = NULL WHERE nr01 = 2")
+                   Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET email_kartela_analytikh = NULL, email_kartela_synoptikh = NULL WHERE nr01 = 2")
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
                        Dim k = Ui.Forms.Kartela_pelath
@@ -282,7 +282,7 @@ Public Class CustomersTests
                        k.BTN_Refresh.PerformClick()
                        k.BTN_Preview.PerformClick()
                        Assert.True(w.SawText("Δεν βρέθηκε φόρμα εκτύπωσης."))
-                       StoreLayout("email_kartela_analytikh", "Αναλυτική Καρτέλα")
+                       RestoreLayouts()
                        Dim shown As New Dictionary(Of String, String)
                        Dim rows = -1
                        w.OnDialog = Sub(f)
@@ -299,6 +299,9 @@ Public Class CustomersTests
                        Assert.Equal(250.ToString("N2"), shown("Footer_Ypoloipo_Synolo"))
                        Assert.Equal(300.ToString("N2"), shown("Footer_Xrewseis_Periodou"))
                        Assert.Equal(3, rows)
+                       k.RDG_Provolh.EditValue = "Συνοπτική"
+                       k.BTN_Preview.PerformClick()
+                       Assert.True(w.SawText("ReportPreviewForm: Συνοπτική Καρτέλα Πελάτη"), w.Log)
                        k.Close()
                    End Using
                End Sub)
@@ -445,8 +448,8 @@ Public Class CustomersTests
                    Db.Connect()
                    UseLocalServers()
                    Dim code = CustomerInDebt("Πελάτης Καρτέλας Email")
-                   StoreLayout("email_kartela_synoptikh", "Συνοπτική Καρτέλα")
                    Using w As New DialogWatcher()
+                       RestoreLayouts()
                        Ui.Forms.MainForm.BAR_BTN_Ypoloipa_Pelatwn.PerformClick()
                        Dim y = Ui.Forms.Ypoloipa_pelatwn
                        Dim h = Row(y.GV_List, "Κωδ.", code)
@@ -593,20 +596,14 @@ Public Class CustomersTests
                End Sub)
     End Sub
 
-    ''' <summary>A statement layout (as the report designer saves it) with the parameters the card fills, stored as the user's (row 2).</summary>
-    Private Shared Sub StoreLayout(column As String, title As String)
-        Dim layout As New DevExpress.XtraReports.UI.XtraReport With {.DisplayName = title}
-        For Each p In {"Stoixeia_Kwdikos", "Stoixeia_Epwnymia", "Stoixeia_AFM", "Stoixeia_Dieythinsh", "Analysh_Timologiwn", "Analysh_Deltiwn_Apostolhs",
-                       "Analysh_Apodeiksewn_Eisprakshs", "Analysh_Loipwn_Kinhsewn", "Analysh_Kentriko", "Analysh_Ypokatasthmata", "Hm_Apo", "Hm_Ews", "Hm_Ekdoshs",
-                       "Orio_Pistwshs", "Tropos_Eisprakshs", "Footer_Kathara_Periodou", "Footer_FPA_Periodou", "Footer_Xrewseis_Periodou", "Footer_Pistwseis_Periodou",
-                       "Footer_Ypoloipo_Apo_Metafora_Enabled", "Footer_Ypoloipo_Apo_Metafora", "Footer_Ypoloipo_Periodou", "Footer_Ypoloipo_Synolo"}
-            layout.Parameters.Add(New DevExpress.XtraReports.Parameters.Parameter With {.Name = p})
-        Next
-        Using ms As New MemoryStream()
-            layout.SaveLayoutToXml(ms)
-            Db.Exec("INSERT IGNORE INTO [DEM_DB].m0_settings_apostoles_email_sms (nr01) VALUES (2)")
-            Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET " & column & " = @p0 WHERE nr01 = 2", ms.ToArray())
-        End Using
+    ''' <summary>Settings_Apostoles' Restore of both card layouts: the structure script's preinstalled ones (row 1) become the user's (row 2).</summary>
+    Private Shared Sub RestoreLayouts()
+        Dim s = Ui.Forms.Settings_Apostoles
+        s.Show()
+        s.XtraTabControl1.SelectedTabPage = s.XtraTabPage1
+        s.BTN_Report_Kartela_Analytikh_Restore.PerformClick()
+        s.BTN_Report_Kartela_Synoptikh_Restore.PerformClick()
+        s.BTN_Cancel.PerformClick()
     End Sub
 
     ''' <summary>A right click on a cell: the grid builds its row menu (the form adds its items) and the test takes it instead of showing it.</summary>

@@ -413,6 +413,8 @@ Public Class SettingsTests
             f.BTN_DataBase_Update.PerformClick()
             Assert.True(d.SawText("Η λήψη αρχείου ολοκληρώθηκε επιτυχώς."), d.Log)
             Assert.Equal("1.0.0.1", Db.Scalar("SELECT cur_ver FROM `" & name & "`.a0_ver WHERE nr01 = 1"))
+            Dim layouts = "SELECT MD5(CONCAT(email_kartela_analytikh, email_kartela_synoptikh)) FROM {0}.m0_settings_apostoles_email_sms WHERE nr01 = 1"
+            Assert.Equal(Db.Scalar(String.Format(layouts, "[DEM_DB]")), Db.Scalar(String.Format(layouts, "`" & name & "`")))
             Db.Exec("DROP DATABASE `" & name & "`")
         End Using
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
@@ -569,14 +571,13 @@ Public Class SettingsTests
     ''' <summary>
     ''' Settings_Apostoles stores which customer/supplier fields give the mail and SMS addresses, the copies, the
     ''' subject and the SMS text; its message is written in Settings_Editor_DOCX and stored as a document that the
-    ''' preview loads back; a layout without a preinstalled one to restore gives the program's message.
+    ''' preview loads back; editing a layout the user has not designed offers the preinstalled one, which is restored.
     ''' </summary>
     <Fact>
     Public Sub Sending_settings_store_fields_texts_and_the_message_document()
         Ui.Run(Sub()
                    Db.Connect()
-                   Using k1 As New Kept("m0_settings_pedia_apostolwn", "nr01 = 1"), k2 As New Kept("m0_settings_apostoles_email_sms", "nr01 IN (1, 2)"), d = Drive()
-                       Db.Exec("DELETE FROM [DEM_DB].m0_settings_apostoles_email_sms WHERE nr01 = 1")
+                   Using k1 As New Kept("m0_settings_pedia_apostolwn", "nr01 = 1"), k2 As New Kept("m0_settings_apostoles_email_sms", "nr01 = 2"), d = Drive()
                        Db.Exec("UPDATE [DEM_DB].m0_settings_apostoles_email_sms SET email_kartela_synoptikh = NULL WHERE nr01 = 2")
                        Dim subject = Unique("Καρτέλα ")
                        d.On(Of Settings_Editor_DOCX)(Sub(e)
@@ -598,7 +599,7 @@ Public Class SettingsTests
                        f.BTN_Mail_Message_Edit.PerformClick()
                        f.BTN_Report_Kartela_Synoptikh_Edit.PerformClick()
                        Assert.True(d.SawText("Δεν έχετε σχεδιάσει καμία μακέτα."), d.Log)
-                       Assert.True(d.SawText("Δεν βρέθηκε προεγκατεστημένη μακέτα."), d.Log)
+                       Assert.True(d.SawText("Η προεγκατεστημένη μακέτα φορτώθηκε επιτυχώς."), d.Log)
                        f.BTN_Mail_Message_Preview.PerformClick()
                        Assert.Contains("Αγαπητέ πελάτη, " & subject, Ui.Forms.Settings_Editor_DOCX.RichEditControl1.Text)
                        f.BTN_OK.PerformClick()
@@ -610,8 +611,9 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' Settings_Labels (locked to one user at a time) adds a label layout for a data table in Settings_Labels_Add,
-    ''' its printed fields, renames it, designs it in Settings_Report_Designer over the table's rows and stores the
+    ''' Settings_Labels (locked to one user at a time) adds a label layout for the customers' table (a data table the
+    ''' structure script lists) in Settings_Labels_Add, its printed fields, renames it, designs it in
+    ''' Settings_Report_Designer over the table's rows and stores the
     ''' design, deletes a field and the layout; a nameless layout and fields without a layout are refused.
     ''' </summary>
     <Fact>
@@ -619,10 +621,9 @@ Public Class SettingsTests
         Ui.Run(Sub()
                    Db.Connect()
                    Dim name = Unique("Ετικέτα ")
-                   Dim city = Unique("Πόλη ")
-                   Db.Exec("INSERT INTO [DEM_DB].m0_pinakes_poleis (perigrafh) VALUES (@p0)", city)
-                   Dim typeId = CInt(Db.Scalar("INSERT INTO [DEM_DB].m0_labels_types (name, table_name) VALUES (@p0, '[DEM_DB].m0_pinakes_poleis'); SELECT LAST_INSERT_ID()", name))
-                   Using d = Drive("perigrafh", "Πόλη", name & " Β")
+                   Db.Exec("INSERT INTO [PEG_DB].a01 (p19) VALUES (@p0)", name)
+                   Dim first = Db.Scalar("SELECT p19 FROM [PEG_DB].a01 ORDER BY nr01 LIMIT 1")
+                   Using d = Drive("p19", "Επωνυμία", name & " Β")
                        Dim rows As New List(Of String)
                        d.On(Of Settings_Labels_Add)(Sub(e)
                                                        e.BTN_OK.PerformClick()
@@ -630,7 +631,7 @@ Public Class SettingsTests
                                                        e.BTN_OK.PerformClick()
                                                    End Sub)
                        d.On(Of Settings_Report_Designer)(Sub(e)
-                                                            rows = GridValues(e.GV_Data, "Πόλη")
+                                                            rows = GridValues(e.GV_Data, "Επωνυμία")
                                                             e.BTN_Design.PerformClick()
                                                             e.Close()
                                                         End Sub)
@@ -638,6 +639,7 @@ Public Class SettingsTests
                        Dim f = Ui.Forms.Settings_Labels
                        f.Show()
                        Assert.Equal(Ui.Forms.MainForm.Username, Db.Scalar("SELECT user FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_Labels'"))
+                       Dim typeId = CType(f.LUE_Pinakas_Dedomenwn.Properties.DataSource, DataTable).Select("[Πίνακας Δεδομένων] = 'Πελάτες'")(0)("Κωδικός")
                        f.LUE_Pinakas_Dedomenwn.EditValue = typeId
                        f.BTN_Add_New_Col.PerformClick()
                        Assert.True(d.SawText("Δεν έχετε επιλέξει Μακέτα."), d.Log)
@@ -646,11 +648,11 @@ Public Class SettingsTests
                        Dim labelId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_labels WHERE label_name = @p0 AND label_type = @p1", name, typeId))
                        Assert.Equal(labelId, CInt(f.LUE_Maketes.EditValue))
                        f.BTN_Add_New_Col.PerformClick()
-                       Assert.Equal({"Πόλη"}, GridValues(f.GV_Report, "Περιγραφή"))
+                       Assert.Equal({"Επωνυμία"}, GridValues(f.GV_Report, "Περιγραφή"))
                        f.BNT_Edit_Report_Name.PerformClick()
                        Assert.Equal(name & " Β", Db.Scalar("SELECT label_name FROM [DEM_DB].m0_labels WHERE nr01 = @p0", labelId))
                        f.BTN_Edit_Report.PerformClick()
-                       Assert.Contains(city, rows)
+                       Assert.Contains(first, rows)
                        Assert.True(CType(Db.Scalar("SELECT label_layout FROM [DEM_DB].m0_labels WHERE nr01 = @p0", labelId), Byte()).Length > 0)
                        f.GV_Report.FocusedRowHandle = 0
                        f.BTN_Delete_Column.PerformClick()
