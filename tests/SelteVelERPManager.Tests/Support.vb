@@ -254,16 +254,19 @@ Friend Module Servers
     Public Sub Start()
         If Proc IsNot Nothing Then Return
         SmtpPort = FreePort() : HttpPort = FreePort() : FtpPort = FreePort()
-        OutDir = Path.Combine(Path.GetTempPath(), "erp-tests-servers-" & Process.GetCurrentProcess().Id)
+        OutDir = Path.Combine(Path.GetTempPath(), "erp-tests-servers-" & Process.GetCurrentProcess().Id & "-" & AppDomain.CurrentDomain.Id)
         Dim exe = Path.Combine(Here, "LocalServers.exe")
         Dim info As New ProcessStartInfo("mono", String.Format("""{0}"" --smtp-port {1} --http-port {2} --ftp-port {3} --out ""{4}"" --update-root ""{5}"" --registry ""{6}""",
                                                                exe, SmtpPort, HttpPort, FtpPort, OutDir, DataFile("update-root"), DataFile("taxis-registry.xml"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True}
         Proc = Process.Start(info)
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
-                                                            If Not Proc.HasExited Then Proc.Kill()
-                                                            If Directory.Exists(OutDir) Then Directory.Delete(OutDir, True)
-                                                        End Sub
+        ' Stopped when the run ends, or when the domain that started it (the upgrade test's own) is unloaded.
+        Dim [stop] As EventHandler = Sub()
+                                         If Not Proc.HasExited Then Proc.Kill()
+                                         If Directory.Exists(OutDir) Then Directory.Delete(OutDir, True)
+                                     End Sub
+        AddHandler AppDomain.CurrentDomain.ProcessExit, [stop]
+        AddHandler AppDomain.CurrentDomain.DomainUnload, [stop]
         Do
             Dim line = Proc.StandardOutput.ReadLine()
             If line Is Nothing Then Throw New InvalidOperationException("LocalServers did not start.")
