@@ -47,6 +47,7 @@ Module Mod_Mail_Functions
 
             'Δημιουργία Mail Object
             Dim mymail As New Net.Mail.MailMessage() With {.IsBodyHtml = True, .From = New Net.Mail.MailAddress(mySETTINGS(1).ToString, mySETTINGS(2).ToString), .Subject = Subject, .Body = RTB_BODY.HtmlText}
+            Using mymail.Attachments
 
             'Εάν το Attachment_Filename δεν είναι κενό τότε
             If Attachment_FileName <> "" Then
@@ -78,6 +79,7 @@ Module Mod_Mail_Functions
             End If
             'Αποστολή μηνύματος
             smtp.Send(mymail)
+            End Using
 
             Send_Email = "Επιτυχημένη Αποστολή"
 

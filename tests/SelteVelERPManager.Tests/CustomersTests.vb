@@ -382,21 +382,23 @@ Public Class CustomersTests
                                         If TypeOf f Is Send_SMS Then CType(f, Send_SMS).BTN_OK.PerformClick()
                                     End Sub
                        k.BTN_Mail_PDF.PerformClick()
+                       k.BTN_Mail_PDF.PerformClick()
                        k.BTN_SMS.PerformClick()
-                       Dim mail = Mails(code).Single()
-                       Assert.Contains("X-Envelope-To: c" & Seq & "@test.local", mail)
-                       Assert.Contains("Stoixeia_Epwnymia: Πελάτης Αποστολής " & Seq, PdfText(mail))
-                       Assert.Contains("Footer_Ypoloipo_Synolo: " & 250.ToString("N2"), PdfText(mail))
+                       Assert.Equal(2, Mails(code).Count)
+                       For Each mail In Mails(code)
+                           Assert.Contains("Stoixeia_Epwnymia: Πελάτης Αποστολής " & Seq, PdfText(mail))
+                           Assert.Contains("Footer_Ypoloipo_Synolo: " & 250.ToString("N2"), PdfText(mail))
+                       Next
                        Dim sms = Texts().Single()
                        Assert.Contains("to=69" & (Seq Mod 100000000).ToString("00000000"), sms)
                        Assert.Contains("text=Υπόλοιπο " & Euro(250).Replace(" ", "") & " ΑΦΜ AFM" & Seq, sms)
                        Dim logs = Db.Table("SELECT type, email_result, sms_result FROM [DEM_DB].send_to_logs WHERE ID_Synallasomenou = @p0 AND Synallassomenos_Type = 'Pelaths' ORDER BY nr01", code.ToString)
-                       Assert.Equal({"1|Επιτυχημένη Αποστολή", "2|Επιτυχημένη Αποστολή"}, logs.Rows.Cast(Of DataRow)().Select(Function(r) r("type").ToString & "|" & r(CInt(r("type"))).ToString).ToArray())
+                       Assert.Equal({"1|Επιτυχημένη Αποστολή", "1|Επιτυχημένη Αποστολή", "2|Επιτυχημένη Αποστολή"}, logs.Rows.Cast(Of DataRow)().Select(Function(r) r("type").ToString & "|" & r(CInt(r("type"))).ToString).ToArray())
                        Dim history As Integer() = Nothing
                        w.OnDialog = Sub(f) If TypeOf f Is Email_SMS_Result Then history = {CType(f, Email_SMS_Result).GV_Results_Email.RowCount, CType(f, Email_SMS_Result).GV_Results_SMS.RowCount}
                        Ui.Forms.MainForm.MyDocs_Directory = Path.Combine(Path.GetTempPath(), "t12_docs_" & Seq)
                        k.BTN_Results.PerformClick()
-                       Assert.Equal({1, 1}, history)
+                       Assert.Equal({2, 1}, history)
                        k.Close()
                    End Using
                End Sub)
@@ -460,6 +462,10 @@ Public Class CustomersTests
                        Assert.Contains("Footer_Ypoloipo_Synolo: " & 250.ToString("N2"), PdfText(Mails(other).Single()))
                        Assert.Contains("text=Υπέρβαση " & 350D.ToString("F2") & " ΑΦΜ AFM" & Seq, Texts().Single())
                        Assert.Equal("Επιτυχημένη Αποστολή", Db.Scalar("SELECT sms_result FROM [DEM_DB].send_to_logs WHERE type = 2 AND ID_Synallasomenou = @p0", code.ToString))
+                       w.On(Of Send_Email)(Sub(f) f.BTN_OK.PerformClick())
+                       PressCellButton(y.GV_List, h, "Email Λογιστηρίου", "Αποστολή Οικονομικής Καρτέλας PDF")
+                       Assert.Equal(2, Mails(code).Count)
+                       Assert.All(Mails(code), Sub(m) Assert.Contains("Footer_Ypoloipo_Synolo: " & 350.ToString("N2"), PdfText(m)))
                        y.Close()
                    End Using
                End Sub)

@@ -534,6 +534,15 @@ Public Class SettingsTests
                    Using keep As New Kept("m0_settings_taxis", "Type = 'Request'"), d = Drive()
                        Dim s = Ui.Forms.Settings_Taxis
                        s.Show()
+                       Dim drawn = Function(press As String) As Color
+                                       GetType(Control).GetMethod(press, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.BTN_AutoAdd_Address, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                       Using bmp As New Bitmap(s.BTN_AutoAdd_Address.Width, s.BTN_AutoAdd_Address.Height)
+                                           s.BTN_AutoAdd_Address.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
+                                           Return bmp.GetPixel(5, 5)
+                                       End Using
+                                   End Function
+                       Assert.Equal(SystemColors.ControlDark.ToArgb(), drawn("OnMouseDown").ToArgb())
+                       Assert.Equal(SystemColors.Control.ToArgb(), drawn("OnMouseUp").ToArgb())
                        s.TXT_Address.Text = "http://127.0.0.1:" & Servers.HttpPort & "/"
                        s.TXT_AFM.Text = "099990016"
                        s.TXT_Username.Text = "taxis-local"

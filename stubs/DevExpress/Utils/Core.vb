@@ -145,12 +145,15 @@ Namespace DevExpress.Utils
         Public Property GradientMode As Drawing2D.LinearGradientMode
         Public Property Image As Image
 
+        ''' <summary>Raised when a colour is set, so a shown control can take it.</summary>
+        Public Event Changed As EventHandler
+
         Public Property BackColor As Color
             Get
                 Return _backColor
             End Get
             Set(value As Color)
-                _backColor = value : Options.UseBackColor = Not value.IsEmpty
+                _backColor = value : Options.UseBackColor = Not value.IsEmpty : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -159,7 +162,7 @@ Namespace DevExpress.Utils
                 Return _foreColor
             End Get
             Set(value As Color)
-                _foreColor = value : Options.UseForeColor = Not value.IsEmpty
+                _foreColor = value : Options.UseForeColor = Not value.IsEmpty : RaiseEvent Changed(Me, EventArgs.Empty)
             End Set
         End Property
 

@@ -100,6 +100,11 @@ Namespace DevExpress.XtraEditors
             MyBase.OnHandleCreated(e)
             Appearance.ApplyTo(Me)
         End Sub
+
+        ''' <summary>A colour set after the button is shown (a handler's) is drawn at once.</summary>
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub() If IsHandleCreated Then Appearance.ApplyTo(Me)
+        End Sub
     End Class
 
     Public Class CheckButton
