@@ -285,13 +285,13 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             TXT_Katastash_1.BackColor = Color.LightGreen
             ' The "+ " prefix is added only for quantities above zero. GR_Culture formats 12.5 as
             ' "12,50".
-            TXT_Katastash_2.Text = If(Posothta_Metvolhs > 0, "+ ", "") & Posothta_Metvolhs.ToString("F2", GR_Culture.NumberFormat)
+            TXT_Katastash_2.Text = If(Diferenca > 0, "+ ", "") & Diferenca.ToString("F2", GR_Culture.NumberFormat)
             TXT_Katastash_2.BackColor = Color.LightGreen
             TXT_Katastash_3.Text = Posothta_Metvolhs.ToString("F2", GR_Culture.NumberFormat)
             TXT_Katastash_3.BackColor = Color.LightGreen
 
             ' This runs only after the count has been saved, and only for items not marked as
-            ' taking part in stock-taking.
+            ' taking part in stock-taking. p202 = 0 marks the item as taking part.
             If CHK_Search_Mh_Apografomena.Checked AndAlso CBool(TMP_DataSet.Tables("Eidos_On_Pegasus").Rows(0)("Συμμετέχει σε Απογραφή")) = False Then
                 DATABASE_UPDATE("UPDATE [PEG_DB].i00
                         SET p202 = 0, " & GET_REM_For_ERP_Update() & " WHERE nr01 = '" & TMP_DataSet.Tables("Eidos_On_Pegasus").Rows(0)("ΜΚ Είδους").ToString & "'")
