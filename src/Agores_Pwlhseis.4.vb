@@ -118,33 +118,33 @@ Partial Public Class Agores_Pwlhseis
         ' The inner rectangle is one pixel smaller on each side, so the outer fill shows as a
         ' border, which is black for the amount groups.
         rect.Inflate(-1, -1)
-        Dim font As Font = New Font("Tahoma", 8, FontStyle.Bold)
+        Dim font As Font = GroupRowBoldFont
 
         Select Case e.Column.FieldName
             Case "Ημερομηνία"
                 e.Graphics.FillRectangle(Brushes.LightSalmon, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.LightSalmon), rect)
+                e.Graphics.FillRectangle(Brushes.LightSalmon, rect)
             Case "Αντισυμβαλλόμενος", "ΜΚ Παραστατικού", "Τύπος Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.SkyBlue, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.SkyBlue), rect)
+                e.Graphics.FillRectangle(Brushes.SkyBlue, rect)
             Case "Αρχικό Ποσό Παραστατικού", "Έκπτωση Παραστατικού", "Επιβαρύνσεις Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.MediumAquamarine), rect)
+                e.Graphics.FillRectangle(Brushes.MediumAquamarine, rect)
             Case "Καθαρή Αξία Παραστατικού", "ΦΠΑ Παραστατικού", "Σύνολο Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.MediumTurquoise), rect)
+                e.Graphics.FillRectangle(Brushes.MediumTurquoise, rect)
             Case "Κρατήσεις Παραστατικού", "Φόροι Παραστατικού", "Πληρωτέο Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.Turquoise), rect)
+                e.Graphics.FillRectangle(Brushes.Turquoise, rect)
             Case "Κωδικός Είδους Κίνησης"
                 e.Graphics.FillRectangle(Brushes.Aquamarine, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), rect)
+                e.Graphics.FillRectangle(Brushes.Aquamarine, rect)
             Case "Ποσότητα Κίνησης (Τεμαχιακή)", "Ποσότητα Κίνησης (Αξιακή)", "Ποσότητα Κίνησης", "Αξία Κίνησης (Με φόρους)", "ΦΠΑ Κίνησης"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), rect)
+                e.Graphics.FillRectangle(Brushes.Aquamarine, rect)
             Case "ΜΚ Είδους", "Ημερομηνία Καταχώρησης Είδους", "Κωδικός Είδους", "Περιγραφή Είδους", "Δεύτερη Περιγραφή Είδους", "Barcode Είδους", "Αντιστοιχία Είδους", "Τύπος Είδους", "Κατασκευαστής Είδους", "Ομάδα Είδους", "Υποομάδα Είδους", "ΦΠΑ (%) Είδους", "Παρακολουθεί Serial Number", "Παρακολουθεί Παρτίδες", "Μη Ενεργό"
                 e.Graphics.FillRectangle(Brushes.LightGreen, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.LightGreen), rect)
+                e.Graphics.FillRectangle(Brushes.LightGreen, rect)
         End Select
         ' A negative summary, including the -1 marker, leaves the cell coloured but with no text.
         If CDbl(e.Column.SummaryItem.SummaryValue) >= 0 Then

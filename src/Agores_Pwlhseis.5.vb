@@ -1,6 +1,9 @@
 Partial Public Class Agores_Pwlhseis
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private ReadOnly FooterSumsFont As New Font("Tahoma", 8, FontStyle.Regular)
+    Private ReadOnly GroupRowBoldFont As New Font("Tahoma", 8, FontStyle.Bold)
+
     ''' <summary>
     ''' Paints each footer cell in the colour of its column group and redraws the total text itself.
     ''' Field names here must match the column names in Fr_Visible_Cols exactly, Greek accents
@@ -17,37 +20,37 @@ Partial Public Class Agores_Pwlhseis
         bounds.Inflate(-1, -1)
 
         ' This font is only applied when a total is redrawn further down.
-        Dim FooterCusFontSums As New Font("Tahoma", 8, FontStyle.Regular)
+        Dim FooterCusFontSums As Font = FooterSumsFont
         Select Case e.Column.FieldName
             Case "Ημερομηνία"
                 ' Both fills use the same colour, so these cells show a solid band with no frame.
                 e.Graphics.FillRectangle(Brushes.LightSalmon, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.LightSalmon), bounds)
+                e.Graphics.FillRectangle(Brushes.LightSalmon, bounds)
             Case "Αντισυμβαλλόμενος", "ΜΚ Παραστατικού", "Τύπος Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.SkyBlue, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.SkyBlue), bounds)
+                e.Graphics.FillRectangle(Brushes.SkyBlue, bounds)
             Case "Αρχικό Ποσό Παραστατικού", "Έκπτωση Παραστατικού", "Επιβαρύνσεις Παραστατικού"
                 ' A black outer fill with a coloured inner fill gives the amount columns a 1 px
                 ' black border.
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.MediumAquamarine), bounds)
+                e.Graphics.FillRectangle(Brushes.MediumAquamarine, bounds)
             Case "Καθαρή Αξία Παραστατικού", "ΦΠΑ Παραστατικού", "Σύνολο Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.MediumTurquoise), bounds)
+                e.Graphics.FillRectangle(Brushes.MediumTurquoise, bounds)
             Case "Κρατήσεις Παραστατικού", "Φόροι Παραστατικού", "Πληρωτέο Παραστατικού"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.Turquoise), bounds)
+                e.Graphics.FillRectangle(Brushes.Turquoise, bounds)
             Case "Κωδικός Είδους Κίνησης"
                 e.Graphics.FillRectangle(Brushes.Aquamarine, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), bounds)
+                e.Graphics.FillRectangle(Brushes.Aquamarine, bounds)
             ' These quantity and value columns share the Aquamarine of the movement code column
             ' but add the black frame.
             Case "Ποσότητα Κίνησης (Τεμαχιακή)", "Ποσότητα Κίνησης (Αξιακή)", "Ποσότητα Κίνησης", "Αξία Κίνησης (Με φόρους)", "ΦΠΑ Κίνησης"
                 e.Graphics.FillRectangle(Brushes.Black, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), bounds)
+                e.Graphics.FillRectangle(Brushes.Aquamarine, bounds)
             Case "ΜΚ Είδους", "Ημερομηνία Καταχώρησης Είδους", "Κωδικός Είδους", "Περιγραφή Είδους", "Δεύτερη Περιγραφή Είδους", "Barcode Είδους", "Αντιστοιχία Είδους", "Τύπος Είδους", "Κατασκευαστής Είδους", "Ομάδα Είδους", "Υποομάδα Είδους", "ΦΠΑ (%) Είδους", "Παρακολουθεί Serial Number", "Παρακολουθεί Παρτίδες", "Μη Ενεργό"
                 e.Graphics.FillRectangle(Brushes.LightGreen, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(Color.LightGreen), bounds)
+                e.Graphics.FillRectangle(Brushes.LightGreen, bounds)
         End Select
         ' A column with no summary gives Nothing, and CDbl(Nothing) is 0, so no text is drawn for
         ' it. Totals of zero or below are also not redrawn. In coloured columns the fill has
@@ -65,7 +68,7 @@ Partial Public Class Agores_Pwlhseis
         ' appearance.
         If GV_Reports.GetRowExpanded(e.RowHandle) Then
             e.Appearance.ForeColor = Color.Green
-            e.Appearance.Font = New Font("Tahoma", 8, FontStyle.Bold)
+            e.Appearance.Font = GroupRowBoldFont
         End If
     End Sub
 
