@@ -29,7 +29,6 @@ Partial Public Class Agores_Pwlhseis
                 ' use SUM(DISTINCT ...) to count each amount once. For example, an amount of 100
                 ' on a document with 3 movement rows adds 100, not 300.
                 Query = "SELECT" & vbCrLf &
-"month(a56.p01) as test, " & vbCrLf &
 "                GROUP_CONCAT(DISTINCT DATE_FORMAT(a56.p01, '%d/%m/%Y') SEPARATOR ' [] ')                              AS 'Ημερομηνία'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT CONCAT(IFNULL(a00.p19, ''), ' (', IFNULL(a00.nr01, ''), ')') SEPARATOR ' [] ')  AS 'Αντισυμβαλλόμενος'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT a56.nr01 SEPARATOR ' [] ')                                                      AS 'ΜΚ Παραστατικού'," & vbCrLf &
@@ -55,7 +54,7 @@ Partial Public Class Agores_Pwlhseis
 "                ROUND(SUM(IFNULL(i01_kin1.koeis, 0)), 3)                                                            AS 'Αξία Κίνησης (Με φόρους)'," & vbCrLf &
 "                ROUND(SUM(IFNULL(i01_kin1.fpaeis, 0)), 3)                                                           AS 'ΦΠΑ Κίνησης'," & vbCrLf & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.nr01, '')  SEPARATOR ' [] ')                                  AS 'ΜΚ Είδους'," & vbCrLf &
-"                GROUP_CONCAT(DISTINCT DATE_FORMAT(IFNULL(i00.dat, '01/01/1900'), '%d/%m/%Y') SEPARATOR ' [] ') AS 'Ημερομηνία Καταχώρησης Είδους'," & vbCrLf &
+"                GROUP_CONCAT(DISTINCT DATE_FORMAT(IFNULL(i00.dat, '1900-01-01'), '%d/%m/%Y') SEPARATOR ' [] ') AS 'Ημερομηνία Καταχώρησης Είδους'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.pno, '')   SEPARATOR ' [] ')                                  AS 'Κωδικός Είδους', " & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.name, '')  SEPARATOR ' [] ')                                  AS 'Περιγραφή Είδους'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.p9000, '') SEPARATOR ' [] ')                                  AS 'Δεύτερη Περιγραφή Είδους'," & vbCrLf &
@@ -122,7 +121,7 @@ Partial Public Class Agores_Pwlhseis
 "                ROUND(SUM(IFNULL(i01_kin2.koex, 0)), 3)                                                          AS 'Αξία Κίνησης (Με φόρους)'," & vbCrLf &
 "                ROUND(SUM(IFNULL(i01_kin2.fpaex, 0)), 3)                                                         AS 'ΦΠΑ Κίνησης'," & vbCrLf & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.nr01, '') SEPARATOR ' [] ')                                   AS 'ΜΚ Είδους'," & vbCrLf &
-"                GROUP_CONCAT(DISTINCT DATE_FORMAT(IFNULL(i00.dat, '01/01/1900'), '%d/%m/%Y') SEPARATOR ' [] ') AS 'Ημερομηνία Καταχώρησης Είδους'," & vbCrLf &
+"                GROUP_CONCAT(DISTINCT DATE_FORMAT(IFNULL(i00.dat, '1900-01-01'), '%d/%m/%Y') SEPARATOR ' [] ') AS 'Ημερομηνία Καταχώρησης Είδους'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.pno, '') SEPARATOR ' [] ')                                    AS 'Κωδικός Είδους', " & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.name, '') SEPARATOR ' [] ')  AS 'Περιγραφή Είδους'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i00.p9000, '') SEPARATOR ' [] ') AS 'Δεύτερη Περιγραφή Είδους'," & vbCrLf &
