@@ -261,7 +261,6 @@ Partial Public Class Apografh_Apothikhs
                 Band_1.Columns.Add(Col_1)
                 Band_1.Columns.Add(Col_2)
                 Band_1.Columns.Add(Col_3)
-                Band_1.Columns.Add(Col_1)
                 Band_1.Columns.Add(Col_4)
                 Band_1.Columns.Add(Col_5)
                 Band_1.Columns.Add(Col_6)
