@@ -101,7 +101,7 @@ Partial Public Class Apografh_Apothikhs
                 End Select
             End If
 
-            If e.MenuType = GridMenuType.Column Then
+            If e.MenuType = GridMenuType.Summary Then
                 Select Case view.Name.ToString
                     Case "View_Main"
                         ' Average and sum are removed from the footer menu of this view.
@@ -137,13 +137,14 @@ Partial Public Class Apografh_Apothikhs
             r.Inflate(-1, -1)
 
             ' Create a new Font object that increases the label size.
-            Dim tmp_font_NEW As New Font("Tahoma", 10, FontStyle.Bold)
+            Using tmp_font_NEW As New Font("Tahoma", 10, FontStyle.Bold), tmp_brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(tmp_brush, r)
 
-            e.Appearance.Font = tmp_font_NEW
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Appearance.Font = tmp_font_NEW
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
             ' Handled stops the grid from drawing the default cell over the custom one.
             e.Handled = True
         Catch ex As Exception
@@ -162,14 +163,15 @@ Partial Public Class Apografh_Apothikhs
             r.Inflate(-1, -1)
 
             ' Create a new Font object that increases the label size.
-            Dim tmp_font_NEW As New Font("Tahoma", 10, FontStyle.Bold)
+            Using tmp_font_NEW As New Font("Tahoma", 10, FontStyle.Bold), tmp_brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
-            ' Group footers use a red frame, while the view footer uses blue.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                ' Group footers use a red frame, while the view footer uses blue.
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(tmp_brush, r)
 
-            e.Appearance.Font = tmp_font_NEW
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Appearance.Font = tmp_font_NEW
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try

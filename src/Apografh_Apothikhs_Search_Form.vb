@@ -488,7 +488,7 @@ Public Class Apografh_Apothikhs_Search_Form
                 CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Επιλογή Είδους", New EventHandler(AddressOf Me.OnSelect_ItemClick), My.Resources.apply_16x16) With {.BeginGroup = True})
             End If
 
-            If e.MenuType = GridMenuType.Column Then
+            If e.MenuType = GridMenuType.Summary Then
                 CType(e.Menu, ViewMenu).Remove(GridStringId.MenuFooterAverage)
                 CType(e.Menu, ViewMenu).Remove(GridStringId.MenuFooterMax)
                 CType(e.Menu, ViewMenu).Remove(GridStringId.MenuFooterMin)
