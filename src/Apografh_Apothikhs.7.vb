@@ -89,7 +89,7 @@ Partial Public Class Apografh_Apothikhs
     End Sub
     Private Sub BTN_Apografh_Start_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Apografh_Start.ItemClick
         Try
-            If GV_List.FocusedRowHandle < -1 Then
+            If GV_List.FocusedRowHandle < 0 Then
                 XtraMessageBox.Show("Δεν έχετε επιλέξει καμία λίστα απογραφής.", "Μήνυμα Ενημερωτικό", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
                 Exit Sub
             End If

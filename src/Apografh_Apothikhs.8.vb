@@ -40,7 +40,7 @@ Partial Public Class Apografh_Apothikhs
                 XtraMessageBox.Show("Δεν έχετε επιλέξει καμία μέθοδο υπολογισμού κόστους.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            If GV_List.FocusedRowHandle < -1 Then
+            If GV_List.FocusedRowHandle < 0 Then
                 XtraMessageBox.Show("Δεν έχετε επιλέξει λίστα απογραφής για υπολογισμό κόστους.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If

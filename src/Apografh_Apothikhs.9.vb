@@ -15,7 +15,7 @@ Partial Public Class Apografh_Apothikhs
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει κωδικούς κίνησης για [Εισαγωγή] και [Εξαγωγή] ποσότητας.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            If GV_List.FocusedRowHandle < -1 Or GV_List.SelectedRowsCount > 1 Then
+            If GV_List.FocusedRowHandle < 0 Or GV_List.SelectedRowsCount > 1 Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει καμία λίστα απογραφής.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
