@@ -227,12 +227,12 @@ Partial Public Class Apografh_Apothikhs
 
         'Save SETTINGS TO MySQL
         Try
-            Dim Apografh_Settings_ID As String = RETURN_SINGLE_VALUE("SELECT nr01 FROM [DEM_DB].m0_apografh_settings WHERE user = '" & MainForm.Username & "'")
+            Dim Apografh_Settings_ID As String = RETURN_SINGLE_VALUE("SELECT nr01 FROM [DEM_DB].m0_apografh_settings WHERE user = '" & EscapeSTR(MainForm.Username) & "'")
             Dim SQL As String = ""
             If Apografh_Settings_ID = "" Then
                 'Set Default Settings
                 SQL = "INSERT INTO [DEM_DB].m0_apografh_settings (user, Kwd_Kin_Ap_Eis, Kwd_Kin_Ap_Eks) VALUES (" & vbCrLf &
-                    "'" & MainForm.Username & "', " & vbCrLf &
+                    "'" & EscapeSTR(MainForm.Username) & "', " & vbCrLf &
                     If(IsNothing(LUE_Kin_Eisagwghs.EditValue), "0", LUE_Kin_Eisagwghs.EditValue.ToString) & ", " & vbCrLf &
                     If(IsNothing(LUE_Kin_Eksagwghs.EditValue), "0", LUE_Kin_Eksagwghs.EditValue.ToString) & ") "
             Else

@@ -212,14 +212,14 @@ Partial Public Class Apografh_Apothikhs_start
 
     Private Sub Apografh_Apothikhs_start_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Try
-            Dim remdate As String = RETURN_SINGLE_VALUE("SELECT nr01 FROM [DEM_DB].m0_apografh_settings WHERE user = '" + MainForm.Username + "'")
+            Dim remdate As String = RETURN_SINGLE_VALUE("SELECT nr01 FROM [DEM_DB].m0_apografh_settings WHERE user = '" + EscapeSTR(MainForm.Username) + "'")
             Dim SQL_String As String = ""
 
             If remdate = "" Then
                 SQL_String = "INSERT INTO [DEM_DB].m0_apografh_settings (user, Search_SN, Search_Barcode, Search_Code, Search_ETC, i00_apografh_on,
                         Auto_Crop, Auto_Crop_Type, Auto_Crop_Text, Auto_Add, Auto_Add_Type, Auto_Add_Text,
                         Pos_1, Pos_Dekadika, Pos_Arnhtika) VALUES (
-'" + MainForm.Username + "', 
+'" + EscapeSTR(MainForm.Username) + "', 
 " + CHK_Search_SN.Checked.ToString + ", 
 " + CHK_Search_Barcode.Checked.ToString + ", 
 " + CHK_Search_Code.Checked.ToString + ", 
