@@ -506,7 +506,8 @@ Partial Class Apografh_Apothikhs
         BTN_Add_Record.ImageOptions.LargeImage = CType(resources.GetObject("BTN_Add_Record.ImageOptions.LargeImage"), System.Drawing.Image)
         BTN_Add_Record.Name = "BTN_Add_Record"
         BTN_Add_Record.RibbonStyle = DevExpress.XtraBars.Ribbon.RibbonItemStyles.SmallWithText
-        ToolTipItem14.ImageOptions.Image = My.Resources.Resources.info_16x16
+        ToolTipTitleItem14.ImageOptions.Image = My.Resources.Resources.info_16x16
+        ToolTipTitleItem14.Text = "Info"
         ToolTipItem14.Text = resources.GetString("ToolTipItem14.Text")
         SuperToolTip14.Items.Add(ToolTipTitleItem14)
         SuperToolTip14.Items.Add(ToolTipSeparatorItem11)
