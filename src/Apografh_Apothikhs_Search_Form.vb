@@ -516,13 +516,14 @@ Public Class Apografh_Apothikhs_Search_Form
             SubTotalRectangle.Inflate(-1, -1)
 
             ' Μορφοποίηση Στηλών που υπολογίζονται στο SubFooter
-            Dim SubTotalFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Using SubTotalFont As New Font("Tahoma", 10, FontStyle.Bold), SubTotalBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), SubTotalRectangle)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(SubTotalBrush, SubTotalRectangle)
 
-            e.Appearance.Font = SubTotalFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, SubTotalRectangle)
+                e.Appearance.Font = SubTotalFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, SubTotalRectangle)
+            End Using
 
             e.Handled = True
 
@@ -545,13 +546,14 @@ Public Class Apografh_Apothikhs_Search_Form
             SubTotalRectangle.Inflate(-1, -1)
 
             ' Μορφοποίηση Στηλών που υπολογίζονται στο FixedFooter
-            Dim SubTotalFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Using SubTotalFont As New Font("Tahoma", 10, FontStyle.Bold), SubTotalBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), SubTotalRectangle)
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(SubTotalBrush, SubTotalRectangle)
 
-            e.Appearance.Font = SubTotalFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, SubTotalRectangle)
+                e.Appearance.Font = SubTotalFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, SubTotalRectangle)
+            End Using
 
             e.Handled = True
 
@@ -755,7 +757,7 @@ Public Class Apografh_Apothikhs_Search_Form
             Try
                 Dim Temp_Stream As New IO.MemoryStream
                 TryCast(View_Item, BandedGridView).SaveLayoutToStream(Temp_Stream)
-                Call Save_Grid_Layout(Name, TryCast(View_Item, BandedGridView).Name, Temp_Stream.GetBuffer)
+                Call Save_Grid_Layout(Name, TryCast(View_Item, BandedGridView).Name, Temp_Stream.ToArray)
 
             Catch ex As Exception
             End Try
