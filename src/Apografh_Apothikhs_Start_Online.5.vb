@@ -23,6 +23,8 @@ Imports DevExpress.Office.Utils
 Partial Public Class Apografh_Apothikhs_Start_Online
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Draw_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
 #Region "Row Filters"
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
@@ -274,15 +276,15 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim font As Font = Footer_Draw_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
             Select Case e.Column.FieldName
                 Case "ΜΚ Εγγραφής"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), r)
+                    e.Graphics.FillRectangle(Brushes.Aquamarine, r)
                 Case "Ποσότητα (Αποθήκης)", "Ποσότητα (Φυσικής Απογραφής)", "Ποσότητα (Διαφορά)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.LightYellow), r)
+                    e.Graphics.FillRectangle(Brushes.LightYellow, r)
                 Case "Κόστος Συνόλου (Αποθήκης)", "Κόστος Συνόλου (Φυσικής Απογραφής)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Bisque), r)
+                    e.Graphics.FillRectangle(Brushes.Bisque, r)
             End Select
             e.Appearance.Font = font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
@@ -309,15 +311,15 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim font As Font = Footer_Draw_Font
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
             Select Case e.Column.FieldName
                 Case "ΜΚ Εγγραφής"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), r)
+                    e.Graphics.FillRectangle(Brushes.Aquamarine, r)
                 Case "Ποσότητα (Αποθήκης)", "Ποσότητα (Φυσικής Απογραφής)", "Ποσότητα (Διαφορά)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.LightYellow), r)
+                    e.Graphics.FillRectangle(Brushes.LightYellow, r)
                 Case "Κόστος Συνόλου (Αποθήκης)", "Κόστος Συνόλου (Φυσικής Απογραφής)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Bisque), r)
+                    e.Graphics.FillRectangle(Brushes.Bisque, r)
             End Select
             e.Appearance.Font = font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
