@@ -236,8 +236,9 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                 Dim ID_Apografhs As Int32 = CType(GV_List.GetRowCellValue(SelRowHandles_List(X), GV_List.Columns("ΜΚ Εγγραφής")), Int32)
 
                 ' A value of -1 means the row has no i01 record to move. The update below sets
-                ' i01_nr01 back to '-1' for the same reason.
-                If Map_State > -1 Then Move_From_i01_To_Dels(Map_State)  'Move the item from Item_Master to Item_Delete_Master
+                ' i01_nr01 back to '-1' for the same reason. A failed move skips the row, so its link
+                ' and quantities stay as they are.
+                If Map_State > -1 AndAlso Not Move_From_i01_To_Dels(Map_State) Then Continue For 'Move the item from Item_Master to Item_Delete_Master
 
                 Fr_Psakse_gia_Barcode_Or_Code("i00.pno", Eidos_Code)
                 ' This reads the warehouse quantity from the first row that the lookup on the
