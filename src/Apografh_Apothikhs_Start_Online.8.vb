@@ -300,7 +300,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
 " & Chk_Allow_Negative.Checked & ") "
 
             Else
-                SQL = "UPDATE [DEM_DB].m0_apografh_Settings SET 
+                SQL = "UPDATE [DEM_DB].m0_apografh_settings SET 
 Search_SN       = " & CHK_Search_SN.Checked & ", 
 Search_Barcode  = " & CHK_Search_Barcode.Checked & ", 
 Search_Code     = " & CHK_Search_Code.Checked & ", 
@@ -337,7 +337,7 @@ WHERE nr01 = '" & Res & "'"
                 Dim _XML_List As New System.IO.MemoryStream
 
                 TryCast(ViewItem, BandedGridView).SaveLayoutToStream(_XML_List)
-                Save_Grid_Layout(Me.Name, TryCast(ViewItem, BandedGridView).Name, _XML_List.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(ViewItem, BandedGridView).Name, _XML_List.ToArray())
             Catch exc As Exception
 
             End Try
