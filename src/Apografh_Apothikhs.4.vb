@@ -361,12 +361,12 @@ Partial Public Class Apografh_Apothikhs
                     ' ΟΡΙΣΜΟΣ ΣΥΝΑΡΤΗΣΕΩΝ FOOTER SUMMARY  (Πρώτο είναι στο Cell Footer και το Δεύτερο στο Group Cell Footer
                     '----------------------------------------------------------------------------------------------------------------------------------
                     .Columns("Κωδ.").Summary.Add(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # ")
-                    ' For 12 rows the footer count shows "# 12 # ". The sum format "0,#.##" groups
+                    ' For 12 rows the footer count shows "# 12 # ". The sum format "#,0.##" groups
                     ' thousands and drops trailing decimal zeros, so 1234.5 shows as "1,234.5 €".
                     ' The cells use "#,0.00" and show "1,234.50 €". In both cases the separators
                     ' follow the current culture.
-                    .Columns("Κόστος (Αποθήκης)").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Αποθήκης)", "{0:0,#.##} € ") ' Αποτέλεσμα Sum(Column 9)
-                    .Columns("Κόστος (Φυσικής Απογραφής)").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Φυσικής Απογραφής)", "{0:0,#.##} € ") ' Αποτέλεσμα Sum(Column 10)
+                    .Columns("Κόστος (Αποθήκης)").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Αποθήκης)", "{0:#,0.##} € ") ' Αποτέλεσμα Sum(Column 9)
+                    .Columns("Κόστος (Φυσικής Απογραφής)").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Φυσικής Απογραφής)", "{0:#,0.##} € ") ' Αποτέλεσμα Sum(Column 10)
 
 
                     '----------------------------------------------------------------------------------------------------------------------------------
@@ -377,12 +377,12 @@ Partial Public Class Apografh_Apothikhs
                     .GroupSummary.Add(DevExpress.Data.SummaryItemType.Count, "Κωδ.", .Columns("Κωδ."), "# {0} # ")
 
                     ' Visible Columns
-                    .GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Αποθήκης)", .Columns("Κόστος (Αποθήκης)"), "{0:0,#.##} € ")
+                    .GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Αποθήκης)", .Columns("Κόστος (Αποθήκης)"), "{0:#,0.##} € ")
                     ' These repeat the footer count and sums for each group. Because of
                     ' GroupFooterShowMode.VisibleIfExpanded, they appear only under expanded
                     ' groups. The Clear above keeps a second run from adding them twice, since
                     ' GroupSummary belongs to the view and is not removed with the columns.
-                    .GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Φυσικής Απογραφής)", .Columns("Κόστος (Φυσικής Απογραφής)"), "{0:0,#.##} € ")
+                    .GroupSummary.Add(DevExpress.Data.SummaryItemType.Sum, "Κόστος (Φυσικής Απογραφής)", .Columns("Κόστος (Φυσικής Απογραφής)"), "{0:#,0.##} € ")
 
                 End If
 

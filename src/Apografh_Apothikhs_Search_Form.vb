@@ -465,7 +465,7 @@ Public Class Apografh_Apothikhs_Search_Form
                 GV_List.Columns("ΜΚ Είδους").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Count, "ΜΚ Είδους", "# {0} # "))
                 ' The sum follows the current culture. In en-US, 1234.5 shows as "1,234.5 Τεμ."
                 ' and 0 shows as "0 Τεμ.".
-                GV_List.Columns("Ποσότητα (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Ποσότητα (Φυσικής Απογραφής)", "{0:0,#.##} Τεμ. "))
+                GV_List.Columns("Ποσότητα (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Ποσότητα (Φυσικής Απογραφής)", "{0:#,0.##} Τεμ. "))
             End If
 
         Catch ex As Exception

@@ -284,14 +284,14 @@ Partial Public Class Apografh_Apothikhs_Start_Online
 
                 ' The footer shows a row count framed by hashes, e.g. "# 12 # ".
                 Me.GV_List.Columns("ΜΚ Εγγραφής").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Count, .FieldName = "ΜΚ Εγγραφής", .DisplayFormat = "# {0} # "})
-                ' "0,#.##" drops trailing decimal zeros, e.g. 1234.5 shows as "1,234.5 Τεμ." and 0
+                ' "#,0.##" drops trailing decimal zeros, e.g. 1234.5 shows as "1,234.5 Τεμ." and 0
                 ' shows as "0 Τεμ.".
-                Me.GV_List.Columns("Ποσότητα (Αποθήκης)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Αποθήκης)", .DisplayFormat = "{0:0,#.##} Τεμ. "})
-                Me.GV_List.Columns("Ποσότητα (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Φυσικής Απογραφής)", .DisplayFormat = "{0:0,#.##} Τεμ. "})
-                Me.GV_List.Columns("Ποσότητα (Διαφορά)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Διαφορά)", .DisplayFormat = "{0:0,#.##} Τεμ. "})
+                Me.GV_List.Columns("Ποσότητα (Αποθήκης)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Αποθήκης)", .DisplayFormat = "{0:#,0.##} Τεμ. "})
+                Me.GV_List.Columns("Ποσότητα (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Φυσικής Απογραφής)", .DisplayFormat = "{0:#,0.##} Τεμ. "})
+                Me.GV_List.Columns("Ποσότητα (Διαφορά)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Διαφορά)", .DisplayFormat = "{0:#,0.##} Τεμ. "})
                 ' Cost totals always keep two decimals, e.g. 1234.5 shows as "1,234.50 €".
-                Me.GV_List.Columns("Κόστος Συνόλου (Αποθήκης)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Αποθήκης)", .DisplayFormat = "{0:0,#.00} € "})
-                Me.GV_List.Columns("Κόστος Συνόλου (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Φυσικής Απογραφής)", .DisplayFormat = "{0:0,#.00} € "})
+                Me.GV_List.Columns("Κόστος Συνόλου (Αποθήκης)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Αποθήκης)", .DisplayFormat = "{0:#,0.00} € "})
+                Me.GV_List.Columns("Κόστος Συνόλου (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Φυσικής Απογραφής)", .DisplayFormat = "{0:#,0.00} € "})
 
                 ' GV_List is reused across calls and its group sums are not cleared at the top of
                 ' the method. Clearing them here stops the sums being added twice when the
@@ -301,11 +301,11 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                 ' GroupFooterShowMode is VisibleIfExpanded, the sums appear only for expanded
                 ' groups.
                 Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Count, .FieldName = "ΜΚ Εγγραφής", .ShowInGroupColumnFooter = Me.GV_List.Columns("ΜΚ Εγγραφής"), .DisplayFormat = "# {0} # "})
-                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Αποθήκης)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Ποσότητα (Αποθήκης)"), .DisplayFormat = "{0:0,#.##} Τεμ. "})
-                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Φυσικής Απογραφής)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Ποσότητα (Φυσικής Απογραφής)"), .DisplayFormat = "{0:0,#.##} Τεμ. "})
-                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Διαφορά)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Ποσότητα (Διαφορά)"), .DisplayFormat = "{0:0,#.##} Τεμ. "})
-                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Αποθήκης)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Κόστος Συνόλου (Αποθήκης)"), .DisplayFormat = "{0:0,#.00} € "})
-                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Φυσικής Απογραφής)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Κόστος Συνόλου (Φυσικής Απογραφής)"), .DisplayFormat = "{0:0,#.00} € "})
+                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Αποθήκης)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Ποσότητα (Αποθήκης)"), .DisplayFormat = "{0:#,0.##} Τεμ. "})
+                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Φυσικής Απογραφής)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Ποσότητα (Φυσικής Απογραφής)"), .DisplayFormat = "{0:#,0.##} Τεμ. "})
+                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Ποσότητα (Διαφορά)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Ποσότητα (Διαφορά)"), .DisplayFormat = "{0:#,0.##} Τεμ. "})
+                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Αποθήκης)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Κόστος Συνόλου (Αποθήκης)"), .DisplayFormat = "{0:#,0.00} € "})
+                Me.GV_List.GroupSummary.Add(New GridGroupSummaryItem() With {.SummaryType = DevExpress.Data.SummaryItemType.Sum, .FieldName = "Κόστος Συνόλου (Φυσικής Απογραφής)", .ShowInGroupColumnFooter = Me.GV_List.Columns("Κόστος Συνόλου (Φυσικής Απογραφής)"), .DisplayFormat = "{0:#,0.00} € "})
 
             End If
 

@@ -345,17 +345,17 @@ Partial Public Class Apografh_Apothikhs_start
 
                     'Προσθήκη των Summary Footers.
                     .Columns("ΜΚ Εγγραφής").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "ΜΚ Εγγραφής", "# {0} # "))
-                    ' Footer totals exist only when no layout was stored. In "{0:0,#.##}" the
-                    ' comma groups thousands, and "#.##" shows up to two decimals. For example,
+                    ' Footer totals exist only when no layout was stored. In "{0:#,0.##}" the
+                    ' comma groups thousands, and "0.##" shows up to two decimals. For example,
                     ' 1234.5 shows as 1,234.5 Τεμ. and 0 shows as 0 Τεμ. The count on "ΜΚ
                     ' Εγγραφής" shows the number of rows, for example # 42 #.
-                    .Columns("Ποσότητα (Αποθήκης)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Αποθήκης)", "{0:0,#.##} Τεμ. "))
-                    .Columns("Ποσότητα (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Φυσικής Απογραφής)", "{0:0,#.##} Τεμ. "))
-                    .Columns("Ποσότητα (Διαφορά)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Διαφορά)", "{0:0,#.##} Τεμ. "))
+                    .Columns("Ποσότητα (Αποθήκης)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Αποθήκης)", "{0:#,0.##} Τεμ. "))
+                    .Columns("Ποσότητα (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Φυσικής Απογραφής)", "{0:#,0.##} Τεμ. "))
+                    .Columns("Ποσότητα (Διαφορά)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Διαφορά)", "{0:#,0.##} Τεμ. "))
                     ' Costs use ".00", so two decimals are always shown. For example, 1234.5 shows
                     ' as 1,234.50 €.
-                    .Columns("Κόστος Συνόλου (Αποθήκης)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Αποθήκης)", "{0:0,#.00} € "))
-                    .Columns("Κόστος Συνόλου (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Φυσικής Απογραφής)", "{0:0,#.00} € "))
+                    .Columns("Κόστος Συνόλου (Αποθήκης)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Αποθήκης)", "{0:#,0.00} € "))
+                    .Columns("Κόστος Συνόλου (Φυσικής Απογραφής)").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Φυσικής Απογραφής)", "{0:#,0.00} € "))
 
                     'Καθαρισμοσ GroupSummary.
                     .GroupSummary.Clear()
@@ -365,11 +365,11 @@ Partial Public Class Apografh_Apothikhs_start
                     ' Group summaries repeat the footer totals for each group. They are added to a
                     ' GroupSummary cleared just before, so repeated calls do not stack duplicate
                     ' items.
-                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Αποθήκης)", .Columns("Ποσότητα (Αποθήκης)"), "{0:0,#.##} Τεμ. "))
-                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Φυσικής Απογραφής)", .Columns("Ποσότητα (Φυσικής Απογραφής)"), "{0:0,#.##} Τεμ. "))
-                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Διαφορά)", .Columns("Ποσότητα (Διαφορά)"), "{0:0,#.##} Τεμ. "))
-                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Αποθήκης)", .Columns("Κόστος Συνόλου (Αποθήκης)"), "{0:0,#.00} € "))
-                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Φυσικής Απογραφής)", .Columns("Κόστος Συνόλου (Φυσικής Απογραφής)"), "{0:0,#.00} € "))
+                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Αποθήκης)", .Columns("Ποσότητα (Αποθήκης)"), "{0:#,0.##} Τεμ. "))
+                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Φυσικής Απογραφής)", .Columns("Ποσότητα (Φυσικής Απογραφής)"), "{0:#,0.##} Τεμ. "))
+                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα (Διαφορά)", .Columns("Ποσότητα (Διαφορά)"), "{0:#,0.##} Τεμ. "))
+                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Αποθήκης)", .Columns("Κόστος Συνόλου (Αποθήκης)"), "{0:#,0.00} € "))
+                    .GroupSummary.Add(New GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κόστος Συνόλου (Φυσικής Απογραφής)", .Columns("Κόστος Συνόλου (Φυσικής Απογραφής)"), "{0:#,0.00} € "))
 
                 End If
 
