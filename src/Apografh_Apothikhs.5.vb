@@ -98,7 +98,7 @@ Partial Public Class Apografh_Apothikhs
             ' Creates the lookup columns from the data source. It must run after DataSource is set
             ' and before the Columns("Κωδ.") and Columns("Filter") lookups below.
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
             ' Clearing the selection raises LUE_Row_Filter_EditValueChanged, which also clears the
@@ -150,8 +150,11 @@ Partial Public Class Apografh_Apothikhs
 '{EscapeSTR(GV_List.ActiveFilterString)}')")
                 Fr_Load_Row_Filters()
                 ' The insert returns no key, so after the reload the new row is found again by its
-                ' display name.
-                Dim _selected_Row As System.Data.DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(_result)
+                ' display name; of rows with the same name the highest key, the newest, is taken.
+                Dim _selected_Row As System.Data.DataRowView = Nothing
+                For Each Filter_Row As System.Data.DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Filter_Row("Όνομα Φίλτρου").ToString = _result.ToString AndAlso (_selected_Row Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(_selected_Row("Κωδ."))) Then _selected_Row = Filter_Row
+                Next
                 ' Setting the key re-applies the saved filter through
                 ' LUE_Row_Filter_EditValueChanged.
                 LUE_Row_Filter.EditValue = CULng(_selected_Row("Κωδ."))
@@ -185,7 +188,7 @@ Partial Public Class Apografh_Apothikhs
 
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If

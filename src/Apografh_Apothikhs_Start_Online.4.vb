@@ -290,7 +290,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
 
@@ -352,8 +352,11 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                 ' Εύρεση του νέου nr και επιλογή του ως εμφανιζόμενη τιμή.
                 Call Fr_Load_Row_Filters()
                 ' The new row's key is found by name after the reload. Names are not unique, so
-                ' with a duplicate name the row found need not be the one just inserted.
-                Dim REP_LUE_Row_Filter_View As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result)
+                ' of the rows with this name the highest key, the one just inserted, is taken.
+                Dim REP_LUE_Row_Filter_View As DataRowView = Nothing
+                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (REP_LUE_Row_Filter_View Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(REP_LUE_Row_Filter_View("Κωδ."))) Then REP_LUE_Row_Filter_View = Filter_Row
+                Next
                 ' Keys are held as ULong, the same type used when the update handler restores the
                 ' selection.
                 LUE_Row_Filter.EditValue = CULng(REP_LUE_Row_Filter_View("Κωδ."))

@@ -248,7 +248,7 @@ Partial Public Class Apografh_Apothikhs_start
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The hidden column stays in the data source, and the handlers read the filter string
             ' from it by key.
@@ -310,7 +310,10 @@ Partial Public Class Apografh_Apothikhs_start
                 Call Fr_Load_Row_Filters()
 
                 ' Εμφάνιση του νέου Filter στο Αναδυόμενο μενού
-                Dim New_Favorite As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(New_Filter_Name)
+                Dim New_Favorite As DataRowView = Nothing
+                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Filter_Row("Όνομα Φίλτρου").ToString = New_Filter_Name.ToString AndAlso (New_Favorite Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(New_Favorite("Κωδ."))) Then New_Favorite = Filter_Row
+                Next
                 ' Selecting the new row re-applies its filter through EditValueChanged, since the
                 ' reload above cleared it.
                 LUE_Row_Filter.EditValue = CULng(New_Favorite("Κωδ."))
@@ -348,7 +351,7 @@ Partial Public Class Apografh_Apothikhs_start
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
             ' Έλεγχος ύπαρξης επιλεγμένου φίλτρου
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
