@@ -363,7 +363,7 @@ Partial Public Class Apografh_Apothikhs_start
             ' 98x18 rect at +1,+1, so the outer fill shows as a 1-pixel frame.
             rect.Inflate(-1, -1)
 
-            Dim NewFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Static NewFont As New Font("Tahoma", 10, FontStyle.Bold)
 
             ' The full bounds are filled first and the inner rect is painted over them. Blue
             ' frames the total footer and red frames the group footer.
@@ -372,13 +372,13 @@ Partial Public Class Apografh_Apothikhs_start
             Dim str As String = e.Column.FieldName
             Select Case str
                 Case "ΜΚ Εγγραφής"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), rect)
+                    e.Graphics.FillRectangle(Brushes.Aquamarine, rect)
 
                 Case "Ποσότητα (Αποθήκης)", "Ποσότητα (Φυσικής Απογραφής)", "Ποσότητα (Διαφορά)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.LightYellow), rect)
+                    e.Graphics.FillRectangle(Brushes.LightYellow, rect)
 
                 Case "Κόστος Συνόλου (Αποθήκης)", "Κόστος Συνόλου (Φυσικής Απογραφής)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Bisque), rect)
+                    e.Graphics.FillRectangle(Brushes.Bisque, rect)
 
             End Select
             e.Appearance.Font = NewFont
@@ -399,20 +399,20 @@ Partial Public Class Apografh_Apothikhs_start
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
 
-            Dim NewFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Static NewFont As New Font("Tahoma", 10, FontStyle.Bold)
 
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
 
             Dim str As String = e.Column.FieldName
             Select Case str
                 Case "ΜΚ Εγγραφής"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), rect)
+                    e.Graphics.FillRectangle(Brushes.Aquamarine, rect)
 
                 Case "Ποσότητα (Αποθήκης)", "Ποσότητα (Φυσικής Απογραφής)", "Ποσότητα (Διαφορά)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.LightYellow), rect)
+                    e.Graphics.FillRectangle(Brushes.LightYellow, rect)
 
                 Case "Κόστος Συνόλου (Αποθήκης)", "Κόστος Συνόλου (Φυσικής Απογραφής)"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Bisque), rect)
+                    e.Graphics.FillRectangle(Brushes.Bisque, rect)
 
             End Select
 
