@@ -333,8 +333,9 @@ i01_nr01    = '-1',
 
             Dim Tmp_Error As Int32 = 0
             ' Rows are removed from View_Main inside this loop, and that can shift the row handles
-            ' of rows after them. Walking the selection from last to first keeps the handles still
-            ' to be read pointing at the rows they were taken from.
+            ' of rows after them. Sorting the selection and walking it from last to first keeps the
+            ' handles still to be read pointing at the rows they were taken from.
+            SelRowHandles_List.Sort()
             For X = SelRowHandles_List.Count - 1 To 0 Step -1
 
                 TXT_Dedomena_Eisodou.Text = "(Επιλογή από Λίστα)"

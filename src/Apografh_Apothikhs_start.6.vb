@@ -308,7 +308,7 @@ Partial Public Class Apografh_Apothikhs_start
                 Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_apografh_eidh SET
                     pos_fysikh = '" + Posotita_Fysikhs_Aporgafhs_New.ToString("F2", Me.US_Culture.NumberFormat) + "', 
                     pos_diafora = '" + Posotita_Diafora.ToString("F2", Me.US_Culture.NumberFormat) + "', 
-                    sxolia = 'Ορισμός Ποσότητας / " + Current_Warehouse_Quantity.ToString + " => " + Posotita_Fysikhs_Aporgafhs_New.ToString + "', " + GET_REM_For_ERP_Update() + " WHERE nr01 = '" + MK_Eggrafhs.ToString + "'")
+                    sxolia = 'Ορισμός Ποσότητας / " + Posotita_Fysikhs_Aporgafhs_Old.ToString + " => " + Posotita_Fysikhs_Aporgafhs_New.ToString + "', " + GET_REM_For_ERP_Update() + " WHERE nr01 = '" + MK_Eggrafhs.ToString + "'")
 
                 ' Database Query (UserTimes)
                 Dim SQL_Query As String = "SELECT
@@ -397,8 +397,9 @@ Cancel_This_Quantity_Set:
             End If
             SplashScreenManager1.SetWaitFormDescription("Διαγραφή Ειδών σε εξέλιξη...")
 
-            ' Rows are walked from last to first so that removing one does not shift the handles
-            ' still to be processed, provided the list is in ascending order.
+            ' The list is sorted in ascending order and rows are walked from last to first, so
+            ' that removing one does not shift the handles still to be processed.
+            SelectedRowsIndex.Sort()
             For i = SelectedRowsIndex.Count - 1 To 0 Step -1
 
                 TXT_Dedomena_Eisodou.Text = "(Επιλογή από Λίστα)"
