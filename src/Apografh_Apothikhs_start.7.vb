@@ -69,7 +69,7 @@ Partial Public Class Apografh_Apothikhs_start
                 Call Fr_Search_After_Add_Edit_GV_List(Apografh_ID, MK_Eidous.ToString)
 
                 For Each row As DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
-                    Dim rowsToUpdate() As DataRow = TMP_DataSet.Tables("View_Main").Select("[ΜΚ Είδους] = " & MK_Eidous)
+                    Dim rowsToUpdate() As DataRow = TMP_DataSet.Tables("View_Main").Select("[ΜΚ Εγγραφής] = " & row("ΜΚ Εγγραφής").ToString)
 
                     For Each existingRow In rowsToUpdate
                         Dim rowIndex As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(existingRow)
