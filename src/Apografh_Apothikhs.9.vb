@@ -220,7 +220,7 @@ Partial Public Class Apografh_Apothikhs
             Try
                 Dim stream As New MemoryStream
                 TryCast(TMP_ColumnView, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(stream)
-                Save_Grid_Layout(Name, TryCast(TMP_ColumnView, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, stream.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(TMP_ColumnView, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, stream.ToArray)
             Catch ex As Exception
             End Try
         Next
@@ -237,7 +237,7 @@ Partial Public Class Apografh_Apothikhs
                     If(IsNothing(LUE_Kin_Eksagwghs.EditValue), "0", LUE_Kin_Eksagwghs.EditValue.ToString) & ") "
             Else
                 'Update Settings
-                SQL = "UPDATE [DEM_DB].m0_apografh_Settings SET " & vbCrLf &
+                SQL = "UPDATE [DEM_DB].m0_apografh_settings SET " & vbCrLf &
                     "Kwd_Kin_Ap_Eis =  " & If(IsNothing(LUE_Kin_Eisagwghs.EditValue), "0", LUE_Kin_Eisagwghs.EditValue.ToString) & ", " & vbCrLf &
                     "Kwd_Kin_Ap_Eks =  " & If(IsNothing(LUE_Kin_Eksagwghs.EditValue), "0", LUE_Kin_Eksagwghs.EditValue.ToString) & ", " & vbCrLf &
                     "Ypologismos_A  = '" & If(CHK_Ypolog1.Checked = True AndAlso COMBO_Ypolog1.EditValue IsNot Nothing, COMBO_Ypolog1.EditValue.ToString, "") & "', " & vbCrLf &

@@ -236,7 +236,7 @@ Partial Public Class Apografh_Apothikhs_start
 " + Chk_Allow_Negative.Checked.ToString + ") "
 
             Else
-                SQL_String = "UPDATE [DEM_DB].m0_apografh_Settings SET 
+                SQL_String = "UPDATE [DEM_DB].m0_apografh_settings SET 
 Search_SN       = " + CHK_Search_SN.Checked.ToString + ", 
 Search_Barcode  = " + CHK_Search_Barcode.Checked.ToString + ", 
 Search_Code     = " + CHK_Search_Code.Checked.ToString + ", 
@@ -272,7 +272,7 @@ WHERE nr01 = '" + remdate + "'"
                 Dim stream As New IO.MemoryStream()
                 TryCast(View, BandedGridView).SaveLayoutToStream(stream)
 
-                Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, stream.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, stream.ToArray)
 
 
             Catch ex As Exception
