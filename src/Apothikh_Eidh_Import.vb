@@ -107,7 +107,15 @@ Public Class Apothikh_Eidh_Import
 
             End If
 
-            Dim fldSu As DataTable = TMP_DataSet.Tables("Pedia_Maketas").Select("Connected_Table <> ''", "Sort_Order ASC").CopyToDataTable()
+            'Αν η φόρτωση της μακέτας απέτυχε, δεν μένουν πεδία στη λίστα
+            If Not TMP_DataSet.Tables.Contains("Pedia_Maketas") Then
+                LUE_Pinakes_Pediwn_Maketas.Properties.DataSource = Nothing
+                LUE_Pinakes_Pediwn_Maketas.EditValue = Nothing
+                Exit Sub
+            End If
+
+            Dim fldRows As DataRow() = TMP_DataSet.Tables("Pedia_Maketas").Select("Connected_Table <> ''", "Sort_Order ASC")
+            Dim fldSu As DataTable = If(fldRows.Length > 0, fldRows.CopyToDataTable(), TMP_DataSet.Tables("Pedia_Maketas").Clone())
 
             'Φόρτωση των πεδίων της μακέτας που συνδέονται με πίνακες του ERP
             LUE_Pinakes_Pediwn_Maketas.Properties.DataSource = Nothing
@@ -276,6 +284,7 @@ Public Class Apothikh_Eidh_Import
 
             Dim temp_Excel_Column As Integer
             Dim LIST_of_Rows_Values As List(Of String)
+            Dim LIST_of_Rows_Index As List(Of Integer)
             X_Errors_Found = False
 
             For Each tmpRW As DataRow In TMP_DataSet.Tables("Pedia_Maketas").Rows
@@ -286,6 +295,10 @@ Public Class Apothikh_Eidh_Import
                 Application.DoEvents()
 
                 Dim Cell_BCELL As IEnumerable(Of Cell) = Excel_Header_Range.Search(tmpRW("Περιγραφή").ToString, Search_Opts)
+                If Not Cell_BCELL.Any() Then
+                    tmpRW("Excel Found") = "False"
+                    Continue For
+                End If
 
                 xlSheet.Columns(Cell_BCELL(0).ColumnIndex).AutoFit()
 
@@ -331,6 +344,7 @@ Public Class Apothikh_Eidh_Import
                 End If
 
                 'Καθαρίζω έτσι και αλλιώς τις κενές τιμές
+                LIST_of_Rows_Index = Enumerable.Range(1, EXCEL_Last_Row_Index).Where(Function(r) Not String.IsNullOrWhiteSpace(LIST_of_Rows_Values(r - 1))).ToList()
                 LIST_of_Rows_Values.RemoveAll(Function(str) String.IsNullOrWhiteSpace(str))        ' ΔΕΝ ΠΕΙΡΑΖΕΙ Ο Ελεγχος Για TRIM [ΠΕΡΙΕΧΟΥΝ ΚΕΝΟ Η ΕΙΝΑΙ ΚΕΝΟ] ΓΙΑ ΤΟ ΕΠΟΜΕΝΟ ΒΗΜΑ (ΕΛΕΓΧΟΣ ΟΤΙ ΔΕΝ ΕΙΝΑΙ ΚΕΝΟ)
 
                 'Ελεγχος Διπλοτύπου
@@ -343,8 +357,8 @@ Public Class Apothikh_Eidh_Import
                     If LIST_of_Rows_Values.Count <> LIST_of_Rows_Values.Distinct().Count Then
 
                         For Each Rp_item As String In LIST_of_Rows_Values.GroupBy(Function(j) j).Where(Function(g) g.Count > 1).Select(Function(h) h.Key)
-                            xlSheet(LIST_of_Rows_Values.IndexOf(Rp_item.ToString) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
-                            Dim tmpC As DevExpress.Spreadsheet.Cell = xlSheet(LIST_of_Rows_Values.IndexOf(Rp_item.ToString) + 1, temp_Excel_Column)
+                            xlSheet(LIST_of_Rows_Index(LIST_of_Rows_Values.IndexOf(Rp_item.ToString)), temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                            Dim tmpC As DevExpress.Spreadsheet.Cell = xlSheet(LIST_of_Rows_Index(LIST_of_Rows_Values.IndexOf(Rp_item.ToString)), temp_Excel_Column)
                             X_Errors_Found = True
                             Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpC.RowIndex + 1).ToString("D4") & " Η τιμή [" & Rp_item.ToString & "] υπάρχει ξανά."
                             Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -367,10 +381,11 @@ Unique_Okey_To_Continue_Before_DB:
                     Memo_Errors.ScrollToCaret()
                     Application.DoEvents()
 
-                    For Each tmp_Value As String In LIST_of_Rows_Values
+                    For tmp_Idx As Integer = 0 To LIST_of_Rows_Values.Count - 1
+                        Dim tmp_Value As String = LIST_of_Rows_Values(tmp_Idx)
                         If RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].i00 WHERE " & tmpRW("DBCol").ToString & " = '" & EscapeSTR(tmp_Value.ToString) & "'") > 0 Then
-                            xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
-                            Dim tmpC As DevExpress.Spreadsheet.Cell = xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value.ToString) + 1, temp_Excel_Column)
+                            xlSheet(LIST_of_Rows_Index(tmp_Idx), temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                            Dim tmpC As DevExpress.Spreadsheet.Cell = xlSheet(LIST_of_Rows_Index(tmp_Idx), temp_Excel_Column)
                             X_Errors_Found = True
                             Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpC.RowIndex + 1).ToString("D4") & " Η τιμή [" & tmp_Value.ToString & "] βρέθηκε στο ERP."
                             Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -396,13 +411,14 @@ Unique_Okey_To_Continue_Before_DB:
                 Dim tmpER_C As DevExpress.Spreadsheet.Cell
 
 
-                For Each tmp_Value As String In LIST_of_Rows_Values
-                    tmpER_C = xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value.ToString) + 1, temp_Excel_Column)
+                For tmp_Idx As Integer = 0 To LIST_of_Rows_Values.Count - 1
+                    Dim tmp_Value As String = LIST_of_Rows_Values(tmp_Idx)
+                    tmpER_C = xlSheet(LIST_of_Rows_Index(tmp_Idx), temp_Excel_Column)
 
                     Select Case tmpRW("Var_Type").ToString
                         Case "D"
                             If Not IsDate(tmp_Value) Then
-                                xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                tmpER_C.FillColor = Color.Red
                                 X_Errors_Found = True
                                 Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Λανθασμένη Τιμή. Επιτρέπονται μόνο τιμές ημερομηνίας."
                                 Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -412,7 +428,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                         Case "B"
                             If Not {"Ναι", "Όχι", "True", "False", "0", "1"}.Contains(tmp_Value) Then
-                                xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                tmpER_C.FillColor = Color.Red
                                 X_Errors_Found = True
                                 Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Λανθασμένη Τιμή. Επιτρεπτές τιμές [Ναι/Όχι], [True/False], [0/1]."
                                 Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -422,7 +438,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                         Case "N"
                             If Not IsNumeric(tmp_Value) OrElse tmp_Value.ToUpper <> tmp_Value.ToLower OrElse Not Check_Numeric_Value_Length(tmp_Value, tmpRW("Var_Length").ToString, False) Then
-                                xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                tmpER_C.FillColor = Color.Red
 
                                 X_Errors_Found = True
                                 Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Μη αριθμητική τιμή ή υπέρβαση μήκους. [Επιτρεπτή τιμή (Ακέραιο,Δεκαδικό) = " & tmpRW("Var_Length").ToString & "]"
@@ -435,7 +451,7 @@ Unique_Okey_To_Continue_Before_DB:
                             If tmpRW("Connection_Method").ToString = "" And CDbl(tmpRW("Var_Length")) > 0 Then
 
                                 If Len(tmp_Value) > CDbl(tmpRW("Var_Length")) Then
-                                    xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                    tmpER_C.FillColor = Color.Red
 
                                     X_Errors_Found = True
                                     Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Το μήκος της τιμής υπερβαίνει το όριο των " & tmpRW("Var_Length").ToString & " χαρακτήρων."
@@ -452,7 +468,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                                 Select Case resulTable.Rows.Count
                                     Case 0
-                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                        tmpER_C.FillColor = Color.Red
                                         X_Errors_Found = True
                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Ο πίνακας τιμών του ERP δεν περιλαμβάνει ως πιθανή τιμή την [" & tmp_Value & "]."
                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -461,7 +477,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                                     Case Is > 1
                                         'Δεν υποστηρίζουμε πολλαπλές τιμές
-                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                        tmpER_C.FillColor = Color.Red
                                         X_Errors_Found = True
                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η τιμή [" & tmp_Value & "] βρίσκεται πολλαπλές φορές μέσα στον πίνακα τιμών του ERP."
                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -479,7 +495,7 @@ Unique_Okey_To_Continue_Before_DB:
                                             Select Case tmpRW("DBCol").ToString
                                                 Case "p9901" 'Για Ομάδα
                                                     If tmpRW_STX("Κωδικός Ομάδας").ToString <> tmpV Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                                                        tmpER_C.FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η μακέτα απαιτεί την τιμή [" & tmpRW_STX("Περιγραφή Ομάδας").ToString & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -490,7 +506,7 @@ Unique_Okey_To_Continue_Before_DB:
                                                 Case "p9902" 'Για Υποομάδα
 
                                                     If tmpRW_STX("Κωδικός Υποομάδας").ToString <> tmpV Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                                                        tmpER_C.FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η μακέτα απαιτεί την τιμή [" & tmpRW_STX("Περιγραφή Υποομάδας").ToString & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -502,7 +518,7 @@ Unique_Okey_To_Continue_Before_DB:
 
 
                                                     If tmpRW_STX("Κωδικός Οικογένειας").ToString <> tmpV Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                                                        tmpER_C.FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η μακέτα απαιτεί την τιμή [" & tmpRW_STX("Περιγραφή Οικογένειας").ToString & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -513,7 +529,7 @@ Unique_Okey_To_Continue_Before_DB:
                                                 Case "p911" 'Για Υποοικογένεια
 
                                                     If tmpRW_STX("Κωδικός Υποοικογένειας").ToString <> tmpV Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                                                        tmpER_C.FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η μακέτα απαιτεί την τιμή [" & tmpRW_STX("Περιγραφή Υποοικογένειας").ToString & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -534,7 +550,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                                                     'Η Ομάδα (η Τιμή) της συγκεκριμένης Γραμμής στον Excel (την Ομάδα από την οποία χρειάζεται εδώ η Υποομάδα)
                                                     If RETURN_SINGLE_VALUE("SELECT p00 FROM [PEG_DB].i21 WHERE nr01 = (SELECT p01 FROM [PEG_DB].i22 WHERE p00 = '" & EscapeSTR(tmp_Value) & "')") <> Row_Omada Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
+                                                        tmpER_C.FillColor = Color.Red             'Να μην πετάει την αναδιάταξη γραμμών
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η Yποομάδα [" & tmp_Value & "] δεν ανήκει στην Oμάδα [" & Row_Omada & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -551,7 +567,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                                                     'Υποομάδα που ανήκει η τιμή στο Excel
                                                     If RETURN_SINGLE_VALUE("SELECT p00 FROM [PEG_DB].i22 WHERE nr01 = (SELECT p01 FROM [PEG_DB].i29 WHERE p00 = '" & EscapeSTR(tmp_Value) & "')") <> Row_Omada Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                                        tmpER_C.FillColor = Color.Red
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η Oικογένεια [" & tmp_Value & "] δεν ανήκει στην Yποομάδα [" & Row_Omada & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -570,7 +586,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                                                     'Οικογένεια που ανήκει η τιμή στο Excel
                                                     If RETURN_SINGLE_VALUE("SELECT p00 FROM [PEG_DB].i29 WHERE nr01 = (SELECT p01 FROM [PEG_DB].i30 WHERE p00 = '" & EscapeSTR(tmp_Value) & "')") <> Row_Omada Then
-                                                        xlSheet(LIST_of_Rows_Values.IndexOf(tmp_Value) + 1, temp_Excel_Column).FillColor = Color.Red
+                                                        tmpER_C.FillColor = Color.Red
                                                         X_Errors_Found = True
                                                         Memo_Errors.Text &= vbCrLf & "Σειρά: " & (tmpER_C.RowIndex + 1).ToString("D4") & " Η Yποοικογένεια [" & tmp_Value & "] δεν ανήκει στην Oικογένεια [" & Row_Omada & "]."
                                                         Memo_Errors.SelectionStart = Memo_Errors.Text.Length
@@ -720,8 +736,8 @@ Unique_Okey_To_Continue_Before_DB:
                     'False'                                                                                     AS `Excel Found`,
                     i53.tax +100                                                                                AS `Sort_Order`
 
-                FROM peg_erp00.i53
-				LEFT JOIN peg_erp00.i55 ON i53.p01 = i55.p02
+                FROM [PEG_DB].i53
+				LEFT JOIN [PEG_DB].i55 ON i53.p01 = i55.p02
 				WHERE i55.p01 = '" & Omada_STX & "'
                 ORDER BY Sort_Order, Nr01"
 
@@ -732,7 +748,10 @@ Unique_Okey_To_Continue_Before_DB:
 
 
         Catch ex As Exception
-
+            If TMP_DataSet.Tables.Contains("Pedia_Maketas") Then
+                TMP_DataSet.Tables.Remove("Pedia_Maketas")
+            End If
+            DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Load_Maketa)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -768,7 +787,7 @@ Unique_Okey_To_Continue_Before_DB:
         Dim tmpLen_A_Int As Integer = Len(UV(0))
         Dim tmpLen_B_Dec As Integer = Len(UV(1))
 
-        If tmpLen_A_Int < CInt(strAL(0)) And tmpLen_B_Dec < CInt(strAL(1)) Then
+        If tmpLen_A_Int <= CInt(strAL(0)) And tmpLen_B_Dec <= CInt(strAL(1)) Then
             Check_Numeric_Value_Length = True
         End If
 
@@ -840,7 +859,7 @@ Unique_Okey_To_Continue_Before_DB:
 
                 For Each tmp_IC As DataRow In TMP_DataSet.Tables("Pedia_Maketas").Rows
 
-                    Dim tmp_cell As String = xlSheet(tmp_Row, CInt(tmp_IC("Excel ColIndex"))).Value.ToString
+                    Dim tmp_cell As String = If(CBool(tmp_IC("Excel Found")), xlSheet(tmp_Row, CInt(tmp_IC("Excel ColIndex"))).Value.ToString, "")
 
                     If CBool(tmp_IC("Excel Found")) = True Then
 
@@ -852,7 +871,11 @@ Unique_Okey_To_Continue_Before_DB:
                             Select Case tmp_IC("Var_Type").ToString
                                 Case "N"
                                     Dim LenSplit() As String = tmp_IC("Var_Length").ToString.Split(New String() {","}, StringSplitOptions.RemoveEmptyEntries)
-                                    tmp_DB_Values_Table.Add("'" & CDbl(tmp_cell).ToString("F" & LenSplit(1).ToString, US_Culture.NumberFormat) & "'")
+                                    If String.IsNullOrWhiteSpace(tmp_cell) Then
+                                        tmp_DB_Columns_Table.RemoveAt(tmp_DB_Columns_Table.Count - 1)
+                                    Else
+                                        tmp_DB_Values_Table.Add("'" & CDbl(tmp_cell).ToString("F" & If(LenSplit.Length > 1, LenSplit(1), "0"), US_Culture.NumberFormat) & "'")
+                                    End If
 
 
                                 Case "B"
