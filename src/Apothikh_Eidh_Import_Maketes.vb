@@ -408,6 +408,7 @@ Public Class Apothikh_Eidh_Import_Maketes
             ' Cleared before the checkbox is set below and restored after, so the change handler
             ' treats these sets as a reload and not as a user choice.
             Checked_From_User = False
+            Try
 
             ' Any number from 0 up counts as a linked group. -1, empty or non-numeric text unloads
             ' the group data and labels.
@@ -419,7 +420,9 @@ Public Class Apothikh_Eidh_Import_Maketes
                 CHK_Parakolouthei_STX.Checked = False
             End If
 
-            Checked_From_User = True
+            Finally
+                Checked_From_User = True
+            End Try
 
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (LUE_Maketes_EditValueChanged)." & Environment.NewLine &
@@ -485,18 +488,21 @@ Public Class Apothikh_Eidh_Import_Maketes
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
 
-            Dim Aquamarine_Font As New Font("Tahoma", 10, FontStyle.Bold)
+            Using Aquamarine_Font As New Font("Tahoma", 10, FontStyle.Bold)
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), r)
+                    Using Aquamarine_Brush As New SolidBrush(Color.Aquamarine)
+                        e.Graphics.FillRectangle(Aquamarine_Brush, r)
+                    End Using
             End Select
 
             e.Appearance.Font = Aquamarine_Font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
             e.Handled = True
+            End Using
 
         Catch ex As Exception
 
@@ -1075,6 +1081,10 @@ WHERE nr01 = '" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "ΜΚ").ToSt
 
             Grid_List.DataSource = Nothing
 
+            If TMP_DataSet.Tables.Contains("Pedia_Maketas") Then
+                TMP_DataSet.Tables.Remove("Pedia_Maketas")
+            End If
+
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Delete_Click)." & Environment.NewLine &
                             "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -1107,6 +1117,8 @@ WHERE nr01 = '" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "ΜΚ").ToSt
             Grid_Export.MainView = GV_Export
 
             Me.Controls.Add(Grid_Export)
+
+            Try
 
             'Διαβάζει τις εγγραφές
             Call Fr_Refresh_List()
@@ -1221,6 +1233,11 @@ WHERE nr01 = '" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "ΜΚ").ToSt
                 End If
 
             End With
+
+            Finally
+                Me.Controls.Remove(Grid_Export)
+                Grid_Export.Dispose()
+            End Try
 
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Xls_Export_Click)." & Environment.NewLine &
