@@ -234,7 +234,12 @@ Partial Public Class Astheneis
             Dim Rec_ID As Integer = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ.")
 
             ' Check Edit 
-            RETURN_SINGLE_VALUE("SELECT user from [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & Rec_ID & "'")
+            Dim Lock_User As Object = RETURN_SINGLE_VALUE("SELECT user from [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & Rec_ID & "'")
+            If Convert.ToString(Lock_User) <> "" Then
+                XtraMessageBox.Show(Me, "Η εγγραφή είναι κλειδωμένη από τον χρήστη " & Convert.ToString(Lock_User) & ".", "Μήνυμα Σφάλματος",
+                                    MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
 
             ' Escaped User Name
             Dim Safe_User As String = MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(MainForm.Username, ""))
@@ -317,7 +322,7 @@ Partial Public Class Astheneis
 
             ' SELECT THE NEW RECORD IN THE LIST
             Select_Rec_ID = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), New_Rec_ID.ToString)
-            If Select_Rec_ID > 0 Then
+            If Select_Rec_ID >= 0 Then
                 GV_List.ClearSelection()
                 GV_List.SelectRow(Select_Rec_ID)
                 GV_List.FocusedRowHandle = Select_Rec_ID
@@ -483,11 +488,12 @@ Partial Public Class Astheneis
             If {"Κωδ."}.Contains(e.Column.FieldName) Then
                 e.DefaultDraw()
                 Dim Rect As Rectangle = e.Bounds : Rect.Inflate(-1, -1)
-                Dim MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
-                e.Appearance.Font = MV_Font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                Using MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
+                    e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
+                    e.Appearance.Font = MV_Font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                End Using
                 e.Handled = True
             End If
 
@@ -505,11 +511,12 @@ Partial Public Class Astheneis
             If {"Κωδ."}.Contains(e.Column.FieldName) Then
                 e.DefaultDraw()
                 Dim Rect As Rectangle = e.Bounds : Rect.Inflate(-1, -1)
-                Dim MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
-                e.Appearance.Font = MV_Font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                Using MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
+                    e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
+                    e.Appearance.Font = MV_Font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                End Using
                 e.Handled = True
             End If
 
@@ -658,7 +665,7 @@ Partial Public Class Astheneis
                 ' Save The Data
                 Dim TmpEdit = New MemoryStream()
                 TryCast(View_Enum, BandedGridView).SaveLayoutToStream(TmpEdit)
-                Save_Grid_Layout(Name, TryCast(View_Enum, BandedGridView).Name, TmpEdit.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(View_Enum, BandedGridView).Name, TmpEdit.ToArray)
             Catch ex As Exception
             End Try
         Next
