@@ -206,7 +206,7 @@ Partial Public Class B2B_Incomming
                 DirectCast(View_Eggrafes.Columns("Κωδ."), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # "))
                 ' The quantity total uses group separators and two decimals. For example, 1234.5
                 ' shows as 1,234.50 with invariant separators.
-                DirectCast(View_Eggrafes.Columns("Ποσότητα"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα", "{0:#,#.00} "))
+                DirectCast(View_Eggrafes.Columns("Ποσότητα"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα", "{0:#,0.00} "))
                 ' The leading 0 keeps a zero total visible as 0.00 €. For example, 1234.5 shows as
                 ' 1,234.50 €.
                 DirectCast(View_Eggrafes.Columns("Μερικό Σύνολο"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Μερικό Σύνολο", "{0:0,#.00} € "))

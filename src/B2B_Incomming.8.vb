@@ -181,11 +181,12 @@ Partial Public Class B2B_Incomming
             ' Inflate(-1, -1) shrinks the cell by one pixel per side, e.g. 100x20 becomes 98x18.
             ' The blue fill around it then shows as a one-pixel border.
             Dim LineRect As Rectangle = e.Bounds : LineRect.Inflate(-1, -1)
-            Dim NewFont As New System.Drawing.Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), LineRect)
-            e.Appearance.Font = NewFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, LineRect)
+            Using NewFont As New System.Drawing.Font("Tahoma", 10, FontStyle.Bold), Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(Back_Brush, LineRect)
+                e.Appearance.Font = NewFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, LineRect)
+            End Using
             ' Stops the grid painting over the custom drawing.
             e.Handled = True
         Catch ex As Exception
@@ -198,12 +199,13 @@ Partial Public Class B2B_Incomming
             If Not {"Κωδ."}.Contains(e.Column.FieldName) Then Exit Sub
             e.DefaultDraw()
             Dim LineRect As Rectangle = e.Bounds : LineRect.Inflate(-1, -1)
-            Dim NewFont As New System.Drawing.Font("Tahoma", 10, FontStyle.Bold)
-            ' Same layout as the column footer, but with a red border for the row footer.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), LineRect)
-            e.Appearance.Font = NewFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, LineRect)
+            Using NewFont As New System.Drawing.Font("Tahoma", 10, FontStyle.Bold), Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                ' Same layout as the column footer, but with a red border for the row footer.
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(Back_Brush, LineRect)
+                e.Appearance.Font = NewFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, LineRect)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try
