@@ -293,8 +293,7 @@ Public Class Astheneis_Add_Edit
     Private Sub DT_Hm_Gennhshs_EditValueChanged(sender As Object, e As EventArgs) Handles DT_Hm_Gennhshs.EditValueChanged
         If IsDate(DT_Hm_Gennhshs.Text) = True Then
             Dim Hm_Gennhshs As Date = DT_Hm_Gennhshs.DateTime.ToShortDateString
-            Dim Diafora_Hm As TimeSpan = Now.Date - Hm_Gennhshs
-            Dim Etwn As String = Str(Int(Diafora_Hm.Days / 365)) & " Ετών"
+            Dim Etwn As String = Str(Now.Year - Hm_Gennhshs.Year - If(Now.Date < Hm_Gennhshs.AddYears(Now.Year - Hm_Gennhshs.Year), 1, 0)) & " Ετών"
             TXT_Hlikia.Text = Etwn
         Else
             TXT_Hlikia.Text = ""

@@ -234,7 +234,7 @@ Partial Public Class B2B_Incomming
                     CONCAT(astheneis.Epwnymo, ' ', astheneis.Onoma)                                         AS `Όνομα Ασθενούς`,
                     CONCAT(astheneis.Thl_Stathero, ' / ', astheneis.Thl_Kinhto, ' / ', astheneis.email)     AS `Επικοινωνία Ασθενούς`,
                     astheneis.Hm_Gennhshs                                                                   AS `Ημ. Γέννησης Ασθενούς`,
-                    FLOOR(DATEDIFF(CURDATE(), date(astheneis.hm_gennhshs)) / 365)                           AS `Ηλικία Ασθενούς`,
+                    TIMESTAMPDIFF(YEAR, date(astheneis.hm_gennhshs), CURDATE())                             AS `Ηλικία Ασθενούς`,
                     CONCAT(doctors.epwnymo, ' ', doctors.onoma)                                             AS `Γιατρός Ασθενούς`,
 
                     CAST(CONCAT(paraggelies.remfdate, ' ', paraggelies.remftime) AS DATETIME)               AS `Ημ. Καταχώρησης`,
