@@ -144,7 +144,7 @@ Partial Public Class B2B_Incomming
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
             ' Clearing the selection raises LUE_Row_Filter_EditValueChanged, which clears the grid
@@ -205,11 +205,14 @@ Partial Public Class B2B_Incomming
                     Fr_Load_Row_Filters()
 
                     ' The insert returns no id, so the new row is found again by its name. If two
-                    ' filters share a name, the row returned may not be the one just saved.
-                    Dim DRV As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result)
+                    ' filters share a name, the one with the highest key, the newest, is taken.
+                    Dim DRV As DataRowView = Nothing
+                    For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                        If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (DRV Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(DRV("Κωδ."))) Then DRV = Row
+                    Next
                     ' Setting EditValue raises EditValueChanged, which applies the saved filter
-                    ' string from the reloaded table.
-                    LUE_Row_Filter.EditValue = CULng(DRV.Item("Κωδ."))
+                    ' string from the reloaded table. The key is set as the text of the key column.
+                    LUE_Row_Filter.EditValue = DRV.Item("Κωδ.")
 
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
@@ -243,7 +246,7 @@ Partial Public Class B2B_Incomming
 
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 Dim FilterID As String = LUE_Row_Filter.EditValue.ToString()
@@ -251,11 +254,10 @@ Partial Public Class B2B_Incomming
                 ' an empty one.
                 Dim SQL_Command As String = "UPDATE [DEM_DB].m0_settings_layout_filters SET Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FilterID & "'"
                 DATABASE_UPDATE(SQL_Command)
-                ' Reloading clears the selection, so the same key is selected again below. With
-                ' the "-1" placeholder row selected, CULng throws OverflowException and the Catch
-                ' reports it.
+                ' Reloading clears the selection, so the same key is selected again below, as the
+                ' text of the key column. The "-1" placeholder row is refused above.
                 Fr_Load_Row_Filters()
-                LUE_Row_Filter.EditValue = CULng(FilterID)
+                LUE_Row_Filter.EditValue = FilterID
 
                 XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -265,7 +267,8 @@ Partial Public Class B2B_Incomming
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        Try
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             Dim FilterID As String = LUE_Row_Filter.EditValue.ToString()
@@ -290,11 +293,14 @@ Partial Public Class B2B_Incomming
                 Fr_Load_Row_Filters()
                 ' Reloading clears the selection, so the renamed filter is selected again by its
                 ' key.
-                LUE_Row_Filter.EditValue = CULng(FilterID)
+                LUE_Row_Filter.EditValue = FilterID
 
                 XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString()), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 #Region "Buttons Ribbon - Export"
