@@ -183,7 +183,11 @@ Partial Public Class B2B_Incomming
             ' Ανάκτηση του ID από τα στοιχεία του Οικονομικού 
             Dim ID As Integer = CType(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ."), Integer)
 
-            Call RETURN_SINGLE_VALUE("SELECT user from [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & ID & "'")
+            Dim Lock_User As Object = RETURN_SINGLE_VALUE("SELECT user from [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & ID & "'")
+            If Lock_User IsNot Nothing AndAlso Lock_User.ToString() <> "" AndAlso Lock_User.ToString() <> MainForm.Username Then
+                Call XtraMessageBox.Show(Me, "Η εγγραφή είναι κλειδωμένη από τον χρήστη " & Lock_User.ToString() & ".", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
 
             ' Δημιουργία της εγγραφής στους κλειδωμένους
             Dim SQL As String = "INSERT INTO [DEM_DB].m0_locked_recs (Table_Name, User, Rec_Num, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES
@@ -191,15 +195,17 @@ Partial Public Class B2B_Incomming
             ' Writes a lock row for 'm1_doctors' under the current user before the dialog opens.
             DATABASE_UPDATE(SQL)
 
-            Doctors_Economics.Doctor_Code = ID.ToString()
-            Doctors_Economics.Doctor_Name = (GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Επώνυμο")).ToString() & " " & (GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Όνομα")).ToString()
-            Doctors_Economics.ShowDialog()
-
-            ' Διαγραφή της εγγραφής στους κλειδωμένους
-            SQL = "DELETE FROM [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & ID & "' AND User = '" & MainForm.Username & "'"
-            ' Deletes only this user's lock row. It is reached only if nothing above throws;
-            ' otherwise the Catch runs and the row stays.
-            DATABASE_DELETE(SQL)
+            Try
+                Doctors_Economics.Doctor_Code = ID.ToString()
+                Doctors_Economics.Doctor_Name = (GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Επώνυμο")).ToString() & " " & (GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Όνομα")).ToString()
+                Doctors_Economics.ShowDialog()
+            Finally
+                ' Διαγραφή της εγγραφής στους κλειδωμένους
+                SQL = "DELETE FROM [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & ID & "' AND User = '" & MainForm.Username & "'"
+                ' Deletes only this user's lock row. It runs even when the code above throws,
+                ' before the outer Catch reports the error.
+                DATABASE_DELETE(SQL)
+            End Try
 
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (ButtonEdit_Economics_ButtonClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(Not ex.InnerException Is Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -223,9 +229,8 @@ Partial Public Class B2B_Incomming
 
                 Dim MS As New MemoryStream()
                 TryCast(Obj, BandedGridView).SaveLayoutToStream(MS)
-                ' GetBuffer returns the stream's internal array, which can be longer than
-                ' MS.Length.
-                Save_Grid_Layout(Me.Name, TryCast(Obj, BandedGridView).Name, MS.GetBuffer())
+                ' ToArray returns only the bytes written, exactly MS.Length long.
+                Save_Grid_Layout(Me.Name, TryCast(Obj, BandedGridView).Name, MS.ToArray())
             Catch ex As Exception
 
             End Try
