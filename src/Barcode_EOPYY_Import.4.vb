@@ -72,7 +72,7 @@ Partial Public Class Barcode_EOPYY_Import
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
 
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The column stays in the data source so its value can still be read. Only its display
@@ -140,12 +140,15 @@ Partial Public Class Barcode_EOPYY_Import
                 Fr_Load_Row_Filters()
 
                 '// Αντικατάσταση Επιλεγμένου
-                Dim FILTER_ROW = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result), DataRowView)
-                ' The new row is found by its display name, not its key. If another filter of this
-                ' user has the same name, that row may be the one selected. If no row matches,
+                Dim FILTER_ROW As DataRowView = Nothing
+                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (FILTER_ROW Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(FILTER_ROW("Κωδ."))) Then FILTER_ROW = Row
+                Next
+                ' The new row is found by its display name. If other filters of this user have the
+                ' same name, the row with the highest key, the newest one, is selected. If no row matches,
                 ' FILTER_ROW is Nothing and the Catch runs, but the insert has already been
                 ' stored.
-                LUE_Row_Filter.EditValue = CULng(FILTER_ROW("Κωδ."))
+                LUE_Row_Filter.EditValue = FILTER_ROW("Κωδ.")
 
                 '// Ενημέρωση Χρήστη
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -188,7 +191,7 @@ Partial Public Class Barcode_EOPYY_Import
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
             '// Έλεγχος για Επιλεγμένο Filter
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -202,9 +205,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString()) & "' WHERE nr01 = '" & Foun
             '// Ανανέωση Φίλτρων
             Fr_Load_Row_Filters()
 
-            ' The saved key is set again as a ULong, the same type used when a new filter is
-            ' selected after a save.
-            LUE_Row_Filter.EditValue = CULng(Found_ID)
+            ' The saved key is set again as text, the type of the key column (the union with
+            ' '-1' makes it text), the same as when a new filter is selected after a save.
+            LUE_Row_Filter.EditValue = Found_ID
 
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
@@ -222,6 +225,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString()) & "' WHERE nr01 = '" & Foun
         End If
 
         Dim Found_ID = LUE_Row_Filter.EditValue.ToString
+        If Found_ID = "-1" Then
+            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         '// Ενημέρωση Ονόματος
         Dim Input As New TextEdit
@@ -241,7 +248,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString()) & "' WHERE nr01 = '" & Foun
             '// Ανανέωση Φίλτρων
             Fr_Load_Row_Filters()
 
-            LUE_Row_Filter.EditValue = CULng(Found_ID)
+            LUE_Row_Filter.EditValue = Found_ID
 
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
