@@ -28,12 +28,13 @@ Partial Public Class Barcode_EOPYY_Import
             ' bounds stays visible as a 1-pixel frame.
             Rectangle.Inflate(-1, -1)
 
-            Dim Font_Custom As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rectangle)
+            Using Font_Custom As New Font("Tahoma", 10, FontStyle.Bold), Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(Back_Brush, Rectangle)
 
-            e.Appearance.Font = Font_Custom
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rectangle)
+                e.Appearance.Font = Font_Custom
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rectangle)
+            End Using
 
             ' Marking the cell handled stops the grid from drawing the default footer over this
             ' one.
@@ -160,7 +161,7 @@ Partial Public Class Barcode_EOPYY_Import
                     GV_List.UpdateTotalSummary()
             End Select
         Catch ex As Exception
-
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (GV_List_CellValueChanged)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub GV_List_CustomRowCellEdit(ByVal sender As Object, ByVal e As CustomRowCellEditEventArgs) Handles GV_List.CustomRowCellEdit
@@ -230,9 +231,9 @@ Partial Public Class Barcode_EOPYY_Import
                 ' before the new workbook is read.
                 Combo_Fyllo_Excel.EditValue = Nothing
 
-                ' This overload opens the file with read-write access, so a read-only or locked
-                ' file raises an error and the handler below shows it.
-                Using fs As New FileStream(Dialog.FileName, FileMode.Open)
+                ' The file is opened for reading only. A locked file raises an error and the
+                ' handler below shows it.
+                Using fs As New FileStream(Dialog.FileName, FileMode.Open, FileAccess.Read)
                     Excel_Control.LoadDocument(fs, DocumentFormat.Xlsx)
 
                     Dim workbook As IWorkbook = Excel_Control.Document
@@ -279,7 +280,7 @@ Partial Public Class Barcode_EOPYY_Import
             Dim OIWorksheet As Worksheet = Excel_WorkBook.Worksheets.ActiveWorksheet
             Dim range As CellRange = OIWorksheet.GetUsedRange()
 
-            For iCol = 0 To range.ColumnCount - 1
+            For iCol = range.LeftColumnIndex To range.RightColumnIndex
                 ' Only columns with a non-empty first-row cell are offered. They are listed by
                 ' column letter, not by header text.
                 If CType(OIWorksheet.Cells(0, iCol), CellRange).Value.ToString = "" Then

@@ -133,7 +133,7 @@ Partial Public Class Barcode_EOPYY_Import
             Try
                 Dim LO_Stream As New MemoryStream()
                 VW.SaveLayoutToStream(LO_Stream)
-                Save_Grid_Layout(Me.Name, VW.Name, LO_Stream.GetBuffer)
+                Save_Grid_Layout(Me.Name, VW.Name, LO_Stream.ToArray)
             Catch ex As Exception
                 XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Barcode_EOPPY_Import_FormClosing). // Αδύνατη αποθήκευση View Layout [" & VW.Name & "]" &
                                     vbNewLine & "Σφάλμα: " & ex.Message & " " & ex.InnerException?.ToString,
