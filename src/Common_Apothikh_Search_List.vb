@@ -72,9 +72,9 @@ Public Class Common_Apothikh_Search_List
                 Fr_Arxikopoihsh_View_Main()
             End If
 
-            ' The query runs again only when the warehouse differs from the one last searched.
-            ' Both start empty, so a first showing with an empty Apoth_Xwros runs no query here.
-            If Apoth_Xwros <> Prev_Search_Apoth_Xwros Then BTN_Refresh.PerformClick()
+            ' The query runs again when the warehouse differs from the one last searched.
+            ' It also runs while the grid holds no data, as on a first showing or after a failed query.
+            If Apoth_Xwros <> Prev_Search_Apoth_Xwros OrElse Grid_List.DataSource Is Nothing Then BTN_Refresh.PerformClick()
             ' Fr_Return_The_String reads the focused row only while Ret_String is empty, so it is
             ' reset on every showing.
             Ret_String = ""
@@ -429,6 +429,9 @@ Public Class Common_Apothikh_Search_List
             Fr_Load_SQL_Query()
             '_________ΆΜΕΣΗ ΦΟΡΤΩΣΗ ΔΕΔΟΜΕΝΩΝ TELOS________________ΆΜΕΣΗ ΦΟΡΤΩΣΗ ΔΕΔΟΜΕΝΩΝ TELOS_____________
 
+            For Each Img As Image In Dic_Images.Values
+                Img.Dispose()
+            Next
             Dic_Images.Clear()
 
         Catch ex As Exception
@@ -504,13 +507,13 @@ Public Class Common_Apothikh_Search_List
                 LEFT JOIN [PEG_DB].i30      ON i00.p911  = i30.nr01                                                                                         /* Υποοικογένειες Ειδών */
                 LEFT JOIN [PEG_DB].i01_tot1 ON i00.pno   = i01_tot1.code " & If(Apoth_Xwros = "", "", " AND i01_tot1.xoros = '" & Apoth_Xwros.Replace("\", "\\").Replace("'", "''") & "'") & "    /* Αποθήκη */
 
-				WHERE i00.p203 IN ([%%Energo%%])
+				WHERE IFNULL(i00.p203, '0') IN ([%%Energo%%])
                 GROUP BY i00.pno				
                 ORDER BY `Υπόλοιπο Αποθήκης` DESC"
 
             ' Radio value "1" becomes '0', '1' (all), "2" becomes '0' (active) and "3" becomes '1'
-            ' (inactive). Rows whose p203 is NULL match none of these lists, even though the
-            ' Ενεργό column would show them as active through IFNULL.
+            ' (inactive). Rows whose p203 is NULL are treated as '0', as the Ενεργό column
+            ' shows them through IFNULL.
             Sql_Query = Sql_Query.Replace("[%%Energo%%]", If(RDG_Energa.EditValue.ToString = "1", "'0', '1'", If(RDG_Energa.EditValue.ToString = "2", "'0'", "'1'")))
 
             ' Table names in a DataSet must be unique, so the old table is removed before the new
@@ -729,11 +732,12 @@ Public Class Common_Apothikh_Search_List
             Dim Bounds As Rectangle = e.Bounds
             Bounds.Inflate(-1, -1)
 
-            Dim Ftrfont1 As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
-            e.Appearance.Font = Ftrfont1
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
+            Using Ftrfont1 As New Font("Tahoma", 10, FontStyle.Bold), Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(Back_Brush, Bounds)
+                e.Appearance.Font = Ftrfont1
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try
@@ -825,6 +829,7 @@ Public Class Common_Apothikh_Search_List
     Private Sub Fr_Return_The_String()
         ' Returns the item code (Κωδικός), not ΜΚ. Setting DialogResult closes a dialog shown with
         ' ShowDialog.
+        If Ret_String = "" AndAlso Not GV_List.IsDataRow(GV_List.FocusedRowHandle) Then Exit Sub
         If Ret_String = "" Then Ret_String = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("Κωδικός")).ToString
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
@@ -843,7 +848,7 @@ Public Class Common_Apothikh_Search_List
                 TryCast(vw, BandedGridView).SaveLayoutToStream(Ms)
                 ' Stored under the form name and the view name "View_Main", the same key read in
                 ' Fr_Arxikopoihsh_View_Main and removed by Restore Layout.
-                Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(vw, BandedGridView).Name, Ms.GetBuffer)
+                Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(vw, BandedGridView).Name, Ms.ToArray)
             Catch ex As Exception
             End Try
         Next
