@@ -239,7 +239,7 @@ UNION ALL
 			REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 
 			REP_LUE_Row_Filter.PopulateColumns()
-			REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+			REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 			REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
 			REP_LUE_Row_Filter.Columns("Filter").Visible = False
 			' Clearing the selection after a reload raises EditValueChanged if a filter was
@@ -294,10 +294,13 @@ UNION ALL
 
 					'Επαναφόρτωση την layout
 					Call Fr_Load_Row_Filters()
-					' After the reload the new row is found by its name, and it becomes the
-					' selection.
-					Dim drv_Row As DataRowView = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Filter_Name), DataRowView)
-					LUE_Row_Filter.EditValue = CULng(drv_Row.Item("Κωδ."))
+					' After the reload the new row is found by its name (of rows with that name the
+					' highest key, the newest), and it becomes the selection.
+					Dim New_Key As Long = -1
+					For Each dr_Filter As DataRow In TMP_DataSet.Tables("Filters").Rows
+						If dr_Filter.Item("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso CLng(dr_Filter.Item("Κωδ.")) > New_Key Then New_Key = CLng(dr_Filter.Item("Κωδ."))
+					Next
+					LUE_Row_Filter.EditValue = CULng(New_Key)
 					XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 				End If
 			End If
@@ -331,7 +334,7 @@ UNION ALL
 	End Sub
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing = True Then
+			If LUE_Row_Filter.EditValue Is Nothing = True OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			Else
