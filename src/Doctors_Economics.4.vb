@@ -11,7 +11,7 @@ Partial Public Class Doctors_Economics
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -278,13 +278,14 @@ Partial Public Class Doctors_Economics
             ' Shrinking by one pixel on each side leaves a one-pixel frame. Bounds of 100×20 at
             ' (0,0) give an inner area of 98×18 at (1,1).
             r.Inflate(-1, -1)
-            Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Using fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
 
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
 
-            e.Appearance.Font = fnt
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Appearance.Font = fnt
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
 
             e.Handled = True
         Catch ex As Exception
@@ -302,14 +303,15 @@ Partial Public Class Doctors_Economics
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Using fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
 
-            ' Same drawing as the view footer, but with a red frame to tell group footers apart.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                ' Same drawing as the view footer, but with a red frame to tell group footers apart.
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
 
-            e.Appearance.Font = fnt
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Appearance.Font = fnt
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
 
             e.Handled = True
         Catch ex As Exception
