@@ -103,7 +103,7 @@ Partial Public Class Doctors_Economics
                     ' A negative handle means the new ID is not among the visible rows, and the
                     ' focus is then left unchanged.
                     RowHandle = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), ID.ToString)
-                    If RowHandle > 0 Then
+                    If RowHandle >= 0 Then
                         GV_List.ClearSelection()
                         GV_List.SelectRow(RowHandle)
                         GV_List.FocusedRowHandle = RowHandle
@@ -240,6 +240,8 @@ Partial Public Class Doctors_Economics
                                 "ID = " & ID & vbCrLf &
                                 "Σφάλμα: " & ex.Message & " " & ex.InnerException?.ToString(), "Μήνυμα Σφάλματος",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Unlock_Record_After_Edit(SQL_Table_Name, ID)
         End Try
     End Sub
 
