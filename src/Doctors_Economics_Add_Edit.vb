@@ -146,6 +146,7 @@ Public Class Doctors_Economics_Add_Edit
         Try
             ' GetColumnValue gives Nothing when no patient is selected. The catch then absorbs the
             ' failed ToString.
+            LUE_Asthenhs.Properties.Appearance.BackColor = Color.Empty
             If LUE_Asthenhs.GetColumnValue("Ενεργός").ToString = "Όχι" Then
                 LUE_Asthenhs.Properties.Appearance.BackColor = Color.Red
             End If
@@ -195,7 +196,7 @@ P02_Time          = '" & Convert.ToDateTime(TE_Time.EditValue).ToString("HH:mm")
 Kathgoria_Kinhshs = '" & If(Combo_Kin_Code.EditValue.ToString = "Χρέωση", "1", "2") & "', 
 Poso              = '" & CDbl(Spin_Poso.EditValue).ToString("F2", US_Culture.NumberFormat) & "', 
 nr01_asthenhs     = '" & If(LUE_Asthenhs.EditValue Is Nothing, "-1", LUE_Asthenhs.EditValue.ToString) & "', 
-Typos             = '" & If(Combo_Typos.EditValue Is Nothing, "", Combo_Typos.Text) & "', 
+Typos             = '" & If(Combo_Typos.EditValue Is Nothing, "", MySqlHelper.EscapeString(Combo_Typos.Text)) & "', 
 Temaxia           = '" & Spin_Temaxia.EditValue.ToString & "', 
 Sxolia            = '" & MySqlHelper.EscapeString(String_Limit(Memo_Sxolia.Text, 1000)) & "', 
 " & GET_REM_For_ERP_Update() & "WHERE nr01 = '" & Do_Edit_ID & "'")
@@ -210,7 +211,7 @@ Sxolia            = '" & MySqlHelper.EscapeString(String_Limit(Memo_Sxolia.Text,
 '" & If(Combo_Kin_Code.EditValue.ToString = "Χρέωση", "1", "2") & "', 
 '" & CDbl(Spin_Poso.EditValue).ToString("F2", US_Culture.NumberFormat) & "', 
 '" & If(LUE_Asthenhs.EditValue Is Nothing, "-1", LUE_Asthenhs.EditValue.ToString) & "', 
-'" & If(Combo_Typos.EditValue Is Nothing, "", Combo_Typos.Text) & "', 
+'" & If(Combo_Typos.EditValue Is Nothing, "", MySqlHelper.EscapeString(Combo_Typos.Text)) & "', 
 '" & Spin_Temaxia.EditValue.ToString & "', 
 '" & MySqlHelper.EscapeString(String_Limit(Memo_Sxolia.Text, 1000)) & "', 
 " & GET_REM_For_ERP_Insert() & "); SELECT LAST_INSERT_ID();"
