@@ -577,7 +577,7 @@ Public Class Doctors_List
             REP_LUE_Row_Filter.DisplayMember = "Όνομα Φίλτρου"
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
-            REP_LUE_Row_Filter.PopulateColumns() : REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.PopulateColumns() : REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             ' ΑΠΟΚΡΥΨΗ COLUMNS
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15 : REP_LUE_Row_Filter.Columns("Filter").Visible = False
             ' ΕΠΑΝΑΦΟΡΑ ΤΙΜΗΣ
@@ -636,10 +636,9 @@ Public Class Doctors_List
                 ' UPDATE FILTERS + SELECT NEW
                 Fr_Load_Row_Filters()
                 ' The new row is found by its display name because the insert returns no id. Names
-                ' are not checked for uniqueness, so the lookup returns whichever row matches the
-                ' name.
-                Dim TMP_DataRowView As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(TMP_Result)
-                LUE_Row_Filter.EditValue = CULng(TMP_DataRowView("Κωδ."))
+                ' are not checked for uniqueness, so of the rows with this name the highest id (the
+                ' newest) is taken.
+                LUE_Row_Filter.EditValue = TMP_DataSet.Tables("Filters").Rows.Cast(Of DataRow)().Where(Function(r) r("Όνομα Φίλτρου").ToString = TMP_Result.ToString AndAlso r("Κωδ.").ToString <> "-1").Max(Function(r) CULng(r("Κωδ.")))
 
                 ' OK MESSAGE
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -696,6 +695,10 @@ Public Class Doctors_List
 
             ' EXTRACT FILTER VALUES
             Dim SavedFilter_ID As String = LUE_Row_Filter.EditValue.ToString
+            If SavedFilter_ID = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
             ' UPDATE FILTER
             DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET 
@@ -728,6 +731,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
 
         ' DEFINE FILTER_ID A
         Dim SavedFilter_ID As String = LUE_Row_Filter.EditValue.ToString
+        If SavedFilter_ID = "-1" Then
+            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         ' DEFINE NEW FILTER NAME INPUT BOX
         Dim TextEditor As New TextEdit
@@ -1008,11 +1015,12 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
             If Selected_Names.Contains(e.Column.FieldName) Then
                 e.DefaultDraw()
                 Dim Rect As Rectangle = e.Bounds : Rect.Inflate(-1, -1)
-                Dim MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
-                e.Appearance.Font = MV_Font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                Using MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold), MV_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                    e.Graphics.FillRectangle(MV_Brush, Rect)
+                    e.Appearance.Font = MV_Font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                End Using
                 e.Handled = True
             End If
 
@@ -1036,11 +1044,12 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
             If Selected_Names.Contains(e.Column.FieldName) Then
                 e.DefaultDraw()
                 Dim Rect As Rectangle = e.Bounds : Rect.Inflate(-1, -1)
-                Dim MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
-                e.Appearance.Font = MV_Font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                Using MV_Font As New System.Drawing.Font("Tahoma", 10, System.Drawing.FontStyle.Bold)
+                    e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rect)
+                    e.Appearance.Font = MV_Font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rect)
+                End Using
                 e.Handled = True
             End If
 
@@ -1161,7 +1170,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
 
             ' ΚΑΝΟΥΜΕ ΕΠΙΛΟΓΗ ΤΗΣ ΚΑΙΝΟΥΡΙΑΣ ΕΓΓΡΑΦΗΣ ΣΤΗΝ LISTA
             Select_Rec_ID = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), New_Rec_ID.ToString)
-            If Select_Rec_ID > 0 Then
+            If Select_Rec_ID >= 0 Then
                 GV_List.ClearSelection()
                 GV_List.SelectRow(Select_Rec_ID)
                 GV_List.FocusedRowHandle = Select_Rec_ID
@@ -1303,6 +1312,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " & Rec_ID & ControlChars.NewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' UNLOCK RECORD
+            Unlock_Record_After_Edit(SQL_Table_Name, Rec_ID)
         End Try
     End Sub
 
@@ -1326,6 +1338,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
 
             ' CHECK IF RECORD IS LOCKED
             Dim DBLookup_Check As String = RETURN_SINGLE_VALUE("SELECT user from [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_doctors' AND Rec_Num = '" & Rec_ID & "'")
+            If Not String.IsNullOrEmpty(DBLookup_Check) Then
+                XtraMessageBox.Show(Me, "Η εγγραφή χρησιμοποιείται από τον χρήστη [" & DBLookup_Check & "].", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
 
             ' LOCK RECORD
             DATABASE_UPDATE("INSERT INTO [DEM_DB].m0_locked_recs (Table_Name, User, Rec_Num, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES
@@ -1367,7 +1383,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
             Try
                 Dim fs As New System.IO.MemoryStream
                 TryCast(MyView, BandedGridView).SaveLayoutToStream(fs)
-                Save_Grid_Layout(Me.Name, TryCast(MyView, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, fs.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(MyView, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, fs.ToArray)
             Catch ex As Exception : End Try
         Next
 
