@@ -148,7 +148,7 @@ Partial Public Class Doctors_Report
 			' row.
 			REP_LUE_Row_Filter.DisplayMember = "Όνομα Φίλτρου" : REP_LUE_Row_Filter.ValueMember = "Κωδ."
 			REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
-			REP_LUE_Row_Filter.PopulateColumns() : REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+			REP_LUE_Row_Filter.PopulateColumns() : REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 			REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
 			' The Filter column stays in the data source but is hidden, because the handlers read
 			' the expression from the selected row.
@@ -190,8 +190,8 @@ Partial Public Class Doctors_Report
 			' XtraInputBox.Show returns Nothing when the dialog is cancelled, and then nothing is
 			' saved.
 			If Input_Box_Data Is Nothing Then Exit Sub
-			' The name is cut to 50 characters before it is stored. The display-value lookup below
-			' uses the same cut name, so it looks for exactly what was inserted.
+			' The name is cut to 50 characters before it is stored. The lookup by name below uses
+			' the same cut name, so it looks for exactly what was inserted.
 			Input_Box_Data = String_Limit(Input_Box_Data.ToString(), 50)
 			Call DATABASE_UPDATE("INSERT INTO [DEM_DB].m0_settings_layout_filters (User, Form_Name, Type, Name, Value) VALUES (
 '" & EscapeSTR(MainForm.Username & "") & "', 
@@ -201,9 +201,12 @@ Partial Public Class Doctors_Report
 '" & EscapeSTR(GV_List.ActiveFilterString) & "')")
 			Call Fr_Load_Row_Filters()
 			' The new row's key is not returned by the insert, so the row is found again by its
-			' name after the reload.
-			Dim Row As System.Data.DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Input_Box_Data)
-			LUE_Row_Filter.EditValue = CULng(Row.Item("Κωδ."))
+			' name after the reload. Among rows with that name, the highest key is the newest.
+			Dim New_Key As ULong = 0
+			For Each Filter_Row As System.Data.DataRow In TMP_DataSet.Tables("Filters").Rows
+				If Filter_Row.Item("Όνομα Φίλτρου").ToString() = Input_Box_Data.ToString() AndAlso Filter_Row.Item("Κωδ.").ToString() <> "-1" AndAlso CULng(Filter_Row.Item("Κωδ.")) > New_Key Then New_Key = CULng(Filter_Row.Item("Κωδ."))
+			Next
+			LUE_Row_Filter.EditValue = New_Key
 			DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
 		Catch ex As Exception
 			DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Save_Filter_ItemClick)." & vbNewLine & _
@@ -233,7 +236,7 @@ Partial Public Class Doctors_Report
 
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing = True Then
+			If LUE_Row_Filter.EditValue Is Nothing = True OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
 				DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error) : Exit Sub
 			End If
 			' The key is read now, because Fr_Load_Row_Filters later resets EditValue to Nothing.
@@ -252,19 +255,24 @@ Partial Public Class Doctors_Report
 	End Sub
 
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing = True Then
-			DevExpress.XtraEditors.XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error) : Exit Sub
-		End If
-		Dim Row_Primary_Key As String = LUE_Row_Filter.EditValue.ToString()
-		Dim Input_Box_O1 As TextEdit = New DevExpress.XtraEditors.TextEdit()
-		Dim Input_Box_Set As DevExpress.XtraEditors.XtraInputBoxArgs = New DevExpress.XtraEditors.XtraInputBoxArgs() : Input_Box_Set.Caption = "Μετονομασία Φίλτρου" : Input_Box_Set.Prompt = "Νέο Όνομα Φίλτρου:" : Input_Box_Set.Editor = Input_Box_O1 : Input_Box_Set.DefaultButtonIndex = 0
-		Dim Input_Box_Data As Object = DevExpress.XtraEditors.XtraInputBox.Show(Input_Box_Set)
-		If Input_Box_Data Is Nothing Then Exit Sub
-		Input_Box_Data = String_Limit(Input_Box_Data.ToString(), 50)
-		' Only the name changes; the stored expression and key stay the same.
-		Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Input_Box_Data.ToString()) & "' WHERE nr01 = '" & Row_Primary_Key & "'")
-		Call Fr_Load_Row_Filters() : LUE_Row_Filter.EditValue = CULng(Row_Primary_Key)
-		DevExpress.XtraEditors.XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+		Try
+			If LUE_Row_Filter.EditValue Is Nothing = True OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
+				DevExpress.XtraEditors.XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error) : Exit Sub
+			End If
+			Dim Row_Primary_Key As String = LUE_Row_Filter.EditValue.ToString()
+			Dim Input_Box_O1 As TextEdit = New DevExpress.XtraEditors.TextEdit()
+			Dim Input_Box_Set As DevExpress.XtraEditors.XtraInputBoxArgs = New DevExpress.XtraEditors.XtraInputBoxArgs() : Input_Box_Set.Caption = "Μετονομασία Φίλτρου" : Input_Box_Set.Prompt = "Νέο Όνομα Φίλτρου:" : Input_Box_Set.Editor = Input_Box_O1 : Input_Box_Set.DefaultButtonIndex = 0
+			Dim Input_Box_Data As Object = DevExpress.XtraEditors.XtraInputBox.Show(Input_Box_Set)
+			If Input_Box_Data Is Nothing Then Exit Sub
+			Input_Box_Data = String_Limit(Input_Box_Data.ToString(), 50)
+			' Only the name changes; the stored expression and key stay the same.
+			Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Input_Box_Data.ToString()) & "' WHERE nr01 = '" & Row_Primary_Key & "'")
+			Call Fr_Load_Row_Filters() : LUE_Row_Filter.EditValue = CULng(Row_Primary_Key)
+			DevExpress.XtraEditors.XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
+		Catch ex As Exception
+			DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & _
+																   "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
+		End Try
 	End Sub
 
 #End Region
