@@ -69,14 +69,15 @@ Partial Public Class Doctors_Report
             e.DefaultDraw()
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
-            Dim ImageFont = New Font("Tahoma", 10, FontStyle.Bold)
+            Using ImageFont = New Font("Tahoma", 10, FontStyle.Bold), BackBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
             ' Filling the whole cell blue and then the rectangle shrunk by 1 pixel leaves a
             ' 1-pixel blue border. For example, a 100×20 cell gets a 98×18 inner area in the
             ' column's header colour.
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            e.Graphics.FillRectangle(BackBrush, rect)
             e.Appearance.Font = ImageFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try
@@ -92,11 +93,12 @@ Partial Public Class Doctors_Report
             e.DefaultDraw()
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
-            Dim ImageFont = New Font("Tahoma", 10, FontStyle.Bold)
+            Using ImageFont = New Font("Tahoma", 10, FontStyle.Bold), BackBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            e.Graphics.FillRectangle(BackBrush, rect)
             e.Appearance.Font = ImageFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try
@@ -254,7 +256,7 @@ Partial Public Class Doctors_Report
             Try
                 Dim stream As New System.IO.MemoryStream()
                 TMP_Grid_View.SaveLayoutToStream(stream)
-                Save_Grid_Layout(Me.Name, TMP_Grid_View.Name, stream.GetBuffer())
+                Save_Grid_Layout(Me.Name, TMP_Grid_View.Name, stream.ToArray())
             Catch ex As Exception
                 XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Eidh_Apothikhs_FormClosing). // Αδύνατη αποθήκευση View Layout [" & TMP_Grid_View.Name & "]" & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
