@@ -211,7 +211,7 @@ Partial Public Class Eidh_Apothikhs
                     End If
 
                 Case "Υποοικογένεια" '"Υποοικογένειες" Combo Box Οθόνης
-                    HasError = Col_Grid_LUE_Oikogeneia.GetDisplayTextByKeyValue(CStr(e.Value).ToString) = ""
+                    HasError = Col_Grid_LUE_YpoOikogeneia.GetDisplayTextByKeyValue(CStr(e.Value).ToString) = ""
                     If HasError Then
                         sel = TMP_DataSet.Tables("YpoOikogeneia_Grid_REP").Select(Col.FieldName & " = '" & CStr(e.Value).ToString.Replace("'", "''") & "'")
                         If sel.Length > 0 Then
