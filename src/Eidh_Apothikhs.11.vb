@@ -41,7 +41,7 @@ Partial Public Class Eidh_Apothikhs
                             ' The saved text always uses the US number format, whatever the screen
                             ' culture. For example, 1234.5 is saved as "1234.5", while the shown
                             ' text follows the column's display format string.
-                            New_cell_Value_forSave = CDbl(e.Value).ToString(US_Culture.NumberFormat)
+                            New_cell_Value_forSave = If(IsDBNull(e.Value), "", CDbl(e.Value).ToString(US_Culture.NumberFormat))
                             New_cell_Value_forSHOW = Format(GV_List.GetRowCellValue(e.RowHandle, e.Column.FieldName), e.Column.DisplayFormat.FormatString)
                         Case Else
                             If e.Column.FieldName = "Συνοπτική Περιγραφή Gr" Then
@@ -191,7 +191,7 @@ Partial Public Class Eidh_Apothikhs
         Try
             ' A control that is never shown builds the content. Its own Copy then places the text
             ' on the clipboard in rich-text form.
-            Dim RichEdit_Copy As New RichEditControl
+            Using RichEdit_Copy As New RichEditControl
             Dim Selected_Cells As GridCell() = GV_List.GetSelectedCells()
             ' The first selected cell starts the document. An empty selection raises here and ends
             ' in the error message.
@@ -211,6 +211,7 @@ Partial Public Class Eidh_Apothikhs
             Next
             RichEdit_Copy.SelectAll()
             RichEdit_Copy.Copy()
+            End Using
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (OnCopy_RTFText_ItemClick)." & vbNewLine &
                             "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
@@ -282,7 +283,7 @@ Partial Public Class Eidh_Apothikhs
             SplashScreenManager1.SetWaitFormDescription("Επικόλληση τιμών σε εξέλιξη...")
             Dim CBProper_Data = Clipboard.GetDataObject().GetData(DataFormats.Rtf, True)
             If CBProper_Data IsNot Nothing Then
-                Dim RichEdit_Copy As New RichEditControl
+                Using RichEdit_Copy As New RichEditControl
                 ' The HTML produced from the pasted RTF is encoded as Windows-1253.
                 RichEdit_Copy.Options.Export.Html.Encoding = System.Text.Encoding.GetEncoding("Windows-1253")
                 ' The clipboard RTF is loaded here and read back as HTML below, so the cells
@@ -308,6 +309,7 @@ Partial Public Class Eidh_Apothikhs
                         GV_List.RefreshData()
                     End If
                 Next
+                End Using
             End If
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (OnPaste_RTFText_ItemClick)." & vbNewLine &
