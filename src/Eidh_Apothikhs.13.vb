@@ -364,10 +364,12 @@ Partial Public Class Eidh_Apothikhs
             Dim Counter As Integer = 0
             Dim Counter_Events As Integer = 0
 
-            ' The loop ends when the dictionary is empty or when the 2000-pass cap is reached.
+            ' Each pass removes one entry, so the loop ends when the dictionary is empty. The
+            ' pass cap is the starting entry count.
+            Dim Counter_Limit As Integer = Fr_dictionary.Count
             Do Until Fr_dictionary.Count = 0
 
-                ' Always take the last key. An entry is removed only when its row is found.
+                ' Always take the last key. Each pass removes its entry, whether or not the row is found.
                 Dim Dictionary_Key As String = Fr_dictionary.Keys(Fr_dictionary.Count - 1)
                 Dim Dictionary_Item_Values As List(Of String) = Fr_dictionary(Dictionary_Key)
 
@@ -377,16 +379,14 @@ Partial Public Class Eidh_Apothikhs
                 ' Searches from row 0, matching the displayed text of the ΜΚ column.
                 Dim Index As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), MK.ToString)
 
-                ' When the MK is not found, the entry stays and is picked again on the next pass.
-                ' The 2000-pass cap is then what ends the loop. Any entries still left after 2000
-                ' passes remain in the dictionary.
+                ' Remove the entry before writing the old value back, so the dictionary no
+                ' longer lists that cell while the grid change is processed. When the MK is not
+                ' found, the entry is dropped so the loop moves on to the next one.
+                Fr_dictionary.Remove(Dictionary_Key)
+
                 If Index > -1 Then
                     Dim Grid_Column_Name As String = Dictionary_Item_Values(4).ToString
                     Dim Old_Cell_Value As String = Dictionary_Item_Values(5).ToString
-
-                    ' Remove the entry before writing the old value back, so the dictionary no
-                    ' longer lists that cell while the grid change is processed.
-                    Fr_dictionary.Remove(Dictionary_Key)
 
                     ' The raw original text is written, not the formatted one.
                     GV_List.SetRowCellValue(Index, GV_List.Columns(Grid_Column_Name), Old_Cell_Value)
@@ -402,7 +402,7 @@ Partial Public Class Eidh_Apothikhs
 
                 Counter = Counter + 1
 
-                If Counter = 2000 Then Exit Do
+                If Counter >= Counter_Limit Then Exit Do
             Loop
 
 

@@ -271,24 +271,23 @@ Partial Public Class Pelates
             End If
             SplashScreenManager1.SetWaitFormDescription("Επαναφορά τιμών σε εξέλιξη...")
 
-            Dim Loop_Counter As Integer = 0
             Dim UI_Counter As Integer = 0
 
             While (Fr_dictionary.Count > 0)
 
-                ' The last key is taken each time. The entry is removed only when its row is
-                ' found.
+                ' The last key is taken each time. Each pass removes its entry, whether or not
+                ' its row is found, so the loop ends once every entry has been taken.
                 Dim Key As String = Fr_dictionary.Keys(Fr_dictionary.Count - 1)
                 Dim Row_Handle As Integer = CInt(Fr_dictionary(Key).Item(1))
                 ' The row is matched by display text in the Κωδικός column against the stored
                 ' master key, searching from handle 0.
                 Dim Find_Row_Handle As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδικός"), Row_Handle.ToString)
 
-                If Find_Row_Handle > -1 Then
-                    Dim COL_Name_View As String = Fr_dictionary(Key).Item(4).ToString
-                    Dim Old_Cell_Value As String = Fr_dictionary(Key).Item(5).ToString
+                Dim COL_Name_View As String = Fr_dictionary(Key).Item(4).ToString
+                Dim Old_Cell_Value As String = Fr_dictionary(Key).Item(5).ToString
+                Fr_dictionary.Remove(Key)
 
-                    Fr_dictionary.Remove(Key)
+                If Find_Row_Handle > -1 Then
 
                     GV_List.SetRowCellValue(Find_Row_Handle, GV_List.Columns(COL_Name_View), Old_Cell_Value)
 
@@ -301,14 +300,6 @@ Partial Public Class Pelates
                         UI_Counter = 0
                     End If
 
-                End If
-
-                Loop_Counter += 1
-
-                ' This caps the loop at 2000 passes. An entry whose row is never found is retried
-                ' until then and stays pending afterwards.
-                If Loop_Counter = 2000 Then
-                    Exit While
                 End If
 
             End While
