@@ -266,7 +266,7 @@ Partial Public Class Eidh_Apothikhs
                 Try
                     Dim layoutStream As New MemoryStream()
                     View.SaveLayoutToStream(layoutStream)
-                    Dim layoutBuffer() As Byte = layoutStream.GetBuffer()
+                    Dim layoutBuffer() As Byte = layoutStream.ToArray()
                     Save_Grid_Layout(Me.Name, View.Name, layoutBuffer)
                 Catch ex As Exception
                     XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Eidh_Apothikhs_FormClosing). // Αδύνατη αποθήκευση View Layout [" & View.Name & "]" &

@@ -78,9 +78,8 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
                 ' Only BandedGridView layouts are saved. For any other view TryCast gives Nothing
                 ' and the call throws, and the empty Catch skips that view so the rest still save.
                 TryCast(Grid_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(ostream)
-                ' GetBuffer returns the whole internal buffer, which can be longer than
-                ' ostream.Length.
-                Save_Grid_Layout(Me.Name, TryCast(Grid_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, ostream.GetBuffer)
+                ' ToArray gives only the written bytes, not the whole internal buffer.
+                Save_Grid_Layout(Me.Name, TryCast(Grid_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, ostream.ToArray())
             Catch ex As Exception
             End Try
         Next
