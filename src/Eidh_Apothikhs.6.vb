@@ -112,7 +112,7 @@ Partial Public Class Eidh_Apothikhs
 				  AND i00.p9907 IN ([%%Kataskeyastes%%])
 				  AND i00.p9901 IN ([%%Omades%%])
 				  AND i00.p9902 IN ([%%Ypoomades%%])
-				  AND i00.p203  IN ([%%Energo%%])
+				  AND IFNULL(i00.p203, '0')  IN ([%%Energo%%])
 
                 GROUP BY i00.pno				
                 ORDER BY i00.pno DESC"
@@ -301,7 +301,7 @@ Partial Public Class Eidh_Apothikhs
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
 
