@@ -291,15 +291,15 @@ Partial Public Class Eidh_Apothikhs
             ' The inner area is 1 px smaller on each side, so the full-bounds fill shows as a 1 px
             ' border. For example, 100x20 bounds give a 98x18 inner area at offset (1,1).
             rect.Inflate(-1, -1)
-            Dim font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Static font As Font = New Font("Tahoma", 10, FontStyle.Bold)
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), rect)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.Aquamarine), rect)
                 Case "Υπόλοιπο Αποθηκών", "Αξία Είδους στην Αποθήκη"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.LightYellow), rect)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.LightYellow), rect)
             End Select
 
             e.Appearance.Font = font
@@ -318,16 +318,16 @@ Partial Public Class Eidh_Apothikhs
             e.DefaultDraw()
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
-            Dim font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Static font As Font = New Font("Tahoma", 10, FontStyle.Bold)
 
             ' Row (group) footers get a red border, while the view footer uses blue.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
 
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), rect)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.Aquamarine), rect)
                 Case "Υπόλοιπο Αποθηκών", "Αξία Είδους στην Αποθήκη"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.LightYellow), rect)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.LightYellow), rect)
             End Select
 
             e.Appearance.Font = font
@@ -383,9 +383,9 @@ Partial Public Class Eidh_Apothikhs
 
             If Not CHK_Show_Changed.Checked Then
                 e.Visible = True
-            ElseIf GV_List.GetRowCellValue(e.ListSourceRow, "ΜΚ") IsNot Nothing Then
+            ElseIf GV_List.GetListSourceRowCellValue(e.ListSourceRow, "ΜΚ") IsNot Nothing Then
 
-                Dim _ΜΚ As String = GV_List.GetRowCellValue(e.ListSourceRow, "ΜΚ").ToString()
+                Dim _ΜΚ As String = GV_List.GetListSourceRowCellValue(e.ListSourceRow, "ΜΚ").ToString()
 
                 If Fr_Row_Filter_List.Contains(_ΜΚ) Then
                     e.Visible = True
