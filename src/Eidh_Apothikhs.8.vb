@@ -26,7 +26,7 @@ Partial Public Class Eidh_Apothikhs
 					i22.p00			AS `Υποομάδα`
 				FROM [PEG_DB].i22
 				WHERE i22.p01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(GV_List.GetRowCellValue(view.FocusedRowHandle, "Ομάδα").ToString) & "' 
-ORDER BY 'Υποομάδα'"
+ORDER BY `Υποομάδα`"
                     ' DataSet.Tables.Add throws if a table with the same name already exists, so
                     ' the previous filtered list is dropped first.
                     If TMP_DataSet.Tables.Contains("YpoOmada_Grid_Filtered") Then TMP_DataSet.Tables.Remove("YpoOmada_Grid_Filtered")
@@ -41,7 +41,7 @@ ORDER BY 'Υποομάδα'"
 					i29.p00			AS `Οικογένεια`
 				FROM [PEG_DB].i29
 				WHERE i29.p01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(GV_List.GetRowCellValue(view.FocusedRowHandle, "Υποομάδα").ToString) & "' 
-ORDER BY 'Οικογένεια'"
+ORDER BY `Οικογένεια`"
                     If TMP_DataSet.Tables.Contains("Oikogeneia_Grid_Filtered") Then TMP_DataSet.Tables.Remove("Oikogeneia_Grid_Filtered")
                     TMP_DataSet.Tables.Add(RETURN_TABLE(Oikogeneia_Filtered_Query, "Oikogeneia_Grid_Filtered"))
                     CType(GV_List.ActiveEditor, GridLookUpEdit).Properties.DataSource = TMP_DataSet.Tables("Oikogeneia_Grid_Filtered")
@@ -54,7 +54,7 @@ ORDER BY 'Οικογένεια'"
 					i30.p00			AS `Υποοικογένεια`
 				FROM [PEG_DB].i30
 				WHERE i30.p01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(GV_List.GetRowCellValue(view.FocusedRowHandle, "Οικογένεια").ToString) & "' 
-ORDER BY 'Υποοικογένεια'"
+ORDER BY `Υποοικογένεια`"
                     If TMP_DataSet.Tables.Contains("YpoOikogeneia_Grid_Filtered") Then TMP_DataSet.Tables.Remove("YpoOikogeneia_Grid_Filtered")
                     TMP_DataSet.Tables.Add(RETURN_TABLE(YpoOikogeneia_Filtered_Query, "YpoOikogeneia_Grid_Filtered"))
                     CType(GV_List.ActiveEditor, GridLookUpEdit).Properties.DataSource = TMP_DataSet.Tables("YpoOikogeneia_Grid_Filtered")
@@ -75,6 +75,7 @@ ORDER BY 'Υποοικογένεια'"
     ''' resets the paste state when the count reaches e.DataRowCount.
     ''' </summary>
     Private Sub GV_List_ClipboardRowPasting(sender As Object, e As ClipboardRowPastingEventArgs) Handles GV_List.ClipboardRowPasting
+        Dim Sort_Held As Boolean = False
         Try
             ' The selection is captured on the first pass only. Rows are kept by their ΜΚ value,
             ' because row handles can shift once edited rows refresh.
@@ -115,6 +116,7 @@ ORDER BY 'Υποοικογένεια'"
             GV_List.MakeRowVisible(Paste_First_Row)
             ' Sorting is held so rows written earlier stay in place while focus walks across them.
             GV_List.BeginSort()
+            Sort_Held = True
             GV_List.FocusedColumn = GV_List.Columns(Paste_Cells(0).Column.AbsoluteIndex)
             GV_List.FocusedRowHandle = Paste_First_Row
             ' Each value goes one visible column to the right of the last. For example, two
@@ -131,13 +133,13 @@ ORDER BY 'Υποοικογένεια'"
                 e.Cancel = True
                 GV_List.FocusedColumn = GV_List.GetVisibleColumn(GV_List.FocusedColumn.VisibleIndex + 1)
             Next EG
-            GV_List.EndSort()
         Catch ex As Exception
             Dim FormattedException = ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (GV_List_ClipboardRowPasting)." & ControlChars.NewLine &
                                 "Σφάλμα: " & FormattedException, "Μήνυμα Σφάλματος",
                 MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If Sort_Held Then GV_List.EndSort()
             Custom_Paste_Perasmata += 1
             Paste_First_Row += 1
             ' The wait form closes only after the last clipboard row, even when a pass ended in an
