@@ -118,7 +118,7 @@ Partial Public Class Eidh_Apothikhs
 				    								i22.p00			AS `Υποομάδα`
 					    						FROM [PEG_DB].i22
 						    					WHERE i22.p01 = '" & MySqlHelper.EscapeString(Value1) & "' 
-ORDER BY 'Υποομάδα'"
+ORDER BY `Υποομάδα`"
                                                         ' DataSet.Tables.Add throws if a table with the same
                                                         ' name exists, so the old filtered table is dropped
                                                         ' first. Each time the menu opens, the lookup is
@@ -157,7 +157,7 @@ ORDER BY 'Υποομάδα'"
 			    									i29.p00			AS `Οικογένεια`
 				    							FROM [PEG_DB].i29
 					    						WHERE i29.p01 = '" & MySqlHelper.EscapeString(Value1) & "' 
-ORDER BY 'Οικογένεια'"
+ORDER BY `Οικογένεια`"
                                                         If TMP_DataSet.Tables.Contains("Oikogeneia_Grid_Filtered") Then TMP_DataSet.Tables.Remove("Oikogeneia_Grid_Filtered")
                                                         TMP_DataSet.Tables.Add(RETURN_TABLE(SQL1, "Oikogeneia_Grid_Filtered"))
                                                         Temp_Repo1.DataSource = TMP_DataSet.Tables("Oikogeneia_Grid_Filtered")
@@ -189,7 +189,7 @@ ORDER BY 'Οικογένεια'"
 				    								i30.p00			AS `Υποοικογένεια`
 					    						FROM [PEG_DB].i30
 						    					WHERE i30.p01 = '" & MySqlHelper.EscapeString(Value1) & "' 
-ORDER BY 'Υποοικογένεια'"
+ORDER BY `Υποοικογένεια`"
                                                         If TMP_DataSet.Tables.Contains("YpoOikogeneia_Grid_Filtered") Then TMP_DataSet.Tables.Remove("YpoOikogeneia_Grid_Filtered")
                                                         TMP_DataSet.Tables.Add(RETURN_TABLE(SQL1, "YpoOikogeneia_Grid_Filtered"))
                                                         Temp_Repo1.DataSource = TMP_DataSet.Tables("YpoOikogeneia_Grid_Filtered")
@@ -263,7 +263,7 @@ ORDER BY 'Υποοικογένεια'"
             End If
 
         Catch ex As Exception
-
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (GV_List_PopupMenuShowing): " & vbNewLine & ex.Message, "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
