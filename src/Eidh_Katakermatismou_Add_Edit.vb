@@ -28,9 +28,9 @@ Public Class Eidh_Katakermatismou_Add_Edit
                     ' filling the fields.
                     If (TMP_DataSet.Tables("Eidos_Katakermatismou_Load").Rows.Count <> 1) Then
                         XtraMessageBox.Show("Σφάλμα κατά την εύρεση δεδομένων. Βρέθηκαν περισσότερες από [1] εγγραφές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                        ' BTN_Cancel carries DialogResult.Cancel, so clicking it closes the form
-                        ' with that result.
-                        BTN_Cancel.PerformClick()
+                        ' Setting DialogResult.Cancel closes the dialog with that result once it
+                        ' would be shown.
+                        DialogResult = DialogResult.Cancel
                         Exit Sub
                     End If
 
@@ -48,7 +48,7 @@ Public Class Eidh_Katakermatismou_Add_Edit
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Eidh_Katakermatismou_Add_Edit_Load)." & vbNewLine &
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            BTN_Cancel.PerformClick()
+            DialogResult = DialogResult.Cancel
         End Try
     End Sub
 

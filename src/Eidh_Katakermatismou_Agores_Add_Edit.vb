@@ -77,8 +77,8 @@ Public Class Eidh_Katakermatismou_Agores_Add_Edit
                                 "Μήνυμα Σφάλματος",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-            ' BTN_Cancel carries DialogResult.Cancel, so the dialog ends without saving.
-            BTN_Cancel.PerformClick()
+            ' Setting DialogResult.Cancel ends the dialog without saving.
+            DialogResult = DialogResult.Cancel
         End Try
 
     End Sub
