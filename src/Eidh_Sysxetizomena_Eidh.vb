@@ -544,7 +544,7 @@ Public Class Eidh_Sysxetizomena_Eidh
 			REP_LUE_Row_Filter.PopulateColumns()
 
 			'/ Ορισμός Ρυθμίσεων RepositoryItemLookUpEdit
-			REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+			REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 			' The filter text stays in the data source so GetDataSourceRowByKeyValue can return
 			' it, but it is not shown in the dropdown.
 			REP_LUE_Row_Filter.Columns.Item("Κωδ.").Width = 15
@@ -678,7 +678,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
 		End Try
 	End Sub
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing Then
+		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End If
@@ -1078,9 +1078,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
                 Dim COL_Name As String = GV_List.FocusedColumn.FieldName
                 ' The focused column picks what is deleted. Main-item columns delete every i36 row
                 ' with that p01, which is the main item and all of its links. Related-item columns
-                ' delete every i36 row with that p02, under any main item. For example, if item
-                ' 200 is linked under both 100 and 101, deleting from 100's row removes both
-                ' links. Date and user columns match no case, so nothing happens and no message is
+                ' delete the i36 rows with that p02 under the focused main item only. For example,
+                ' if item 200 is linked under both 100 and 101, deleting from 100's row keeps the
+                ' link under 101. Date and user columns match no case, so nothing happens and no message is
                 ' shown.
                 Select Case COL_Name
                     Case "Κωδ. Κύριου Είδους", "Περιγραφή Κύριου Είδους"
@@ -1097,7 +1097,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
 
                         If XtraMessageBox.Show("Θέλετε να διαγράψετε το Συσχετιζόμενο Είδος [" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Συσχετιζόμενου Είδους").ToString & " / " & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Περιγραφή Συσχετιζόμενου Είδους").ToString & "] ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                             '/ Διαγραφή από την Database
-                            DATABASE_DELETE("DELETE FROM [PEG_DB].i36 WHERE p02 = '" & EscapeSTR(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Συσχετιζόμενου Είδους").ToString) & "'")
+                            DATABASE_DELETE("DELETE FROM [PEG_DB].i36 WHERE p02 = '" & EscapeSTR(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Συσχετιζόμενου Είδους").ToString) & "' AND p01 = '" & EscapeSTR(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Κύριου Είδους").ToString) & "'")
 
                             '/ Refresh View
                             BTN_Refresh.PerformClick()
@@ -1136,7 +1136,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
 			Try
 				Dim Memory_Stream As New MemoryStream
 				TryCast(Tab, BandedGridView).SaveLayoutToStream(Memory_Stream)
-				Save_Grid_Layout(Me.Name, TryCast(Tab, BandedGridView).Name, Memory_Stream.GetBuffer())
+				Save_Grid_Layout(Me.Name, TryCast(Tab, BandedGridView).Name, Memory_Stream.ToArray())
 			Catch
 			End Try
 		Next
