@@ -8,6 +8,7 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
     Private ReadOnly US_Culture As CultureInfo = CultureInfo.CreateSpecificCulture("En-Us")
     Private ReadOnly GR_Culture As CultureInfo = CultureInfo.CreateSpecificCulture("el-GR")
     Private ReadOnly TMP_DataSet As New DataSet
+    Private ReadOnly Footer_Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
     ''' <summary>
     ''' Set by the caller before the form is shown. Do_Edit_ID is the main item code (i00.pno,
     ''' stored as i36.p01) and is matched against the lookup's "Κωδικός" value member.
@@ -97,8 +98,8 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), "Μήνυμα Σφάλματος",
                                 MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-            ' BTN_Cancel has DialogResult.Cancel, so this closes the dialog when loading fails.
-            Me.BTN_Cancel.PerformClick()
+            ' Setting DialogResult closes the dialog with Cancel when loading fails.
+            Me.DialogResult = DialogResult.Cancel
         End Try
 
     End Sub
@@ -330,9 +331,11 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
             ' blue and the inner one with the header colour leaves a one-pixel blue frame. For
             ' example, 80x20 bounds give a 78x18 inner area.
             FooterCellBounds.Inflate(-1, -1)
-            Dim Left_Footer As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim Left_Footer As Font = Me.Footer_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), FooterCellBounds)
+            Using Header_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Header_Brush, FooterCellBounds)
+            End Using
 
             e.Appearance.Font = Left_Footer
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, FooterCellBounds)
@@ -418,14 +421,14 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
 
             ' The duplicate check also covers rows flagged -2, so an item marked for removal
             ' cannot be re-added until the dialog is reopened.
-            If TMP_DataSet.Tables("Sysxetizomena").Select("[Κωδ. Είδους] = '" & SQL_Values("Κωδ. Είδους").ToString & "'").Count = 0 Then
+            If TMP_DataSet.Tables("Sysxetizomena").Select("[Κωδ. Είδους] = '" & SQL_Values("Κωδ. Είδους").ToString.Replace("'", "''") & "'").Count = 0 Then
                 ' ImportRow copies values by column name, so the aliases in the query above must
                 ' match the "Sysxetizomena" columns exactly.
                 TMP_DataSet.Tables("Sysxetizomena").ImportRow(SQL_Values)
 
-                ' Once a related item is in the list, the main item is locked. Otherwise the rows
-                ' would be saved under whatever main code is shown at save time.
-                Me.GLUE_Eidh_Kyrio.Enabled = False
+                ' Once a related item is in the list and a main item is chosen, the main item is
+                ' locked. Otherwise the rows would be saved under whatever main code is shown at save time.
+                If Me.TXT_Kwd_Kyrio.Text <> "" Then Me.GLUE_Eidh_Kyrio.Enabled = False
             Else
                 XtraMessageBox.Show(Me, "Το Είδος που επιλέξατε για προσθήκη, υπάρχει ήδη στην λίστα.", "Μήνυμα Ενημέρωσης",
                                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -471,7 +474,7 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
 
             ' The table is searched by item code because the grid is sorted, so grid row handles
             ' do not match table indexes. Add keeps codes unique, so at most one row matches.
-            Dim DR_Rows As DataRow() = TMP_DataSet.Tables("Sysxetizomena").Select("[Κωδ. Είδους] = '" & Selected_ID & "'")
+            Dim DR_Rows As DataRow() = TMP_DataSet.Tables("Sysxetizomena").Select("[Κωδ. Είδους] = '" & Selected_ID.Replace("'", "''") & "'")
 
             Dim RowIndex As Integer = TMP_DataSet.Tables("Sysxetizomena").Rows.IndexOf(DR_Rows(0))
 
@@ -522,6 +525,7 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
 " & GET_REM_For_ERP_Insert() & ")"
 
                                 DATABASE_UPDATE(SQL)
+                                ROW("Κωδ.") = New_Nr01
 
                             Case "-2"
                                 ' This deletes by the main/related code pair rather than by nr01,
@@ -546,6 +550,7 @@ Public Class Eidh_Sysxetizomena_Eidh_Add_Edit
 " & GET_REM_For_ERP_Insert() & ")"
 
                                 DATABASE_UPDATE(SQL)
+                                ROW("Κωδ.") = New_Nr01
                         End Select
                     Next
 
