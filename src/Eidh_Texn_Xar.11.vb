@@ -161,6 +161,8 @@ Partial Public Class Eidh_Texn_Xar
             alertControl.AppearanceText.Font = New Font("Tahoma", 9, FontStyle.Regular)
             alertControl.AppearanceText.ForeColor = Color.Yellow
 
+            AddHandler alertControl.FormClosing, Sub(s, a) If Me.IsHandleCreated Then Me.BeginInvoke(New MethodInvoker(AddressOf alertControl.Dispose)) Else alertControl.Dispose()
+
             alertControl.Show(Me, Title & " (" & DateTime.Now.ToString("HH:mm:ss") & ")", "Στήλη: " & Column & ControlChars.NewLine & ErrorText, My.Resources.cancel_16x16)
 
         Catch ex As Exception
@@ -247,7 +249,7 @@ Partial Public Class Eidh_Texn_Xar
                 Dim Dict_Key As String = GV_List.GetRowCellValue(hi.RowHandle, "ΜΚ").ToString & "[[]]" & Col_Name
 
                 If Fr_dictionary.ContainsKey(Dict_Key) AndAlso Fr_dictionary(Dict_Key)(6) IsNot Nothing Then
-                    Dim o As Object = hi.HitTest.ToString & hi.RowHandle.ToString
+                    Dim o As Object = hi.HitTest.ToString & hi.RowHandle.ToString & "[[]]" & Col_Name
                     Dim original_Value As String = " Αρχική Τιμή: " & Fr_dictionary(Dict_Key)(6).ToString
                     info = New ToolTipControlInfo(o, original_Value) With {.IconType = ToolTipIconType.Hand, .AllowHtmlText = DefaultBoolean.True}
                 End If
@@ -283,7 +285,7 @@ Partial Public Class Eidh_Texn_Xar
             Try
                 Dim stream As New MemoryStream()
                 View.SaveLayoutToStream(stream)
-                Call Save_Grid_Layout(Me.Name, View.Name, stream.GetBuffer())
+                Call Save_Grid_Layout(Me.Name, View.Name, stream.ToArray())
             Catch ex As Exception
                 XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Eidh_Apothikhs_FormClosing). // Αδύνατη αποθήκευση View Layout [" & View.Name & "]" & ControlChars.NewLine &
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
