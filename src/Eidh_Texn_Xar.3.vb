@@ -4,7 +4,7 @@ Partial Public Class Eidh_Texn_Xar
     ''' <summary>
     ''' Fills the ribbon filters and the grid's lookup editors from the database. The steps run in
     ''' order inside one Try, so an exception in any step leaves every later list unfilled, and the
-    ''' Catch does nothing with it.
+    ''' Catch passes it on to the caller.
     ''' </summary>
     Private Sub Fr_Load_Default()
         Try
@@ -279,6 +279,7 @@ Partial Public Class Eidh_Texn_Xar
             Right_Click_LUE_True_False.ValueMember = "Κωδικός"
             Right_Click_LUE_True_False.DisplayMember = "Τιμή"
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
