@@ -25,6 +25,7 @@ Partial Public Class Eidh_Texn_Xar
 
             ' Κλήση Procedure
             Fr_Run_Refresh_Query()
+            If Not TMP_DataSet.Tables.Contains("List") Then Exit Sub
 
             Grid_List.DataSource = Nothing
 
@@ -66,7 +67,7 @@ Partial Public Class Eidh_Texn_Xar
                     Dim T01_Layout As New MemoryStream
                     GV_List.SaveLayoutToStream(T01_Layout)
 
-                    Save_Grid_Layout(Me.Name, GV_List.Name, T01_Layout.GetBuffer())
+                    Save_Grid_Layout(Me.Name, GV_List.Name, T01_Layout.ToArray())
 
                 End If
 
@@ -85,7 +86,7 @@ Partial Public Class Eidh_Texn_Xar
 						nr01	AS `ΜΚ`,
 						p02		AS `Πέριγραφή`
 					FROM [PEG_DB].i54
-					WHERE p010 = '" & Fr_Sql_Literal(CHK_Omades_Eidwn.EditValue.ToString) & "'			/* = Κωδικός ομάδας ειδών */
+					WHERE p010 IN (" & If(CHK_Omades_Eidwn.EditValue.ToString <> "", CHK_Omades_Eidwn.EditValue.ToString, "''") & ")			/* = Κωδικός ομάδας ειδών */
 					  AND p011 = '" & Fr_Sql_Literal(LUE_Ypoomades_Eidwn.EditValue.ToString) & "'"
 
                 If TMP_DataSet.Tables.Contains("TX_omada") Then TMP_DataSet.Tables.Remove("TX_omada")
@@ -134,13 +135,16 @@ Partial Public Class Eidh_Texn_Xar
                         TX_Left_Join += "LEFT JOIN [PEG_DB].i39 AS `i39_xar_" + My_Index_0.ToString + "` ON i00.nr01 = i39_xar_" + My_Index_0.ToString + ".i00 " + "  AND i39_xar_" + My_Index_0.ToString + ".p07 = '" + Fr_Sql_Literal(TX_Kwd_Omadas_Xarakthristikwn) + "'" + " AND i39_xar_" + My_Index_0.ToString + ".p02 = '" + Fr_Sql_Literal(TMP_DataSet.Tables("TX_Xarakthristika").Rows(My_Index_0)("Κωδ.").ToString) + "'" & vbNewLine
                         TX_Left_Join += "LEFT JOIN [PEG_DB].i60 AS `xar_" + My_Index_0.ToString + "` ON i39_xar_" + My_Index_0.ToString + ".p08 = xar_" + My_Index_0.ToString + ".nr01" & vbNewLine
 
+                        If Col_Grid_LUE_TX(My_Index_0) IsNot Nothing AndAlso Grid_List.RepositoryItems.Contains(Col_Grid_LUE_TX(My_Index_0)) Then
+                            RemoveHandler Col_Grid_LUE_TX(My_Index_0).EditValueChanged, AddressOf Col_Grid_LUE_Editor_EditValueChanged
+                            Grid_List.RepositoryItems.Remove(Col_Grid_LUE_TX(My_Index_0))
+                        End If
+
                         Col_Grid_LUE_TX(My_Index_0) = New RepositoryItemGridLookUpEdit With {
                             .DataSource = TMP_DataSet.Tables("TX_Grid_REP_" & My_Index_0.ToString),
                             .ValueMember = "Κωδικός",
                             .DisplayMember = r("Περιγραφή").ToString
                         }
-
-                        If Grid_List.RepositoryItems.Contains(Col_Grid_LUE_TX(My_Index_0)) Then Grid_List.RepositoryItems.Remove(Col_Grid_LUE_TX(My_Index_0))
 
                         Grid_List.RepositoryItems.Add(Col_Grid_LUE_TX(My_Index_0))
 
@@ -243,7 +247,7 @@ Partial Public Class Eidh_Texn_Xar
 				  AND i00.p9907 IN ([%%Kataskeyastes%%])
 				  AND i00.p9901 IN ([%%Omades%%])
 				  AND i00.p9902 IN ([%%Ypoomades%%])
-				  AND i00.p203  IN ([%%Energo%%])
+				  AND IFNULL(i00.p203, '0') IN ([%%Energo%%])
 
 				GROUP BY i00.pno				
 				ORDER BY i00.pno DESC"
@@ -264,6 +268,7 @@ Partial Public Class Eidh_Texn_Xar
 
         Catch ex As Exception
             Grid_List.DataSource = Nothing
+            If TMP_DataSet.Tables.Contains("List") Then TMP_DataSet.Tables.Remove("List")
             XtraMessageBox.Show("Αδύνατη ανανέωση λίστας." & vbNewLine & "Σφάλμα: " + ex.Message + " " + If(ex.InnerException Is Nothing, "", ex.InnerException.ToString) + "", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
