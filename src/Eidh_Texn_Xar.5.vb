@@ -75,7 +75,7 @@ Partial Public Class Eidh_Texn_Xar
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
 
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The raw filter expression stays in the row for lookups but is not shown in the
             ' dropdown.
@@ -139,11 +139,15 @@ Partial Public Class Eidh_Texn_Xar
 'Filter', 
 '" & EscapeSTR(result.ToString) & "', 
 '" & EscapeSTR(GV_List.ActiveFilterString) & "')")
+                Dim Saved_Filter As String = GV_List.ActiveFilterString
                 Fr_Load_Row_Filters()
 
-                ' The new row is found by its display name, because the insert does not hand back
+                ' The new row is found by its display name and filter, because the insert does not hand back
                 ' the new nr01. The name used is the truncated one, so it matches what was stored.
-                Dim Row As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(result)
+                Dim Row As DataRowView = Nothing
+                For Each View_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If View_Row.Item("Όνομα Φίλτρου").ToString = result.ToString AndAlso View_Row.Item("Filter").ToString = Saved_Filter Then Row = View_Row
+                Next
                 LUE_Row_Filter.EditValue = CULng(Row.Item("Κωδ."))
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
