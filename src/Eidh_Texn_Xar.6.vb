@@ -12,6 +12,8 @@ Imports DevExpress.XtraRichEdit.Import.Html
 Partial Public Class Eidh_Texn_Xar
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Cell_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
     '===================================Data for Grid ROW FILTERs
     '------------------------------------------------------------------------------------------------------
     Private Sub GV_Kartela_Analytikh_CustomDrawFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
@@ -31,15 +33,15 @@ Partial Public Class Eidh_Texn_Xar
             Dim Cell_Rectangle As System.Drawing.Rectangle = e.Bounds
             Cell_Rectangle.Inflate(-1, -1)
             '-----------------------------------------------------------------------------------
-            Dim Kainourgio_Font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim Kainourgio_Font As Font = Footer_Cell_Font
             '-----------------------------------------------------------------------------------
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
             '-----------------------------------------------------------------------------------
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New System.Drawing.SolidBrush(Color.Aquamarine), Cell_Rectangle)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.Aquamarine), Cell_Rectangle)
                 Case "Υπόλοιπο Αποθηκών", "Αξία Είδους στην Αποθήκη"
-                    e.Graphics.FillRectangle(New System.Drawing.SolidBrush(Color.LightYellow), Cell_Rectangle)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.LightYellow), Cell_Rectangle)
             End Select
             '----------------------------------------------------
             e.Appearance.Font = Kainourgio_Font
@@ -63,15 +65,15 @@ Partial Public Class Eidh_Texn_Xar
             Dim Cell_Rectangle As System.Drawing.Rectangle = e.Bounds
             Cell_Rectangle.Inflate(-1, -1)
             '-----------------------------------------------------------------------------------
-            Dim Kainourgio_Font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim Kainourgio_Font As Font = Footer_Cell_Font
             '-----------------------------------------------------------------------------------
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
             '-----------------------------------------------------------------------------------
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New System.Drawing.SolidBrush(Color.Aquamarine), Cell_Rectangle)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.Aquamarine), Cell_Rectangle)
                 Case "Υπόλοιπο Αποθηκών", "Αξία Είδους στην Αποθήκη"
-                    e.Graphics.FillRectangle(New System.Drawing.SolidBrush(Color.LightYellow), Cell_Rectangle)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(Color.LightYellow), Cell_Rectangle)
             End Select
             '----------------------------------------------------
             e.Appearance.Font = Kainourgio_Font
@@ -122,8 +124,8 @@ Partial Public Class Eidh_Texn_Xar
             Try
                 If CHK_Show_Changed.Checked = False Then
                     e.Visible = True
-                ElseIf GV_List.GetRowCellValue(e.ListSourceRow, "ΜΚ") IsNot Nothing Then
-                    Dim Current_ROW_MK As String = GV_List.GetRowCellValue(e.ListSourceRow, "ΜΚ").ToString
+                ElseIf GV_List.GetListSourceRowCellValue(e.ListSourceRow, "ΜΚ") IsNot Nothing Then
+                    Dim Current_ROW_MK As String = GV_List.GetListSourceRowCellValue(e.ListSourceRow, "ΜΚ").ToString
                     ' Fr_Row_Filter_List holds the ΜΚ of rows with changes. Only those rows stay
                     ' visible.
                     If Fr_Row_Filter_List.Contains(Current_ROW_MK) Then
@@ -152,6 +154,7 @@ Partial Public Class Eidh_Texn_Xar
     Private Sub GV_List_ClipboardRowPasting(sender As Object, e As ClipboardRowPastingEventArgs) Handles GV_List.ClipboardRowPasting
         Try
             '-------------------------------------------------------------------------------------------------------------------
+            If Custom_Paste_Perasmata = 0 AndAlso Not (e.DataRowCount = 1 And e.OriginalValues.Count = 1) Then GV_List.BeginSort()
             If Custom_Paste_Perasmata = 0 Then
                 If Not SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.ShowWaitForm()
                 '--------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------
@@ -198,9 +201,8 @@ Partial Public Class Eidh_Texn_Xar
             Else
                 '-----------------------------------------------------------------------------------------------
                 GV_List.MakeRowVisible(Paste_First_Row)
-                ' Sorting is held off while values are written, so the focused row cannot move
-                ' between columns of the same clipboard row.
-                GV_List.BeginSort()
+                ' Sorting is held off from the first clipboard row until the last, so rows do not
+                ' move under Paste_First_Row in the middle of the paste.
                 GV_List.FocusedColumn = GV_List.Columns(Paste_Cells(0).Column.AbsoluteIndex)
                 GV_List.FocusedRowHandle = Paste_First_Row
                 For i = 0 To e.OriginalValues.Count - 1
@@ -215,9 +217,10 @@ Partial Public Class Eidh_Texn_Xar
                     ' Each clipboard value goes into the next visible column to the right. Hidden
                     ' columns are skipped, and the first value goes into the column of the first
                     ' selected cell.
-                    GV_List.FocusedColumn = GV_List.GetVisibleColumn(GV_List.FocusedColumn.VisibleIndex + 1)
+                    Dim Next_Column As GridColumn = GV_List.GetVisibleColumn(GV_List.FocusedColumn.VisibleIndex + 1)
+                    If Next_Column Is Nothing Then Exit For
+                    GV_List.FocusedColumn = Next_Column
                 Next
-                GV_List.EndSort()
             End If
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (GV_List_ClipboardRowPasting)." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) &
@@ -232,6 +235,7 @@ Partial Public Class Eidh_Texn_Xar
             '-----------------------------------------------------------------------------------
             If Custom_Paste_Perasmata = e.DataRowCount Then
                 Custom_Paste_Perasmata = 0
+                If Not (e.DataRowCount = 1 And e.OriginalValues.Count = 1) Then GV_List.EndSort()
                 Paste_List_Rows.Clear()
                 Paste_List_Cols.Clear()
                 If SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.CloseWaitForm()
