@@ -135,7 +135,7 @@ Partial Public Class Eidh_Texn_Xar
                                 ' The filter uses the grid column name, so the repository table
                                 ' must have a column with the same name. A match replaces e.Value
                                 ' with its Κωδικός, so the cell stores the code and not the text.
-                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Promhtheytes_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Promhtheytes_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                 If Row_Rest.Length > 0 Then
                                     is_Row_New = False
                                     e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -150,7 +150,7 @@ Partial Public Class Eidh_Texn_Xar
                             is_Row_New = Col_Grid_LUE_Kataskeyasths.GetDisplayTextByKeyValue(e.Value.ToString) = ""
 
                             If is_Row_New Then
-                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Kataskeyasths_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Kataskeyasths_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                 If Row_Rest.Length > 0 Then
                                     is_Row_New = False
                                     e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -165,7 +165,7 @@ Partial Public Class Eidh_Texn_Xar
                             is_Row_New = Col_Grid_LUE_Typos_Eidous.GetDisplayTextByKeyValue(e.Value.ToString) = ""
 
                             If is_Row_New Then
-                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Typos_Eidous_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Typos_Eidous_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                 If Row_Rest.Length > 0 Then
                                     is_Row_New = False
                                     e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -182,7 +182,7 @@ Partial Public Class Eidh_Texn_Xar
                             is_Row_New = Col_Grid_LUE_FPA_Pososto.GetDisplayTextByKeyValue(e.Value.ToString) = ""
 
                             If is_Row_New Then
-                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("fpa_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("fpa_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                 If Row_Rest.Length > 0 Then
                                     is_Row_New = False
                                     e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -197,7 +197,7 @@ Partial Public Class Eidh_Texn_Xar
                             is_Row_New = Col_Grid_LUE_Mon_Metrhshs.GetDisplayTextByKeyValue(e.Value.ToString) = ""
 
                             If is_Row_New Then
-                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Monades_Metrhshs_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Monades_Metrhshs_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                 If Row_Rest.Length > 0 Then
                                     is_Row_New = False
                                     e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -212,7 +212,7 @@ Partial Public Class Eidh_Texn_Xar
                             is_Row_New = Col_Grid_LUE_Dey_Mon_Metrhshs.GetDisplayTextByKeyValue(e.Value.ToString) = ""
 
                             If is_Row_New Then
-                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Dey_Monades_Metrhshs_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                Dim Row_Rest As DataRow() = TMP_DataSet.Tables("Dey_Monades_Metrhshs_Grid_REP").Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                 If Row_Rest.Length > 0 Then
                                     is_Row_New = False
                                     e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -296,7 +296,7 @@ Partial Public Class Eidh_Texn_Xar
                                 is_Row_New = Col_Grid_LUE_TX(ROW_Index).GetDisplayTextByKeyValue(e.Value.ToString) = ""
 
                                 If is_Row_New Then
-                                    Dim Row_Rest As DataRow() = TMP_DataSet.Tables("TX_Grid_REP_" & ROW_Index.ToString).Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString & "'")
+                                    Dim Row_Rest As DataRow() = TMP_DataSet.Tables("TX_Grid_REP_" & ROW_Index.ToString).Select("[" & TMP_Column.FieldName & "] = '" & e.Value.ToString.Replace("'", "''") & "'")
                                     If Row_Rest.Length > 0 Then
                                         is_Row_New = False
                                         e.Value = Row_Rest(0)("Κωδικός").ToString
@@ -414,6 +414,7 @@ Partial Public Class Eidh_Texn_Xar
                 End If
             End If
         Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (GV_List_CellValueChanged)." & vbCrLf & "Σφάλμα: " & ex.Message, "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
         Finally
             ' The change counter is refreshed even when recording failed.
             TXT_Changed_Values.EditValue = Fr_dictionary.Count.ToString
