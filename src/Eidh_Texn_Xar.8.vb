@@ -57,8 +57,7 @@ Partial Public Class Eidh_Texn_Xar
                 'Σε περίπτωση που είχαμε αλλαγή στήλης δεν υπάρχει περίπτωση αφού είναι μονοστηλική
                 'επιλογή
 
-                'Πρόσθεσε το περιεχόμενο και μόνο σε αυτή την περίπτωση σου προσθέτω και καθομένα
-                Temp_Rich.Document.AppendHtmlText("<BR>")
+                'Πρόσθεσε το περιεχόμενο
                 Temp_Rich.Document.AppendHtmlText(GV_List.GetRowCellDisplayText(Select_Cells(A).RowHandle, Select_Cells(A).Column))
 
             Next
@@ -112,6 +111,15 @@ Partial Public Class Eidh_Texn_Xar
 
             If ClipBoardObject IsNot Nothing Then
 
+                'Κράτα μόνο το περιεχόμενο του Fragment χωρίς την επικεφαλίδα του Clipboard
+                Dim Html_Text As String = ClipBoardObject.ToString
+                Dim Frag_Start As Integer = Html_Text.IndexOf("<!--StartFragment-->")
+                Dim Frag_End As Integer = Html_Text.IndexOf("<!--EndFragment-->")
+                If Frag_Start > -1 AndAlso Frag_End > Frag_Start Then
+                    Frag_Start += "<!--StartFragment-->".Length
+                    Html_Text = Html_Text.Substring(Frag_Start, Frag_End - Frag_Start)
+                End If
+
                 'Οι subs αυτο group εδω στο συγκεκριμένο msg δεν χρειάζονται περεταίρω αναφορά
                 Paste_Cells = GV_List.GetSelectedCells
 
@@ -141,7 +149,7 @@ Partial Public Class Eidh_Texn_Xar
                         GV_List.ShowEditor()
                         If GV_List.ActiveEditor IsNot Nothing Then
                             GV_List.ActiveEditor.Properties.EditValueChangedFiringMode = EditValueChangedFiringMode.Default
-                            GV_List.ActiveEditor.EditValue = ClipBoardObject.ToString
+                            GV_List.ActiveEditor.EditValue = Html_Text
                         End If
                         GV_List.RefreshData()
                     End If
@@ -182,7 +190,7 @@ Partial Public Class Eidh_Texn_Xar
             If ClipBoardObject IsNot Nothing Then
 
                 'Temporary RTF
-                Dim Temp_Rich As New DevExpress.XtraRichEdit.RichEditControl
+                Using Temp_Rich As New DevExpress.XtraRichEdit.RichEditControl
                 'Έλυσε το πρόβλημα των Greek τύπου ΑΒΓΔ
                 Temp_Rich.Options.Export.Html.Encoding = System.Text.Encoding.GetEncoding("Windows-1253")
                 Temp_Rich.Document.RtfText = ClipBoardObject.ToString
@@ -222,6 +230,7 @@ Partial Public Class Eidh_Texn_Xar
                     End If
 
                 Next CIx1
+                End Using
 
             End If
 
