@@ -115,6 +115,7 @@ Partial Public Class Eidh_markup
                 .AppearanceCaption.Font = New Font("Tahoma", 10, FontStyle.Bold)
                 .AppearanceText.Font = New Font("Tahoma", 9, FontStyle.Regular)
                 .AppearanceText.ForeColor = Color.Yellow
+                AddHandler .FormClosing, Sub(s, a) If Me.IsHandleCreated Then Me.BeginInvoke(New MethodInvoker(AddressOf alertControl.Dispose)) Else alertControl.Dispose()
                 .Show(Me, Title & " (" & Date.Now.ToString("HH:mm:ss") & ")", "Στήλη: " & Column & vbNewLine & ErrorText, My.Resources.cancel_16x16)
             End With
         Catch ex As Exception
@@ -271,7 +272,7 @@ Partial Public Class Eidh_markup
                 ' The tooltip appears only for changed cells whose original value is set.
                 If Fr_dictionary.ContainsKey(MK_Col_Name) AndAlso Fr_dictionary(MK_Col_Name)(6) IsNot Nothing Then
                     Dim cellText As String = " Αρχική Τιμή: " & Fr_dictionary(MK_Col_Name)(6).ToString()
-                    info = New ToolTipControlInfo(hitInfo.HitTest.ToString & hitInfo.RowHandle.ToString, cellText)
+                    info = New ToolTipControlInfo(hitInfo.HitTest.ToString & hitInfo.RowHandle.ToString & "[[]]" & Col_Name, cellText)
                     info.IconType = ToolTipIconType.Information
                     info.AllowHtmlText = DefaultBoolean.False
                 End If
@@ -296,7 +297,7 @@ Partial Public Class Eidh_markup
             Try
                 Dim memoryStream As New MemoryStream()
                 gridView.SaveLayoutToStream(memoryStream)
-                Save_Grid_Layout(Name, gridView.Name, memoryStream.GetBuffer)
+                Save_Grid_Layout(Name, gridView.Name, memoryStream.ToArray)
             Catch ex As Exception
                 XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Eidh_Apothikhs_FormClosing). // Αδύνατη αποθήκευση View Layout [" & gridView.Name & "]" & vbNewLine &
                                         "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
