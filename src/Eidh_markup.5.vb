@@ -131,7 +131,7 @@ Partial Public Class Eidh_markup
 				  AND i00.p9907 IN ([%%Kataskeyastes%%])
 				  AND i00.p9901 IN ([%%Omades%%])
 				  AND i00.p9902 IN ([%%Ypoomades%%])
-				  AND i00.p203  IN ([%%Energo%%])
+				  AND IFNULL(i00.p203, '0') IN ([%%Energo%%])
 
                 GROUP BY i00.pno				
                 ORDER BY i00.pno DESC"
@@ -144,9 +144,8 @@ Partial Public Class Eidh_markup
 			_sSQLQuery = _sSQLQuery.Replace("[%%Kataskeyastes%%]", If(CHK_Kataskeyastes.EditValue.ToString() <> "", CHK_Kataskeyastes.EditValue.ToString, "''"))
 			_sSQLQuery = _sSQLQuery.Replace("[%%Omades%%]", If(CHK_Omades_Eidwn.EditValue.ToString() <> "", CHK_Omades_Eidwn.EditValue.ToString, "''"))
 			_sSQLQuery = _sSQLQuery.Replace("[%%Ypoomades%%]", If(CHK_YpoOmades_Eidwn.EditValue.ToString() <> "", CHK_YpoOmades_Eidwn.EditValue.ToString, "''"))
-			' "1" keeps both '0' and '1', "2" keeps '0', and any other value keeps '1'. IN never
-			' matches NULL, so items whose p203 is NULL are left out under every option, even
-			' though the query shows them as active.
+			' "1" keeps both '0' and '1', "2" keeps '0', and any other value keeps '1'. A NULL
+			' p203 is compared as '0', matching the query, which shows such items as active.
 			_sSQLQuery = _sSQLQuery.Replace("[%%Energo%%]", If(RDG_Energa.EditValue.ToString() = "1", "'0', '1'", If(RDG_Energa.EditValue.ToString() = "2", "'0'", "'1'")))
 
 			' The search key keeps the doubled opening bracket because the query text contains it
