@@ -48,7 +48,7 @@ Partial Public Class Eidh_markup
             ' The Columns lookups below only work after PopulateColumns has built the columns from
             ' the data source.
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
             ' If a filter was selected, this raises EditValueChanged, and the grid filter is
@@ -110,11 +110,15 @@ Partial Public Class Eidh_markup
                                 "'" & EscapeSTR(xresult.ToString) & "', " & vbCrLf &
                                 "'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
 
+                Dim Saved_Filter As String = GV_List.ActiveFilterString
                 ' The insert supplies no nr01, so the new row's key is only known after reloading.
                 Call Fr_Load_Row_Filters()
 
-                ' Matching is by name, so this relies on the name identifying a single row.
-                Dim DRV As DataRowView = DirectCast(Me.REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(xresult), DataRowView)
+                ' Matching is by name and filter, so an older filter of the same name is not picked.
+                Dim DRV As DataRowView = Nothing
+                For Each View_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If View_Row.Item("Όνομα Φίλτρου").ToString = xresult.ToString AndAlso View_Row.Item("Filter").ToString = Saved_Filter Then DRV = View_Row
+                Next
                 ' Selecting the new filter applies it again through EditValueChanged. Key lookups
                 ' compare against the Κωδ. column, so this value's type must match that column's
                 ' type.
@@ -354,6 +358,8 @@ Partial Public Class Eidh_markup
         e.Appearance.ForeColor = Color.Blue
     End Sub
 
+    Private Shared ReadOnly FooterFixFont As New Font("Tahoma", 10, FontStyle.Bold)
+
     Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
         Try
             ' Only visible footer cells of the listed fields are repainted. To add a field, put it
@@ -368,14 +374,14 @@ Partial Public Class Eidh_markup
             R.Inflate(-1, -1)
 
             Dim FixFont As Font
-            FixFont = New Font("Tahoma", 10, FontStyle.Bold)
+            FixFont = FooterFixFont
 
             ' e.g. define your own footer row appearance. 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), R)
+                    e.Graphics.FillRectangle(Brushes.Aquamarine, R)
             End Select
 
             e.Appearance.Font = FixFont
@@ -400,14 +406,14 @@ Partial Public Class Eidh_markup
             R.Inflate(-1, -1)
 
             Dim FixFont As Font
-            FixFont = New Font("Tahoma", 10, FontStyle.Bold)
+            FixFont = FooterFixFont
 
             ' e.g. define your own footer row appearance. 
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
 
             Select Case e.Column.FieldName
                 Case "ΜΚ"
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), R)
+                    e.Graphics.FillRectangle(Brushes.Aquamarine, R)
             End Select
 
             e.Appearance.Font = FixFont
