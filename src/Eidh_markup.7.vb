@@ -64,8 +64,8 @@ Partial Public Class Eidh_markup
             If Not CHK_Show_Changed.Checked Then
                 e.Visible = True
             Else
-                If GV_List.GetRowCellValue(e.ListSourceRow, "ΜΚ") IsNot Nothing Then
-                    Dim mk_no As String = GV_List.GetRowCellValue(e.ListSourceRow, "ΜΚ").ToString
+                If GV_List.GetListSourceRowCellValue(e.ListSourceRow, "ΜΚ") IsNot Nothing Then
+                    Dim mk_no As String = GV_List.GetListSourceRowCellValue(e.ListSourceRow, "ΜΚ").ToString
                     ' With "show changed" on, a row is visible only when its ΜΚ is in
                     ' Fr_Row_Filter_List.
                     If Fr_Row_Filter_List.Contains(mk_no) Then
@@ -98,6 +98,7 @@ Partial Public Class Eidh_markup
     ''' </summary>
     Private Sub GV_List_ClipboardRowPasting(sender As Object, e As ClipboardRowPastingEventArgs) Handles GV_List.ClipboardRowPasting
         Try
+            If Custom_Paste_Perasmata = 0 AndAlso Not (e.DataRowCount = 1 And e.OriginalValues.Count = 1) Then GV_List.BeginSort()
             If Custom_Paste_Perasmata = 0 Then
                 If SplashScreenManager1.IsSplashFormVisible = False Then SplashScreenManager1.ShowWaitForm()
                 SplashScreenManager1.SetWaitFormDescription("Επικόλληση τιμών σε εξέλιξη...")
@@ -143,9 +144,8 @@ Partial Public Class Eidh_markup
                 ' column to the right, and Paste_First_Row is advanced in Finally so the next
                 ' clipboard row lands on the next row.
                 GV_List.MakeRowVisible(Paste_First_Row)
-                ' Sorting is held off while values are written, so rows do not move under
-                ' Paste_First_Row in the middle of the paste.
-                GV_List.BeginSort()
+                ' Sorting is held off from the first clipboard row until the last, so rows do not
+                ' move under Paste_First_Row in the middle of the paste.
                 GV_List.FocusedColumn = CType(GV_List.Columns(Paste_Cells(0).Column.AbsoluteIndex), GridColumn)
                 GV_List.FocusedRowHandle = Paste_First_Row
                 For j As Integer = 0 To e.OriginalValues.Count - 1
@@ -159,9 +159,10 @@ Partial Public Class Eidh_markup
                         End If
                     End If
                     e.Cancel = True
-                    GV_List.FocusedColumn = GV_List.GetVisibleColumn(GV_List.FocusedColumn.VisibleIndex + 1)
+                    Dim next_col As GridColumn = GV_List.GetVisibleColumn(GV_List.FocusedColumn.VisibleIndex + 1)
+                    If next_col Is Nothing Then Exit For
+                    GV_List.FocusedColumn = next_col
                 Next
-                GV_List.EndSort()    'Enable Grid SortIng Again
             End If
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (GV_List_ClipboardRowPasting)." & ControlChars.NewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -171,6 +172,7 @@ Partial Public Class Eidh_markup
 
             If Custom_Paste_Perasmata = e.DataRowCount Then
                 Custom_Paste_Perasmata = 0
+                If Not (e.DataRowCount = 1 And e.OriginalValues.Count = 1) Then GV_List.EndSort()    'Enable Grid SortIng Again
                 Paste_List_Rows.Clear()
                 Paste_List_Cols.Clear()
                 If SplashScreenManager1.IsSplashFormVisible = True Then SplashScreenManager1.CloseWaitForm()
