@@ -290,16 +290,15 @@ Partial Public Class Eidh_markup
                 SplashScreenManager1.ShowWaitForm()
             End If
             SplashScreenManager1.SetWaitFormDescription("Επαναφορά τιμών σε εξέλιξη...")
-            Dim Undo_TotalPass_Count As Integer = 0
             Dim Undo_Pass_Count As Integer = 0
-            While Fr_dictionary.Count <> 0
-                ' Each pass takes the last key, so entries are restored from the end of the
+            Dim Undo_Keys As List(Of String) = Fr_dictionary.Keys.Reverse().ToList()
+            For Each myKey As String In Undo_Keys
+                ' Each key is taken once, so entries are restored from the end of the
                 ' dictionary.
-                Dim myKey As String = Fr_dictionary.Keys.ElementAtOrDefault(Fr_dictionary.Count - 1)
                 Dim Row_MK As Integer = CInt(Fr_dictionary(myKey)(1))
                 Dim Fr_RowHandle As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Row_MK.ToString)
-                ' An entry whose ΜΚ row is not found is not removed, so the next pass meets it
-                ' again.
+                ' An entry whose ΜΚ row is not found is not removed and stays in the
+                ' dictionary.
                 If Fr_RowHandle > -1 Then
                     Dim FR_Col_Name As String = Fr_dictionary(myKey)(4).ToString
                     Dim Fr_Old_Value As String = Fr_dictionary(myKey)(5).ToString
@@ -313,11 +312,11 @@ Partial Public Class Eidh_markup
                         Undo_Pass_Count = 0
                     End If
                 End If
-                Undo_TotalPass_Count += 1
-                ' At most 2000 passes are made. Any entries left after that, including ones whose
-                ' row was not found, stay in the dictionary.
-                If Undo_TotalPass_Count = 2000 Then Exit While
-            End While
+            Next
+            If Fr_dictionary.Count > 0 Then
+                DevExpress.XtraEditors.XtraMessageBox.Show("Δεν ήταν δυνατή η επαναφορά " & Fr_dictionary.Count.ToString & " τιμών.",
+                                                           "Μήνυμα Προειδοποίησης", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            End If
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Undo_All_Changes)." & vbNewLine &
                                                        "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString),
