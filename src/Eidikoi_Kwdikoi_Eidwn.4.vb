@@ -168,7 +168,7 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
 
 
                     ' Count summary in the footer, for example 12 detail rows show as "# 12 # ".
-                    CType(.Columns("Κωδ."), GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ", "# {0} # "))
+                    CType(.Columns("Κωδ."), GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # "))
                 End If
             End With
 
