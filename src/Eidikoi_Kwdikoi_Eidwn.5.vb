@@ -62,7 +62,7 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
                 .DataSource = TMP_DataSet.Tables("Filters")
 
                 .PopulateColumns()
-                .AutoSearchColumnIndex = 3   'Όνομα Φίλτρου
+                .AutoSearchColumnIndex = 1   'Όνομα Φίλτρου
 
                 .Columns("Κωδ.").Width = 15
                 .Columns("Filter").Visible = False
@@ -291,7 +291,7 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
 
     Private Sub BTN_Rename_Filter_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
             Exit Sub
         End If
