@@ -96,11 +96,16 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
             r = e.Bounds : r.Inflate(-1, -1)
             myFont = New System.Drawing.Font("Tahoma", 10, FontStyle.Bold) 'Change (10) to what you need
             e.Graphics.FillRectangle(System.Drawing.Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            Using headerBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(headerBrush, r)
+            End Using
             ' The font must be set before DrawString, or the text is measured and drawn with the
             ' old font.
+            Dim oldFont As System.Drawing.Font = e.Appearance.Font
             e.Appearance.Font = myFont ' Change font first.
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            e.Appearance.Font = oldFont
+            myFont.Dispose()
             e.Handled = True
 
         Catch ex As Exception
@@ -132,9 +137,14 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
             ' Same drawing as the view footer, but the row (group) footer gets a red border
             ' instead of blue.
             e.Graphics.FillRectangle(System.Drawing.Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            Using headerBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(headerBrush, r)
+            End Using
+            Dim oldFont As System.Drawing.Font = e.Appearance.Font
             e.Appearance.Font = myFont ' Change font first.
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            e.Appearance.Font = oldFont
+            myFont.Dispose()
             e.Handled = True
 
         Catch ex As Exception
