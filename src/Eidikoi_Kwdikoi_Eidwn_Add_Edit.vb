@@ -41,7 +41,7 @@ Public Class Eidikoi_Kwdikoi_Eidwn_Add_Edit
                 ' duplicates.
                 If TMP_DataSet.Tables("Eidikos_Kwdikos_Load").Rows.Count <> 1 Then
                     XtraMessageBox.Show("Σφάλμα κατά την εύρεση δεδομένων. Βρέθηκαν περισσότερες από [1] εγγραφές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    BTN_Cancel.PerformClick()
+                    Close()
                 Else
                     Text = "Επεξεργασία Εγγραφής [" & Do_Edit_ID.ToString & "]"
                     TXT_Kwdikos.Text = Do_Edit_ID.ToString
@@ -57,7 +57,7 @@ Public Class Eidikoi_Kwdikoi_Eidwn_Add_Edit
             End If
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Eidikoi_Kwdikoi_Add_Edit_Load)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(Not (ex.InnerException Is Nothing), ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            BTN_Cancel.PerformClick()
+            Close()
         End Try
     End Sub
 
@@ -132,7 +132,7 @@ Public Class Eidikoi_Kwdikoi_Eidwn_Add_Edit
                 Dim Returned_Value As String = RETURN_SINGLE_VALUE("SELECT
                     IFNULL(pe01, '')
                 FROM [PEG_DB].i08
-                WHERE pe02 = '" & MySqlHelper.EscapeString(TXT_Eidikos_Kwdikos.Text) & "'" & If(Do_Edit = True, " AND nr01 <> '" & MySqlHelper.EscapeString(TXT_Kwdikos.Text) & "'", ""))
+                WHERE pe02 = '" & MySqlHelper.EscapeString(String_Limit(TXT_Eidikos_Kwdikos.Text, 50)) & "'" & If(Do_Edit = True, " AND nr01 <> '" & MySqlHelper.EscapeString(TXT_Kwdikos.Text) & "'", ""))
 
                 ' An empty result means no other record uses this code.
                 If Returned_Value <> "" Then
