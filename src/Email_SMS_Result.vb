@@ -364,7 +364,7 @@ Public Class Email_SMS_Result
                     DATE_FORMAT(Send_To_Logs.remfdate, '%d/%m/%Y')                   AS 'Ημερομηνία',
                     TIME_FORMAT(Send_To_Logs.remftime, '%H:%i')                      AS 'Ώρα',
                     us0.p100                                                         AS 'Χρήστης',
-                    a01.p19                                                          AS 'Συναλλασσόμενος',
+                    IF(Send_To_Logs.Synallassomenos_Type = 'Promhtheyths', a00.p19, a01.p19) AS 'Συναλλασσόμενος',
                     Send_To_Logs.email_to                                            AS 'Προς',
                     Send_To_Logs.email_cc                                            AS 'Κοινοποίηση',
                     Send_To_Logs.email_subject                                       AS 'Θέμα',
@@ -374,6 +374,7 @@ Public Class Email_SMS_Result
 
                 FROM [DEM_DB].Send_To_Logs
                 LEFT JOIN [PEG_DB].a01 ON Send_To_Logs.ID_Synallasomenou = a01.nr01
+                LEFT JOIN [PEG_DB].a00 ON Send_To_Logs.ID_Synallasomenou = a00.nr01
                 LEFT JOIN [PEG_DB].us0 ON send_to_logs.remfuser     = us0.p01
                 WHERE Send_To_Logs.type = '[%%TYPE%%]' 
 " +
@@ -410,13 +411,14 @@ If(Combo_Xrhsths.EditValue.ToString = "", "", "AND Send_To_Logs.remfuser = '[%%K
                     DATE_FORMAT(Send_To_Logs.remfdate, '%d/%m/%Y')                 AS 'Ημερομηνία',
                     TIME_FORMAT(Send_To_Logs.remftime, '%H:%i')                    AS 'Ώρα',
                     us0.p100                                                        AS 'Χρήστης',
-                    a01.p19                                                        AS 'Συναλλασσόμενος',
+                    IF(Send_To_Logs.Synallassomenos_Type = 'Promhtheyths', a00.p19, a01.p19) AS 'Συναλλασσόμενος',
                     Send_To_Logs.sms_to                                            AS 'Προς',
                     Send_To_Logs.sms_message                                       AS 'Μήνυμα',
                     IF(Send_To_Logs.sms_result = 'Επιτυχημένη Αποστολή', '', Send_To_Logs.sms_result) AS 'Σφάλματα Αποστολής'
 
                 FROM [DEM_DB].Send_To_Logs
                 LEFT JOIN [PEG_DB].a01 ON Send_To_Logs.ID_Synallasomenou = a01.nr01
+                LEFT JOIN [PEG_DB].a00 ON Send_To_Logs.ID_Synallasomenou = a00.nr01
                 LEFT JOIN [PEG_DB].us0 ON Send_To_Logs.remfuser     = us0.p01
                 WHERE Send_To_Logs.type = '[%%TYPE%%]' 
 " +
