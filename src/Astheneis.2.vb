@@ -37,7 +37,7 @@ Partial Public Class Astheneis
             Grid_Image_Checkbox.ImageOptions.ImageChecked = My.Resources.apply_16x16
             Grid_Image_Checkbox.ImageOptions.ImageUnchecked = My.Resources.cancel_16x16
             Grid_Image_Checkbox.ImageOptions.ImageGrayed = My.Resources.question_16x16
-            Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgToggle1
+            Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.Custom
             Grid_List.RepositoryItems.Add(Grid_Image_Checkbox)
 
 

@@ -42,7 +42,7 @@ Partial Public Class Ergazomenoi
             Me.Grid_Image_Checkbox.ImageOptions.ImageUnchecked = My.Resources.Resources.cancel_16x16
             Me.Grid_Image_Checkbox.ImageOptions.ImageGrayed = My.Resources.Resources.question_16x16
 
-            Me.Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgToggle1
+            Me.Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.Custom
 
             Me.Grid_List.RepositoryItems.Add(Me.Grid_Image_Checkbox)
 
