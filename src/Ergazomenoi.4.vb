@@ -185,7 +185,7 @@ Partial Public Class Ergazomenoi
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
 
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The Filter column stays in the data source so the handlers can read it from the
             ' selected row, but it is not shown in the drop-down.
@@ -248,11 +248,10 @@ Partial Public Class Ergazomenoi
                 Fr_Load_Row_Filters()
 
                 ' The new row is found by its name after the reload. The name is not checked for
-                ' duplicates, so with two filters of the same name this may select either one.
-                Dim SelectedRow As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result)
+                ' duplicates, so of the filters with this name the highest key (the newest) is taken.
                 ' Setting EditValue fires EditValueChanged, which applies the saved filter to the
                 ' grid.
-                LUE_Row_Filter.EditValue = CULng(SelectedRow.Item("Κωδ."))
+                LUE_Row_Filter.EditValue = TMP_DataSet.Tables("Filters").Rows.Cast(Of DataRow)().Where(Function(r) r.Item("Όνομα Φίλτρου").ToString = Result.ToString).Max(Function(r) CULng(r.Item("Κωδ.")))
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception

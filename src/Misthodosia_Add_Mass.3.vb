@@ -288,7 +288,7 @@ ergazomenos_nr01 = '" & EscapeSTR(D_Empl_ID) & "'")) > 0 Then
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The raw criteria string stays in the data source for GetDataSourceRowByKeyValue but
             ' is hidden from the dropdown.

@@ -533,7 +533,7 @@ Public Class Misthos_Ergazomenou
                 ' PopulateColumns builds the lookup columns from the table, so it must follow
                 ' DataSource and precede the Columns(...) calls.
                 .PopulateColumns()
-                .AutoSearchColumnIndex = 3
+                .AutoSearchColumnIndex = 1
                 .Columns("Κωδ.").Width = 15
                 .Columns("Filter").Visible = False
             End With
