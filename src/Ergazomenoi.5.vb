@@ -273,16 +273,17 @@ Partial Public Class Ergazomenoi
             r.Inflate(-1, -1)
 
             ' This font style will be applied to the cell.
-            Dim f As Font = New System.Drawing.Font("Tahoma", 10, FontStyle.Bold)
+            Using f As Font = New System.Drawing.Font("Tahoma", 10, FontStyle.Bold)
 
-            ' This code fills the footer cell rectangle with the Blue brush.
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                ' This code fills the footer cell rectangle with the Blue brush.
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
-            ' Here, the inner area is filled with the column header's background color.
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                ' Here, the inner area is filled with the column header's background color.
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
 
-            e.Appearance.Font = f
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Appearance.Font = f
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
 
             ' Without Handled the grid would draw its default footer over this custom drawing.
             e.Handled = True

@@ -149,6 +149,8 @@ Partial Public Class Ergazomenoi
                             "Σφάλμα: " & ex.Message & " " &
                             If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""),
                                 "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Unlock_Record_After_Edit(SQL_Table_Name, Row_ID)
         End Try
     End Sub
 

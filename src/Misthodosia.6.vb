@@ -219,6 +219,8 @@ Partial Public Class Misthodosia
             End If
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " + CStr(ID) + vbCrLf + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Unlock_Record_After_Edit(SQL_Table_Name, ID)
         End Try
     End Sub
 

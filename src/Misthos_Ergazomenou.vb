@@ -1105,6 +1105,8 @@ Public Class Misthos_Ergazomenou
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " & RecordID & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            Unlock_Record_After_Edit(SQL_Table_Name, RecordID)
         End Try
     End Sub
 
