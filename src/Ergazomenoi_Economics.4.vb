@@ -32,7 +32,7 @@ Partial Public Class Ergazomenoi_Economics
 					0																																AS `Πίστωση (Από Bonus)`,
 					0																																AS `Πίστωση (Από Μισθό)`,
 					0																																AS `Πίστωση (Σύνολο)`,
-					IFNULL(-1 * (SUM(IFNULL(bonus, 0)) + SUM(IFNULL(misthos, 0))
+					IFNULL(-1 * (IFNULL(SUM(IFNULL(bonus, 0)), 0) + IFNULL(SUM(IFNULL(misthos, 0)), 0)
 						- IFNULL((SELECT IFNULL(SUM(poso), 0) FROM [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes [%%WHERE_2%%]), 0)), 0)		AS `Προοδευτικό Υπόλοιπο`, 
 
 					''																																AS 'Σχόλια Κίνησης',
@@ -98,7 +98,7 @@ Partial Public Class Ergazomenoi_Economics
             ' month that contains it still counts as brought forward.
             SQL_Query = SQL_Query.Replace("[%%WHERE_1%%]", "WHERE ergazomenos_nr01 = '" & Ergazomenos_ID & "' AND CONCAT(CAST(`year` AS CHAR), '/', CAST(LPAD(`month`, 2, 0) AS CHAR), '/01') < '" & Convert.ToDateTime(DT_Date_Apo.EditValue).ToString("yyyy/MM/dd") & "'")
             ' The aggregate without GROUP BY always yields one row. HAVING drops it when the net
-            ' balance is zero or the employee has no earlier rows.
+            ' balance is zero or the employee has no earlier salary rows or payments.
             SQL_Query = SQL_Query.Replace("[%%HAVING_1%%]", "HAVING `Προοδευτικό Υπόλοιπο` <> 0")
             SQL_Query = SQL_Query.Replace("[%%GROUP_1%%]", "")
             ' Payments made exactly on the start date are left out of the brought-forward sum and
@@ -258,7 +258,7 @@ Partial Public Class Ergazomenoi_Economics
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The filter expression is needed as a value but is hidden from the dropdown.
@@ -315,12 +315,12 @@ Partial Public Class Ergazomenoi_Economics
 
                 Fr_Load_Row_Filters()
                 ' The new row's key is not returned by the insert, so after reloading the list it
-                ' is found by its display name. With duplicate names the match may not be the row
-                ' just inserted.
-                Dim SelectedRow As Data.DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(result)
+                ' is found by its display name; of the rows with that name the highest key (the
+                ' newest) is taken.
+                Dim SelectedRow As Data.DataRow = TMP_DataSet.Tables("Filters").Rows.Cast(Of Data.DataRow)().Where(Function(r) r("Όνομα Φίλτρου").ToString = result.ToString AndAlso r("Κωδ.").ToString <> "-1").OrderBy(Function(r) CULng(r("Κωδ."))).Last()
                 ' Setting the key selects the new filter and, through EditValueChanged, applies
                 ' it.
-                LUE_Row_Filter.EditValue = CULng(SelectedRow("Κωδ."))
+                LUE_Row_Filter.EditValue = SelectedRow("Κωδ.")
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
