@@ -21,7 +21,7 @@ Partial Public Class Ergazomenoi_Economics
 #Region "Row Filters"
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing Then
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			End If
@@ -43,7 +43,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 	End Sub
 
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing Then
+		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End If
@@ -280,6 +280,8 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 #End Region
 
 #Region "Footer Settings"
+	Private ReadOnly FooterBoldFont As New Font("Tahoma", 10, FontStyle.Bold)
+
 	Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
 		Try
 			If Not e.Column.Visible Then Exit Sub
@@ -294,13 +296,13 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			e.DefaultDraw()
 			Dim r As Rectangle = e.Bounds
 			r.Inflate(-1, -1)
-			Dim BoldFont As New Font("Tahoma", 10, FontStyle.Bold)
+			Dim BoldFont As Font = FooterBoldFont
 
 			' The whole cell is filled blue, then the rectangle inset by 1 pixel is filled with
 			' the header colour, leaving a 1-pixel blue border. For example, bounds of 100x20 give
 			' an inner 98x18 area at offset (1,1).
 			e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+			e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
 			e.Appearance.Font = BoldFont
 			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
 			e.Handled = True
@@ -318,11 +320,11 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			e.DefaultDraw()
 			Dim r As Rectangle = e.Bounds
 			r.Inflate(-1, -1)
-			Dim BoldFont As New Font("Tahoma", 10, FontStyle.Bold)
+			Dim BoldFont As Font = FooterBoldFont
 
 			' Same layout as the total footer, but group footers get a red border.
 			e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+			e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
 			e.Appearance.Font = BoldFont
 			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
 			e.Handled = True

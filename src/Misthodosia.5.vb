@@ -336,11 +336,12 @@ Partial Public Class Misthodosia
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim MyFont As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
-            e.Appearance.Font = MyFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            Using MyFont As New Font("Tahoma", 10, FontStyle.Bold)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                e.Appearance.Font = MyFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
             ' Handled stops the grid from drawing this cell again over the custom paint.
             e.Handled = True
         Catch ex As Exception
@@ -356,11 +357,12 @@ Partial Public Class Misthodosia
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim MyFont As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
-            e.Appearance.Font = MyFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            Using MyFont As New Font("Tahoma", 10, FontStyle.Bold)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                e.Appearance.Font = MyFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try

@@ -356,12 +356,13 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Filter
             ' 1-pixel border. For example, 100×20 bounds leave a 98×18 inner area at offset 1,1.
             rect.Inflate(-1, -1)
 
-            Dim CustomFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Using CustomFont As New Font("Tahoma", 10, FontStyle.Bold)
 
-            e.Graphics.FillRectangle(System.Drawing.Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
-            e.Appearance.Font = CustomFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+                e.Graphics.FillRectangle(System.Drawing.Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+                e.Appearance.Font = CustomFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            End Using
             ' Handled stops the grid from drawing the footer again over the custom paint.
             e.Handled = True
 

@@ -877,12 +877,13 @@ Public Class Misthos_Ergazomenou
             ' Shrinks the area by one pixel on each side, e.g. 100×20 at (0,0) becomes 98×18 at
             ' (1,1); the blue fill below shows only in that one-pixel ring.
             r.Inflate(-1, -1)
-            Dim TMP_Font As New Font("Tahoma", 10, FontStyle.Bold)
+            Using TMP_Font As New Font("Tahoma", 10, FontStyle.Bold)
 
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
-            e.Appearance.Font = TMP_Font
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                e.Appearance.Font = TMP_Font
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
 
             ' Handled stops the grid from drawing its own footer over the custom one.
             e.Handled = True
