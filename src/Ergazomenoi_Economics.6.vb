@@ -168,7 +168,7 @@ Partial Public Class Ergazomenoi_Economics
 
                     ' The new row is found by its displayed code, starting from row handle 0.
                     tmp_RowHandle = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), tmp_ID.ToString)
-                    If tmp_RowHandle > 0 Then
+                    If tmp_RowHandle >= 0 Then
                         GV_List.ClearSelection()
                         GV_List.SelectRow(tmp_RowHandle)
                         GV_List.FocusedRowHandle = tmp_RowHandle
