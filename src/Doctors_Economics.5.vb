@@ -316,7 +316,7 @@ Partial Public Class Doctors_Economics
             Try
                 Dim ms1 As New MemoryStream()
                 TryCast(ItemColumn, BandedGridView).SaveLayoutToStream(ms1)
-                Save_Grid_Layout(Name, TryCast(ItemColumn, BandedGridView).Name, ms1.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(ItemColumn, BandedGridView).Name, ms1.ToArray)
             Catch ex As Exception
             End Try
         Next

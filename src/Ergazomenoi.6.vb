@@ -276,9 +276,8 @@ Partial Public Class Ergazomenoi
             Try
                 Dim Stream As New MemoryStream()
                 MemberView.SaveLayoutToStream(Stream)
-                ' GetBuffer hands over the stream's whole internal array, which can be longer than
-                ' the bytes written, so the stored layout may end in unused zero bytes.
-                Save_Grid_Layout(Me.Name, MemberView.Name, Stream.GetBuffer())
+                ' ToArray hands over only the bytes written, with no unused trailing bytes.
+                Save_Grid_Layout(Me.Name, MemberView.Name, Stream.ToArray())
 
             Catch ex As Exception
                 XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα " &

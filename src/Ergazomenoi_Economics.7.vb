@@ -78,7 +78,7 @@ Partial Public Class Ergazomenoi_Economics
             Try
                 Dim Temp_Memory As New MemoryStream
                 CType(TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView), DevExpress.XtraGrid.Views.Base.BaseView).SaveLayoutToStream(Temp_Memory)
-                Save_Grid_Layout(Name, CType(TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView), DevExpress.XtraGrid.Views.Base.BaseView).Name, Temp_Memory.GetBuffer)
+                Save_Grid_Layout(Name, CType(TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView), DevExpress.XtraGrid.Views.Base.BaseView).Name, Temp_Memory.ToArray)
             Catch ex As Exception
             End Try
         Next

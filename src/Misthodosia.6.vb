@@ -279,9 +279,8 @@ Partial Public Class Misthodosia
             Try
                 Dim ms As New IO.MemoryStream()
                 view.SaveLayoutToStream(ms)
-                ' GetBuffer returns the whole internal buffer, which can be longer than ms.Length.
-                ' Bytes past Length are not part of the saved layout.
-                Save_Grid_Layout(MyBase.Name, view.Name, ms.GetBuffer)
+                ' ToArray returns only the ms.Length bytes written, not the unused rest of the buffer.
+                Save_Grid_Layout(MyBase.Name, view.Name, ms.ToArray)
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Misthodosia_FormClosing). // Αδύνατη αποθήκευση View Layout [" + view.Name + "]" + vbCrLf + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

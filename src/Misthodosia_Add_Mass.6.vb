@@ -86,7 +86,7 @@ Partial Public Class Misthodosia_Add_Mass
             Try
                 Dim MemoryStream_for_Grid As New System.IO.MemoryStream()
                 View.SaveLayoutToStream(MemoryStream_for_Grid)
-                Save_Grid_Layout(Me.Name, View.Name, MemoryStream_for_Grid.GetBuffer())
+                Save_Grid_Layout(Me.Name, View.Name, MemoryStream_for_Grid.ToArray())
             Catch ex As Exception
                 XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Misthodosia_Add_Mass_FormClosing). // Αδύνατη αποθήκευση View Layout [" & View.Name & "]" & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

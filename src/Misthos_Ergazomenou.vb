@@ -1125,7 +1125,7 @@ Public Class Misthos_Ergazomenou
 
                 Dim MyMemoryStream = New IO.MemoryStream
                 ActiveGridView.SaveLayoutToStream(MyMemoryStream)
-                Save_Grid_Layout(Me.Name, ActiveGridView.Name, MyMemoryStream.GetBuffer())
+                Save_Grid_Layout(Me.Name, ActiveGridView.Name, MyMemoryStream.ToArray())
             Catch ex As Exception
                 XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Misthos_Ergazomenou_FormClosing). // Αδύνατη αποθήκευση View Layout [" & ActiveGridView.Name & "]" & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
