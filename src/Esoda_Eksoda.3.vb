@@ -284,9 +284,9 @@ Partial Class Esoda_Eksoda
 
                     'Conditional Formatting στις στήλες ποσών του grid 
                     For i = 0 To .Columns.Count - 1
-                        ' The test compares Caption, not FieldName. Any other column whose Caption
-                        ' equals the years column's Caption is also left without arrows.
-                        If .Columns(i).Caption <> Έτη.Caption Then
+                        ' The test compares FieldName, so only the years column is left without
+                        ' arrows.
+                        If .Columns(i).FieldName <> Έτη.FieldName Then
                             ' With Percent value type, each threshold is a position inside the
                             ' column's own min to max range. For example, in a column spanning 0
                             ' to 1000, a cell of 800 sits at 80% and gets Arrows4_1, a cell of 300

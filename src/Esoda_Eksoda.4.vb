@@ -308,7 +308,7 @@ Partial Public Class Esoda_Eksoda
                     Next
 
                     For j As Integer = 0 To .Columns.Count - 1
-                        If .Columns(j).Caption <> Stiles_Χρονος_Δελτια_Μήνες.Caption Or .Columns(j).Caption <> Stiles_Χρονος_Δελτια_Έτη.Caption Then
+                        If .Columns(j).FieldName <> Stiles_Χρονος_Δελτια_Μήνες.FieldName AndAlso .Columns(j).FieldName <> Stiles_Χρονος_Δελτια_Έτη.FieldName Then
                             ' The icon set holds a single icon for values of 50 or more. Cells
                             ' below 50 match no entry and so show no icon.
                             Dim Eikonidio As New FormatConditionIconSetIcon
