@@ -113,8 +113,6 @@ Partial Class Esoda_Eksoda
                 ' one here means renaming it there too.
                 Dim Έσοδα_Κινήσεις = New BandedGridColumn With {.FieldName = "Έσοδα Κινήσεις", .Caption = "Κινήσεις", .Visible = True}
                 Dim Έσοδα_Καθαρά = New BandedGridColumn With {.FieldName = "Έσοδα Καθαρά", .Caption = "Καθαρά", .Visible = True}
-                ' Unlike its siblings, this column gets no euro display format and no footer
-                ' total.
                 Dim Έσοδα_Είσφορα_Ανακ = New BandedGridColumn With {.FieldName = "Έσοδα Είσφ. Ανακ. & ΕΦΚ", .Caption = "Είσφ. Ανακ. & ΕΦΚ", .Visible = True}
                 Dim Έσοδα_Σύνολο = New BandedGridColumn With {.FieldName = "Έσοδα Σύνολο", .Caption = "Σύνολο", .Visible = True}
                 Dim Έσοδα_ΦΠΑ = New BandedGridColumn With {.FieldName = "Έσοδα Φ.Π.Α", .Caption = "Φ.Π.Α", .Visible = True}
@@ -124,6 +122,8 @@ Partial Class Esoda_Eksoda
                 Έσοδα_Κινήσεις.DisplayFormat.FormatString = "#,0.00 €"
                 Έσοδα_Καθαρά.DisplayFormat.FormatType = FormatType.Numeric
                 Έσοδα_Καθαρά.DisplayFormat.FormatString = "#,0.00 €"
+                Έσοδα_Είσφορα_Ανακ.DisplayFormat.FormatType = FormatType.Numeric
+                Έσοδα_Είσφορα_Ανακ.DisplayFormat.FormatString = "#,0.00 €"
                 Έσοδα_Σύνολο.DisplayFormat.FormatType = FormatType.Numeric
                 Έσοδα_Σύνολο.DisplayFormat.FormatString = "#,0.00 €"
                 Έσοδα_ΦΠΑ.DisplayFormat.FormatType = FormatType.Numeric
@@ -134,7 +134,6 @@ Partial Class Esoda_Eksoda
 
                 Dim Έξοδα_Κινήσεις = New BandedGridColumn With {.FieldName = "Έξοδα Κινήσεις", .Caption = "Κινήσεις", .Visible = True}
                 Dim Έξοδα_Καθαρά = New BandedGridColumn With {.FieldName = "Έξοδα Καθαρά", .Caption = "Καθαρά", .Visible = True}
-                ' Same as the sales side: no euro format and no footer total for this column.
                 Dim Έξοδα_Είσφορα_Ανακ = New BandedGridColumn With {.FieldName = "Έξοδα Είσφ. Ανακ. & ΕΦΚ", .Caption = "Είσφ. Ανακ. & ΕΦΚ", .Visible = True}
                 Dim Έξοδα_Σύνολο = New BandedGridColumn With {.FieldName = "Έξοδα Σύνολο", .Caption = "Σύνολο", .Visible = True}
                 Dim Έξοδα_ΦΠΑ = New BandedGridColumn With {.FieldName = "Έξοδα Φ.Π.Α", .Caption = "Φ.Π.Α", .Visible = True}
@@ -144,6 +143,8 @@ Partial Class Esoda_Eksoda
                 Έξοδα_Κινήσεις.DisplayFormat.FormatString = "#,0.00 €"
                 Έξοδα_Καθαρά.DisplayFormat.FormatType = FormatType.Numeric
                 Έξοδα_Καθαρά.DisplayFormat.FormatString = "#,0.00 €"
+                Έξοδα_Είσφορα_Ανακ.DisplayFormat.FormatType = FormatType.Numeric
+                Έξοδα_Είσφορα_Ανακ.DisplayFormat.FormatString = "#,0.00 €"
                 Έξοδα_Σύνολο.DisplayFormat.FormatType = FormatType.Numeric
                 Έξοδα_Σύνολο.DisplayFormat.FormatString = "#,0.00 €"
                 Έξοδα_ΦΠΑ.DisplayFormat.FormatType = FormatType.Numeric
@@ -357,11 +358,13 @@ Partial Class Esoda_Eksoda
                     ' 1234.5 shows as 1.234,50 under Greek settings.
                     .Columns("Έσοδα Κινήσεις").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Κινήσεις", "{0:0,#.00} € "))
                     .Columns("Έσοδα Καθαρά").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Καθαρά", "{0:0,#.00} € "))
+                    .Columns("Έσοδα Είσφ. Ανακ. & ΕΦΚ").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Είσφ. Ανακ. & ΕΦΚ", "{0:0,#.00} € "))
                     .Columns("Έσοδα Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Σύνολο", "{0:0,#.00} € "))
                     .Columns("Έσοδα Φ.Π.Α").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Φ.Π.Α", "{0:0,#.00} € "))
                     .Columns("Έσοδα Τελικό Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Τελικό Σύνολο", "{0:0,#.00} € "))
                     .Columns("Έξοδα Κινήσεις").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Κινήσεις", "{0:0,#.00} € "))
                     .Columns("Έξοδα Καθαρά").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Καθαρά", "{0:0,#.00} € "))
+                    .Columns("Έξοδα Είσφ. Ανακ. & ΕΦΚ").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Είσφ. Ανακ. & ΕΦΚ", "{0:0,#.00} € "))
                     .Columns("Έξοδα Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Σύνολο", "{0:0,#.00} € "))
                     .Columns("Έξοδα Φ.Π.Α").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Φ.Π.Α", "{0:0,#.00} € "))
                     .Columns("Έξοδα Τελικό Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Τελικό Σύνολο", "{0:0,#.00} € "))

@@ -108,6 +108,10 @@ Partial Public Class Esoda_Eksoda
                     .FormatType = FormatType.Numeric
                     .FormatString = "#,0.00 €"
                 End With
+                With Stiles_Έσοδα_Πωλήσεις_ΕΦΚ.DisplayFormat
+                    .FormatType = FormatType.Numeric
+                    .FormatString = "#,0.00 €"
+                End With
                 With Stiles_Έσοδα_Πωλήσεις_Σύνολο.DisplayFormat
                     .FormatType = FormatType.Numeric
                     .FormatString = "#,0.00 €"
@@ -133,6 +137,10 @@ Partial Public Class Esoda_Eksoda
                     .FormatString = "#,0.00 €"
                 End With
                 With Stiles_Έξοδα_Αγορές_Καθαρά.DisplayFormat
+                    .FormatType = FormatType.Numeric
+                    .FormatString = "#,0.00 €"
+                End With
+                With Stiles_Έξοδα_Αγορές_ΕΦΚ.DisplayFormat
                     .FormatType = FormatType.Numeric
                     .FormatString = "#,0.00 €"
                 End With
@@ -368,11 +376,13 @@ Partial Public Class Esoda_Eksoda
                     ' "1,234.50 € " with comma grouping, or "1.234,50 € " under Greek settings.
                     .Columns("Έσοδα Κινήσεις").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Κινήσεις", "{0:0,#.00} € "))
                     .Columns("Έσοδα Καθαρά").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Καθαρά", "{0:0,#.00} € "))
+                    .Columns("Έσοδα Είσφ. Ανακ. & ΕΦΚ").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Είσφ. Ανακ. & ΕΦΚ", "{0:0,#.00} € "))
                     .Columns("Έσοδα Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Σύνολο", "{0:0,#.00} € "))
                     .Columns("Έσοδα Φ.Π.Α").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Φ.Π.Α", "{0:0,#.00} € "))
                     .Columns("Έσοδα Τελικό Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έσοδα Τελικό Σύνολο", "{0:0,#.00} € "))
                     .Columns("Έξοδα Κινήσεις").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Κινήσεις", "{0:0,#.00} € "))
                     .Columns("Έξοδα Καθαρά").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Καθαρά", "{0:0,#.00} € "))
+                    .Columns("Έξοδα Είσφ. Ανακ. & ΕΦΚ").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Είσφ. Ανακ. & ΕΦΚ", "{0:0,#.00} € "))
                     .Columns("Έξοδα Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Σύνολο", "{0:0,#.00} € "))
                     .Columns("Έξοδα Φ.Π.Α").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Φ.Π.Α", "{0:0,#.00} € "))
                     .Columns("Έξοδα Τελικό Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Έξοδα Τελικό Σύνολο", "{0:0,#.00} € "))
