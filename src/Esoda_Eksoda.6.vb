@@ -129,6 +129,7 @@ Partial Public Class Esoda_Eksoda
                                 IFNULL(SUM(t01.p03), 0)
                             FROM [PEG_DB].t01
                             WHERE YEAR(t01.p02) = YEAR(a55.p01)
+                              AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]'
                               AND t01.p302 = 0
                               AND t01.p03 <> 0
                               AND t01.p01 REGEXP'^30a*'				  
@@ -146,8 +147,8 @@ Partial Public Class Esoda_Eksoda
                             0                                                                                                                   AS `Έξοδα Μισθοί`,
                             0                                                                                                                   AS `Έξοδα Παροχές`,
                             0                                                                                                                   AS `Έξοδα Ταμεία`,
-                            (SELECT IFNULL(SUM(t01.p04), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND t01.p01 REGEXP'^30a*')    AS `Εισπράξεις (Πωλήσεις)`,
-                            (SELECT IFNULL(SUM(t01.p03), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND t01.p01 REGEXP'^50a*')    AS `Πληρωμές (Αγορές)`
+                            (SELECT IFNULL(SUM(t01.p04), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]' AND t01.p01 REGEXP'^30a*')    AS `Εισπράξεις (Πωλήσεις)`,
+                            (SELECT IFNULL(SUM(t01.p03), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]' AND t01.p01 REGEXP'^50a*')    AS `Πληρωμές (Αγορές)`
     
         				FROM [PEG_DB].a55
 	        			LEFT JOIN [PEG_DB].a10  ON a55.p05  = a10.p01					/* Ορισμός Παραστατικών Πελατών */
@@ -164,9 +165,10 @@ Partial Public Class Esoda_Eksoda
                             0                                                                                                   AS `Έσοδα Κινήσεις`,
 
                             (SELECT
-                                IFNULL(SUM(t01.p03), 0)
+                                IFNULL(SUM(t01.p04), 0)
                             FROM [PEG_DB].t01
 	    		    	    WHERE YEAR(t01.p02) = YEAR(a56.p01)  
+                              AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]'
 		    		          AND t01.p302 = 0
 			    	          AND t01.p04 <> 0
     			    	      AND t01.p01 REGEXP'^50a*'				  
@@ -338,6 +340,7 @@ Partial Public Class Esoda_Eksoda
                             FROM [PEG_DB].t01
                             WHERE YEAR(t01.p02) = YEAR(a55.p01)
                               AND MONTH(t01.p02) = MONTH(a55.p01)
+                              AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]'
                               AND t01.p302 = 0
                               AND t01.p03 <> 0
                               AND t01.p01 REGEXP'^30a*'				  
@@ -355,8 +358,8 @@ Partial Public Class Esoda_Eksoda
                             0                                                                                                                                                       AS `Έξοδα Μισθοί`,
                             0                                                                                                                                                       AS `Έξοδα Παροχές`,
                             0                                                                                                                                                       AS `Έξοδα Ταμεία`,
-                            (SELECT IFNULL(SUM(t01.p04), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND MONTH(t01.p02) = MONTH(a55.p01) AND t01.p01 REGEXP'^30a*')    AS `Εισπράξεις (Πωλήσεις)`,
-                            (SELECT IFNULL(SUM(t01.p03), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND MONTH(t01.p02) = MONTH(a55.p01) AND t01.p01 REGEXP'^50a*')    AS `Πληρωμές (Αγορές)`
+                            (SELECT IFNULL(SUM(t01.p04), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND MONTH(t01.p02) = MONTH(a55.p01) AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]' AND t01.p01 REGEXP'^30a*')    AS `Εισπράξεις (Πωλήσεις)`,
+                            (SELECT IFNULL(SUM(t01.p03), 0) FROM [PEG_DB].t01 WHERE YEAR(t01.p02) = YEAR(a55.p01) AND MONTH(t01.p02) = MONTH(a55.p01) AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]' AND t01.p01 REGEXP'^50a*')    AS `Πληρωμές (Αγορές)`
     
         				FROM [PEG_DB].a55
 	        			LEFT JOIN [PEG_DB].a10  ON a55.p05  = a10.p01					/* Ορισμός Παραστατικών Πελατών */
@@ -375,10 +378,11 @@ Partial Public Class Esoda_Eksoda
                             0                                                                                                   AS `Έσοδα Κινήσεις`,
 
                             (SELECT
-                                IFNULL(SUM(t01.p03), 0)
+                                IFNULL(SUM(t01.p04), 0)
                             FROM [PEG_DB].t01
 	    		    	    WHERE YEAR(t01.p02) = YEAR(a56.p01)
                               AND MONTH(t01.p02) = MONTH(a56.p01)
+                              AND t01.p02 >='[%%HM_APO%%]' AND t01.p02 <='[%%HM_EWS%%]'
 		    		          AND t01.p302 = 0
 			    	          AND t01.p04 <> 0
     			    	      AND t01.p01 REGEXP'^50a*'				  
