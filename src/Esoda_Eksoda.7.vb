@@ -204,6 +204,8 @@ Partial Public Class Esoda_Eksoda
         End With
     End Sub
 
+    Private Shared ReadOnly FooterBoldFont As New Font("Tahoma", 10, FontStyle.Bold)
+
     Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell, GV_Mhnes.CustomDrawFooterCell
         Try
             ' Hidden columns keep the default footer.
@@ -239,9 +241,11 @@ Partial Public Class Esoda_Eksoda
             Dim newBounds As Rectangle = e.Bounds
             newBounds.Inflate(-1, -1)
 
-            Dim boldFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim boldFont As Font = FooterBoldFont
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), newBounds)
+            Using backBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(backBrush, newBounds)
+            End Using
             e.Appearance.Font = boldFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newBounds)
 
