@@ -10,7 +10,7 @@ Partial Public Class Esoda_Eksoda
             Try
                 Dim memoryStream As New MemoryStream()
                 View.SaveLayoutToStream(memoryStream)
-                Save_Grid_Layout(Name, View.Name, memoryStream.GetBuffer)
+                Save_Grid_Layout(Name, View.Name, memoryStream.ToArray)
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Eidh_Apothikhs_FormClosing). // Αδύνατη αποθήκευση View Layout [" & View.Name & "]" & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
