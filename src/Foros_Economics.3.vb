@@ -401,9 +401,12 @@ Partial Public Class Foros_Economics
                 Fr_Load_Row_Filters()
 
                 ' Get New Row
-                Dim DRV As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result)
+                Dim DRV As DataRow = Nothing
+                For Each R As DataRow In TMP_DataSet.Tables("Filters").Rows
+                    If R("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (DRV Is Nothing OrElse CLng(R("Κωδ.")) > CLng(DRV("Κωδ."))) Then DRV = R
+                Next
                 ' Select Edited Row
-                LUE_Row_Filter.EditValue = CULng(DRV("Κωδ."))
+                LUE_Row_Filter.EditValue = DRV("Κωδ.").ToString
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -460,7 +463,7 @@ Partial Public Class Foros_Economics
 
             ' Reload Filters
             Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(Filter_ID)
+            LUE_Row_Filter.EditValue = Filter_ID
 
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 

@@ -29,8 +29,8 @@ Partial Public Class Foros_Economics
 
         Dim tmp_Filter_ID As String
 
-        ' The rename needs a selected filter. Its ID is kept as text here and converted back to a
-        ' number after the list reloads.
+        ' The rename needs a selected filter. Its ID is kept as text here, the type of the lookup's
+        ' key column, and selected again after the list reloads.
         If LUE_Row_Filter.EditValue Is Nothing Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return
@@ -52,9 +52,8 @@ Partial Public Class Foros_Economics
             ' because they are placed inside MySQL string literals.
             Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & obj.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & tmp_Filter_ID.Replace("\", "\\").Replace("'", "''") & "'")
             Fr_Load_Row_Filters()
-            ' This restores the selection after the filter list is reloaded. CULng throws on a
-            ' non-numeric ID, and by this point the UPDATE has already run.
-            LUE_Row_Filter.EditValue = CULng(tmp_Filter_ID)
+            ' This restores the selection after the filter list is reloaded.
+            LUE_Row_Filter.EditValue = tmp_Filter_ID
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 

@@ -20,7 +20,7 @@ Partial Public Class Fpa_Economics
     ''' <summary>
     ''' Writes the view's current ActiveFilterString over the stored value of the selected filter,
     ''' keyed by nr01. Reloading the filters resets the lookup, so the id is put back afterwards as
-    ''' a ULong. A non-numeric id makes CULng throw and ends in the error message below.
+    ''' text, the type of the lookup's key column.
     ''' </summary>
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
@@ -44,7 +44,7 @@ Partial Public Class Fpa_Economics
             Call Fr_Load_Row_Filters()
 
             ' Διατήρηση της επιλογής στο ComboBox μετά την επαναφόρτωση
-            LUE_Row_Filter.EditValue = CULng(filterId)
+            LUE_Row_Filter.EditValue = filterId
 
             ' Προβολή μηνύματος επιτυχίας
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -100,7 +100,7 @@ Partial Public Class Fpa_Economics
             Call Fr_Load_Row_Filters()
 
             ' Διατήρηση της επιλογής στο ComboBox μετά την επαναφόρτωση
-            LUE_Row_Filter.EditValue = CULng(filterId)
+            LUE_Row_Filter.EditValue = filterId
 
             ' Προβολή μηνύματος επιτυχίας
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
