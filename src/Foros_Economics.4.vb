@@ -289,6 +289,8 @@ Partial Public Class Foros_Economics
 
 #Region "Χειρισμός Footer Αναλυτικής Εμφάνισης"
 
+    Private Shared ReadOnly Footer_Label_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
     'Χειρισμός Column Footer Αναλυτικής Εμφάνισης
     Private Sub GV_List_Analytikh_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
         Try
@@ -304,9 +306,11 @@ Partial Public Class Foros_Economics
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim label_font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim label_font As Font = Footer_Label_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            Using header_brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(header_brush, r)
+            End Using
             e.Appearance.Font = label_font
             ' The fill covers the default text, so the display text is drawn again in bold.
             e.Appearance.DrawString(e.Cache, DirectCast(e.Info, DevExpress.Utils.Drawing.FooterCellInfoArgs).DisplayText, r)
@@ -331,9 +335,11 @@ Partial Public Class Foros_Economics
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim label_font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim label_font As Font = Footer_Label_Font
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            Using header_brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(header_brush, r)
+            End Using
             e.Appearance.Font = label_font
             e.Appearance.DrawString(e.Cache, DirectCast(e.Info, DevExpress.Utils.Drawing.FooterCellInfoArgs).DisplayText, r)
             e.Handled = True
