@@ -435,6 +435,8 @@ Partial Public Class Fpa_Economics
 
 #Region "Αισθητικές Ρυθμίσεις Πλέγματος"
 
+    Private Shared ReadOnly FooterBoldFont As New Font("Tahoma", 10, FontStyle.Bold)
+
     Private Sub GV_List_Analytikh_CustomDrawFooterCell(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
         Try
 
@@ -458,9 +460,11 @@ Partial Public Class Fpa_Economics
             ' Shrinks the rectangle by one pixel on each side, so 100×20 bounds become 98×18 at
             ' offset (1,1), leaving a one-pixel frame visible.
             rect.Inflate(-1, -1)
-            Dim newFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim newFont As Font = FooterBoldFont
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            Using backBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(backBrush, rect)
+            End Using
             e.Appearance.Font = newFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
             e.Handled = True
@@ -485,11 +489,13 @@ Partial Public Class Fpa_Economics
             e.DefaultDraw()
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
-            Dim newFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim newFont As Font = FooterBoldFont
             ' Group footers get a red frame and the view footer a blue one. Apart from that, both
             ' handlers draw the same way.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            Using backBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(backBrush, rect)
+            End Using
             e.Appearance.Font = newFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
             e.Handled = True
