@@ -366,7 +366,7 @@ Partial Public Class Foros_Economics
             Try
                 Dim sr As New IO.MemoryStream()
                 TryCast(view, BandedGrid.BandedGridView).SaveLayoutToStream(sr)
-                Save_Grid_Layout(Name, TryCast(view, BandedGrid.BandedGridView).Name, sr.GetBuffer())
+                Save_Grid_Layout(Name, TryCast(view, BandedGrid.BandedGridView).Name, sr.ToArray())
 
             Catch ex As Exception
             End Try

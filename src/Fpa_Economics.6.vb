@@ -156,7 +156,7 @@ Partial Public Class Fpa_Economics
                 ' The search starts at row 0 and matches the code column's display text.
                 Row_To_Locate_After = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), Added_ID.ToString)
 
-                If Row_To_Locate_After > 0 Then
+                If Row_To_Locate_After >= 0 Then
                     GV_List.ClearSelection()
                     GV_List.SelectRow(Row_To_Locate_After)
                     GV_List.FocusedRowHandle = Row_To_Locate_After
@@ -375,7 +375,7 @@ Partial Public Class Fpa_Economics
             Try
                 Dim ms As New MemoryStream()
                 TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(ms)
-                Save_Grid_Layout(Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, ms.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, ms.ToArray)
             Catch ex As Exception
             End Try
         Next
