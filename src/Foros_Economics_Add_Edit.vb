@@ -160,7 +160,7 @@ Public Class Foros_Economics_Add_Edit
                 GROUP_CONCAT(nr01)
             FROM [DEM_DB].m0_foros_apodosh
             WHERE typos = '1'
-              AND ('" & DT_Periodos_Apo.DateOnly.ToString("yyyy-MM-dd") & "' BETWEEN periodos_apo AND periodos_ews OR '" & DT_Periodos_Ews.DateOnly.ToString("yyyy-MM-dd") & "' BETWEEN periodos_apo AND periodos_ews)" & If(Do_Edit, " AND nr01 <> '" & Do_Edit_ID.ToString & "'", ""))
+              AND ('" & DT_Periodos_Apo.DateOnly.ToString("yyyy-MM-dd") & "' <= periodos_ews AND '" & DT_Periodos_Ews.DateOnly.ToString("yyyy-MM-dd") & "' >= periodos_apo)" & If(Do_Edit, " AND nr01 <> '" & Do_Edit_ID.ToString & "'", ""))
 
             If fr_KwdikosAssoToItem <> "" Then
                 XtraMessageBox.Show(Me, "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & fr_KwdikosAssoToItem & "].",

@@ -62,8 +62,9 @@ Public Class Fpa_Economics_Add_Edit
                         DT_Periodos_Apo.EditValue = Convert.ToDateTime(TMP_DataSet.Tables("fpa").Rows(0)("Περίοδος (Από)"))
                         DT_Periodos_Ews.EditValue = Convert.ToDateTime(TMP_DataSet.Tables("fpa").Rows(0)("Περίοδος (Έως)"))
                         ' The query already turned typos into an index: '1' (credit) is 0 and
-                        ' anything else is 1. Setting the index raises SelectedIndexChanged, and
-                        ' index 1 clears the period dates just loaded.
+                        ' anything else is 1. Index 1 raises SelectedIndexChanged, which clears the
+                        ' period dates just loaded. Index 0 is the designer's start value, so it
+                        ' raises nothing and the loaded period stays.
                         Combo_Kin_Code.SelectedIndex = CInt(TMP_DataSet.Tables("fpa").Rows(0)("Τύπος"))
                         Spin_Poso.EditValue = CDbl(TMP_DataSet.Tables("fpa").Rows(0)("Ποσό"))
                         Memo_Sxolia.EditValue = TMP_DataSet.Tables("fpa").Rows(0)("Σχόλια").ToString
@@ -165,14 +166,14 @@ Public Class Fpa_Economics_Add_Edit
                 XtraMessageBox.Show(Me, "Η περίοδος λήξης είναι μικρότερη της περιόδου έναρξης.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             Else
-                ' Reports every stored credit that holds either endpoint of the new period.
-                ' BETWEEN includes both ends, so after a credit ending 2024-03-31 the next start
+                ' Reports every stored credit whose period overlaps the new period.
+                ' Both ends count, so after a credit ending 2024-03-31 the next start
                 ' must be 2024-04-01. When editing, the row's own old period is excluded.
                 Dim get_data = RETURN_SINGLE_VALUE("SELECT
                 GROUP_CONCAT(nr01)
             FROM [DEM_DB].m0_fpa_apodosh
             WHERE typos = '1'
-              AND ('" & DT_Periodos_Apo.DateOnly.ToString("yyyy-MM-dd") & "' BETWEEN periodos_apo AND periodos_ews OR '" & DT_Periodos_Ews.DateOnly.ToString("yyyy-MM-dd") & "' BETWEEN periodos_apo AND periodos_ews)" & If(Do_Edit, " AND nr01 <> '" & Do_Edit_ID.ToString & "'", ""))
+              AND ('" & DT_Periodos_Apo.DateOnly.ToString("yyyy-MM-dd") & "' <= periodos_ews AND '" & DT_Periodos_Ews.DateOnly.ToString("yyyy-MM-dd") & "' >= periodos_apo)" & If(Do_Edit, " AND nr01 <> '" & Do_Edit_ID.ToString & "'", ""))
                 ' GROUP_CONCAT puts all clashing codes in one string, such as "12,15".
                 If get_data <> "" Then
                     XtraMessageBox.Show(Me, "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & get_data & "].", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
