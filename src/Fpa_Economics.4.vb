@@ -322,7 +322,7 @@ Partial Public Class Fpa_Economics
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
 
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns.Item("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns.Item("Filter").Visible = False
 

@@ -252,7 +252,7 @@ Partial Public Class Image_Gallery
 		            Images.remuser												        AS `Χρήστης Τελευταίας Τροποποίησης`
 
                 FROM [DEM_DB].M0_image_gallery AS `Images`
-                LEFT JOIN [DEM_DB].M0_image_gallery_categories AS `Categories` ON Images.category = categories.nr01
+                LEFT JOIN [DEM_DB].M0_image_gallery_categories AS `Categories` ON Images.category = Categories.nr01
 
                 [%%WHERE%%]
                 [%%HAVING%%]
@@ -445,7 +445,7 @@ Partial Public Class Image_Gallery
             ' PopulateColumns must run after DataSource is set, because the column lookups below
             ' find columns only after it has run.
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
             ' No filter is selected after a reload, so the Row Filters handler skips reapplying a

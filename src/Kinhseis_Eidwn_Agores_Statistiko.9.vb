@@ -87,7 +87,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
 			REP_LUE_Row_Filter.ValueMember = "Κωδ."
 			REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 			REP_LUE_Row_Filter.PopulateColumns()
-			REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+			REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 			REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
 			REP_LUE_Row_Filter.Columns("Filter").Visible = False
 

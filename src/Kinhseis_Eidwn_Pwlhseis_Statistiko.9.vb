@@ -41,7 +41,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' Kept in the data source but hidden, because EditValueChanged reads the filter text
             ' from this column of the selected row.

@@ -291,7 +291,7 @@ Partial Public Class Paraggelies
             ' PopulateColumns creates the lookup columns, so it must run before the Columns("...")
             ' lookups below.
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The "Filter" column stays in the data source so the filter text can be read by key,
             ' but it is not shown in the dropdown.

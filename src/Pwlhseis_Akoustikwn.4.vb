@@ -259,7 +259,7 @@ Partial Public Class Pwlhseis_Akoustikwn
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The Filter column stays in the data source so the handlers can read it, but it is
             ' hidden from the dropdown.

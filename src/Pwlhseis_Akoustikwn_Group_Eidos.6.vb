@@ -118,7 +118,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             ' The expression column stays in the data source so GetDataSourceRowByKeyValue can
             ' read it. It is only hidden from the dropdown.

@@ -339,7 +339,7 @@ Partial Public Class Serial_Numbers
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 
             'Kathorismos platous kai apokrypsh sthlwn
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15

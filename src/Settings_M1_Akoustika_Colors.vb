@@ -488,7 +488,7 @@ Partial Public Class Settings_M1_Akoustika_Colors
 			REP_LUE_Row_Filter.ValueMember = "Κωδ."
 			REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 			REP_LUE_Row_Filter.PopulateColumns()
-			REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+			REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 			' The Filter column stays in the data source while hidden, because the handlers read
 			' it through GetDataSourceRowByKeyValue.
 			REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15

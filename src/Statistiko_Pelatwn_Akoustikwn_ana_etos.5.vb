@@ -152,7 +152,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 
             With REP_LUE_Row_Filter.Columns
                 .Item("Κωδ.").Width = 15

@@ -338,7 +338,7 @@ Partial Public Class Tameia_Economics
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
             REP_LUE_Row_Filter.Columns("Filter").Visible = False
             ' Clears the selection, so a key from the earlier list is not applied to the new one.

@@ -264,7 +264,7 @@ Partial Public Class Tziros_Pelatwn
             REP_LUE_Row_Filter.PopulateColumns()
 
             'SET AUTO SEARCH COLUMN INDEX
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 
             'SET COL WIDTH
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15

@@ -109,7 +109,7 @@ Partial Public Class Yphresies
                 .ValueMember = "Κωδ."
                 .DataSource = TMP_DataSet.Tables("Filters")
                 .PopulateColumns()
-                .AutoSearchColumnIndex = 3
+                .AutoSearchColumnIndex = 1
                 ' The Filter column is hidden but stays in the data source, because the handlers
                 ' read it through GetDataSourceRowByKeyValue.
                 .Columns("Κωδ.").Width = 15

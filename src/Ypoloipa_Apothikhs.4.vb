@@ -260,7 +260,7 @@ Partial Public Class Ypoloipa_Apothikhs
             REP_LUE_Row_Filter.ValueMember = "Κωδ."
             REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
             REP_LUE_Row_Filter.PopulateColumns()
-            REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+            REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 
             ' Εμφάνιση Μόνο Του Πεδίου name
             REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
