@@ -52,12 +52,9 @@ Partial Public Class Ergazomenoi
             EXPORT_XLS.Filter = "Excel Documents (.xlsx)|*.xlsx"
             EXPORT_XLS.Title = "Αποθήκευση Αρχείου"
             EXPORT_XLS.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-            ' Export runs only when a file was chosen and either the grid has just the main view
-            ' or option "1" was picked in the subview prompt. Otherwise nothing is written, even
-            ' after a file name was chosen.
-            If EXPORT_XLS.ShowDialog = DialogResult.OK AndAlso
-                                    (Grid_List.Views.Count = 1 Or
-                                    MSG.RDG_Value = "1") Then
+            ' Export runs whenever a file was chosen. The option picked in the subview prompt only
+            ' sets the export mode below.
+            If EXPORT_XLS.ShowDialog = DialogResult.OK Then
                 Dim options As New XlsxExportOptions With {
                             .SheetName = "Δεδομένα Λίστας"
                         }

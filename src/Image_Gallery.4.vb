@@ -267,9 +267,9 @@ Partial Public Class Image_Gallery
                 .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             }
 
-            ' With detail views present, the file is written only when option "1" was chosen. With
-            ' a single view it is always written.
-            If Save_Dialog.ShowDialog = Windows.Forms.DialogResult.OK AndAlso (Grid_List.Views.Count = 1 Or Msg.RDG_Value = "1") Then
+            ' The file is written whenever a file name is picked. The chosen option only sets the
+            ' export mode below.
+            If Save_Dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
 
                 Dim Export_Options As New XlsxExportOptions With {
                     .SheetName = "Δεδομένα Λίστας"

@@ -100,10 +100,9 @@ Partial Public Class Misthodosia
 
             'DISPLAY DIALOG BOX AND EXPORT DATA
             Dim DialogBox_Result As DialogResult = SaveFileDialog1.ShowDialog()
-            ' With several views, the export runs only when option "1" was picked in the dialog;
-            ' any other choice closes silently without writing a file. The WYSIWYG branch below is
-            ' therefore reached only when the grid has a single view.
-            If DialogBox_Result = DialogResult.OK AndAlso (Grid_List.Views.Count = 1 Or Message_Control.RDG_Value = "1") Then
+            ' The export runs whenever a file was chosen; the option picked in the dialog only sets
+            ' the export mode below.
+            If DialogBox_Result = DialogResult.OK Then
 
                 'xlsxOptions - Sheet Name
                 Dim options As New DevExpress.XtraPrinting.XlsxExportOptions With

@@ -112,10 +112,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Filter
 
             With DLG
 
-                ' Export runs only when there are no child lists or the dialog choice was "1".
-                ' With child lists and any other choice, the save dialog closes and nothing is
-                ' written.
-                If .ShowDialog() = DialogResult.OK AndAlso (Grid_List.Views.Count = 1 Or message.RDG_Value = "1") Then
+                ' Export runs whenever a file was chosen; the dialog choice only sets the export
+                ' mode below.
+                If .ShowDialog() = DialogResult.OK Then
 
                     Dim options As New XlsxExportOptions() With {.SheetName = "Δεδομένα Λίστας"}
 

@@ -696,7 +696,6 @@ Public Class Misthos_Ergazomenou
             Dim μήνυμα As XtraSaveFileDialog
             μήνυμα = New XtraSaveFileDialog With {.Filter = "Excel Documents (.xlsx)|*.xlsx", .Title = "Αποθήκευση Αρχείου", .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)}
             If μήνυμα.ShowDialog = DialogResult.OK Then
-                If Grid_List.Views.Count = 1 Or MessageControl.RDG_Value = "1" Then
                     Dim ExportOptions As New XlsxExportOptions With {.SheetName = "Δεδομένα Λίστας"}
 
                     ' Includes expanded detail views in the export.
@@ -718,7 +717,6 @@ Public Class Misthos_Ergazomenou
                             Process.Start(Chr(34) & μήνυμα.FileName & Chr(34))
                         End If
                     End If
-                End If
             End If
 
         Catch ex As Exception
