@@ -11,6 +11,15 @@ Partial Public Class Image_Gallery
     Inherits DevExpress.XtraEditors.XtraForm
 
     '----------------- DECLARATIONS -----------------
+    Private ReadOnly Footer_Font As New Font("Tahoma", 10.0F, FontStyle.Bold)
+
+    <System.Runtime.InteropServices.DllImport("user32.dll")>
+    Private Shared Function DestroyIcon(hIcon As IntPtr) As Boolean
+    End Function
+
+    Private Sub Release_Footer_Font(sender As Object, e As EventArgs) Handles Me.Disposed
+        Footer_Font.Dispose()
+    End Sub
 
     '------------------------------------------ START GRID LIST ------------------------------------
     '------------------------------------------ START GRID LIST ------------------------------------
@@ -32,13 +41,15 @@ Partial Public Class Image_Gallery
             ' 98 x 18 at (1,1), which leaves a one-pixel blue frame after the second fill.
             ItemRect.Inflate(-1, -1)
 
-            ' Create the required font
-            Dim drawFont As New Font("Tahoma", 10.0F, FontStyle.Bold)
+            ' Use the required font
+            Dim drawFont As Font = Footer_Font
 
             ' Clear the whole cell rectangle
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor),
-                                     ItemRect)
+            Using Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Back_Brush,
+                                         ItemRect)
+            End Using
 
             ' Set the required font for the text draw
             e.Appearance.Font = drawFont
@@ -65,13 +76,15 @@ Partial Public Class Image_Gallery
             Dim ItemRect As Rectangle = e.Bounds
             ItemRect.Inflate(-1, -1)
 
-            ' Create the required font
-            Dim drawFont As New Font("Tahoma", 10.0F, FontStyle.Bold)
+            ' Use the required font
+            Dim drawFont As Font = Footer_Font
 
             ' Clear the whole cell rectangle
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor),
-                                     ItemRect)
+            Using Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Back_Brush,
+                                         ItemRect)
+            End Using
 
             ' Set the required font for the text draw
             e.Appearance.Font = drawFont
@@ -199,9 +212,11 @@ Partial Public Class Image_Gallery
                 'Read Image Stream from Databank
                 '-----------------------------------
                 Using ms1 As New System.IO.MemoryStream(Mod_SQL_Functions.RETURN_IMAGE_STREAM("SELECT Pic FROM [DEM_DB].m0_image_gallery WHERE nr01 = '" & MySqlHelper.EscapeString(ID) & "' LIMIT 1"))
-                    Dim READ_Image As Image = Image.FromStream(ms1)
+                    Using Src_Image As Image = Image.FromStream(ms1)
+                        Dim READ_Image As Image = New Bitmap(Src_Image)
 
-                    Dic_Images.Add(ID, READ_Image)
+                        Dic_Images.Add(ID, READ_Image)
+                    End Using
                 End Using
             End If
             ' Reached only after the entry exists, since a failed load throws before this line.
@@ -266,7 +281,10 @@ Partial Public Class Image_Gallery
             Dim pictureEdit1 As New DevExpress.XtraEditors.PictureEdit With {.Image = New_Image, .Dock = DockStyle.Fill}
             ' The window is sized to the picture's pixel size, but its borders and title take part
             ' of that. Zoom scales the picture to fit the rest and keeps its proportions.
-            Dim fm As New Form With {.Icon = System.Drawing.Icon.FromHandle(My.Resources.insertimage_16x16.GetHicon), .Text = New_Image_Name, .Width = pictureEdit1.Image.Width, .Height = pictureEdit1.Image.Height}
+            Dim hIcon As IntPtr = My.Resources.insertimage_16x16.GetHicon
+            Dim fm As New Form With {.Icon = System.Drawing.Icon.FromHandle(hIcon), .Text = New_Image_Name, .Width = pictureEdit1.Image.Width, .Height = pictureEdit1.Image.Height}
+            ' user32 exists only on Windows (under Mono the call throws), so elsewhere the handle stays.
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then AddHandler fm.Disposed, Sub(s As Object, ev As EventArgs) DestroyIcon(hIcon)
             pictureEdit1.Properties.SizeMode = PictureSizeMode.Zoom
             fm.Controls.Add(pictureEdit1)
             fm.Width = pictureEdit1.Image.Width
