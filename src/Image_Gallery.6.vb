@@ -188,11 +188,13 @@ Partial Public Class Image_Gallery
                 LUE_Kathgories_Edit.EditValue = CULng(Category_Id)
 
                 ' The grid is updated in place instead of reloaded. Rows are matched by displayed
-                ' category name, not by id.
+                ' category name, not by id. The search matches regardless of case, so a new name equal
+                ' to the old one apart from case still matches the updated row: it then goes on from
+                ' the next row, otherwise it starts over, since an updated row no longer matches.
                 Dim Find_Row As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("Κατηγορία"), Old_Name)
                 Do While Find_Row >= 0
                     GV_List.SetRowCellValue(Find_Row, GV_List.Columns("Κατηγορία"), result)
-                    Find_Row = GV_List.LocateByDisplayText(0, GV_List.Columns("Κατηγορία"), Old_Name)
+                    Find_Row = GV_List.LocateByDisplayText(If(String.Equals(result.ToString, Old_Name, StringComparison.CurrentCultureIgnoreCase), Find_Row + 1, 0), GV_List.Columns("Κατηγορία"), Old_Name)
                 Loop
 
                 XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία της επιλεγμένης κατηγορίας.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -268,7 +270,7 @@ Partial Public Class Image_Gallery
             REP_LUE_Kathgories_Edit.DataSource = TMP_DataSet.Tables("Categories_Edit")
 
             REP_LUE_Kathgories_Edit.PopulateColumns()
-            REP_LUE_Kathgories_Edit.AutoSearchColumnIndex = 3
+            REP_LUE_Kathgories_Edit.AutoSearchColumnIndex = 1
 
             REP_LUE_Kathgories_Edit.Columns("Κωδ.").Width = 10
             REP_LUE_Kathgories_Edit.Columns("Περιγραφή").Width = 40
@@ -328,7 +330,7 @@ Partial Public Class Image_Gallery
                 ' GV_Layout. The call then throws, and the empty Catch moves on, so only banded
                 ' views get their layout saved.
                 TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(stream)
-                Save_Grid_Layout(Me.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, stream.GetBuffer())
+                Save_Grid_Layout(Me.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, stream.ToArray())
             Catch ex As Exception
             End Try
         Next

@@ -329,7 +329,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
             Try
                 Dim Layout_Stream As New MemoryStream
                 TryCast(View1, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(Layout_Stream)
-                Save_Grid_Layout(Me.Name, TryCast(View1, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Layout_Stream.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(View1, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Layout_Stream.ToArray())
             Catch ex As Exception
 
             End Try

@@ -172,7 +172,7 @@ Partial Public Class Paraggelies
             Try
                 Dim stream As IO.MemoryStream = New IO.MemoryStream()
                 TryCast(view, BandedGridView).SaveLayoutToStream(stream)
-                Save_Grid_Layout(Name, TryCast(view, BandedGridView).Name, stream.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(view, BandedGridView).Name, stream.ToArray())
             Catch ex As Exception
             End Try
         Next

@@ -93,7 +93,7 @@ Partial Public Class Paraggelies_Add_Edit
                 Dim StreamGridLayout As New IO.MemoryStream
                 TryCast(GridView, BandedGridView).SaveLayoutToStream(StreamGridLayout)
 
-                Save_Grid_Layout(Me.Name, TryCast(GridView, BandedGridView).Name, StreamGridLayout.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(GridView, BandedGridView).Name, StreamGridLayout.ToArray())
 
             Catch ex As Exception
 

@@ -984,7 +984,7 @@ Public Class Paraggelies_Allagh_Katasthma
             Try
                 Dim mStream As New System.IO.MemoryStream
                 TryCast(Single_View, BandedGridView).SaveLayoutToStream(mStream)
-                Save_Grid_Layout(Me.Name, TryCast(Single_View, BandedGridView).Name, mStream.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(Single_View, BandedGridView).Name, mStream.ToArray())
             Catch ex As Exception
             End Try
         Next

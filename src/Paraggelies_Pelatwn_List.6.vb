@@ -115,9 +115,8 @@ Partial Public Class Paraggelies_Pelatwn_List
                 ' throws and the empty Catch skips saving that view.
                 Dim TV = TryCast(TmpView, BandedGridView)
                 TV.SaveLayoutToStream(MStream)
-                ' GetBuffer hands over the stream's whole internal buffer, which can be longer
-                ' than the layout actually written.
-                Save_Grid_Layout(Name, TV.Name, MStream.GetBuffer)
+                ' ToArray hands over only the bytes written, not the stream's whole internal buffer.
+                Save_Grid_Layout(Name, TV.Name, MStream.ToArray())
             Catch ex As Exception
             End Try
         Next

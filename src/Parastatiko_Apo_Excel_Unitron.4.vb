@@ -291,7 +291,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
             Try
                 Dim Stream As New MemoryStream()
                 View.SaveLayoutToStream(Stream)
-                Save_Grid_Layout(Name, View.Name, Stream.GetBuffer())
+                Save_Grid_Layout(Name, View.Name, Stream.ToArray())
             Catch ex As Exception
                 XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Parastatiko_Apo_Excel_Unitron_FormClosing). // Αδύνατη αποθήκευση View Layout [" & View.Name & "]" & Environment.NewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try

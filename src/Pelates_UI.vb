@@ -96,7 +96,7 @@ Partial Public Class Pelates
             Try
                 Dim ms As New System.IO.MemoryStream
                 Call View.SaveLayoutToStream(ms)
-                Call Save_Grid_Layout(Me.Name, View.Name, ms.GetBuffer())
+                Call Save_Grid_Layout(Me.Name, View.Name, ms.ToArray())
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Serial_Number_List_FormClosing). // Αδύνατη αποθήκευση View Layout [" & View.Name & "]" & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
                                                                   "Μήνυμα Σφάλματος", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)

@@ -422,7 +422,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
             Try
                 Dim User_Grid_Layout As New MemoryStream
                 TryCast(View, BandedGridView).SaveLayoutToStream(User_Grid_Layout)
-                Save_Grid_Layout(MyBase.Name, TryCast(View, BandedGridView).Name, User_Grid_Layout.GetBuffer)
+                Save_Grid_Layout(MyBase.Name, TryCast(View, BandedGridView).Name, User_Grid_Layout.ToArray())
             Catch ex As Exception
             End Try
         Next

@@ -201,7 +201,7 @@ Partial Public Class Pwlhseis_Akoustikwn
                 TryCast(Grid_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(MemoStream1)
 
                 ' -------------------------------------------------------------------------------------------------------------------------------
-                Call Save_Grid_Layout(Name, TryCast(Grid_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, MemoStream1.GetBuffer)
+                Call Save_Grid_Layout(Name, TryCast(Grid_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, MemoStream1.ToArray())
 
             Catch ex As Exception
 

@@ -142,7 +142,7 @@ Partial Public Class Serial_Numbers
                 Dim stream As New MemoryStream()
                 TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(stream)
                 ' Each layout is stored under the form name together with the view name.
-                Save_Grid_Layout(MyBase.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, stream.GetBuffer())
+                Save_Grid_Layout(MyBase.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, stream.ToArray())
             Catch ex As Exception
             End Try
         Next

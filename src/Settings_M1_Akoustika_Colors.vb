@@ -1236,7 +1236,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 				Dim stream As New MemoryStream()
 
 				TryCast(GV, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(stream)
-				Save_Grid_Layout(Me.Name, (TryCast(GV, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name), stream.GetBuffer())
+				Save_Grid_Layout(Me.Name, (TryCast(GV, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name), stream.ToArray())
 			Catch
 			End Try
 		Next

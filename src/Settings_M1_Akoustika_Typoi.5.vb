@@ -272,7 +272,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
                 ' EXCEPTION IS SWALLOWED BELOW, SO THAT VIEW IS SKIPPED AND THE OTHER VIEWS ARE
                 ' STILL SAVED.
                 TryCast(View_Item, BandedGridView).SaveLayoutToStream(str)
-                Save_Grid_Layout(Me.Name, TryCast(View_Item, BandedGridView).Name, str.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(View_Item, BandedGridView).Name, str.ToArray())
 
             Catch ex As Exception
             End Try

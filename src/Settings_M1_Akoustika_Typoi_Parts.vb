@@ -1650,7 +1650,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
             Try
                 Dim ms As New IO.MemoryStream()
                 TryCast(TryCast(ColView, BandedGridView), BaseView).SaveLayoutToStream(ms)
-                Save_Grid_Layout(Me.Name, TryCast(TryCast(ColView, BandedGridView), BaseView).Name, ms.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(TryCast(ColView, BandedGridView), BaseView).Name, ms.ToArray())
             Catch ex As Exception
             End Try
         Next

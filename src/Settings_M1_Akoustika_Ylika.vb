@@ -1229,7 +1229,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			Try
 				Dim Stream As New IO.MemoryStream()
 				TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(Stream)
-				Save_Grid_Layout(Me.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Stream.GetBuffer())
+				Save_Grid_Layout(Me.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Stream.ToArray())
 			Catch ex As Exception
 			End Try
 		Next

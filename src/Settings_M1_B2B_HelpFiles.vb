@@ -96,7 +96,7 @@ Public Class Settings_M1_B2B_HelpFiles
                 TryCast(View, BandedGridView).SaveLayoutToStream(myStream)
 
                 'Αποθήκευση Layout στο Database...
-                Call Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, myStream.GetBuffer)
+                Call Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, myStream.ToArray())
 
             Catch ex As Exception
 

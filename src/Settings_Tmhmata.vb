@@ -1331,7 +1331,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
                 Dim Layout_MemoryStream As MemoryStream = New MemoryStream
                 TryCast(tmp_GView, BandedGridView).SaveLayoutToStream(Layout_MemoryStream)
 
-                Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(tmp_GView, BandedGridView).Name, Layout_MemoryStream.GetBuffer())
+                Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(tmp_GView, BandedGridView).Name, Layout_MemoryStream.ToArray())
             Catch ex As Exception
             End Try
         Next

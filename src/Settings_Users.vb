@@ -881,7 +881,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 			Try
 				Dim SaveStream As New IO.MemoryStream
 				TryCast(View, BandedGridView).SaveLayoutToStream(SaveStream)
-				Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, SaveStream.GetBuffer)
+				Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, SaveStream.ToArray())
 			Catch
 			End Try
 		Next

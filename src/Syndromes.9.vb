@@ -265,9 +265,8 @@ Partial Public Class Syndromes
             Try
                 Dim savigLayoutStream As New MemoryStream
                 TryCast(VIEW, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(savigLayoutStream)
-                ' GetBuffer returns the stream's internal array, which may be longer than the data
-                ' written to it.
-                Save_Grid_Layout(Name, TryCast(VIEW, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, savigLayoutStream.GetBuffer())
+                ' ToArray hands over only the bytes written, not the stream's whole internal buffer.
+                Save_Grid_Layout(Name, TryCast(VIEW, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, savigLayoutStream.ToArray())
             Catch ex As Exception
             End Try
         Next

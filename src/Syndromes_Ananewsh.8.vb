@@ -251,7 +251,7 @@ Partial Public Class Syndromes_Ananewsh
                 ' follows is caught, so only banded views have their layout saved.
                 TryCast(Layout_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(Stream)
 
-                Call Save_Grid_Layout(Name, TryCast(Layout_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Stream.GetBuffer())
+                Call Save_Grid_Layout(Name, TryCast(Layout_View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Stream.ToArray())
             Catch ex As Exception
 
             End Try

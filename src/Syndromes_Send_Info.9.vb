@@ -74,7 +74,7 @@ Partial Public Class Syndromes_Send_Info
 			Try
 				Dim ms = New IO.MemoryStream()
 				TryCast(View, BandedGridView).SaveLayoutToStream(ms)
-				Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, ms.GetBuffer())
+				Mod_SQL_Functions.Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, ms.ToArray())
 			Catch ex As Exception
 
 			End Try

@@ -75,7 +75,7 @@ Partial Public Class Tameia_Economics
                 ' throws, and the empty Catch skips that view.
                 TryCast(Gview, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(Memstr)
 
-                Save_Grid_Layout(Me.Name, TryCast(Gview, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Memstr.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(Gview, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Memstr.ToArray())
             Catch ex As Exception
 
             End Try

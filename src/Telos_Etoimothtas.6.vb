@@ -22,9 +22,8 @@ Partial Public Class Telos_Etoimothtas
                 ' the remaining views.
                 TryCast(VIEW, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(MS)
 
-                ' GetBuffer hands over the stream's whole internal array, whose size follows its
-                ' capacity and can exceed the bytes actually written.
-                Save_Grid_Layout(Me.Name, TryCast(VIEW, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, MS.GetBuffer)
+                ' ToArray hands over only the bytes written, not the stream's whole internal buffer.
+                Save_Grid_Layout(Me.Name, TryCast(VIEW, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, MS.ToArray())
 
             Catch ex As Exception
             End Try

@@ -367,7 +367,7 @@ Partial Public Class Timologhsh_EOPYY
 
                 ' The key includes the current RDG_Katastash value, so each state keeps its own
                 ' saved layout.
-                Save_Grid_Layout(Name, Grid_View.Name & "_" & RDG_Katastash.EditValue.ToString, LayoutStream.GetBuffer())
+                Save_Grid_Layout(Name, Grid_View.Name & "_" & RDG_Katastash.EditValue.ToString, LayoutStream.ToArray())
 
             Catch ex As Exception
                 XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Save_Layout). // Αδύνατη αποθήκευση View Layout [" & Grid_View.Name & "]" + Chr(13) + Chr(10) + "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)

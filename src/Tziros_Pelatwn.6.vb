@@ -455,7 +455,7 @@ Partial Public Class Tziros_Pelatwn
                 View.SaveLayoutToStream(mem)
                 ' Layouts are stored under the form name and the view name, so each view keeps its
                 ' own saved layout.
-                Save_Grid_Layout(MyBase.Name, View.Name, mem.GetBuffer())
+                Save_Grid_Layout(MyBase.Name, View.Name, mem.ToArray())
 
             Catch ex As Exception
             End Try

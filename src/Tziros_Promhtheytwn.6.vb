@@ -365,10 +365,9 @@ Partial Public Class Tziros_Promhtheytwn
         For Each BndView As Object In Grid_List.ViewCollection
             Try
                 Dim MS As New MemoryStream
-                ' GetBuffer returns the stream's whole internal array, which can be longer than
-                ' the bytes written; MS.Length is the real layout size.
+                ' ToArray hands over only the bytes written, not the stream's whole internal buffer.
                 TryCast(BndView, BandedGridView).SaveLayoutToStream(MS)
-                Save_Grid_Layout(Me.Name, TryCast(BndView, BandedGridView).Name, MS.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(BndView, BandedGridView).Name, MS.ToArray())
             Catch ex As Exception
 
             End Try

@@ -197,7 +197,7 @@ Partial Public Class Yphresies
                 Dim MS1 As New MemoryStream
                 TryCast(TMP_View, BandedGridView).SaveLayoutToStream(MS1)
 
-                Save_Grid_Layout(Name, TryCast(TMP_View, BandedGridView).Name, MS1.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(TMP_View, BandedGridView).Name, MS1.ToArray())
             Catch ex As Exception
             End Try
         Next

@@ -113,7 +113,7 @@ enabled   = '" & If(CHK_Enabled.Checked, "1", "0") & "',
             Try
                 Dim stream As New IO.MemoryStream()
                 TryCast(View, BandedGridView).SaveLayoutToStream(stream)
-                Mod_SQL_Functions.Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, stream.GetBuffer)
+                Mod_SQL_Functions.Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, stream.ToArray())
             Catch ex As Exception
             End Try
         Next

@@ -178,7 +178,7 @@ Partial Public Class Yphresies_Kerdos
                 Dim mStreamu As New MemoryStream()
                 TryCast(View, BandedGridView).SaveLayoutToStream(mStreamu)
 
-                Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, mStreamu.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, mStreamu.ToArray())
             Catch ex As Exception
             End Try
 

@@ -405,15 +405,14 @@ Partial Public Class Ypoloipa_Apothikhs
 
         For Each View In Grid_List.ViewCollection
             Try
-                ' GetBuffer returns the stream's whole internal buffer, which can be longer than
-                ' Stream.Length.
+                ' ToArray hands over only the bytes written, not the stream's whole internal buffer.
                 Dim Stream As New MemoryStream()
                 ' Only banded views are saved. Any other view casts to Nothing, throws, and is
                 ' skipped by the empty catch.
                 TryCast(View, BandedGridView).SaveLayoutToStream(Stream)
                 ' Layouts are stored per form name and view name, so renaming either changes which
                 ' saved layout is found.
-                Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, Stream.GetBuffer())
+                Save_Grid_Layout(Me.Name, TryCast(View, BandedGridView).Name, Stream.ToArray())
             Catch ex As Exception
 
             End Try

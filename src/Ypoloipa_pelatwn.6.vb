@@ -399,7 +399,7 @@ Partial Public Class Ypoloipa_pelatwn
                 ' A view that is not a BandedGridView makes TryCast return Nothing. The call then
                 ' throws, and the catch skips that view, so the other layouts are still saved.
                 TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(strm)
-                Save_Grid_Layout(Me.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, strm.GetBuffer)
+                Save_Grid_Layout(Me.Name, TryCast(View, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, strm.ToArray())
             Catch ex As Exception
                 'Do Nothing
             End Try
