@@ -62,7 +62,7 @@ Public Class Image_Gallery_Add_Edit
                            "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             ' Closes the dialog through the Cancel handler, so the caller does not
                             ' get OK.
-                            BTN_Cancel.PerformClick()
+                            BTN_Cancel_Click(BTN_Cancel, EventArgs.Empty)
                             Exit Sub
                     End Select
 
@@ -76,7 +76,7 @@ Public Class Image_Gallery_Add_Edit
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Image_Gallery_Add_Edit_Load)." & vbNewLine &
                             "Σφάλμα: " & ex.Message & " " & CStr(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")),
                             "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
-            BTN_Cancel.PerformClick()
+            BTN_Cancel_Click(BTN_Cancel, EventArgs.Empty)
             Exit Sub
         End Try
     End Sub
