@@ -1,6 +1,7 @@
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraEditors.TextEditController
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports System.Management
@@ -12,6 +13,10 @@ Public Class Image_Picker
     Private provider As DragDropProvider
     Private Temp_Image As Image
     Dim I_Am_Resizing As Boolean = False
+
+    <DllImport("user32.dll")>
+    Private Shared Function DestroyIcon(hIcon As IntPtr) As Boolean
+    End Function
 
 
     Private Sub Imager_Picker_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -43,7 +48,7 @@ Public Class Image_Picker
                 Dim result As DialogResult = .ShowDialog()
                 If result = Windows.Forms.DialogResult.OK Then
                     PictureEdit1.Tag = "Load" ' https://supportcenter.devexpress.com/ticket/details/k18296
-                    PictureEdit1.Image = Image.FromFile(.FileName.ToString)
+                    PictureEdit1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(.FileName.ToString)))
                 End If
             End With
         Catch ex As Exception
@@ -111,7 +116,7 @@ Public Class Image_Picker
             ' Height follows width in the same ratio. For 1200x800 scaled to width 300: Percentage
             ' = 900/1200 = 0.75, height = 800 - 600 = 200.
             Dim Percentage As Double = (Diafora_Original / Cur_Image_Dimension_Width)
-            Dim New_Height As Integer = (Cur_Image_Dimension_Height - (Cur_Image_Dimension_Height * Percentage))
+            Dim New_Height As Integer = Math.Max(1, (Cur_Image_Dimension_Height - (Cur_Image_Dimension_Height * Percentage)))
             Return New Bitmap(Cur_Image, New_Width, New_Height)
         Catch ex As Exception
             ' On failure the caller gets the source image back, unscaled.
@@ -188,11 +193,14 @@ Public Class Image_Picker
             Dim P1 As New PictureEdit With {.Image = New_Image, .Dock = DockStyle.Fill}
             ' The window is sized to the image's pixel size and opened modeless, so the picker
             ' stays usable. It shows the current, possibly scaled, image.
-            Dim NF1 As New Form With {.Icon = Icon.FromHandle(My.Resources.insertimage_16x16.GetHicon()), .Text = New_Image_Name,
+            Dim H_Icon As IntPtr = My.Resources.insertimage_16x16.GetHicon()
+            Dim NF1 As New Form With {.Icon = Icon.FromHandle(H_Icon), .Text = New_Image_Name,
                                              .Width = P1.Image.Width,
                                              .Height = P1.Image.Height}
             P1.Properties.SizeMode = PictureSizeMode.Zoom
             NF1.Controls.Add(P1)
+            ' user32 exists only on Windows (under Mono the call throws), so elsewhere the handle stays.
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then AddHandler NF1.FormClosed, Sub(s, ev) DestroyIcon(H_Icon)
             NF1.Width = P1.Image.Width
             NF1.Height = P1.Image.Height
             NF1.Show()
