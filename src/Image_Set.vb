@@ -46,6 +46,7 @@ Public Class Image_Set
     Private Sub LUE_Kathgories_EditValueChanged(sender As Object, e As EventArgs) Handles LUE_Kathgories.EditValueChanged
         Try
             Image_Gallery.Gallery.Groups.Clear()
+            Selected_Image_Nr01 = ""
             ' With no category chosen, EditValue can be Nothing, so this exit must come before
             ' EditValue.ToString.
             If LUE_Kathgories.Text = "" Then Exit Sub
@@ -66,7 +67,10 @@ Public Class Image_Set
                 ' Each picture is fetched with its own query, one per listed row.
                 Dim QueryImage As String = "SELECT Pic FROM [DEM_DB].m0_image_gallery WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(row("Κωδικός").ToString) & "' LIMIT 1"
                 Using Ms As New MemoryStream(RETURN_IMAGE_STREAM(QueryImage))
-                    Dim Image01 As Image = Image.FromStream(Ms)
+                    Dim Image01 As Image
+                    Using TmpImage As Image = Image.FromStream(Ms)
+                        Image01 = New Bitmap(TmpImage)
+                    End Using
                     Selectedgroup.Items.Add(New GalleryItem(Image01, row("Περιγραφή").ToString, "") With {
                                                     .Tag = row("Κωδικός").ToString,
                                                     .Value = row("Περιγραφή").ToString})
