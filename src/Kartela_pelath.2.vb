@@ -89,7 +89,7 @@ Partial Public Class Kartela_pelath
 			' them exactly.
 			REP_Combo_Epwnymia.PopulateColumns()
 
-			REP_Combo_Epwnymia.AutoSearchColumnIndex = 3
+			REP_Combo_Epwnymia.AutoSearchColumnIndex = 2
 
 			REP_Combo_Epwnymia.PopupFormMinSize = New Size(600, 200)
 
