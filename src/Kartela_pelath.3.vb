@@ -274,8 +274,10 @@ Partial Public Class Kartela_pelath
             Exit Try
 
         Catch ex As Exception
-            ' An error from the query ends the refresh without a message; Finally still closes the
-            ' wait form.
+            ' An error from the query ends the refresh with a message; the wait form is closed
+            ' first so the message is not hidden behind it.
+            If SplashScreenManager1.IsSplashFormVisible = True Then SplashScreenManager1.CloseWaitForm()
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Refresh_Grid_ItemClick)." & Chr(13) & Chr(10) & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Try
 
         Finally
