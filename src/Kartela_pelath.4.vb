@@ -94,7 +94,7 @@ Partial Public Class Kartela_pelath
 							t08.p06,
 							' - ',
 							t10.p02,
-							IF(t08.p010<>t11.p02, CONCAT(' - ', t08.p010), '')
+							IF(t08.p010<>t10.p02, CONCAT(' - ', t08.p010), '')
 						),
 						t02_kinhshs.p02
 					)
