@@ -195,15 +195,18 @@ Partial Public Class Kartela_pelath
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
 
-            Dim satHeaderFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Using satHeaderFont As New Font("Tahoma", 10, FontStyle.Bold)
 
-            ' Filling the full bounds in blue and the inset rectangle in the header color leaves a
-            ' 1-pixel blue border.
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+                ' Filling the full bounds in blue and the inset rectangle in the header color leaves a
+                ' 1-pixel blue border.
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                Using headerBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(headerBrush, r)
+                End Using
 
-            e.Appearance.Font = satHeaderFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+                e.Appearance.Font = satHeaderFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
 
             e.Handled = True
 
@@ -328,8 +331,8 @@ Partial Public Class Kartela_pelath
 
 
             ' The aggregate query without GROUP BY returns a single row. Null fields from an
-            ' unknown customer make the conversions below throw, and the empty catch then leaves
-            ' the labels with their previous values.
+            ' unknown customer make the conversions below throw, and the catch then clears the
+            ' labels and reports the error.
             TLS_Item_Tropos_Eisprakshs.Text = TMP_DataSet.Tables("Stoixeia_Pelath").Rows(0).Item("Τρόπος Είσπραξης").ToString
 
             TLS_Item_Orio_Pistwshs_Poso.Text = Math.Round(CDbl(TMP_DataSet.Tables("Stoixeia_Pelath").Rows(0).Item("Όριο Πίστωσης (Ποσό)")), 2).ToString("N2") & " €"
@@ -337,7 +340,13 @@ Partial Public Class Kartela_pelath
 
 
         Catch ex As Exception
-
+            TLS_Item_Tropos_Eisprakshs.Text = ""
+            TLS_Item_Orio_Pistwshs_Poso.Text = ""
+            TLS_Item_Orio_Pistwshs_Hmeres.Text = ""
+            XtraMessageBox.Show(Me,
+                                "Μη Αναμενόμενο Σφάλμα (Combo_Epwnymia_EditValueChanged)." & vbCrLf &
+                                "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""),
+                                "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
