@@ -186,7 +186,7 @@ Partial Public Class Kartela_pelath
 #Region "Εμφανίζει το αποτέλεσμα των ενεργειών της φόρμας"
     Private Sub BTN_Results_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Results.ItemClick
         ' A customer counts as chosen only when the combo holds a numeric code.
-        If Not IsNumeric(Combo_Epwnymia.EditValue.ToString) Then
+        If Not IsNumeric(Convert.ToString(Combo_Epwnymia.EditValue)) Then
             XtraMessageBox.Show("Δεν έχετε επιλέξει πελάτη.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
