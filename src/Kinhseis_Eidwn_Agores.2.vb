@@ -78,7 +78,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 									p01				AS `Κωδικός`,
 									p02				AS `Περιγραφή`
 								FROM [PEG_DB].a05
-								ORDER BY 'Κωδικός'"
+								ORDER BY `Κωδικός`"
 
             ' DataSet.Tables.Add throws if a table with the same name already exists. Removing it
             ' first lets this method run again.
@@ -115,7 +115,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 									nr01			AS `Κωδικός`,
 									p00				AS `Περιγραφή`
 								FROM [PEG_DB].i21
-								ORDER BY 'Κωδικός'"
+								ORDER BY `Κωδικός`"
 
             ' Same rule as above: remove before adding so a reload does not throw.
             If TMP_DataSet.Tables.Contains("Omades_Eidwn") Then TMP_DataSet.Tables.Remove("Omades_Eidwn")

@@ -62,7 +62,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
 					p01					AS `Κωδικός`,
 					p02					AS `Περιγραφή`
 				FROM [PEG_DB].a03
-				ORDER BY 'Κωδικός'"
+				ORDER BY `Κωδικός`"
 			' DataSet.Tables.Add throws if a table with the same name already exists, so any
 			' earlier copy is removed first. This lets the defaults be reloaded.
 			If TMP_DataSet.Tables.Contains("Kathgories_Pelatwn") Then
@@ -99,7 +99,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
 					nr01			AS `Κωδικός`,
 					p00				AS `Περιγραφή`
 				FROM [PEG_DB].i21
-				ORDER BY 'Κωδικός'"
+				ORDER BY `Κωδικός`"
 			If TMP_DataSet.Tables.Contains("Omades_Eidwn") Then
 				TMP_DataSet.Tables.Remove("Omades_Eidwn")
 			End If

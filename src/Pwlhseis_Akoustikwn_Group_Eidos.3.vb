@@ -40,7 +40,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
 					p01					AS `Κωδικός`,
 					p02					AS `Περιγραφή`
 				FROM [PEG_DB].a03
-				ORDER BY 'Κωδικός'"
+				ORDER BY `Κωδικός`"
 
             ' DataSet.Tables.Add throws if a table with the same name already exists, so any
             ' earlier copy is removed first and this method can run again.

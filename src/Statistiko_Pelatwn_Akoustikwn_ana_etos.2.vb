@@ -29,7 +29,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
 					p01					AS `Κωδικός`,
 					p02					AS `Περιγραφή`
 				FROM [PEG_DB].a03
-				ORDER BY 'Κωδικός'"
+				ORDER BY `Κωδικός`"
 
             ' DataTableCollection.Add throws when a table with the same name already exists, so
             ' the old copy is removed first and this method can run again.
