@@ -224,7 +224,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 			REP_LUE_Row_Filter.ValueMember = "Κωδ."
 			REP_LUE_Row_Filter.DataSource = TMP_DataSet.Tables("Filters")
 			REP_LUE_Row_Filter.PopulateColumns()
-			REP_LUE_Row_Filter.AutoSearchColumnIndex = 3
+			REP_LUE_Row_Filter.AutoSearchColumnIndex = 1
 			REP_LUE_Row_Filter.Columns("Κωδ.").Width = 15
 			REP_LUE_Row_Filter.Columns("Filter").Visible = False
 			
@@ -275,9 +275,13 @@ Partial Public Class Kinhseis_Eidwn_Agores
 
 					Fr_Load_Row_Filters()
 
-					Dim myrow As DataRowView = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(nf), DataRowView)
+					' Of the filters with this name, the one with the highest key, the newest, is taken.
+					Dim myrow As DataRowView = Nothing
+					For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+						If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = nf.ToString AndAlso (myrow Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(myrow("Κωδ."))) Then myrow = Row
+					Next
 
-					LUE_Row_Filter.EditValue = CULng(myrow("Κωδ."))
+					LUE_Row_Filter.EditValue = myrow("Κωδ.")
 
 					XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 				End If

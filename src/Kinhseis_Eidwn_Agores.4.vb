@@ -50,7 +50,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 
             Dim Row_Filter_Nr As String
 
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -64,9 +64,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
 
             ' Reload filters and re-focus on selected
             Fr_Load_Row_Filters()
-            ' The reload resets the lookup selection; the key is converted back to ULong to match
-            ' the key values, and a non-numeric key throws here into the Catch.
-            LUE_Row_Filter.EditValue = CULng(Row_Filter_Nr)
+            ' The reload resets the lookup selection; the key is set back as the text it was read
+            ' as, the type of the key column (the union with '-1' makes it text).
+            LUE_Row_Filter.EditValue = Row_Filter_Nr
 
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -79,7 +79,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
         Dim Row_Filter_Nr As String
         Dim Row_Caption As Object
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -109,7 +109,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
 
         ' Reload filters and re-focus on selected
         Fr_Load_Row_Filters()
-        LUE_Row_Filter.EditValue = CULng(Row_Filter_Nr)
+        LUE_Row_Filter.EditValue = Row_Filter_Nr
 
         XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
