@@ -337,11 +337,14 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
             ' Shrinking by one pixel on each side leaves a one-pixel frame: for 100x20 bounds the
             ' inner fill is 98x18 at offset (1,1), so the blue fill shows only as the border.
             r.Inflate(-1, -1)
-            Dim Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
-            e.Appearance.Font = Font
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            Using Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                Using Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(Back_Brush, r)
+                End Using
+                e.Appearance.Font = Font
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
             e.Handled = True
         Catch ex As Exception
 
@@ -355,12 +358,15 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
             e.DefaultDraw()
             Dim r As Rectangle = CType(e, CustomDrawEventArgs).Bounds
             r.Inflate(-1, -1)
-            Dim Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
-            ' Row footers use the same frame scheme as the main footer, but in red.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
-            e.Appearance.Font = Font
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            Using Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+                ' Row footers use the same frame scheme as the main footer, but in red.
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                Using Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(Back_Brush, r)
+                End Using
+                e.Appearance.Font = Font
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
             e.Handled = True
         Catch ex As Exception
 

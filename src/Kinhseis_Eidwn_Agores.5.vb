@@ -279,7 +279,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 
                 Dim stream As New MemoryStream()
                 TryCast(View, BandedGridView).SaveLayoutToStream(stream)
-                Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, stream.GetBuffer)
+                Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, stream.ToArray)
 
             Catch ex As Exception
 
