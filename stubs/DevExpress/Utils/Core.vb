@@ -435,7 +435,21 @@ Namespace DevExpress.Utils.Drawing
             Graphics = g
         End Sub
         Public Property Graphics As Graphics
+        Private ReadOnly _brushes As New Dictionary(Of Color, SolidBrush)
+        ''' <summary>A solid brush of the colour, kept by the cache and disposed with it.</summary>
+        Public Function GetSolidBrush(color As Color) As Brush
+            Dim b As SolidBrush = Nothing
+            If Not _brushes.TryGetValue(color, b) Then
+                b = New SolidBrush(color)
+                _brushes(color) = b
+            End If
+            Return b
+        End Function
         Public Sub Dispose() Implements IDisposable.Dispose
+            For Each b In _brushes.Values
+                b.Dispose()
+            Next
+            _brushes.Clear()
         End Sub
     End Class
 

@@ -73,6 +73,18 @@ Namespace DevExpress.XtraBars.Alerter
 
     Public Delegate Sub AlertFormLoadEventHandler(sender As Object, e As AlertFormLoadEventArgs)
 
+    Public Class AlertFormClosingEventArgs
+        Inherits AlertFormLoadEventArgs
+        Public Sub New(form As AlertForm, reason As CloseReason)
+            MyBase.New(form)
+            CloseReason = reason
+        End Sub
+        Public ReadOnly Property CloseReason As CloseReason
+        Public Property Cancel As Boolean
+    End Class
+
+    Public Delegate Sub AlertFormClosingEventHandler(sender As Object, e As AlertFormClosingEventArgs)
+
     ''' <summary>Shows toast-like notifications that do not block.</summary>
     Public Class AlertControl
         Inherits Component
@@ -95,6 +107,7 @@ Namespace DevExpress.XtraBars.Alerter
         Public ReadOnly Property AppearanceHotTrackedText As New AppearanceObject()
 
         Public Event FormLoad As AlertFormLoadEventHandler
+        Public Event FormClosing As AlertFormClosingEventHandler
 
         Public Sub Show(owner As Form, caption As String, text As String)
             Show(owner, caption, text, Nothing)
@@ -122,6 +135,11 @@ Namespace DevExpress.XtraBars.Alerter
                                    t.Stop() : t.Dispose()
                                    If Not f.IsDisposed Then f.Close()
                                End Sub
+            AddHandler f.FormClosing, Sub(s, e)
+                                          Dim a As New AlertFormClosingEventArgs(f, e.CloseReason)
+                                          RaiseEvent FormClosing(Me, a)
+                                          e.Cancel = a.Cancel
+                                      End Sub
             AddHandler f.FormClosed, Sub()
                                          t.Stop()
                                          f.Dispose()

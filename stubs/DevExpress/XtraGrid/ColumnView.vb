@@ -897,6 +897,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        ''' <summary>Whether a handle is one of the view's data rows (no code groups a view: every row shown is a data row).</summary>
+        Public Function IsDataRow(rowHandle As Integer) As Boolean
+            Return ListIndexOf(rowHandle) >= 0
+        End Function
+
         ''' <summary>The list-source index of a row handle, or -1 (during CustomRowFilter a handle is taken as a list index).</summary>
         Friend Function ListIndexOf(rowHandle As Integer) As Integer
             If _inRowFilter Then
