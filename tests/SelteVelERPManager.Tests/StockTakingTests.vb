@@ -162,7 +162,7 @@ Public Class StockTakingTests
                    Db.Connect("j14b")
                    Dim t = Tag()
                    Dim wh = Seed(t, 1, 5)
-                   Dim id As Integer
+                   Dim id As Integer, applied = ""
                    Using d As New Driver()
                        Dim a = OpenList()
                        id = NewCount(d, a, wh, "Offline " & t, False)
@@ -175,10 +175,21 @@ Public Class StockTakingTests
                                                                  f.TXT_Input.Text = "B" & wh & "0"
                                                                  f.BTN_Eidos_Search.PerformClick()
                                                              Next
+                                                             ' Two filters saved under one name: the newer is applied; the no-filter entry is not updated.
+                                                             For i = 0 To 1
+                                                                 f.GV_List.ActiveFilterString = "[Κωδικός Είδους] = 'S" & wh & "-" & i & "'"
+                                                                 d.Inputs.Enqueue("F" & t)
+                                                                 f.BTN_Save_Filter.PerformClick()
+                                                             Next
+                                                             applied = f.GV_List.ActiveFilterString
+                                                             f.LUE_Row_Filter.EditValue = "-1"
+                                                             f.BTN_Update_Filter.PerformClick()
+                                                             f.GV_List.ActiveFilterString = ""
                                                              f.Close()
                                                          End Sub)
                        a.BTN_Apografh_Start.PerformClick()
-                       d.Check("Για την Αναζήτηση απαιτείται λεκτικό από 3 χαρκτήρες και άνω.")
+                       d.Check("Για την Αναζήτηση απαιτείται λεκτικό από 3 χαρκτήρες και άνω.", "Δεν έχετε επιλέξει φίλτρο.")
+                       Assert.Contains("S" & wh & "-1'", applied)
                        Assert.Equal({2D, 0D}, Nums(Lines(id), "pos_fysikh"))
                        a.LUE_Kin_Eisagwghs.EditValue = "9141"
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
@@ -296,7 +307,7 @@ Public Class StockTakingTests
                    Db.Exec("INSERT INTO [PEG_DB].i01_tot1 (code, xoros, ypolp) VALUES (@p0, @p1, 1)", pno, wh)
                    Db.Exec("INSERT INTO [PEG_DB].i31 (p01, p02, p023) VALUES (@p0, @p1, 0), (@p0, @p2, 0)", pno, "SA" & wh, "SB" & wh)
                    Db.Exec("INSERT INTO [PEG_DB].i32_d01 (nr01, p100, p102, p103) SELECT nr01, @p1, 1, 0 FROM [PEG_DB].i31 WHERE p02 = @p0", "SA" & wh, wh)
-                   Dim id As Integer
+                   Dim id As Integer, shown As String() = Nothing
                    Using d As New Driver()
                        Dim a = OpenList()
                        id = NewCount(d, a, wh, "Serials " & t, False)
@@ -307,10 +318,16 @@ Public Class StockTakingTests
                                                                  f.TXT_Input.Text = sn & wh
                                                                  f.BTN_Eidos_Search.PerformClick()
                                                              Next
+                                                             ' A new cost for the item updates both serial rows, each keeping its own serial.
+                                                             d.Inputs.Enqueue(2.5D)
+                                                             f.GV_List.FocusedRowHandle = 0
+                                                             f.BTN_Allagh_Kostous_Eidwn.PerformClick()
+                                                             shown = Enumerable.Range(0, f.GV_List.RowCount).Select(Function(h) f.GV_List.GetRowCellValue(h, "Serial Number").ToString()).OrderBy(Function(x) x).ToArray()
                                                              f.Close()
                                                          End Sub)
                        a.BTN_Apografh_Start.PerformClick()
-                       d.Check("Έχετε ήδη απογράψει το Serial Number [SA" & wh & "]", "Το είδος ΔΕΝ βρέθηκε στην απογραφή σας. Θέλετε να προστεθεί ?")
+                       d.Check("Έχετε ήδη απογράψει το Serial Number [SA" & wh & "]", "Το είδος ΔΕΝ βρέθηκε στην απογραφή σας. Θέλετε να προστεθεί ?", "Ενημερώθηκαν συνολικά [2] είδη.")
+                       Assert.Equal({"SA" & wh, "SB" & wh}, shown)
                        a.LUE_Kin_Eisagwghs.EditValue = "9141"
                        a.LUE_Kin_Eksagwghs.EditValue = "9142"
                        a.BTN_Save_To_Peg.PerformClick()
@@ -337,7 +354,7 @@ Public Class StockTakingTests
                    Dim t = Tag()
                    Dim wh = Seed(t, 3)
                    Dim code = "S" & wh & "-0"
-                   Dim id As Integer, qty = 7D, i01 = 0L, p03After As Decimal = 0
+                   Dim id As Integer, qty = 7D, i01 = 0L, p03After As Decimal = 0, status = ""
                    Using d As New Driver()
                        Dim a = OpenList()
                        id = NewCount(d, a, wh, "Recount " & t, True, "Τιμή Κόστους (Από Ιδιότητες Είδους)")
@@ -346,6 +363,7 @@ Public Class StockTakingTests
                                                                     f.CHK_Search_Code.Checked = True
                                                                     f.TXT_Input.Text = code
                                                                     f.BTN_Eidos_Search.PerformClick()
+                                                                    status = f.TXT_Katastash_2.Text
                                                                     i01 = CLng(Db.Scalar("SELECT i01_nr01 FROM [DEM_DB].m0_apografh_eidh WHERE list_id = @p0", id))
                                                                     qty = 4D
                                                                     f.BTN_Eidos_Search.PerformClick()
@@ -359,6 +377,7 @@ Public Class StockTakingTests
                                                                 End Sub)
                        a.BTN_Apografh_Start.PerformClick()
                        d.Check()
+                       Assert.Equal("+ 4,00", status)
                        Assert.Equal(1D, p03After)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i01 WHERE nr01 = @p0", i01)))
                        Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i01_dels WHERE nr01 = @p0 AND p03 = 1 AND remduser = 'j14g'", i01)))
