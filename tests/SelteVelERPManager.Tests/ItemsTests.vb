@@ -658,17 +658,20 @@ Public Class ItemsTests
                            Dim setId = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_pegasus_import_sets WHERE name = @p0", template))
                            Assert.Equal(7, CInt(Db.Scalar("SELECT omada_stx FROM [DEM_DB].m0_pegasus_import_sets WHERE nr01 = @p0", setId)))
                            Assert.Equal("name,p01,p9901,p9902", String.Join(",", Db.Table("SELECT dbcol FROM [DEM_DB].m0_pegasus_import_cols WHERE import_set = @p0 ORDER BY nr01", setId).Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString)))
+                           ' Two optional fields more: the retail price, given with all three decimals it allows on the first row
+                           ' and left empty on the second, and the factory code, which the workbook has no column for.
+                           Db.Exec("INSERT INTO [DEM_DB].m0_pegasus_import_cols (import_set, dbcol, forced_value, sort_order) VALUES (@p0, 'timh2', 0, 90), (@p0, 'p9001', 0, 91)", setId)
 
                            For Each extra In {True, False}
                                Dim file = Path.Combine(Path.GetTempPath(), "import" & t & extra & ".xlsx")
                                Using wb As New ClosedXML.Excel.XLWorkbook()
                                    Dim ws = wb.AddWorksheet("Είδη")
-                                   Dim head = {"Περιγραφή", "Barcode", "Ομάδα", "Υποομάδα", "Χρώμα " & t}.Concat(If(extra, {"Άγνωστη"}, {})).ToArray()
+                                   Dim head = {"Περιγραφή", "Barcode", "Ομάδα", "Υποομάδα", "Χρώμα " & t, "Τιμή Λιανικής"}.Concat(If(extra, {"Άγνωστη"}, {})).ToArray()
                                    For i = 0 To head.Length - 1
                                        ws.Cell(1, i + 1).Value = head(i)
                                    Next
                                    For r = 0 To 1
-                                       Dim vals = {"Νέο " & r & " " & t, "BC" & r & t, "Ομάδα " & t, "Υποομάδα " & t, "Μπεζ"}
+                                       Dim vals = {"Νέο " & r & " " & t, "BC" & r & t, "Ομάδα " & t, "Υποομάδα " & t, "Μπεζ", If(r = 0, "12,345", "")}
                                        For i = 0 To vals.Length - 1
                                            ws.Cell(r + 2, i + 1).Value = vals(i)
                                        Next
@@ -684,9 +687,10 @@ Public Class ItemsTests
                            Assert.True(f.BTN_Update_Data.Enabled, f.Memo_Errors.Text & w.Log)
                            f.BTN_Update_Data.PerformClick()
                            Assert.True(w.SawText("Η καταχώρηση ολοκληρώθηκε επιτυχώς."), f.Memo_Errors.Text & w.Log)
-                           Dim items = Db.Table("SELECT nr01, pno, name, p01, p9901, p9902 FROM " & company & ".i00 WHERE pno <> '000100' ORDER BY pno")
+                           Dim items = Db.Table("SELECT nr01, pno, name, p01, p9901, p9902, timh2 FROM " & company & ".i00 WHERE pno <> '000100' ORDER BY pno")
                            Assert.Equal({"000101", "000102"}, items.Rows.Cast(Of DataRow)().Select(Function(r) r("pno").ToString))
                            Assert.Equal({"Νέο 0 " & t, "BC0" & t, "5", "6"}, {items.Rows(0)("name").ToString, items.Rows(0)("p01").ToString, items.Rows(0)("p9901").ToString, items.Rows(0)("p9902").ToString})
+                           Assert.Equal(12.35D, CDec(items.Rows(0)("timh2")))
                            Dim chars = Db.Table("SELECT i00, p01, p02, p07, p08 FROM " & company & ".i39 ORDER BY p01")
                            Assert.Equal(2, chars.Rows.Count)
                            Assert.Equal({items.Rows(1)("nr01").ToString, "000102", "8", "7", "9"}, chars.Rows(1).ItemArray.Select(Function(v) v.ToString))
