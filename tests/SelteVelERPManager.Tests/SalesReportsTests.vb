@@ -246,6 +246,7 @@ Public Class SalesReportsTests
                    Doc(w, False, 1, Ln(1, 5, 80, 19.2D))
                    Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "j15e_" & w.T & ".xlsx")
                    Dim got As New List(Of Object)
+                   Dim regDate As String = Nothing, columns As String = Nothing
                    Using d As New Driver()
                        d.Files.Enqueue(xlsx)
                        d.On("Agores_Pwlhseis", Sub(o)
@@ -256,6 +257,8 @@ Public Class SalesReportsTests
                                                    f.RADIO_Group_Report_Type.EditValue = 1
                                                    f.BTN_Refresh.PerformClick()
                                                    got.AddRange({v.RowCount, Sum(v, "Σύνολο Παραστατικού"), Sum(v, "Ποσότητα Κίνησης (Τεμαχιακή)"), Sum(v, "Αξία Κίνησης (Με φόρους)"), Sum(v, "ΦΠΑ Κίνησης")})
+                                                   ' The seeded items have no registration date: the column shows the default date.
+                                                   regDate = v.GetRowCellValue(0, "Ημερομηνία Καταχώρησης Είδους").ToString()
                                                    f.BTN_Export_XLSX.PerformClick()
                                                    d.Files.Enqueue(IO.Path.ChangeExtension(xlsx, ".pdf"))
                                                    f.BarButtonItem1.PerformClick()
@@ -273,11 +276,15 @@ Public Class SalesReportsTests
                                                    f.RADIO_Group_Analyze_Type.EditValue = 0
                                                    f.BTN_Refresh.PerformClick()
                                                    got.AddRange({v.RowCount, Sum(v, "Σύνολο Παραστατικού")})
+                                                   columns = String.Join("|", v.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().Take(2).Select(Function(c) c.FieldName))
                                                End Sub)
                        Ui.Forms.MainForm.BAR_ΒΤΝ_Agores_Pwlhseis.PerformClick()
                        Assert.True(got.Count = 9, d.Log)
                    End Using
                    Assert.Equal(New Object() {2, 382D, 6D, 310D, 72D, 3, "A" & w.T & "=5|B" & w.T & "=1", 1, 99.2D}, got.ToArray())
+                   Assert.Equal("01/01/1900", regDate)
+                   ' Both report types start with the same columns.
+                   Assert.Equal("Ημερομηνία|Αντισυμβαλλόμενος", columns)
                    Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                        Assert.Equal(2, wb.Worksheets.First().CellsUsed().Count(Function(c) c.GetString().StartsWith("Cust " & w.T)))
                    End Using
