@@ -429,6 +429,7 @@ Public Class OrdersTests
                    Db.Connect("t22_filter") ' a user of its own: the list keeps its filter in the user's saved layout
                    Dim t = Tag()
                    Db.Exec("INSERT INTO [DEM_DB].m1_b2b_astheneis (epwnymo, onoma, hm_gennhshs, enabled) VALUES (@p0, 'Onoma', '0001-01-01', 1)", "Pat" & t)
+                   Db.Exec("INSERT INTO [DEM_DB].m1_b2b_astheneis (epwnymo, onoma, hm_gennhshs, enabled) VALUES (@p0, 'Onoma', @p1, 1)", "Age" & t, Date.Today.AddDays(5).AddYears(-40))
                    Ui.Forms.MainForm.BAR_BTN_Astheneis.PerformClick()
                    Dim list = Ui.Forms.Astheneis
                    Ui.Pump(300)
@@ -439,6 +440,22 @@ Public Class OrdersTests
                    Using bmp As New Bitmap(list.Grid_List.Width, list.Grid_List.Height)
                        list.Grid_List.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
                        Assert.Equal(Color.LightYellow.ToArgb(), bmp.GetPixel(bmp.Width - 30, bmp.Height - 6).ToArgb())
+                   End Using
+                   ' A patient whose 40th birthday is five days away is still 39.
+                   list.GV_List.ActiveFilterString = "[Επώνυμο] = 'Age" & t & "'"
+                   Assert.Equal("39", list.GV_List.GetRowCellDisplayText(0, "Ηλικία"))
+                   ' A filter saved under a name an older filter has is the one selected and applied; the fixed
+                   ' no-filter entry cannot be renamed.
+                   Using d As New Driver("F" & t, "F" & t, "G" & t)
+                       list.Chk_Show_Row_Filters.Checked = True
+                       list.GV_List.ActiveFilterString = "[Επώνυμο] = 'Pat" & t & "'"
+                       list.BTN_Save_Filter.PerformClick()
+                       list.GV_List.ActiveFilterString = "[Επώνυμο] = 'Age" & t & "'"
+                       list.BTN_Save_Filter.PerformClick()
+                       Assert.Equal("Age" & t, list.GV_List.GetRowCellValue(0, "Επώνυμο"))
+                       list.LUE_Row_Filter.EditValue = "-1"
+                       list.BTN_Rename_Filter.PerformClick()
+                       d.Check("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Δεν έχετε επιλέξει φίλτρο.")
                    End Using
                    list.Close()
                End Sub)

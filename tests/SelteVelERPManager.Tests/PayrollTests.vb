@@ -113,6 +113,11 @@ Public Class PayrollTests
                        h = Row(erg.GV_List, "Κωδ.", id)
 
                        erg.GV_List.FocusedRowHandle = h
+                       ' Answering No keeps the employee and leaves no lock behind.
+                       r.MessageAnswer = DialogResult.No
+                       erg.BTN_Remove_Record.PerformClick()
+                       r.MessageAnswer = DialogResult.Yes
+                       Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE Table_Name = 'm0_ergazomenoi' AND Rec_Num = @p0", id)))
                        erg.BTN_Remove_Record.PerformClick()
                        r.Check("Θέλετε να διαγράψετε τα στοιχεία του εργαζόμενου [Κωδ. " & id & "]", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi WHERE nr01 = @p0", id)))
@@ -366,6 +371,21 @@ Public Class PayrollTests
                        erg.BTN_Refresh.PerformClick()
                        r.Check()
                        Assert.Equal("3150|600|2550", String.Join("|", {"Μισθοί", "Πληρωμές", "Υπόλοιπο Προς Πληρωμή"}.Select(Function(c) Cell(erg.GV_List, "Κωδ.", emp, c).ToString("0.##"))))
+
+                       ' Payments before the start date are carried even with no payroll before it.
+                       Dim other = "", emp2 = NewEmployee(other)
+                       Db.Exec("INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia (ergazomenos_nr01, year, month, typos, bonus, misthos, paroxh1, paroxh2, paroxh3, ika_ergazomenou, ika_ergodoth, efka, fmy, info) VALUES " &
+                               "(@p0, 1996, 1, 'Μισθοδοσία', 0, 1000, 0, 0, 0, 0, 0, 0, 0, '');" &
+                               "INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes (ergazomenos_nr01, hmeromhnia, wra, poso, sxolia) VALUES (@p0, '1995-12-31', '10:00', 600, '')", emp2)
+                       erg.BTN_Refresh.PerformClick()
+                       erg.GV_List.FocusedRowHandle = Row(erg.GV_List, "Κωδ.", emp2)
+                       erg.BTN_Oikonomikh_Kartela.PerformClick()
+                       card = Ui.Forms.Ergazomenoi_Economics
+                       card.DT_Date_Apo.EditValue = New Date(1996, 1, 1) : card.DT_Date_Ews.EditValue = New Date(1996, 12, 31)
+                       card.BTN_Refresh.PerformClick()
+                       Assert.Equal("Υπόλοιπο Από Μεταφορά:600 Μισθοδοσία:-400", String.Join(" ", Enumerable.Range(0, card.GV_List.RowCount).Select(Function(i) card.GV_List.GetRowCellValue(i, "Τύπος").ToString & ":" & CDec(card.GV_List.GetRowCellValue(i, "Προοδευτικό Υπόλοιπο")).ToString("0.##"))))
+                       card.Close()
+                       r.Check()
                        erg.Close()
                    End Using
                End Sub)
