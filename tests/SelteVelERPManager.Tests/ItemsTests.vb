@@ -351,7 +351,7 @@ Public Class ItemsTests
     End Sub
 
     ''' <summary>Related items: the dialog refuses the main item itself and an item already listed, and stores the links in i36;
-    ''' editing removes a link; deleting a related item from a main item's row removes its links under every main item.</summary>
+    ''' editing removes a link; deleting a related item from a main item's row removes its link under that main item only.</summary>
     <Fact>
     Public Sub Related_items_are_linked_edited_and_unlinked()
         Ui.Run(Sub()
@@ -396,7 +396,7 @@ Public Class ItemsTests
                        f.GV_List.FocusedColumn = f.GV_List.Columns("Κωδ. Συσχετιζόμενου Είδους")
                        f.BTN_Remove_Record.PerformClick()
                        Assert.Equal("", Links(a))
-                       Assert.Equal("", Links(d))
+                       Assert.Equal(b, Links(d))
                        f.Close()
                    End Using
                End Sub)
