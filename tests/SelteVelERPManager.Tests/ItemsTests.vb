@@ -118,6 +118,12 @@ Public Class ItemsTests
                    Dim id = NewItem(pno, "Είδος " & pno)
                    NewItem(other, "Άλλο " & other, "BC" & other)
                    Db.Exec("INSERT INTO [PEG_DB].i01_tot2 (code, ypolp) VALUES (@p0, 7)", pno)
+                   ' A family of the item's, and a subfamily of it whose code no family has.
+                   Db.Exec("INSERT INTO [PEG_DB].i29 (p00, p01) VALUES (@p0, '0')", "Οικογένεια " & pno)
+                   Dim fam = Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].i29").ToString
+                   Dim subfam = (CLng(Db.Scalar("SELECT GREATEST((SELECT IFNULL(MAX(nr01), 0) FROM [PEG_DB].i29), (SELECT IFNULL(MAX(nr01), 0) FROM [PEG_DB].i30))")) + 1000).ToString
+                   Db.Exec("INSERT INTO [PEG_DB].i30 (nr01, p00, p01) VALUES (@p0, @p1, @p2)", subfam, "Υποοικογένεια " & pno, fam)
+                   Db.Exec("UPDATE [PEG_DB].i00 SET p910 = @p0 WHERE nr01 = @p1", fam, id)
                    Dim gal = NewImage("Εικ " & pno)
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Apothikh.PerformClick()
@@ -145,6 +151,12 @@ Public Class ItemsTests
                        Assert.Equal("tester", r("remuser").ToString)
                        Assert.True(w.SawText("Δεν ολοκληρώθηκε επιτυχώς η αποθήκευση όλων των τιμών."), w.Log)
                        Assert.Equal("1", f.TXT_Changed_Values.EditValue.ToString)
+                       ' A subfamily code typed into the subfamily column is taken as it is.
+                       Edit(f.GV_List, h, "Υποοικογένεια", subfam)
+                       Assert.Equal(subfam, f.GV_List.GetRowCellValue(h, "Κωδικός Υποοικογένειας").ToString)
+                       f.BTN_Save_To_DB.PerformClick()
+                       Ui.Pump(400)
+                       Assert.Equal(subfam, Db.Scalar("SELECT p911 FROM [PEG_DB].i00 WHERE nr01 = @p0", id).ToString)
 
                        w.Answer = Function(d) If(DialogWatcher.IsMessageBox(d), DialogResult.No, DialogResult.Cancel)
                        f.CHK_Enable_Edit.Checked = False
