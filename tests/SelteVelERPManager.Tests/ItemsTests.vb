@@ -409,6 +409,17 @@ Public Class ItemsTests
                        f.BTN_Remove_Record.PerformClick()
                        Assert.Equal("", Links(a))
                        Assert.Equal(b, Links(d))
+
+                       ' A related item added before the main item is chosen: the main item can still be chosen, and the link is stored.
+                       fill = Sub(ae)
+                                  ae.GLUE_Eidh_Sysxetizomeno.EditValue = c
+                                  ae.BTN_Add.PerformClick()
+                                  If ae.GLUE_Eidh_Kyrio.Enabled Then ae.GLUE_Eidh_Kyrio.EditValue = d
+                                  ae.BTN_OK.PerformClick()
+                                  If ae.DialogResult <> DialogResult.OK Then ae.BTN_Cancel.PerformClick()
+                              End Sub
+                       f.BTN_Add_Record.PerformClick()
+                       Assert.Equal(b & "," & c, Links(d))
                        f.Close()
                    End Using
                End Sub)
