@@ -343,6 +343,14 @@ Public Class ItemsTests
                        Assert.True(w.SawText("Ο Ειδικός Κωδικός υπάρχει ήδη στο είδος με κωδικό [" & pno & "]."), w.Log)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i08 WHERE pe01 = @p0", other)))
 
+                       ' A code longer than the 50 characters kept, whose first 50 are another item's code, is refused too.
+                       Dim long50 = special.PadRight(50, "0"c)
+                       Db.Exec("INSERT INTO [PEG_DB].i08 (pe01, pe02) VALUES (@p0, @p1)", pno, long50)
+                       typed = long50 & "12"
+                       f.BTN_Code_add.PerformClick()
+                       Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [PEG_DB].i08 WHERE pe01 = @p0", other)))
+                       Db.Exec("DELETE FROM [PEG_DB].i08 WHERE pe01 = @p0 AND pe02 = @p1", pno, long50)
+
                        typed = special & "E"
                        detail.Focus()
                        f.BTN_Code_Edit.PerformClick()
