@@ -196,6 +196,13 @@ Public Class ItemsTests
                    Dim id = NewItem(pno, "Ακουστικό " & pno)
                    Db.Exec("UPDATE [PEG_DB].i00 SET p9901 = @p0, p9902 = @p1 WHERE nr01 = @p2", grp.ToString, sub1.ToString, id)
                    Dim gal = NewImage("Εικ " & pno)
+                   ' A manufacturer whose name holds an apostrophe, and a second group with a set of its own.
+                   Dim mfr = Code("")
+                   Db.Exec("INSERT INTO [PEG_DB].i49 (p01, p02) VALUES (@p0, @p1)", mfr, "O'Neil " & pno)
+                   Db.Exec("INSERT INTO [PEG_DB].i21 (p00) VALUES (@p0)", "Ομάδα Β " & pno)
+                   Dim grp2 = CInt(Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].i21"))
+                   Db.Exec("INSERT INTO [PEG_DB].i22 (p00, p01) VALUES (@p0, @p1)", "Υποομάδα Β " & pno, grp2.ToString)
+                   Db.Exec("INSERT INTO [PEG_DB].i54 (p010, p011, p02) VALUES (@p0, (SELECT MAX(nr01) FROM [PEG_DB].i22), @p1)", grp2.ToString, "Σετ Β " & pno)
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Apothikh_Me_Texn_Xar.PerformClick()
                        Dim f = Ui.Forms.Eidh_Texn_Xar
@@ -210,9 +217,11 @@ Public Class ItemsTests
                        f.CHK_Enable_Edit.Checked = True
                        Edit(f.GV_List, h, "Ισχύς " & pno, vals(0))
                        Edit(f.GV_List, h, "Χρώμα " & pno, vals(1))
+                       Edit(f.GV_List, h, "Κατασκευαστής", "O'Neil " & pno)
                        f.BTN_Save_To_DB.PerformClick()
                        Ui.Pump(300)
                        Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), w.Log)
+                       Assert.Equal(mfr, Db.Scalar("SELECT p9907 FROM [PEG_DB].i00 WHERE nr01 = @p0", id).ToString)
                        Dim rows = Db.Table("SELECT p01, p07, p08 FROM [PEG_DB].i39 WHERE i00 = @p0 ORDER BY p08", id)
                        Assert.Equal(2, rows.Rows.Count)
                        Assert.Equal({pno, pno}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r("p01").ToString))
@@ -222,6 +231,14 @@ Public Class ItemsTests
                        PickImage(w, gal.Item1, gal.Item2)
                        RowMenu(f.GV_List, h, "Εικόνα", "Ορισμός Εικόνας")
                        Assert.Equal(gal.Item2, CInt(Db.Scalar("SELECT nr01_image FROM [DEM_DB].m0_image_apothikhs WHERE nr01_i00 = @p0", id)))
+                       ' With two groups checked, the subgroup's characteristics are still found and shown.
+                       f.CHK_Omades_Eidwn.EditValue = grp.ToString & ", " & grp2.ToString
+                       f.LUE_Ypoomades_Eidwn.EditValue = Nothing
+                       f.LUE_Ypoomades_Eidwn.EditValue = sub1
+                       f.BTN_Refresh.PerformClick()
+                       h = Row(f.GV_List, "Κωδικός", pno)
+                       Assert.True(f.GV_List.Columns("Ισχύς " & pno) IsNot Nothing, w.Log)
+                       Assert.Equal(vals(0).ToString, f.GV_List.GetRowCellValue(h, "Ισχύς " & pno).ToString)
                        f.Close()
                    End Using
                End Sub)
