@@ -83,6 +83,25 @@ Public Class ItemsTests
     End Function
 
 
+    ''' <summary>Saves the grid's filter twice under one name, with a different filter each time: the filter just saved is
+    ''' the one applied.</summary>
+    Private Shared Sub SaveFilterTwiceUnderOneName(w As DialogWatcher, view As GridView, save As DevExpress.XtraBars.BarButtonItem, name As String, pno As String)
+        w.Answer = Function(d) DialogResult.OK
+        w.OnDialog = Sub(d)
+                         Dim ed = Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
+                         If TypeOf d Is DevExpress.XtraEditors.XtraMessageBoxForm AndAlso ed IsNot Nothing Then ed.EditValue = name
+                     End Sub
+        For Each flt In {"[Κωδικός] = '" & pno & "'", "[Κωδικός] <> '" & pno & "'"}
+            view.ActiveFilterString = flt
+            save.PerformClick()
+            Assert.Equal(flt, view.ActiveFilterString)
+        Next
+        Assert.Equal(2L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_settings_layout_filters WHERE type = 'Filter' AND name = @p0", name)))
+        Assert.False(w.SawText("Μη Αναμενόμενο Σφάλμα"), w.Log)
+        w.OnDialog = Nothing
+        view.ActiveFilterString = ""
+    End Sub
+
     ''' <summary>A subgroup, a numeric warehouse and an in/out movement code pair of the test's own; returns (subgroup, warehouse, in, out).</summary>
     Private Shared Function NewStockSetup(t As String) As String()
         Db.Exec("INSERT INTO [PEG_DB].i21 (p00) VALUES (@p0)", "Ομάδα " & t)
@@ -239,6 +258,7 @@ Public Class ItemsTests
                        h = Row(f.GV_List, "Κωδικός", pno)
                        Assert.True(f.GV_List.Columns("Ισχύς " & pno) IsNot Nothing, w.Log)
                        Assert.Equal(vals(0).ToString, f.GV_List.GetRowCellValue(h, "Ισχύς " & pno).ToString)
+                       SaveFilterTwiceUnderOneName(w, f.GV_List, f.BTN_Save_Filter, "Φίλτρο " & pno, pno)
                        f.Close()
                    End Using
                End Sub)
@@ -306,6 +326,7 @@ Public Class ItemsTests
                        Dim r = Db.Table("SELECT timh2, timh3 FROM [PEG_DB].i00 WHERE nr01 = @p0", id).Rows(0)
                        Assert.Equal(22.32D, CDec(r("timh2")))
                        Assert.Equal(15D, CDec(r("timh3")))
+                       SaveFilterTwiceUnderOneName(w, f.GV_List, f.BTN_Save_Filter, "Φίλτρο " & pno, pno)
                        f.Close()
 
                        w.Answer = Function(d) If(TypeOf d Is Eidh_markup_epilogh_timokatalogou, CType(Nothing, DialogResult?), DialogResult.OK)
