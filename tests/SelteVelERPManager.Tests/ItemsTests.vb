@@ -241,7 +241,7 @@ Public Class ItemsTests
                        Ui.Pump(300)
                        Assert.True(w.SawText("Η αποθήκευση τιμών ολοκληρώθηκε επιτυχώς."), w.Log)
                        Assert.Equal(mfr, Db.Scalar("SELECT p9907 FROM [PEG_DB].i00 WHERE nr01 = @p0", id).ToString)
-                       Dim rows = Db.Table("SELECT p01, p07, p08 FROM [PEG_DB].i39 WHERE i00 = @p0 ORDER BY p08", id)
+                       Dim rows = Db.Table("SELECT p01, p07, p08 FROM [PEG_DB].i39 WHERE i00 = @p0 ORDER BY CAST(p08 AS UNSIGNED)", id)
                        Assert.Equal(2, rows.Rows.Count)
                        Assert.Equal({pno, pno}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r("p01").ToString))
                        Assert.Equal({setId.ToString, setId.ToString}, rows.Rows.Cast(Of DataRow)().Select(Function(r) r("p07").ToString))
