@@ -606,6 +606,17 @@ Public Class CustomersTests
                        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Find(Of DataGridView)(monthGrid), {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
                        ' Each default line of the month chart reads its values from its own column of the two month rows.
                        Assert.Equal({124D, 0D, 0D, 49.6D, 124D, 0D, 49.6D, 0D}, f.Chart_Eth.Series.Cast(Of DevExpress.XtraCharts.Series)().SelectMany(Function(x) CType(x.DataSource, DataView).Cast(Of DataRowView)().Select(Function(r) CDec(r(x.ValueDataMembers(0))))).ToArray())
+                       ' From 1 March to 7 April: a supplier's ledger credit on 3 April is an expense movement; the one on
+                       ' 10 April and a receipt in October fall outside the range, in the year and in the month.
+                       Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p302) VALUES ('50-T12', MAKEDATE(@p0, 93), 0, 10, 0), ('50-T12', MAKEDATE(@p0, 100), 0, 20, 0), ('30-T12', MAKEDATE(@p0, 300), 0, 500, 0)", Y)
+                       f.DT_Hm_Apo.EditValue = New Date(Y, 3, 1)
+                       f.DT_Hm_Ews.EditValue = New Date(Y, 4, 7)
+                       f.BTN_Refresh.PerformClick()
+                       h = Row(f.GV_List, "Έτη", Y)
+                       Assert.Equal({10D, 59.6D, 50D, 124D, 74.4D}, {"Έξοδα Κινήσεις", "Έξοδα Τελικό Σύνολο", "Κέρδος (Καθαρά)", "Εισπράξεις (Πωλήσεις)", "Ισοζύγιο"}.Select(Function(c) CDec(f.GV_List.GetRowCellValue(h, c))).ToArray())
+                       f.GV_List.SetMasterRowExpanded(h, 0, True)
+                       months = CType(f.GV_List.GetDetailView(h, 0), DevExpress.XtraGrid.Views.Grid.GridView)
+                       Assert.Equal({0D, 10D}, Enumerable.Range(0, months.RowCount).Select(Function(i) CDec(months.GetRowCellValue(i, "Έξοδα Κινήσεις"))).ToArray())
                        f.Close()
                    End Using
                End Sub)

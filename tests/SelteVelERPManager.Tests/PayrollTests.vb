@@ -421,6 +421,10 @@ Public Class PayrollTests
                                                                    d.BTN_OK.PerformClick()
                                                                    d.DT_Periodos_Apo.EditValue = New Date(1992, 4, 1)
                                                                Case 3
+                                                                   ' A credit period holding both stored ones whole is refused too.
+                                                                   d.DT_Periodos_Apo.EditValue = New Date(1991, 12, 1) : d.DT_Periodos_Ews.EditValue = New Date(1992, 12, 31)
+                                                                   d.Spin_Poso.EditValue = 100
+                                                                   d.BTN_OK.PerformClick()
                                                                    d.Combo_Kin_Code.SelectedIndex = 1
                                                                    d.Spin_Poso.EditValue = 300
                                                            End Select
@@ -435,7 +439,8 @@ Public Class PayrollTests
                        Next
                        Dim first = Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_fpa_apodosh WHERE periodos_apo = '1992-01-01'")
                        r.Check("Συμπληρώστε Ποσό. Είναι υποχρεωτικό πεδίο.", "Η περίοδος λήξης είναι μικρότερη της περιόδου έναρξης.",
-                               "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & first.ToString & "].")
+                               "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & first.ToString & "].",
+                               "Η περίοδος που έχετε συμπληρώσει βρίσκεται εντλός της περιόδου με κωδικό [" & first.ToString & "," & Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_fpa_apodosh WHERE periodos_apo = '1992-04-01'").ToString & "].")
                        Assert.Equal("1992-01-01|1992-03-31|1|500,00 1992-04-01|1992-06-30|1|200,00 0100-01-01|0100-01-01|2|300,00",
                                     String.Join(" ", Db.Table("SELECT DATE_FORMAT(periodos_apo, '%Y-%m-%d'), DATE_FORMAT(periodos_ews, '%Y-%m-%d'), typos, poso FROM [DEM_DB].m0_fpa_apodosh WHERE YEAR(hmeromhnia) = 1992 ORDER BY hmeromhnia").Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
                        Assert.Equal("240|96|144", String.Join("|", {"Φ.Π.Α Πωλήσεων", "Φ.Π.Α Αγορών", "Φ.Π.Α Απόδοσης"}.Select(Function(c) Cell(f.GV_List, "Κωδ.", first, c).ToString("0.##"))))

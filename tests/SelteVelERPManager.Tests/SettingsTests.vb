@@ -516,6 +516,13 @@ Public Class SettingsTests
                        Assert.Equal({text}, GridValues(f.GV_Results_SMS, "Συναλλασσόμενος"))
                        Assert.Equal({"F"}, GridValues(f.GV_Results_Email, "Αποστολή"))
                        Assert.Contains("Η διεύθυνση αποστολής είναι κενή.", GridValues(f.GV_Results_Email, "Σφάλματα Αποστολής")(0))
+                       ' An SMS to a supplier shows the supplier's name, read from the supplier table.
+                       Dim supplier = CInt(Db.Scalar("INSERT INTO [PEG_DB].a00 (p19) VALUES (@p0); SELECT LAST_INSERT_ID()", text & " Π"))
+                       Assert.Equal("Επιτυχημένη Αποστολή", Mod_SMS_Functions.Send_SMS(supplier.ToString, "Promhtheyths", "6912345678", text))
+                       f.Combo_Synallassomenos_Type.EditValue = "Promhtheyths"
+                       f.Combo_Epwnymia.EditValue = supplier.ToString
+                       f.BTN_Refresh_Grid.PerformClick()
+                       Assert.Equal({text & " Π"}, GridValues(f.GV_Results_SMS, "Συναλλασσόμενος"))
                        f.Close()
                    End Using
                End Sub)
