@@ -505,6 +505,17 @@ Public Class PayrollTests
                        Assert.Equal("Υπόλοιπο Από Μεταφορά|-800", f.GV_List.GetRowCellValue(0, "Τύπος").ToString & "|" & CDec(f.GV_List.GetRowCellValue(0, "Προοδευτικό Υπόλοιπο")).ToString("0.##"))
                        Assert.Equal("-300,00 €", f.TLS_Item_Ypoloipo_Synoliko.Text)
                        r.Check()
+                       ' A filter saved under the name of an older one is the one selected and applied.
+                       f.GV_List.ActiveFilterString = "[Κωδ.] >= 0"
+                       r.Inputs.Enqueue("Φίλτρο " & Seq)
+                       f.BTN_Save_Filter.PerformClick()
+                       f.GV_List.ActiveFilterString = "[Κωδ.] >= 1"
+                       Dim newer = f.GV_List.ActiveFilterString
+                       r.Inputs.Enqueue("Φίλτρο " & Seq)
+                       f.BTN_Save_Filter.PerformClick()
+                       r.Check("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.")
+                       Assert.Equal(newer, f.GV_List.ActiveFilterString)
+                       f.LUE_Row_Filter.EditValue = Nothing
                        f.Close()
                    End Using
                End Sub)
