@@ -207,6 +207,10 @@ Public Class CustomersTests
                    Using w As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Oikonomikh_Kartela_Pelath.PerformClick()
                        Dim k = Ui.Forms.Kartela_pelath
+                       ' The results button with the customer picker cleared says that no customer is picked.
+                       k.Combo_Epwnymia.EditValue = Nothing
+                       k.BTN_Results.PerformClick()
+                       Assert.True(w.SawText("Δεν έχετε επιλέξει πελάτη."), w.Log)
                        k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
                        k.Combo_Date_Ews.EditValue = Date.Today
                        k.Combo_Epwnymia.EditValue = code
@@ -235,6 +239,24 @@ Public Class CustomersTests
                        k.Combo_Date_Apo.EditValue = Date.Today.AddDays(1)
                        k.BTN_Refresh.PerformClick()
                        Assert.True(w.SawText("Δεν έχετε ορίσει σωστές Ημερομηνίες"))
+
+                       ' A receipt is titled by its type's abbreviation, its number and the type's series; the receipt's own
+                       ' series follows only when it differs from the type's.
+                       Dim rcode = NewCustomer("Πελάτης Απόδειξης")
+                       Dim racc = Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", rcode)
+                       Db.Exec("INSERT INTO [PEG_DB].t10 (p00, p01, p02) VALUES ('ΑΠΕ', @p0, 'Α')", "R" & Seq)
+                       Db.Exec("INSERT INTO [PEG_DB].t11 (p01, p02) VALUES (@p0, 'Μετρητά')", "M" & Seq)
+                       Db.Exec("INSERT INTO [PEG_DB].t08 (p010, p05, p06, p701) VALUES ('Α', @p0, '17', '-')", "R" & Seq)
+                       Dim t08 = Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].t08")
+                       Db.Exec("INSERT INTO [PEG_DB].t09 (p00, p01, p02, p03) VALUES (@p0, @p1, 'Μετρητά', 100)", t08, "M" & Seq)
+                       Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p02t, p03, p04, p05, p303) VALUES (@p0, CURRENT_DATE - INTERVAL 5 DAY, '12:00:00', 0, 100, 'Είσπραξη', 0)", racc)
+                       Db.Exec("INSERT INTO [PEG_DB].t01_kin6 (nr01, p302) VALUES ((SELECT MAX(nr01) FROM [PEG_DB].t01), @p0)", t08)
+                       k.Combo_Date_Apo.EditValue = Date.Today.AddDays(-60)
+                       k.Combo_Epwnymia.EditValue = rcode
+                       k.BTN_Refresh.PerformClick()
+                       Dim rh = Row(k.GV_List, "Τύπος", "Αποδείξεις Είσπραξης")
+                       Assert.True(rh >= 0, w.Log)
+                       Assert.Equal("ΑΠΕ-17 - Α", k.GV_List.GetRowCellValue(rh, "Παραστατικό").ToString)
                        k.Close()
                    End Using
                End Sub)

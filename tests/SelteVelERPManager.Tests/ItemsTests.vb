@@ -180,8 +180,25 @@ Public Class ItemsTests
                        w.Answer = Function(d) If(DialogWatcher.IsMessageBox(d), DialogResult.No, DialogResult.Cancel)
                        f.CHK_Enable_Edit.Checked = False
                        Ui.Pump(300)
-                       PickImage(w, gal.Item1, gal.Item2)
                        f.GV_List.Columns("Εικόνα").Visible = True
+                       ' An image clicked in one category no longer counts once another category is shown: select is refused.
+                       Dim gal2 = NewImage("Εικ2 " & pno)
+                       PickImage(w, gal.Item1, gal.Item2)
+                       w.OnDialog = Sub(d)
+                                        Dim pick = TryCast(d, Image_Set)
+                                        If pick Is Nothing Then Return
+                                        pick.BeginInvoke(Sub()
+                                                             pick.LUE_Kathgories.EditValue = gal.Item1
+                                                             pick.Image_Gallery.Controls.OfType(Of ListView)().First().Items(0).Selected = True
+                                                             pick.LUE_Kathgories.EditValue = gal2.Item1
+                                                             pick.BTN_Save.PerformClick()
+                                                             If pick.DialogResult <> DialogResult.OK Then pick.Close()
+                                                         End Sub)
+                                    End Sub
+                       RowMenu(f.GV_List, h, "Εικόνα", "Ορισμός Εικόνας")
+                       Assert.True(w.SawText("Δεν έχετε επιλέξει εικόνα."), w.Log)
+                       Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_image_apothikhs WHERE nr01_i00 = @p0", id)))
+                       PickImage(w, gal.Item1, gal.Item2)
                        RowMenu(f.GV_List, h, "Εικόνα", "Ορισμός Εικόνας")
                        Assert.Equal(gal.Item2, CInt(Db.Scalar("SELECT nr01_image FROM [DEM_DB].m0_image_apothikhs WHERE nr01_i00 = @p0", id)))
                        Assert.Equal("Εικ " & pno, f.GV_List.GetRowCellValue(h, "Περιγραφή Εικόνας").ToString)
@@ -487,10 +504,12 @@ Public Class ItemsTests
                        Ui.Forms.MainForm.BAR_BTN_Image_Gallery.PerformClick()
                        Dim f = Ui.Forms.Image_Gallery
                        Dim fill As Action(Of Form) = Nothing
+                       Dim renameTo As String = Nothing
                        w.Answer = Function(d) If(TypeOf d Is Image_Gallery_Add_Edit OrElse TypeOf d Is Image_Picker, CType(Nothing, DialogResult?), DialogResult.OK)
                        w.OnDialog = Sub(d)
                                         If TypeOf d Is Image_Gallery_Add_Edit OrElse TypeOf d Is Image_Picker Then d.BeginInvoke(Sub() fill(d))
                                         If d.Text = "Νέα Κατηγορία" Then DirectCast(Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.TextEdit)().First(), DevExpress.XtraEditors.TextEdit).EditValue = "Κατ " & name
+                                        If d.Text = "Μετονομασία Κατηγορίας" Then DirectCast(Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.TextEdit)().First(), DevExpress.XtraEditors.TextEdit).EditValue = renameTo
                                     End Sub
                        f.BTN_Add_Kathgoria.PerformClick()
                        Dim cat = CInt(Db.Scalar("SELECT nr01 FROM [DEM_DB].m0_image_gallery_categories WHERE name = @p0", "Κατ " & name))
@@ -533,6 +552,15 @@ Public Class ItemsTests
                        f.BTN_Edit_Record.PerformClick()
                        Assert.Equal(name & " Β", Db.Scalar("SELECT name FROM [DEM_DB].m0_image_gallery WHERE nr01 = @p0", r("nr01")).ToString)
                        Assert.Equal(name & " Β", f.GV_List.GetRowCellValue(h, "Περιγραφή").ToString)
+
+                       ' Renaming the category to its own name, then to the same name in capitals, ends and shows the name.
+                       For Each n In {"Κατ " & name, "ΚΑΤ " & name.ToUpper()}
+                           renameTo = n
+                           f.LUE_Kathgories_Edit.EditValue = cat
+                           f.BTN_Rename_Kathgoria.PerformClick()
+                           Assert.Equal(n, Db.Scalar("SELECT name FROM [DEM_DB].m0_image_gallery_categories WHERE nr01 = @p0", cat).ToString)
+                           Assert.Equal(n, f.GV_List.GetRowCellValue(h, "Κατηγορία").ToString)
+                       Next
 
                        Db.Exec("INSERT INTO [DEM_DB].m0_image_apothikhs (nr01_i00, nr01_image) VALUES (-1, @p0)", r("nr01"))
                        w.Answer = Function(d) DialogResult.Yes
