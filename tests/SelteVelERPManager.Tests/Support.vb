@@ -92,6 +92,7 @@ Public Class DialogWatcher
     ''' <summary>Called once for each newly seen dialog before it is answered (e.g. to fill an editor).</summary>
     Public OnDialog As Action(Of Form)
     Private ReadOnly Timer As New System.Windows.Forms.Timer With {.Interval = 150}
+    Private ReadOnly Described As New HashSet(Of Form)
     Private ReadOnly Handled As New HashSet(Of Form)
     Private ReadOnly Ready As New HashSet(Of Form)
 
@@ -102,17 +103,20 @@ Public Class DialogWatcher
 
     Private Sub Tick(sender As Object, e As EventArgs)
         Dim open = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+        ' A dialog is driven from the tick after the one that first saw it: a form whose Load calls
+        ' Application.DoEvents is already shown while Load runs, and must not be driven before Load ends.
         For Each f In open
-            If Handled.Add(f) Then
+            If Described.Add(f) Then
                 Seen.Add(Describe(f))
+            ElseIf Handled.Add(f) Then
                 OnDialog?.Invoke(f)
             End If
         Next
-        ' Only the topmost dialog is answered, one tick after it was first seen, so that a dialog whose Load
+        ' Only the topmost dialog is answered, one tick after it was driven, so that a dialog whose Load
         ' shows a message box of its own is not closed while it is still loading.
         If open.Count = 0 Then Return
         Dim top = open.Last()
-        If Not Ready.Add(top) Then
+        If Handled.Contains(top) AndAlso Not Ready.Add(top) Then
             Dim r = Answer(top)
             If r.HasValue Then
                 top.DialogResult = r.Value
