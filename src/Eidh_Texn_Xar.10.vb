@@ -315,9 +315,8 @@ Partial Public Class Eidh_Texn_Xar
             End If
             SplashScreenManager1.SetWaitFormDescription("Επαναφορά τιμών σε εξέλιξη...")
             Dim no_2 = 0
-            Dim skipped = 0
-            Do While Fr_dictionary.Count > skipped
-                Dim MK_Column_Key As String = Fr_dictionary.Keys(Fr_dictionary.Count - 1 - skipped)
+            ' Each key is taken once, from the end of the dictionary.
+            For Each MK_Column_Key As String In Fr_dictionary.Keys.Reverse().ToList()
                 ' MK must be integer text. Otherwise CInt throws, the error is shown and the
                 ' remaining entries stay in place.
                 Dim MK_Value As Integer = CInt(Fr_dictionary.Item(MK_Column_Key).Item(1))
@@ -325,8 +324,8 @@ Partial Public Class Eidh_Texn_Xar
                 ' by the row handle stored at index 0.
                 Dim Row_Handle As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), MK_Value.ToString)
 
-                ' A key whose MK is not found stays in the dictionary and is skipped, so the next
-                ' pass picks the key before it. That entry is left neither restored nor removed.
+                ' A key whose MK is not found stays in the dictionary. That entry is left neither
+                ' restored nor removed.
                 If Row_Handle > -1 Then
                     Dim Col_Name_View As String = Fr_dictionary.Item(MK_Column_Key).Item(4).ToString
                     Dim Restore_Cell_Value As String = Fr_dictionary.Item(MK_Column_Key).Item(5).ToString
@@ -342,10 +341,8 @@ Partial Public Class Eidh_Texn_Xar
                         Application.DoEvents()
                         no_2 = 0
                     End If
-                Else
-                    skipped += 1
                 End If
-            Loop
+            Next
             If Fr_dictionary.Count > 0 Then
                 XtraMessageBox.Show("Δεν ήταν δυνατή η επαναφορά " & Fr_dictionary.Count.ToString & " τιμών.", "Μήνυμα Προειδοποίησης", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
