@@ -12,6 +12,8 @@ Imports DevExpress.XtraPrinting
 Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As New Font("Tahoma", 10.0F, FontStyle.Bold)
+
     Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader, View_Days.CustomDrawColumnHeader, View_Mhnes.CustomDrawColumnHeader, View_Analysis_Eidos.CustomDrawColumnHeader, View_Analysis_Kinhsh.CustomDrawColumnHeader
         Try
 
@@ -92,10 +94,12 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim f As New Font("Tahoma", 10.0F, FontStyle.Bold)
+            Dim f As Font = Footer_Font
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            Using b As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(b, r)
+            End Using
             e.Appearance.Font = f
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
             e.Handled = True
@@ -113,10 +117,12 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim f As New Font("Tahoma", 10.0F, FontStyle.Bold)
+            Dim f As Font = Footer_Font
 
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            Using b As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(b, r)
+            End Using
             e.Appearance.Font = f
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
             e.Handled = True
@@ -204,6 +210,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
         Try
             Dim view As GridView = TryCast(Grid_List.FocusedView, GridView)
             view.OptionsClipboard.ClipboardMode = ClipboardMode.PlainText
+            view.OptionsClipboard.CopyColumnHeaders = If(Copy_Headers_Enabled, DefaultBoolean.True, DefaultBoolean.False)
             view.CopyToClipboard()
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (OnCopy_PainText_ItemClick)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -217,6 +224,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
         Try
             Dim view As GridView = TryCast(Grid_List.FocusedView, GridView)
             view.OptionsClipboard.ClipboardMode = ClipboardMode.Formatted
+            view.OptionsClipboard.CopyColumnHeaders = If(Copy_Headers_Enabled, DefaultBoolean.True, DefaultBoolean.False)
             view.CopyToClipboard()
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (OnCopy_Formated_ItemClick)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
