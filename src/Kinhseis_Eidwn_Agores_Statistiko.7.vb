@@ -244,6 +244,9 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
             Fr_Arxikopoihsh_View_Analysis_Eidos()
             Fr_Run_Refresh_Query()
         Catch ex As Exception
+            If SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.CloseWaitForm()
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Refresh_ItemClick)." & vbNewLine &
+                                                      "Σφάλμα: " & ex.Message & " " & If(ex.InnerException Is Nothing, "", ex.InnerException.ToString), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Runs on every exit path, including the early Exit Sub calls where no wait form was
             ' shown, which is why visibility is checked.
