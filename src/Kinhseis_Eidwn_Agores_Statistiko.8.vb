@@ -122,10 +122,11 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
 
             Next
 
-            ' This is the comma-separated list of the checked subgroup codes, e.g. "3, 7". The
+            ' This is the comma-separated list of the checked subgroup codes, e.g. "3, 7", or NULL
+            ' when none is checked. The
             ' total columns below sum only these subgroups, so each total equals the sum of the
             ' per-subgroup columns beside it.
-            Dim ypoomades As String = String.Join(", ", Lista_Ypoomades.ToArray())
+            Dim ypoomades As String = If(Lista_Ypoomades.Count = 0, "NULL", String.Join(", ", Lista_Ypoomades.ToArray()))
 
             '================================================== Γραμμές Φίλτρων Ypoomades ==================================================
 
