@@ -153,8 +153,11 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
 			Fr_Load_Row_Filters()
 
 			'SET VALUE TO LUE_Row_Filter 
-			Dim selectedRowView As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(result)
-			LUE_Row_Filter.EditValue = CULng(selectedRowView("Κωδ."))
+			Dim newKey As ULong = 0
+			For Each row As DataRow In TMP_DataSet.Tables("Filters").Rows
+				If row("Κωδ.").ToString <> "-1" AndAlso row("Όνομα Φίλτρου").ToString = Dialog_Result AndAlso CULng(row("Κωδ.")) > newKey Then newKey = CULng(row("Κωδ."))
+			Next
+			LUE_Row_Filter.EditValue = newKey
 
 			XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -219,7 +222,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & ID & "
 		End Try
 	End Sub
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing Then
+		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End If
