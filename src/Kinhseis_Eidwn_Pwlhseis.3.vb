@@ -337,7 +337,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
                     ' collapsed group therefore still shows its value totals. Example: two rows of
                     ' 10.00 and 5.50 show " [Αξία Κίνησης (Με Φόρους) = 15.50 € ] ".
                     Sum_Axia = New GridGroupSummaryItem() With {.FieldName = "Αξία Κίνησης (Με Φόρους)", .DisplayFormat = " [Αξία Κίνησης (Με Φόρους) = {0:0,#.00} € ] ", .SummaryType = DevExpress.Data.SummaryItemType.Sum}
-                    Sum_Telikh = New GridGroupSummaryItem() With {.FieldName = "Τελική Αξία Κίνησης", .DisplayFormat = " [Τελική Αξία Κίνησης) = {0:0,#.00} € ] ", .SummaryType = DevExpress.Data.SummaryItemType.Sum}
+                    Sum_Telikh = New GridGroupSummaryItem() With {.FieldName = "Τελική Αξία Κίνησης", .DisplayFormat = " [Τελική Αξία Κίνησης = {0:0,#.00} € ] ", .SummaryType = DevExpress.Data.SummaryItemType.Sum}
                     Sum_Axiakh = New GridGroupSummaryItem() With {.FieldName = "Αξιακή Ποσότητα * Τιμή Αγοράς", .DisplayFormat = " [Αξιακή Ποσότητα * Τιμή Αγοράς = {0:0,#.00} € ] ", .SummaryType = DevExpress.Data.SummaryItemType.Sum}
                     .GroupSummary.AddRange(New GridSummaryItem() {Sum_Axia, Sum_Telikh, Sum_Axiakh})
                 End If
