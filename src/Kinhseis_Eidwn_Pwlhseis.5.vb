@@ -340,16 +340,21 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
                 ' inner area is filled over the blue rectangle. A 100×20 cell gives an inner area
                 ' of 98×18, offset by 1.
                 bounds.Inflate(-1, -1)
-                Dim Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                Using Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+                    e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
-                ' The inner area takes the column's header back colour, so footer and header
-                ' match.
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+                    ' The inner area takes the column's header back colour, so footer and header
+                    ' match.
+                    Using Footer_Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                        e.Graphics.FillRectangle(Footer_Back_Brush, bounds)
+                    End Using
 
-                e.Appearance.Font = Footer_Font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bounds)
-                e.Handled = True
+                    Dim Previous_Font As Font = e.Appearance.Font
+                    e.Appearance.Font = Footer_Font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bounds)
+                    e.Appearance.Font = Previous_Font
+                    e.Handled = True
+                End Using
 
             End If
         Catch ex As Exception
