@@ -87,11 +87,12 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
                 e.DefaultDraw()
                 Dim rect As Rectangle = e.Bounds
                 rect.Inflate(-1, -1)
-                Dim font As New Font("Tahoma", 10, FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
-                e.Appearance.Font = font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+                Using font As New Font("Tahoma", 10, FontStyle.Bold), brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                    e.Graphics.FillRectangle(brush, rect)
+                    e.Appearance.Font = font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+                End Using
                 e.Handled = True
             End If
         Catch ex As Exception
@@ -109,11 +110,12 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
                 e.DefaultDraw()
                 Dim rect As Rectangle = e.Bounds
                 rect.Inflate(-1, -1)
-                Dim font As New Font("Tahoma", 10, FontStyle.Bold)
-                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-                e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
-                e.Appearance.Font = font
-                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+                Using font As New Font("Tahoma", 10, FontStyle.Bold), brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                    e.Graphics.FillRectangle(brush, rect)
+                    e.Appearance.Font = font
+                    e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+                End Using
                 e.Handled = True
             End If
         Catch ex As Exception
@@ -204,6 +206,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             ' The mode is set on every click because both copy items share one view option.
             ' Whichever item was used last stays in effect for later copies.
             g.OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.PlainText
+            g.OptionsClipboard.CopyColumnHeaders = If(Copy_Headers_Enabled, DefaultBoolean.True, DefaultBoolean.False)
             g.CopyToClipboard()
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (OnCopy_PainText_ItemClick)." + vbNewLine + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -213,6 +216,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
         Try
             Dim g As Views.Grid.GridView = TryCast(Grid_List.FocusedView, Views.Grid.GridView)
             g.OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.Formatted
+            g.OptionsClipboard.CopyColumnHeaders = If(Copy_Headers_Enabled, DefaultBoolean.True, DefaultBoolean.False)
             g.CopyToClipboard()
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (OnCopy_Formated_ItemClick)." + vbNewLine + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
