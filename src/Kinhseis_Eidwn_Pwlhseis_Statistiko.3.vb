@@ -22,6 +22,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             With GV_List
                 .Name = "View_Main"
                 .ViewCaption = "Λίστα Αποτελεσμάτων"
+                .FormatRules.Clear()
                 .Columns.Clear()
                 .Bands.Clear()
 
