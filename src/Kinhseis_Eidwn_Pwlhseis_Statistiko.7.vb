@@ -276,6 +276,8 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             Fr_Arxikopoihsh_View_Analysis_Eidos()
             Fr_Run_Refresh_Query()
         Catch ex As Exception
+            If SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.CloseWaitForm()
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Refresh_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' The Finally block also runs after the early Exit Sub lines. The visibility check
             ' stops it from closing a wait form that was never shown.
