@@ -108,10 +108,10 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             Next
 
             '---- Δημιουργία Query των Υποομάδων ----
-            Dim Subgroups As String = String.Join(", ", Subgroup_List.ToArray())
+            Dim Subgroups As String = If(Subgroup_List.Count = 0, "NULL", String.Join(", ", Subgroup_List.ToArray()))
             ' These totals count only the checked subgroups, so they can be less than all rows
-            ' matching the WHERE clause. At least one subgroup must be checked, because Subgroups
-            ' is placed inside IN (...).
+            ' matching the WHERE clause. With no subgroup checked, Subgroups is NULL inside
+            ' IN (...), so it matches nothing.
             Dim Str_Query_Ypoloipa_Stoixeia As String = ""
             '---- Δημιουργία Query των Υποομάδων ----
 
