@@ -221,9 +221,9 @@ Partial Public Class MainForm
         Dim DB_Version As String = Get_DataBase_Version()
         Dim App_Version As String = System.Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString()
 
-        ' Versions are compared as text, not as Version objects. An empty DB_Version sorts below
+        ' Versions are compared part by part as numbers. An empty DB_Version sorts below
         ' any app version, so a database without a stored version always gets the upgrade prompt.
-        If DB_Version < App_Version Then
+        If Fn_Version_Older(DB_Version, App_Version) Then
 
             If XtraMessageBox.Show("Ασυμβατότητα Βάσης Δεδομένων." & vbNewLine & vbNewLine &
                                    "Η έκδοση της Βάσης Δεδομένων [v" + If(DB_Version = "", "0", DB_Version) + "], διαφέρει από την έκδοση της Εφαρμογής [v" + App_Version + "]." & vbNewLine &
@@ -268,7 +268,14 @@ Partial Public Class MainForm
                 If Skip_Backup Or ((Make_Backup And Backup_Successed) Or Make_Backup = False) Then
 
                     'TRY TO get [SCRIPT UPDATE SQL FILES]
-                    Dim Updates_Counter As Integer = CInt(App_Version.Replace(".", "")) - CInt(DB_Version.Replace(".", ""))
+                    Dim Updates_Counter As Integer = 0
+                    Dim Step_Version As String = DB_Version
+                    Do While Fn_Version_Older(Step_Version, App_Version)
+                        Dim Next_Version As String = DB_Next_Ver(Step_Version)
+                        If Not Fn_Version_Older(Step_Version, Next_Version) Then Exit Do
+                        Updates_Counter += 1
+                        Step_Version = Next_Version
+                    Loop
                     ' A single pending step runs without this warning.
                     If Updates_Counter > 1 Then
                         XtraMessageBox.Show("Θα εκτελεστούν [" + Updates_Counter.ToString + "] αναβαθμίσεις στην Βάση Δεδομένων. Μην διακόψετε τις διαδικασίες μέχρι η βάση δεδομένων να έρθει στην ίδια έκδοση με την εφαρμογή.", "Μήνυμα Ειδοποίησης", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -277,10 +284,13 @@ Partial Public Class MainForm
                     ' Applies one script per pass and re-reads the database version each time.
                     ' Cancel leaves the loop, while No or a cancelled file dialog just asks again.
                     ' Any gap left here is caught by the check after the loop.
+                    Dim Server_Script_Failed As Boolean = False
                     Do While App_Version <> DB_Version
+                        Dim Previous_Version As String = DB_Version
                         ' An empty name means the update server had no script for the next
-                        ' version.
-                        Dim FileName As String = Get_SQL_Script_File_From_FTP(False, True)
+                        ' version, or its script did not raise the version on the last pass.
+                        Dim FileName As String = If(Server_Script_Failed, "", Get_SQL_Script_File_From_FTP(False, True))
+                        Dim From_Server As Boolean = FileName <> ""
                         If FileName = "" Then
                             Dim DB_Update_Dialog As DialogResult = XtraMessageBox.Show("Δεν βρέθηκε αρχείο αναβάθμισης στον Update Server." & vbNewLine & "Θέλετε να επιλέξετε αρχείο SQL Script από τον δίσκο ?" & vbNewLine & vbNewLine &
                                                 "ΠΡΟΣΟΧΗ: Το αρχείο που θα χρησιμοποιήσετε πρέπει να κάνει Update στην [v" + DB_Next_Ver(DB_Version) + "].", "Μήνυμα Επιβεβαίωσης",
@@ -309,9 +319,10 @@ Partial Public Class MainForm
                             Settings_DataBase_Structure.Text += " [Επιλεγμένη Βάση: " & DEM_Conn.Database & "]"
                             Settings_DataBase_Structure.ShowDialog()
                         End If
-                        ' Re-read after every attempt, so a script that did not raise the version
-                        ' leaves the loop asking again.
+                        ' Re-read after every attempt. When the update server's script did not
+                        ' raise the version, the next pass offers a file from the disk or Cancel.
                         DB_Version = Get_DataBase_Version()
+                        Server_Script_Failed = From_Server AndAlso DB_Version = Previous_Version
                     Loop
                 End If
             End If
@@ -321,7 +332,7 @@ Partial Public Class MainForm
         DB_Version = Get_DataBase_Version()
         ' Final gate. Whatever happened in the upgrade loop, the app refuses to run against a
         ' database older than itself.
-        If DB_Version < App_Version Then
+        If Fn_Version_Older(DB_Version, App_Version) Then
             XtraMessageBox.Show("Ασυμβατότητα Βάσης Δεδομένων. Η λειτουργία της εφαρμογής θα διακοπεί.", "Μήνυμα Ειδοποίησης", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.Close()
             Exit Sub
@@ -371,6 +382,13 @@ Partial Public Class MainForm
             'Bug on Scheduler
         End Try
     End Sub
+
+    Private Function Fn_Version_Older(Older As String, Newer As String) As Boolean
+        Dim V_Old As System.Version = Nothing
+        Dim V_New As System.Version = Nothing
+        If System.Version.TryParse(Older, V_Old) AndAlso System.Version.TryParse(Newer, V_New) Then Return V_Old < V_New
+        Return Older < Newer
+    End Function
 
 
 #End Region
