@@ -10,7 +10,7 @@ Partial Public Class MainForm
         If Check_Update_Advise = DialogResult.OK Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Επιτυχής ενημέρωση." + Chr(13) + Chr(10) + "Θα εκτελεστεί επανεκκίνηση της εφαρμογής για να φορτωθούν τα νέα στοιχεία.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
-            Diagnostics.Process.Start(Application.ExecutablePath, "%" + Username + "% %" + Userpassword + "%")
+            Diagnostics.Process.Start(Application.ExecutablePath)
         Else
             Dim Check_Results = Check_SQL_Server_Connection(SQL_Server_Settings_Load)
             If CBool(Check_Results(2)) = False Then
@@ -172,7 +172,7 @@ Partial Public Class MainForm
                 Dim Update_Completed As DialogResult = DevExpress.XtraEditors.XtraMessageBox.Show("Η αναβάθμιση ολοκληρώθηκε επιτυχώς." + Chr(13) + Chr(10) + "Θέλετε να γίνει επανεκκίνηση για να φορτωθεί η νέα έκδοση ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If Update_Completed = DialogResult.Yes Then
                     Me.Close()
-                    Diagnostics.Process.Start(Application.ExecutablePath, "%" + Username + "% %" + Userpassword + "%")
+                    Diagnostics.Process.Start(Application.ExecutablePath)
                 End If
 
             End If
