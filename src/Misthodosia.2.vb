@@ -25,7 +25,7 @@ Partial Public Class Misthodosia
     End Sub
     ''' <summary>
     ''' FILLS THE FILTER COMBOS WITH EVERYTHING CHECKED, READS THE BENEFIT COLUMN NAMES AND DEFAULTS
-    ''' THE DATE RANGE. ON ANY ERROR IT SHOWS A MESSAGE AND STOPS, SO LATER STEPS MAY BE LEFT UNSET.
+    ''' THE DATE RANGE. ON ANY ERROR IT SHOWS A MESSAGE AND PASSES THE ERROR ON, SO THE LOAD STOPS.
     ''' </summary>
     Private Sub Fr_Load_Defaults()
         Try
@@ -105,7 +105,7 @@ Partial Public Class Misthodosia
             If Me.DT_Date_Ews.EditValue Is Nothing Then Me.DT_Date_Ews.EditValue = New Date(Date.Now.Year, 12, 31)
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Load_Defaults)." + vbNewLine + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return
+            Throw
         End Try
     End Sub
 End Class
