@@ -47,11 +47,11 @@ Partial Public Class Misthodosia
                         IFNULL(misthodosia.ika_ergazomenou, 0) + IFNULL(misthodosia.ika_ergodoth, 0) + IFNULL(misthodosia.efka, 0) + IFNULL(misthodosia.fmy, 0)                         AS `Σύνολο Πληρωμών (Από Εργοδότη)`,
 
 					CAST(CONCAT(misthodosia.remfdate, ' ', misthodosia.remftime) AS DATETIME)					 AS `Ημ. Καταχώρησης`,
-					Misthodosia.remfuser																	 AS `Χρήστης Καταχώρησης`,
+					misthodosia.remfuser																	 AS `Χρήστης Καταχώρησης`,
 	                CAST(CONCAT(misthodosia.remdate, ' ', misthodosia.remtime) AS DATETIME)						 AS `Ημ. Τελευταίας Τροποποίησης`,
 		            misthodosia.remuser																			 AS `Χρήστης Τελευταίας Τροποποίησης`
 
-				FROM [DEM_DB].M0_ergazomenoi_misthodosia AS `misthodosia`
+				FROM [DEM_DB].m0_ergazomenoi_misthodosia AS `misthodosia`
 				LEFT JOIN [DEM_DB].m0_ergazomenoi AS `ergazomenoi` ON misthodosia.ergazomenos_nr01 = ergazomenoi.nr01
 				LEFT JOIN [PEG_DB].t07 ON ergazomenoi.katasthma_id = t07.p01
                 [%%WHERE%%]
@@ -284,9 +284,12 @@ Partial Public Class Misthodosia
 '" & EscapeSTR(res.ToString) & "', 
 '" & EscapeSTR(GV_List.ActiveFilterString) & "')")
 			Fr_Load_Row_Filters()
-			' The new row is found by its name because the insert does not return its key.
-			Dim REP_LUE_Row_Filter_DRV As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(res)
-			LUE_Row_Filter.EditValue = CULng(REP_LUE_Row_Filter_DRV("Κωδ."))
+			' The new row is found by its name and the highest key, because the insert does not return its key.
+			Dim New_Nr01 As ULong = 0
+			For Each filter_row As DataRow In TMP_DataSet.Tables("Filters").Rows
+				If filter_row("Όνομα Φίλτρου").ToString = res.ToString AndAlso filter_row("Κωδ.").ToString <> "-1" AndAlso CULng(filter_row("Κωδ.")) > New_Nr01 Then New_Nr01 = CULng(filter_row("Κωδ."))
+			Next
+			LUE_Row_Filter.EditValue = New_Nr01
 			XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 		Catch ex As Exception
@@ -321,7 +324,7 @@ Partial Public Class Misthodosia
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
 
-			If LUE_Row_Filter.EditValue Is Nothing Then
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 				XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			Else
