@@ -24,34 +24,33 @@ Partial Public Class Misthodosia_Add_Mass
             Select Case e.Column.FieldName
 
                 Case "Παροχή 1", "Παροχή 2", "Παροχή 3"
-                    ' An empty cell makes CDbl throw. The catch below then leaves every total on
-                    ' the row unchanged.
-                    Dim Paroxi_1 As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Παροχή 1"))
-                    Dim Paroxi_2 As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Παροχή 2"))
-                    Dim Paroxi_3 As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Παροχή 3"))
+                    ' An empty cell counts as zero.
+                    Dim Paroxi_1 As Double = Cell_Double(e.RowHandle, "Παροχή 1")
+                    Dim Paroxi_2 As Double = Cell_Double(e.RowHandle, "Παροχή 2")
+                    Dim Paroxi_3 As Double = Cell_Double(e.RowHandle, "Παροχή 3")
                     GV_List.SetRowCellValue(e.RowHandle, "Σύνολο Παροχών", Paroxi_1 + Paroxi_2 + Paroxi_3)
                 Case "Bonus", "Μισθός"
-                    Dim Bonus As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Bonus"))
-                    Dim Misthos As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Μισθός"))
+                    Dim Bonus As Double = Cell_Double(e.RowHandle, "Bonus")
+                    Dim Misthos As Double = Cell_Double(e.RowHandle, "Μισθός")
                     GV_List.SetRowCellValue(e.RowHandle, "Σύνολο Αποδοχών", Bonus + Misthos)
                 Case "Ι.Κ.Α (Εργαζόμενου)", "Ι.Κ.Α (Εργοδότη)"
-                    Dim IKA_From_Worker As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Ι.Κ.Α (Εργαζόμενου)"))
-                    Dim IKA_From_Owner As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Ι.Κ.Α (Εργοδότη)"))
+                    Dim IKA_From_Worker As Double = Cell_Double(e.RowHandle, "Ι.Κ.Α (Εργαζόμενου)")
+                    Dim IKA_From_Owner As Double = Cell_Double(e.RowHandle, "Ι.Κ.Α (Εργοδότη)")
                     GV_List.SetRowCellValue(e.RowHandle, "Σύνολο Ι.Κ.Α", IKA_From_Worker + IKA_From_Owner)
                 Case "Ε.Φ.Κ.Α"
-                    Dim EFKA As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Ε.Φ.Κ.Α"))
+                    Dim EFKA As Double = Cell_Double(e.RowHandle, "Ε.Φ.Κ.Α")
                     GV_List.SetRowCellValue(e.RowHandle, "Σύνολο Ε.Φ.Κ.Α", EFKA)
                 Case "Φ.Μ.Υ"
-                    Dim FMY As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Φ.Μ.Υ"))
+                    Dim FMY As Double = Cell_Double(e.RowHandle, "Φ.Μ.Υ")
                     GV_List.SetRowCellValue(e.RowHandle, "Σύνολο Φ.Μ.Υ", FMY)
                 ' Runs when a subtotal changes, including through the cascade above. Example: 100
                 ' + 1000 + 200 + 50 + 30 gives 1380.
                 Case "Σύνολο Παροχών", "Σύνολο Αποδοχών", "Σύνολο Ι.Κ.Α", "Σύνολο Ε.Φ.Κ.Α", "Σύνολο Φ.Μ.Υ"
-                    Dim Sum_Paroxes As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Σύνολο Παροχών"))
-                    Dim Sum_Apodoxes As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Σύνολο Αποδοχών"))
-                    Dim Sum_IKA As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Σύνολο Ι.Κ.Α"))
-                    Dim Sum_EFKA As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Σύνολο Ε.Φ.Κ.Α"))
-                    Dim Sum_FMY As Double = CDbl(GV_List.GetRowCellValue(e.RowHandle, "Σύνολο Φ.Μ.Υ"))
+                    Dim Sum_Paroxes As Double = Cell_Double(e.RowHandle, "Σύνολο Παροχών")
+                    Dim Sum_Apodoxes As Double = Cell_Double(e.RowHandle, "Σύνολο Αποδοχών")
+                    Dim Sum_IKA As Double = Cell_Double(e.RowHandle, "Σύνολο Ι.Κ.Α")
+                    Dim Sum_EFKA As Double = Cell_Double(e.RowHandle, "Σύνολο Ε.Φ.Κ.Α")
+                    Dim Sum_FMY As Double = Cell_Double(e.RowHandle, "Σύνολο Φ.Μ.Υ")
                     GV_List.SetRowCellValue(e.RowHandle, "Σύνολο Πληρωμών (Από Εργοδότη)", Sum_Paroxes + Sum_Apodoxes + Sum_IKA + Sum_EFKA + Sum_FMY)
 
             End Select
@@ -64,6 +63,11 @@ Partial Public Class Misthodosia_Add_Mass
         End Try
 
     End Sub
+    Private Function Cell_Double(RowHandle As Integer, FieldName As String) As Double
+        Dim Value As Object = GV_List.GetRowCellValue(RowHandle, FieldName)
+        If Value Is Nothing OrElse IsDBNull(Value) OrElse String.IsNullOrWhiteSpace(Value.ToString) Then Return 0
+        Return CDbl(Value)
+    End Function
     ''' <summary>
     ''' Flags employees whose payroll already exists ("Έλεγχος" = "F") with an error icon on the
     ''' employee cell only.
