@@ -217,6 +217,11 @@ Public Class Misthos_Ergazomenou_Add_Edit
     End Sub
     Private Sub BTN_OK_Click(sender As Object, EventArgs As EventArgs) Handles BTN_OK.Click
         Try
+            If Do_Edit = False AndAlso TXT_ID_Ergazomenos.Text.Trim = "" Then
+                XtraMessageBox.Show(Me, "Παρακαλώ επιλέξτε εργαζόμενο", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+
             ' This counts the salary records already stored for the chosen employee, to keep one
             ' record per employee.
             Dim Ypoloipo As Long = RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthos WHERE ergazomenos_nr01 = '" & EscapeSTR(TXT_ID_Ergazomenos.Text) & "'")
