@@ -231,7 +231,7 @@ Module Mod_Check_Settings
         Try
             'Data_To_Save= {"Host", "Port", "User", "Password", "DataBase_Peg", "DataBase_Dem", "Cloud"}
             Dim Path As String = MainForm.Reg_Path & "\SQL Server"
-            My.Computer.Registry.CurrentUser.CreateSubKey(Path)
+            My.Computer.Registry.CurrentUser.CreateSubKey(Path.Replace("HKEY_CURRENT_USER\", ""))
             ' The second argument of Fr_Encrypt_Me is the field index. SQL_Server_Settings_Load
             ' must decrypt each field with the same number. User and the cloud flag are stored
             ' unencrypted.
@@ -279,17 +279,18 @@ Module Mod_Check_Settings
             ' Test DB1
             Try
                 Dim MY_DB1_ConnStr = "User Id=" & DB_Settings(2).ToString & " ;Password=" & DB_Settings(3).ToString & "; Host=" & DB_Settings(0).ToString & "; Port=" & DB_Settings(1).ToString & "; Database=" & DB_Settings(4).ToString & "; Persist Security Info=True; Character Set=utf8;"
-                Dim MY_DB1 As New MySqlConnection(MY_DB1_ConnStr)
-                MY_DB1.Open()
-                Raw_MySqlDataAdapter.SelectCommand = New MySqlCommand("SELECT nr01 FROM a00 LIMIT 1", MY_DB1)
-                Raw_MySqlDataAdapter.SelectCommand.ExecuteScalar()
-                Returned_Data(0) = MY_DB1_ConnStr.ToString
-                ' Check 'p07' Table
-                Raw_MySqlDataAdapter.SelectCommand = New MySqlCommand("SHOW TABLES LIKE 'p07'", MY_DB1)
-                Dim Result As Object = Raw_MySqlDataAdapter.SelectCommand.ExecuteScalar()
-                ' SHOW TABLES returns no row when p07 is absent, so ExecuteScalar gives Nothing
-                ' and slot 3 becomes "True".
-                Returned_Data(3) = If(Result Is Nothing, "True", "False")
+                Using MY_DB1 As New MySqlConnection(MY_DB1_ConnStr)
+                    MY_DB1.Open()
+                    Raw_MySqlDataAdapter.SelectCommand = New MySqlCommand("SELECT nr01 FROM a00 LIMIT 1", MY_DB1)
+                    Raw_MySqlDataAdapter.SelectCommand.ExecuteScalar()
+                    Returned_Data(0) = MY_DB1_ConnStr.ToString
+                    ' Check 'p07' Table
+                    Raw_MySqlDataAdapter.SelectCommand = New MySqlCommand("SHOW TABLES LIKE 'p07'", MY_DB1)
+                    Dim Result As Object = Raw_MySqlDataAdapter.SelectCommand.ExecuteScalar()
+                    ' SHOW TABLES returns no row when p07 is absent, so ExecuteScalar gives Nothing
+                    ' and slot 3 becomes "True".
+                    Returned_Data(3) = If(Result Is Nothing, "True", "False")
+                End Using
             Catch ex As Exception
                 DB1_ERROR = ex.Message
             End Try
@@ -297,22 +298,23 @@ Module Mod_Check_Settings
             ' Test DB2
             Try
                 Dim MY_DB2_ConnStr = "User Id=" & DB_Settings(2).ToString & " ;Password=" & DB_Settings(3).ToString & "; Host=" & DB_Settings(0).ToString & "; Port=" & DB_Settings(1).ToString & "; Database=" & DB_Settings(5).ToString & "; Persist Security Info=True; Character Set=utf8;"
-                Dim MY_DB2 As New MySqlConnection(MY_DB2_ConnStr)
+                Using MY_DB2 As New MySqlConnection(MY_DB2_ConnStr)
 
-                Dim Test_CMD_Str As String = ""
-                ' Only these application names get a test query. Any other name leaves the command
-                ' empty, so executing it fails and DB2 is reported as failing.
-                Select Case MainForm.App_Name
-                    Case "ERP Manager", "B2B Connector"
-                        Test_CMD_Str = "SELECT cur_ver FROM a0_ver WHERE nr01 = 1"
-                    Case "Serial Number Generator"
-                        Test_CMD_Str = "SELECT nr01 FROM m0_apografh LIMIT 1"
-                End Select
+                    Dim Test_CMD_Str As String = ""
+                    ' Only these application names get a test query. Any other name leaves the command
+                    ' empty, so executing it fails and DB2 is reported as failing.
+                    Select Case MainForm.App_Name
+                        Case "ERP Manager", "B2B Connector"
+                            Test_CMD_Str = "SELECT cur_ver FROM a0_ver WHERE nr01 = 1"
+                        Case "Serial Number Generator"
+                            Test_CMD_Str = "SELECT nr01 FROM m0_apografh LIMIT 1"
+                    End Select
 
-                MY_DB2.Open()
-                Raw_MySqlDataAdapter.SelectCommand = New MySqlCommand(Test_CMD_Str, MY_DB2)
-                Raw_MySqlDataAdapter.SelectCommand.ExecuteScalar()
-                Returned_Data(1) = MY_DB2_ConnStr.ToString
+                    MY_DB2.Open()
+                    Raw_MySqlDataAdapter.SelectCommand = New MySqlCommand(Test_CMD_Str, MY_DB2)
+                    Raw_MySqlDataAdapter.SelectCommand.ExecuteScalar()
+                    Returned_Data(1) = MY_DB2_ConnStr.ToString
+                End Using
             Catch ex As Exception
                 DB2_ERROR = ex.Message
             End Try
