@@ -67,7 +67,7 @@ Module Mod_FTP_Functions
             End Using
             response.Close()
             Return False
-        Catch ex As Exception
+        Catch ex As WebException When TypeOf ex.Response Is FtpWebResponse AndAlso CType(ex.Response, FtpWebResponse).StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable
             Return False
         End Try
     End Function
