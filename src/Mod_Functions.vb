@@ -22,7 +22,7 @@ Module Mod_Functions
     ''' </summary>
     Public Function Pegasus_FileName_Reserved_Chars(ByVal File_Name As String) As String
         ' Each reserved character becomes one underscore, so the name keeps its length.
-        Return File_Name.Replace("<", "_").Replace(">", "_").Replace(":", "_").Replace("/", "_").Replace("\", "_").Replace("|", "_").Replace("?", "_").Replace("*", "_")
+        Return File_Name.Replace("<", "_").Replace(">", "_").Replace(":", "_").Replace("/", "_").Replace("\", "_").Replace("|", "_").Replace("?", "_").Replace("*", "_").Replace("""", "_")
     End Function
 
     ''' <summary>
@@ -103,6 +103,8 @@ Module Mod_Functions
 
         ' Saves in the source image's own format rather than a fixed one.
         b.Save(Out_Stream, imgToResize.RawFormat)
+        b.Dispose()
+        imgToResize.Dispose()
         Return Out_Stream
     End Function
 
@@ -125,6 +127,7 @@ Module Mod_Functions
                     Dim Img As System.Drawing.Image = System.Drawing.Image.FromFile(File_S1)
 
                     Img.Save(PictureStream, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    Img.Dispose()
                     Return_Image = PictureStream
                 Else
                     Return_Image = Nothing
