@@ -11,6 +11,8 @@ Module Mod_Mail_Functions
 
         Send_Email = "Αποτυχημένη Αποστολή"
         Dim RTB_BODY As New RichEditControl
+        Dim mymail As Net.Mail.MailMessage = Nothing
+        Dim smtp As SmtpClient = Nothing
 
         Try
             'Εάν η διεύθυνση αποστολής είναι κενή τότε
@@ -46,7 +48,7 @@ Module Mod_Mail_Functions
             End If
 
             'Δημιουργία Mail Object
-            Dim mymail As New Net.Mail.MailMessage() With {.IsBodyHtml = True, .From = New Net.Mail.MailAddress(mySETTINGS(1).ToString, mySETTINGS(2).ToString), .Subject = Subject, .Body = RTB_BODY.HtmlText}
+            mymail = New Net.Mail.MailMessage() With {.IsBodyHtml = True, .From = New Net.Mail.MailAddress(mySETTINGS(1).ToString, mySETTINGS(2).ToString), .Subject = Subject, .Body = RTB_BODY.HtmlText}
             Using mymail.Attachments
 
             'Εάν το Attachment_Filename δεν είναι κενό τότε
@@ -71,7 +73,7 @@ Module Mod_Mail_Functions
             Next
 
             'Δημιουργία αντικειμένου SMTP Client
-            Dim smtp As New SmtpClient() With {.Host = mySETTINGS(5).ToString, .Port = CType(mySETTINGS(6), Integer), .Credentials = New NetworkCredential(mySETTINGS(3).ToString, mySETTINGS(4).ToString)}
+            smtp = New SmtpClient() With {.Host = mySETTINGS(5).ToString, .Port = CType(mySETTINGS(6), Integer), .Credentials = New NetworkCredential(mySETTINGS(3).ToString, mySETTINGS(4).ToString)}
 
             'Check if enabled encryption
             If mySETTINGS(7).ToString = "SSL/TLS" Or mySETTINGS(7).ToString = "START TLS" Then
@@ -87,6 +89,10 @@ Module Mod_Mail_Functions
             Send_Email = "Αποτυχημένη Αποστολή. (SMTP Exception)." & vbCrLf & "Σφάλμα: " & CType(ex.StatusCode, Integer) & " " & ex.Message
         Catch ex As Exception
             Send_Email = "Αποτυχημένη Αποστολή." & vbCrLf & "Σφάλμα: " & ex.Message
+        Finally
+            If mymail IsNot Nothing Then mymail.Dispose()
+            If smtp IsNot Nothing Then smtp.Dispose()
+            RTB_BODY.Dispose()
         End Try
 
         'Check if its to saved at the send_to_logs_TBL
