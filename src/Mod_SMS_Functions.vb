@@ -20,6 +20,7 @@ Module Mod_SMS_Functions
             ' Reset for every number so the previous number's success or error is not carried
             ' over.
             Send_Result = "Αποτυχημένη Αποστολή."
+            TransID = ""
             Try
                 SMS_Number = Arithmoi(i).ToString.Trim
                 If SMS_Number = "" Then
@@ -42,13 +43,17 @@ Module Mod_SMS_Functions
                                                      "&id=" & TransID &
                                                      "&from=" & SMS_Server_Settings(2).ToString &
                                                      "&to=" & SMS_Number &
-                                                     "&text=" & SMS_Message
+                                                     "&text=" & System.Uri.EscapeDataString(SMS_Message)
                             ' The request is a GET with every parameter in the URL. Setting 1 is
                             ' prepended as is, so it must end where "auth_key=" can follow
                             ' directly, for example with "?".
                             Dim webReq As System.Net.WebRequest = System.Net.WebRequest.Create(postData)
-                            Dim objStream As System.IO.StreamReader = New System.IO.StreamReader(webReq.GetResponse.GetResponseStream())
-                            Dim response As String = objStream.ReadToEnd()
+                            Dim response As String
+                            Using webResp As System.Net.WebResponse = webReq.GetResponse()
+                                Using objStream As System.IO.StreamReader = New System.IO.StreamReader(webResp.GetResponseStream())
+                                    response = objStream.ReadToEnd()
+                                End Using
+                            End Using
 
                             ' Success is recognised only by the "OK;" prefix. The length check
                             ' keeps Substring(0, 3) from throwing on short replies.
