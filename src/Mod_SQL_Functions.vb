@@ -99,12 +99,14 @@ Module Mod_SQL_Functions
         Query = Replace(Query, "[PEG_DB]", "`" & MainForm.PEG_Conn.Database & "`")
 
         ' Εκτέλεση Query
-        Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-        ' ExecuteScalar needs an open connection, unlike Fill.
-        CnnPEG.Open()
-        SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
-        Dim Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
-        CnnPEG.Close()
+        Dim Returned_Value As Object
+        Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+            ' ExecuteScalar needs an open connection, unlike Fill.
+            CnnPEG.Open()
+            SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
+            Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
+            CnnPEG.Close()
+        End Using
         ' ExecuteScalar gives Nothing when no row comes back and DBNull for an SQL NULL.
         ' DBNull.ToString is an empty string, so callers see "" in both cases and cannot tell them
         ' apart.
@@ -125,12 +127,14 @@ Module Mod_SQL_Functions
         Query = Replace(Query, "[PEG_DB]", "`" & MainForm.PEG_Conn.Database & "`")
 
         ' Εκτέλεση Query
-        Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-        CnnPEG.Open()
-        SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
-        Dim Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
-        CnnPEG.Close()
-        If Returned_Value IsNot Nothing Then
+        Dim Returned_Value As Object
+        Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+            CnnPEG.Open()
+            SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
+            Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
+            CnnPEG.Close()
+        End Using
+        If Returned_Value IsNot Nothing AndAlso Not IsDBNull(Returned_Value) Then
             RETURN_SINGLE_VALUE_LONG = CLng(Returned_Value)
         Else
             ' -1 means no row. Callers test for > 0 or <= 0 rather than for -1 alone.
@@ -166,13 +170,14 @@ Module Mod_SQL_Functions
         Query = Replace(Query, "[PEG_DB]", "`" & MainForm.PEG_Conn.Database & "`")
 
         ' Εκτέλεση Query
-        Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-        CnnPEG.Open()
-        SQL_Adapter.UpdateCommand = New MySqlCommand(Query, CnnPEG)
-        ' There is no Try here, so failures reach the caller as exceptions. DATABASE_DELETE
-        ' instead shows a message and carries on.
-        SQL_Adapter.UpdateCommand.ExecuteNonQuery()
-        CnnPEG.Close()
+        Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+            CnnPEG.Open()
+            SQL_Adapter.UpdateCommand = New MySqlCommand(Query, CnnPEG)
+            ' There is no Try here, so failures reach the caller as exceptions. DATABASE_DELETE
+            ' instead shows a message and carries on.
+            SQL_Adapter.UpdateCommand.ExecuteNonQuery()
+            CnnPEG.Close()
+        End Using
 
     End Sub
     Public Sub SΝ_DATABASE_UPDATE(Query As String)
@@ -262,17 +267,18 @@ Module Mod_SQL_Functions
         Try
 
             ' Γέμισε τις καταχωρήσεις
-            Dim Cnn = New MySqlConnection(MainForm.DEM_Conn.ConnectionString)
-            Cnn.Open()
-            ' This reads through DEM_Conn with an unqualified table name, so it relies on
-            ' DEM_Conn's default database. Save_Grid_Layout writes through PEG_Conn with [DEM_DB].
-            Dim Sql As String = "SELECT Layout FROM m0_settings_Layout_Filters WHERE Type = 'Layout' AND user = '" & Escape_SQL_Value(MainForm.Username) & "' AND Form_Name = '" & Escape_SQL_Value(Form_Name) & "_" & Escape_SQL_Value(View_Name) & "'"
-            SQL_Adapter.SelectCommand = New MySqlCommand(Sql, Cnn)
-            ' No row casts to Nothing. A NULL column fails the cast and the Catch also returns
-            ' Nothing, so callers get Nothing both for "no layout" and for any error.
-            Dim Layout = CType(SQL_Adapter.SelectCommand.ExecuteScalar(), Byte())
-            Cnn.Close()
-            Return Layout
+            Using Cnn = New MySqlConnection(MainForm.DEM_Conn.ConnectionString)
+                Cnn.Open()
+                ' This reads through DEM_Conn with an unqualified table name, so it relies on
+                ' DEM_Conn's default database. Save_Grid_Layout writes through PEG_Conn with [DEM_DB].
+                Dim Sql As String = "SELECT Layout FROM m0_settings_Layout_Filters WHERE Type = 'Layout' AND user = '" & Escape_SQL_Value(MainForm.Username) & "' AND Form_Name = '" & Escape_SQL_Value(Form_Name) & "_" & Escape_SQL_Value(View_Name) & "'"
+                SQL_Adapter.SelectCommand = New MySqlCommand(Sql, Cnn)
+                ' No row casts to Nothing. A NULL column fails the cast and the Catch also returns
+                ' Nothing, so callers get Nothing both for "no layout" and for any error.
+                Dim Layout = CType(SQL_Adapter.SelectCommand.ExecuteScalar(), Byte())
+                Cnn.Close()
+                Return Layout
+            End Using
 
         Catch ex As Exception
             Return Nothing
@@ -285,12 +291,13 @@ Module Mod_SQL_Functions
         Try
 
             ' Γέμισε τις καταχωρήσεις
-            Dim Cnn = New MySqlConnection(MainForm.DEM_Conn.ConnectionString)
-            Cnn.Open()
-            Dim Sql As String = "DELETE FROM m0_settings_Layout_Filters WHERE Type = 'Layout' AND user = '" & Escape_SQL_Value(MainForm.Username) & "' AND Form_Name = '" & Escape_SQL_Value(Form_Name) & "_" & Escape_SQL_Value(View_Name) & "'"
-            SQL_Adapter.DeleteCommand = New MySqlCommand(Sql, Cnn)
-            SQL_Adapter.DeleteCommand.ExecuteNonQuery()
-            Cnn.Close()
+            Using Cnn = New MySqlConnection(MainForm.DEM_Conn.ConnectionString)
+                Cnn.Open()
+                Dim Sql As String = "DELETE FROM m0_settings_Layout_Filters WHERE Type = 'Layout' AND user = '" & Escape_SQL_Value(MainForm.Username) & "' AND Form_Name = '" & Escape_SQL_Value(Form_Name) & "_" & Escape_SQL_Value(View_Name) & "'"
+                SQL_Adapter.DeleteCommand = New MySqlCommand(Sql, Cnn)
+                SQL_Adapter.DeleteCommand.ExecuteNonQuery()
+                Cnn.Close()
+            End Using
 
         Catch ex As Exception
         End Try
@@ -357,15 +364,16 @@ Module Mod_SQL_Functions
         Try
 
             ' Εκτέλεση Query
-            Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-            CnnPEG.Open()
-            SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
-            Dim Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
+            Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+                CnnPEG.Open()
+                SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
+                Dim Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
 
-            ' No row and an SQL NULL both return Nothing.
-            If Returned_Value Is Nothing Or IsDBNull(Returned_Value) Then Return Nothing
-            CnnPEG.Close()
-            Return CType(Returned_Value, Byte())
+                ' No row and an SQL NULL both return Nothing.
+                If Returned_Value Is Nothing Or IsDBNull(Returned_Value) Then Return Nothing
+                CnnPEG.Close()
+                Return CType(Returned_Value, Byte())
+            End Using
 
         Catch ex As Exception
             ' Errors are shown to the user and return Nothing, the same as an empty result.
@@ -400,13 +408,15 @@ Module Mod_SQL_Functions
         Query = Replace(Query, "[PEG_DB]", MainForm.PEG_Conn.Database)
 
         ' Εκτέλεση Query
-        Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-        CnnPEG.Open()
-        SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
-        Dim Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
-        CnnPEG.Close()
+        Dim Returned_Value As Object
+        Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+            CnnPEG.Open()
+            SQL_Adapter.SelectCommand = New MySqlCommand(Query, CnnPEG)
+            Returned_Value = SQL_Adapter.SelectCommand.ExecuteScalar
+            CnnPEG.Close()
+        End Using
         ' No row gives 0, the same as a stored 0.
-        If Returned_Value IsNot Nothing Then
+        If Returned_Value IsNot Nothing AndAlso Not IsDBNull(Returned_Value) Then
             RETURN_SINGLE_VALUE_DECIMAL = CDec(Returned_Value)
         Else
             RETURN_SINGLE_VALUE_DECIMAL = CDec(0)
@@ -538,13 +548,14 @@ Module Mod_SQL_Functions
 
 
             ' Εκτέλεση Query
-            Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-            CnnPEG.Open()
-            SQL_Adapter.UpdateCommand = New MySqlCommand(Query, CnnPEG)
-            ' The query must contain @Text, which receives the text as a parameter.
-            SQL_Adapter.UpdateCommand.Parameters.AddWithValue("@Text", Text)
-            SQL_Adapter.UpdateCommand.ExecuteNonQuery()
-            CnnPEG.Close()
+            Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+                CnnPEG.Open()
+                SQL_Adapter.UpdateCommand = New MySqlCommand(Query, CnnPEG)
+                ' The query must contain @Text, which receives the text as a parameter.
+                SQL_Adapter.UpdateCommand.Parameters.AddWithValue("@Text", Text)
+                SQL_Adapter.UpdateCommand.ExecuteNonQuery()
+                CnnPEG.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox("Σφάλμα κατά την εκτέλεση MySQL [Update With Image] Query." & vbCrLf & vbCrLf &
@@ -565,11 +576,12 @@ Module Mod_SQL_Functions
         Try
 
             ' Εκτέλεση Query
-            Dim CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
-            CnnPEG.Open()
-            SQL_Adapter.DeleteCommand = New MySqlCommand(Query, CnnPEG)
-            SQL_Adapter.DeleteCommand.ExecuteNonQuery()
-            CnnPEG.Close()
+            Using CnnPEG As New MySqlConnection(MainForm.PEG_Conn.ConnectionString)
+                CnnPEG.Open()
+                SQL_Adapter.DeleteCommand = New MySqlCommand(Query, CnnPEG)
+                SQL_Adapter.DeleteCommand.ExecuteNonQuery()
+                CnnPEG.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox("Σφάλμα κατά την εκτέλεση MySQL [Delete] Query." & vbCrLf & vbCrLf &
@@ -956,15 +968,16 @@ remdate, remtime, remuser, remfdate, remftime, remfuser
         Try
 
             ' Γέμισε τις καταχωρήσεις
-            Dim Cnn = New MySqlConnection(MainForm.DEM_Conn.ConnectionString)
-            Cnn.Open()
-            ' The caller picks the column, which is quoted as a name. The row is always nr01 = '2'
-            ' in DEM_Conn's default database.
-            Dim Sql As String = "SELECT " & Quote_SQL_Identifier(Form_Column) & " FROM m0_settings_apostoles_email_sms WHERE nr01 = '2'"
-            SQL_Adapter.SelectCommand = New MySqlCommand(Sql, Cnn)
-            Dim Layout = CType(SQL_Adapter.SelectCommand.ExecuteScalar(), Byte())
-            Cnn.Close()
-            Return Layout
+            Using Cnn = New MySqlConnection(MainForm.DEM_Conn.ConnectionString)
+                Cnn.Open()
+                ' The caller picks the column, which is quoted as a name. The row is always nr01 = '2'
+                ' in DEM_Conn's default database.
+                Dim Sql As String = "SELECT " & Quote_SQL_Identifier(Form_Column) & " FROM m0_settings_apostoles_email_sms WHERE nr01 = '2'"
+                SQL_Adapter.SelectCommand = New MySqlCommand(Sql, Cnn)
+                Dim Layout = CType(SQL_Adapter.SelectCommand.ExecuteScalar(), Byte())
+                Cnn.Close()
+                Return Layout
+            End Using
 
         Catch ex As Exception
             Return Nothing
