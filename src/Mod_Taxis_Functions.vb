@@ -59,11 +59,11 @@ Module Mod_Taxis_Functions
         Dim ResponseData As String
 
         Try
-            ' The placeholder values are inserted into the XML as raw text.
-            XML_Data = XML_Data.Replace("[%%MY_USERNAME%%]", Username)
-            XML_Data = XML_Data.Replace("[%%MY_PASSWORD%%]", Password)
-            XML_Data = XML_Data.Replace("[%%MY_AFM%%]", My_VAT)
-            XML_Data = XML_Data.Replace("[%%REQUESTED_AFM%%]", Request_AFM)
+            ' The placeholder values are inserted into the XML as escaped text.
+            XML_Data = XML_Data.Replace("[%%MY_USERNAME%%]", System.Security.SecurityElement.Escape(Username))
+            XML_Data = XML_Data.Replace("[%%MY_PASSWORD%%]", System.Security.SecurityElement.Escape(Password))
+            XML_Data = XML_Data.Replace("[%%MY_AFM%%]", System.Security.SecurityElement.Escape(My_VAT))
+            XML_Data = XML_Data.Replace("[%%REQUESTED_AFM%%]", System.Security.SecurityElement.Escape(Request_AFM))
 
             Dim PostData As Byte() = System.Text.Encoding.UTF8.GetBytes(XML_Data)
 
@@ -80,16 +80,18 @@ Module Mod_Taxis_Functions
 
             requestStream.Close()
 
-            Dim response As WebResponse = request.GetResponse()
-            requestStream = response.GetResponseStream
+            Using response As WebResponse = request.GetResponse()
+                requestStream = response.GetResponseStream
 
-            Dim reader As StreamReader = New StreamReader(requestStream)
-            ResponseData = reader.ReadToEnd
+                Dim reader As StreamReader = New StreamReader(requestStream)
+                ResponseData = reader.ReadToEnd
 
-            requestStream.Close()
-            reader.Close()
-            response.Close()
+                requestStream.Close()
+                reader.Close()
+                response.Close()
+            End Using
         Catch ex As Exception
+            If MainForm.SplashScreenManager1.IsSplashFormVisible Then MainForm.SplashScreenManager1.CloseWaitForm()
             result(0) = "Σφάλμα Σύνδεσης"
             result(1) = ex.Message.ToString
             Return result
@@ -97,6 +99,7 @@ Module Mod_Taxis_Functions
 
         ' A reply with no body is treated as a connection error.
         If ResponseData = "" Then
+            If MainForm.SplashScreenManager1.IsSplashFormVisible Then MainForm.SplashScreenManager1.CloseWaitForm()
             result(0) = "Σφάλμα Σύνδεσης"
             result(1) = "Άγνωστο Σφάλμα, Η εντολή αναζήτησης δεδομένων δεν εκτελέστηκε."
             Return result
@@ -116,6 +119,7 @@ Module Mod_Taxis_Functions
                     While reader.Read
                         If reader.NodeType = XmlNodeType.Element Then
                             ElementName = reader.Name
+                            If reader.IsEmptyElement Then Continue While
                             Select Case ElementName
                                 Case "error_descr"
                                     ' Each value is taken from the node right after the start tag,
@@ -236,10 +240,10 @@ Module Mod_Taxis_Functions
     Public Function Taxis_Request(Address As String, XML_Data As String, My_VAT As String, Username As String, Password As String, Request_AFM As String) As List(Of String)
         Dim result As New List(Of String) From {"Σφάλμα Σύνδεσης", ""}
         Try
-            XML_Data = XML_Data.Replace("[%%MY_USERNAME%%]", Username)
-            XML_Data = XML_Data.Replace("[%%MY_PASSWORD%%]", Password)
-            XML_Data = XML_Data.Replace("[%%MY_AFM%%]", My_VAT)
-            XML_Data = XML_Data.Replace("[%%REQUESTED_AFM%%]", Request_AFM)
+            XML_Data = XML_Data.Replace("[%%MY_USERNAME%%]", System.Security.SecurityElement.Escape(Username))
+            XML_Data = XML_Data.Replace("[%%MY_PASSWORD%%]", System.Security.SecurityElement.Escape(Password))
+            XML_Data = XML_Data.Replace("[%%MY_AFM%%]", System.Security.SecurityElement.Escape(My_VAT))
+            XML_Data = XML_Data.Replace("[%%REQUESTED_AFM%%]", System.Security.SecurityElement.Escape(Request_AFM))
 
             Dim PostData As Byte() = System.Text.Encoding.UTF8.GetBytes(XML_Data)
 
@@ -256,17 +260,18 @@ Module Mod_Taxis_Functions
 
             requestStream.Close()
 
-            Dim response As WebResponse = request.GetResponse()
-            requestStream = response.GetResponseStream
+            Using response As WebResponse = request.GetResponse()
+                requestStream = response.GetResponseStream
 
-            Dim reader As StreamReader = New StreamReader(requestStream)
-            Dim responseData As String = reader.ReadToEnd
+                Dim reader As StreamReader = New StreamReader(requestStream)
+                Dim responseData As String = reader.ReadToEnd
 
-            requestStream.Close()
-            reader.Close()
-            response.Close()
-            result(0) = "OK"
-            result(1) = responseData
+                requestStream.Close()
+                reader.Close()
+                response.Close()
+                result(0) = "OK"
+                result(1) = responseData
+            End Using
             Return result
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Taxis_Request)." & vbNewLine &
