@@ -1,4 +1,5 @@
 Imports DevExpress.XtraEditors
+Imports System.Linq
 
 Module Mod_Update_Functions
 
@@ -16,7 +17,7 @@ Module Mod_Update_Functions
             Exit Function
         End If
 
-        If New_Ver > Cur_Ver Then
+        If Compare_Versions(New_Ver, Cur_Ver) > 0 Then
             With MainForm
                 .Visible = True
                 .WindowState = FormWindowState.Normal
@@ -54,8 +55,8 @@ Module Mod_Update_Functions
         ' Eliminate all folders that not contain as names only numbers or .
         For i As Integer = folders_list.Count - 1 To 0 Step -1
             Dim folder_name As String = folders_list(i)
-            For Each c As Char In folder_name.Split(New String() {"."}, StringSplitOptions.RemoveEmptyEntries)
-                If Not IsNumeric(c) Then
+            For Each c As String In folder_name.Split(New String() {"."}, StringSplitOptions.RemoveEmptyEntries)
+                If Not c.All(Function(ch) ch >= "0"c AndAlso ch <= "9"c) Then
                     folders_list.RemoveAt(i)
                     Exit For
                 End If
@@ -68,10 +69,23 @@ Module Mod_Update_Functions
             Exit Function
         End If
         ' Sort folders list (with version numbers)
-        folders_list.Sort()
+        folders_list.Sort(AddressOf Compare_Versions)
         'Get Newest Version
         Get_New_Ver = folders_list(folders_list.Count - 1)
 
+    End Function
+
+    Private Function Compare_Versions(a As String, b As String) As Integer
+        Dim pa() As String = a.Split("."c)
+        Dim pb() As String = b.Split("."c)
+        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
+            Dim x As String = If(i < pa.Length, pa(i).TrimStart("0"c), "")
+            Dim y As String = If(i < pb.Length, pb(i).TrimStart("0"c), "")
+            If x.Length <> y.Length Then Return x.Length.CompareTo(y.Length)
+            Dim r As Integer = String.CompareOrdinal(x, y)
+            If r <> 0 Then Return Math.Sign(r)
+        Next
+        Return 0
     End Function
 
     Function DB_Next_Ver(DB_Old_Ver As String) As String
@@ -154,6 +168,7 @@ Module Mod_Update_Functions
 
         Catch ex As Exception
             If MainForm.SplashScreenManager1.IsSplashFormVisible Then MainForm.SplashScreenManager1.CloseWaitForm()
+            XtraMessageBox.Show("Σφάλμα: " & ex.Message, "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return ""
         End Try
 
