@@ -252,15 +252,18 @@ Partial Public Class Paraggelies
             newRect.Inflate(-1, -1)
             ' Bold Tahoma 10 is applied through the appearance before the display text is drawn
             ' into the inner rectangle.
-            Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
-            ' Paints the whole cell blue and then fills the rectangle inset by 1px with the header
-            ' colour, leaving a 1px blue border. For example, 100x20 bounds at (0,0) give a 98x18
-            ' inner fill at (1,1).
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), newRect)
-            e.Appearance.Font = fnt
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newRect)
-            e.Handled = True
+            Using fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+                ' Paints the whole cell blue and then fills the rectangle inset by 1px with the header
+                ' colour, leaving a 1px blue border. For example, 100x20 bounds at (0,0) give a 98x18
+                ' inner fill at (1,1).
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                Using br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(br, newRect)
+                End Using
+                e.Appearance.Font = fnt
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newRect)
+                e.Handled = True
+            End Using
         Catch ex As Exception
 
         End Try
@@ -276,14 +279,17 @@ Partial Public Class Paraggelies
             e.DefaultDraw()
             Dim newRect As Rectangle = e.Bounds
             newRect.Inflate(-1, -1)
-            Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
-            ' Same layout as the total footer, but with a red border so group footers stand apart
-            ' from the grand total.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), newRect)
-            e.Appearance.Font = fnt
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newRect)
-            e.Handled = True
+            Using fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+                ' Same layout as the total footer, but with a red border so group footers stand apart
+                ' from the grand total.
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                Using br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                    e.Graphics.FillRectangle(br, newRect)
+                End Using
+                e.Appearance.Font = fnt
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newRect)
+                e.Handled = True
+            End Using
         Catch ex As Exception
 
         End Try
