@@ -157,7 +157,8 @@ Partial Public Class Paraggelies
                                 FROM [PEG_DB].a58
                                 LEFT JOIN [PEG_DB].a57 ON a58.p00  = a57.nr01           /* Παραγγελία */
                                 WHERE a58.p00 = '" & New_ID & "'
-                                ) AS `Table1`"
+                                ) AS `Table1`
+                            ORDER BY `Κωδ.`"
 
 
                         ' DataSet.Tables.Add throws on a duplicate name, so any copy left from an
@@ -192,7 +193,7 @@ Partial Public Class Paraggelies
                         Dim Line_Counter As Integer = 1
 
                         ' Lines are numbered 1, 2, 3 in the order the query returned them. The
-                        ' query has no ORDER BY.
+                        ' query orders them by line code.
                         For Each RWEr As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
 
                             Movework = "UPDATE [PEG_DB].a58 SET vd100 = '" & Line_Counter.ToString & "' WHERE nr01 = '" & RWEr("Κωδ.").ToString & "'"
