@@ -312,9 +312,9 @@ Partial Public Class Paraggelies_Add_Edit
 
             '/// Ενεργοποίηση και Look Up του Επιλεγμένου RowHandle
             On_Row_Edit = True
-            ' BTN_Add_To_List_Click uses this grid handle directly as a row index into
+            ' BTN_Add_To_List_Click uses this data source index as a row index into
             ' View_Main.Rows when it writes the edited values back.
-            On_Row_Edit_RowHandle = GV_List.FocusedRowHandle
+            On_Row_Edit_RowHandle = GV_List.GetDataSourceRowIndex(GV_List.FocusedRowHandle)
 
             If SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.CloseWaitForm()
         Catch ex As Exception
