@@ -61,7 +61,7 @@ Partial Public Class Paraggelies_Add_Edit
                 currentMaxID = CInt(currentMaxIDObj) + 1
             End If
 
-            TMP_DataSet.Tables("View_Main").Rows(GV_List.FocusedRowHandle).Item("Α/Α") = currentMaxID.ToString
+            GV_List.GetDataRow(GV_List.FocusedRowHandle).Item("Α/Α") = currentMaxID.ToString
 
             Fr_Manage_List_Buttons()
 
