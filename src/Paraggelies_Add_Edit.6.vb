@@ -203,9 +203,10 @@ Partial Public Class Paraggelies_Add_Edit
             rect.Inflate(-1, -1)
             Dim TMP_Font_Style As New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), rect)
             e.Appearance.Font = TMP_Font_Style
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            TMP_Font_Style.Dispose()
             e.Handled = True
 
         Catch ex As Exception
