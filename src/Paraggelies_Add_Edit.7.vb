@@ -21,7 +21,7 @@ Partial Public Class Paraggelies_Add_Edit
     Private Sub LUE_Pelaths_EditValueChanging(sender As Object, e As ChangingEventArgs) Handles LUE_Pelaths.EditValueChanging
         Try
             ' Check if the control is in "Edit" mode, and it's not the first time the form is loaded.
-            If e.OldValue Is Nothing OrElse Do_Edit = False Then Exit Sub
+            If e.OldValue Is Nothing OrElse e.NewValue Is Nothing OrElse Do_Edit = False Then Exit Sub
 
             ' The new customer's VAT regime (p45) is compared with the code field, not with the
             ' lookup. Backslashes are doubled before quotes so the code stays one MySQL string
