@@ -7,6 +7,8 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Paraggelies_Add_Edit
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Info_Epidot_Font As Font
+
     ''' <summary>
     ''' Fills the item fields only when exactly one item row is loaded; otherwise nothing changes.
     ''' </summary>
@@ -255,9 +257,12 @@ Partial Public Class Paraggelies_Add_Edit
             If CHK_Enhlhkas.Focused And CHK_Enhlhkas.Checked Then CHK_Anhlikos.Checked = Not CHK_Enhlhkas.Checked
             If CHK_Anhlikos.Focused And CHK_Anhlikos.Checked Then CHK_Enhlhkas.Checked = Not CHK_Anhlikos.Checked
 
-            TXT_Info_Epidot.Font = If(CHK_Enhlhkas.Checked Or CHK_Anhlikos.Checked,
+            Dim Old_Font As Font = Info_Epidot_Font
+            Info_Epidot_Font = If(CHK_Enhlhkas.Checked Or CHK_Anhlikos.Checked,
                                       New Font(TXT_Info_Epidot.Font.FontFamily, TXT_Info_Epidot.Font.Size, FontStyle.Bold),
                                       New Font(TXT_Info_Epidot.Font.FontFamily, TXT_Info_Epidot.Font.Size, FontStyle.Regular))
+            TXT_Info_Epidot.Font = Info_Epidot_Font
+            If Old_Font IsNot Nothing Then Old_Font.Dispose()
 
             If CHK_Enhlhkas.Checked Then
                 TXT_Info_Epidot.Text = "Επιδότηση " & (Kat1_Pososto * 100).ToString & "% / " & If(Kat1_Max_Poso > 0, "Μέγιστο Ποσό " & Kat1_Max_Poso & "€", "Χωρίς όριο Ποσού")
@@ -357,7 +362,7 @@ Partial Public Class Paraggelies_Add_Edit
                 ' Snaps an amount that rounds to the cap onto the cap exactly, so 74.80 becomes 75
                 ' when the cap is 75. Math.Round on a Decimal rounds halves to even, so 74.50
                 ' rounds to 74 and is not snapped.
-                If Math.Round(SPIN_Ekp2_Poso.Value, 0) = Max_Poso_Ypologismou Then SPIN_Ekp2_Poso.Value = Max_Poso_Ypologismou
+                If Max_Poso_Ypologismou > 0 AndAlso Math.Round(SPIN_Ekp2_Poso.Value, 0) = Max_Poso_Ypologismou Then SPIN_Ekp2_Poso.Value = Max_Poso_Ypologismou
 
                 SPIN_Apot.Value = Spin_Eidos_Synolo.Value - SPIN_Ekp1_Poso.Value - SPIN_Ekp2_Poso.Value
 
