@@ -196,7 +196,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 
                 With GridColumn_Order_LineProduct_Discount_Final_Perc
                     .DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-                    .DisplayFormat.FormatString = "#,0.00 €"
+                    .DisplayFormat.FormatString = "#,0.00"
                 End With
 
                 With GridColumn_Order_LineProduct_AfterDisc_Value
