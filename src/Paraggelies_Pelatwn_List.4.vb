@@ -266,7 +266,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 
 			Fr_Load_Row_Filters()
 			Dim Selected_Filter As DataRowView = DirectCast(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Filter_Title), DataRowView)
-			LUE_Row_Filter.EditValue = CULng(Selected_Filter("Κωδ."))
+			LUE_Row_Filter.EditValue = Selected_Filter("Κωδ.")
 			XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 		Catch ex As Exception
@@ -302,7 +302,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing Then
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
 				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			End If
@@ -311,7 +311,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 			Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET 
 Value = '" + Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) + "' WHERE nr01 = '" + Filter_nr01 + "'")
 			Fr_Load_Row_Filters()
-			LUE_Row_Filter.EditValue = CULng(Filter_nr01)
+			LUE_Row_Filter.EditValue = Filter_nr01
 			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
 		Catch ex As Exception
