@@ -353,15 +353,16 @@ Partial Public Class Paraggelies_Pelatwn_List
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
 
-            Dim Font_Bold = New Font("Tahoma", 10, FontStyle.Bold)
+            Using Font_Bold As New Font("Tahoma", 10, FontStyle.Bold), Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
             ' The full bounds are filled first and then the rectangle shrunk by 1 pixel is filled
             ' with the header colour, which leaves a 1-pixel frame. Total footers use a blue
             ' frame.
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            e.Graphics.FillRectangle(Back_Brush, rect)
             e.Appearance.Font = Font_Bold
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            End Using
             ' Handled stops the grid from painting over the custom cell.
             e.Handled = True
 
@@ -388,13 +389,14 @@ Partial Public Class Paraggelies_Pelatwn_List
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
 
-            Dim Font_Bold = New Font("Tahoma", 10, FontStyle.Bold)
+            Using Font_Bold As New Font("Tahoma", 10, FontStyle.Bold), Back_Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
             ' Group footers use a red frame, so they can be told apart from the blue total footer.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            e.Graphics.FillRectangle(Back_Brush, rect)
             e.Appearance.Font = Font_Bold
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
@@ -447,7 +449,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 
         ' A null field value adds nothing, and the earlier rows of the same order are already
         ' counted.
-        If e.FieldValue Is Nothing Then
+        If e.FieldValue Is Nothing AndAlso e.SummaryProcess = CustomSummaryProcess.Calculate Then
             Return
         End If
 
