@@ -254,18 +254,21 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
 
                     RECT.Inflate(-1, -1)
 
-                    Dim My_F As New Font("Tahoma", 10, FontStyle.Bold)
+                    Using My_F As New Font("Tahoma", 10, FontStyle.Bold)
 
                     e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
                     Select Case e.Column.FieldName
                         Case "ΜΚ", "Τιμή Αγοράς"
-                            e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), RECT)
+                            Using Fill_Brush As New SolidBrush(Color.Aquamarine)
+                                e.Graphics.FillRectangle(Fill_Brush, RECT)
+                            End Using
                     End Select
 
                     e.Appearance.Font = My_F
 
                     e.Appearance.DrawString(e.Cache, e.Info.DisplayText, RECT)
+                    End Using
 
                     ' Handled stops the grid from painting over the custom cell after DefaultDraw.
                     e.Handled = True
@@ -288,7 +291,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
 
                     RECT.Inflate(-1, -1)
 
-                    Dim My_F As New Font("Tahoma", 10, FontStyle.Bold)
+                    Using My_F As New Font("Tahoma", 10, FontStyle.Bold)
 
                     ' Group footers use the same layout as the total footer, with a red border and
                     ' a sky-blue interior.
@@ -296,12 +299,15 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
 
                     Select Case e.Column.FieldName
                         Case "ΜΚ", "Τιμή Αγοράς"
-                            e.Graphics.FillRectangle(New SolidBrush(Color.SkyBlue), RECT)
+                            Using Fill_Brush As New SolidBrush(Color.SkyBlue)
+                                e.Graphics.FillRectangle(Fill_Brush, RECT)
+                            End Using
                     End Select
 
                     e.Appearance.Font = My_F
 
                     e.Appearance.DrawString(e.Cache, e.Info.DisplayText, RECT)
+                    End Using
 
                     e.Handled = True
 
@@ -385,10 +391,10 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
                     ' Nothing check while XLS_Workbook still refers to the previous document.
                     Combo_Fyllo_Excel.EditValue = Nothing
 
-                    ' FileMode.Open without a FileAccess argument requests read/write access. A
+                    ' The file is opened for reading only and shares access with other programs. A
                     ' file locked by another program throws, and the Catch below reports it. The
                     ' stream is closed after loading, while the document stays in Excel_Control.
-                    Using File_Stream As New System.IO.FileStream(XtraOpen.FileName, IO.FileMode.Open)
+                    Using File_Stream As New System.IO.FileStream(XtraOpen.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
 
                         Excel_Control.LoadDocument(File_Stream, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
 
