@@ -62,8 +62,11 @@ Public Class Paroxes_Edit
 
     Private Sub BTN_OK_Click(sender As Object, e As EventArgs) Handles BTN_OK.Click
         Try
-            ' Writes all three labels to the same row that Load reads; the limit of 50 matches the
-            ' editors' MaxLength.
+            ' Writes all three labels to the same row that Load reads, creating it first when it is
+            ' missing; the limit of 50 matches the editors' MaxLength.
+            If RETURN_TABLE("SELECT * FROM [DEM_DB].m0_ergazomenoi_misthos_paroxes WHERE nr01 = 1", "Paroxes").Rows.Count = 0 Then
+                DATABASE_UPDATE("INSERT INTO [DEM_DB].m0_ergazomenoi_misthos_paroxes (nr01) VALUES (1)")
+            End If
             DATABASE_UPDATE("UPDATE [DEM_DB].m0_ergazomenoi_misthos_paroxes SET " & vbCrLf &
                             "paroxh1       = '" & EscapeSTR(String_Limit(TXT_Paroxh1.Text, 50)) & "', " & vbCrLf &
                             "paroxh2       = '" & EscapeSTR(String_Limit(TXT_Paroxh2.Text, 50)) & "', " & vbCrLf &
