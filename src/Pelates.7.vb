@@ -211,15 +211,16 @@ Partial Public Class Pelates
             Dim Bounds As Rectangle = e.Bounds
             Bounds.Inflate(-1, -1)
 
-            Dim f As New Font("Tahoma", 10, FontStyle.Bold)
+            Using f As New Font("Tahoma", 10, FontStyle.Bold)
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
             Select Case e.Column.FieldName
-                Case "Κωδικός" : e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), Bounds)
+                Case "Κωδικός" : e.Graphics.FillRectangle(Brushes.Aquamarine, Bounds)
             End Select
 
             e.Appearance.Font = f
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
@@ -242,15 +243,16 @@ Partial Public Class Pelates
             Dim Bounds As Rectangle = e.Bounds
             Bounds.Inflate(-1, -1)
 
-            Dim f As New Font("Tahoma", 10, FontStyle.Bold)
+            Using f As New Font("Tahoma", 10, FontStyle.Bold)
 
             ' Same layout as the footer cell, with a red border.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
             Select Case e.Column.FieldName
-                Case "Κωδικός" : e.Graphics.FillRectangle(New SolidBrush(Color.Aquamarine), Bounds)
+                Case "Κωδικός" : e.Graphics.FillRectangle(Brushes.Aquamarine, Bounds)
             End Select
             e.Appearance.Font = f
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
@@ -309,10 +311,10 @@ Partial Public Class Pelates
                 e.Visible = True
             Else
                 ' Rows without a code keep their default visibility but are still marked handled.
-                If GV_List.GetRowCellValue(e.ListSourceRow, "Κωδικός") IsNot Nothing Then
+                If GV_List.GetListSourceRowCellValue(e.ListSourceRow, "Κωδικός") IsNot Nothing Then
 
 
-                    Dim Codes_Temp As String = GV_List.GetRowCellValue(e.ListSourceRow, "Κωδικός").ToString
+                    Dim Codes_Temp As String = GV_List.GetListSourceRowCellValue(e.ListSourceRow, "Κωδικός").ToString
 
 
                     ' In changed-only mode, a row shows only if its code is in Fr_Row_Filter_List.
@@ -395,6 +397,7 @@ Partial Public Class Pelates
                 ' row handle stays on the same record while its cells change.
                 GV_List.MakeRowVisible(Paste_First_Row)
                 GV_List.BeginSort()
+                Try
 
                 GV_List.FocusedColumn = GV_List.Columns.Item(Paste_Cells(0).Column.AbsoluteIndex)
                 GV_List.FocusedRowHandle = (Paste_First_Row)
@@ -412,7 +415,9 @@ Partial Public Class Pelates
                     GV_List.FocusedColumn = GV_List.GetVisibleColumn(GV_List.FocusedColumn.VisibleIndex + 1)
 
                 Next
+                Finally
                 GV_List.EndSort()
+                End Try
             End If
 
         Catch ex As Exception
