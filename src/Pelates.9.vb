@@ -101,7 +101,7 @@ Partial Public Class Pelates
     End Sub
 
     Private Sub OnCopy_RTFText_ItemClick(sender As Object, e As EventArgs)
-        Dim A_Edit As DevExpress.XtraRichEdit.RichEditControl
+        Dim A_Edit As DevExpress.XtraRichEdit.RichEditControl = Nothing
         Dim Selected_Cells As DevExpress.XtraGrid.Views.Base.GridCell()
         Dim Cur_Row_Handle As Integer
         Dim Cur_Column As String
@@ -116,7 +116,7 @@ Partial Public Class Pelates
             ' 1ΗΣ ΣΕΙΡΑΣ ΠΡΩΤΟ ΚΕΛΙ --> ΠΡΟΣΘΕΣΕ
             Cur_Row_Handle = Selected_Cells(0).RowHandle
             Cur_Column = Selected_Cells(0).Column.ToString
-            A_Edit.Document.HtmlText = GV_List.GetRowCellDisplayText(Selected_Cells(0).RowHandle, Selected_Cells(0).Column)
+            A_Edit.Document.HtmlText = System.Net.WebUtility.HtmlEncode(GV_List.GetRowCellDisplayText(Selected_Cells(0).RowHandle, Selected_Cells(0).Column))
             'MANY LINES
             For i = 1 To Selected_Cells.Count - 1 'count - 1 GIATI PIASAME HDH TO PRWTO SETRING
                 ' Each cell goes on its own line. A blank line is added when the row changes and
@@ -128,7 +128,7 @@ Partial Public Class Pelates
                     Cur_Column = Selected_Cells(i).Column.ToString
                 End If
                 A_Edit.Document.AppendHtmlText("<BR>")
-                A_Edit.Document.AppendHtmlText(GV_List.GetRowCellDisplayText(Selected_Cells(i).RowHandle, Selected_Cells(i).Column))
+                A_Edit.Document.AppendHtmlText(System.Net.WebUtility.HtmlEncode(GV_List.GetRowCellDisplayText(Selected_Cells(i).RowHandle, Selected_Cells(i).Column)))
             Next
             ' The rich edit control is never shown. Selecting all and copying is what puts the
             ' rich text on the clipboard.
@@ -136,6 +136,8 @@ Partial Public Class Pelates
             A_Edit.Copy()
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (OnCopy_RTFText_ItemClick)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If A_Edit IsNot Nothing Then A_Edit.Dispose()
         End Try
     End Sub
 
