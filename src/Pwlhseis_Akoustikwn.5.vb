@@ -258,11 +258,12 @@ Partial Public Class Pwlhseis_Akoustikwn
             e.DefaultDraw()
             Dim innerBounds As Rectangle = e.Bounds
             innerBounds.Inflate(-1, -1)
-            Dim footerFont As New Font("Tahoma", 10.0F, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), innerBounds)
-            e.Appearance.Font = footerFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, innerBounds)
+            Using footerFont As New Font("Tahoma", 10.0F, FontStyle.Bold), innerBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(innerBrush, innerBounds)
+                e.Appearance.Font = footerFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, innerBounds)
+            End Using
             ' Stops the grid from painting the cell again over the custom drawing.
             e.Handled = True
         Catch ex As Exception
@@ -282,11 +283,12 @@ Partial Public Class Pwlhseis_Akoustikwn
             e.DefaultDraw()
             Dim innerBounds As Rectangle = e.Bounds
             innerBounds.Inflate(-1, -1)
-            Dim footerFont As New Font("Tahoma", 10.0F, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), innerBounds)
-            e.Appearance.Font = footerFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, innerBounds)
+            Using footerFont As New Font("Tahoma", 10.0F, FontStyle.Bold), innerBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(innerBrush, innerBounds)
+                e.Appearance.Font = footerFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, innerBounds)
+            End Using
             e.Handled = True
         Catch ex As Exception
         End Try
