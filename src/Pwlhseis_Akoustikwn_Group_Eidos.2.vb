@@ -99,9 +99,8 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
 				ORDER BY i00.pno"
 
 	''' <summary>
-	''' Per-customer breakdown that groups by item and customer and sorts by customer name. It names
-	''' the peg_erp00 schema directly instead of the [PEG_DB] token, but the date and customer
-	''' tokens still need replacing.
+	''' Per-customer breakdown that groups by item and customer and sorts by customer name. Like
+	''' Query_List, the [PEG_DB], date and customer tokens need replacing.
 	''' </summary>
 	Private Query_Analysh_Ana_Pelath As String = "SET SESSION group_concat_max_len = 1000000;
 				SELECT
@@ -115,11 +114,11 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
 					ROUND(SUM(IFNULL(i01_kin2.fpaex, 0)), 3)															 AS `Φ.Π.Α Κίνησης`,
 					ROUND(IFNULL(SUM(i01_kin2.koex + i01_kin2.fpaex), 0), 3)											 AS `Τελική Αξία Κίνησης`
 
-	            FROM peg_erp00.a55
-		        LEFT JOIN peg_erp00.a01      ON a55.p03       = a01.nr01
-			    LEFT JOIN peg_erp00.i01_kin2 ON a55.nr01      = i01_kin2.p06
-				LEFT JOIN peg_erp00.i01      ON i01_kin2.nr01 = i01.nr01
-				LEFT JOIN peg_erp00.i00      ON i01.p01       = i00.pno
+	            FROM [PEG_DB].a55
+		        LEFT JOIN [PEG_DB].a01      ON a55.p03       = a01.nr01
+			    LEFT JOIN [PEG_DB].i01_kin2 ON a55.nr01      = i01_kin2.p06
+				LEFT JOIN [PEG_DB].i01      ON i01_kin2.nr01 = i01.nr01
+				LEFT JOIN [PEG_DB].i00      ON i01.p01       = i00.pno
 
 		        WHERE (a55.p01 >='[%%HM_APO%%]' AND a55.p01 <='[%%HM_EWS%%]')
 					  AND a01.nr01 IN ([%%Kwdikoi_Pelatwn%%])
