@@ -180,12 +180,17 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
                                     "'" & EscapeSTR(Result.ToString()) & "', " & vbCrLf &
                                     "'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
                     Call Fr_Load_Row_Filters()
-                    ' The lookup is by display name, and names are not unique. If the user already
-                    ' has a filter with this name, the first matching row is the one selected.
-                    Dim CurRow As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result)
+                    ' Names are not unique, so among the saved rows with this name the one with the
+                    ' highest code, which is the row just inserted, is the one selected.
+                    Dim NewCode As ULong = 0
+                    For Each FilterRow As DataRow In TMP_DataSet.Tables("Filters").Rows
+                        If FilterRow("Όνομα Φίλτρου").ToString() = Result.ToString() AndAlso FilterRow("Κωδ.").ToString() <> "-1" Then
+                            NewCode = Math.Max(NewCode, CType(FilterRow("Κωδ."), ULong))
+                        End If
+                    Next
                     ' The key is cast to ULong to match the type of the lookup's key value. A
                     ' String code would not find the row.
-                    LUE_Row_Filter.EditValue = CType(CurRow("Κωδ."), ULong)
+                    LUE_Row_Filter.EditValue = NewCode
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If
@@ -250,6 +255,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
     ''' Renames the selected entry and keeps it selected.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
         If LUE_Row_Filter.EditValue Is Nothing Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
@@ -270,6 +276,11 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
                 XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & Constants.vbCrLf _
+                                & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""),
+                                "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region
