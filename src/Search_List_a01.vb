@@ -399,7 +399,10 @@ Public Class Search_List_a01
         Try
             ' If the read or the CInt conversion throws, Return_ID keeps its earlier value and
             ' DialogResult is not set, so the dialog stays open.
-            Return_ID = CInt(GV_a01.GetRowCellValue(Row_Handle, "ID"))
+            Dim Focused_Handle As Integer = GV_a01.FocusedRowHandle
+            Dim ID_Value As Object = If(GV_a01.IsDataRow(Focused_Handle), GV_a01.GetRowCellValue(Focused_Handle, "ID"), Nothing)
+            If ID_Value Is Nothing OrElse IsDBNull(ID_Value) Then Exit Sub
+            Return_ID = CInt(ID_Value)
             ' Setting DialogResult closes a modal form, which runs FormClosing and saves the
             ' layout.
             Me.DialogResult = DialogResult.OK
@@ -424,8 +427,7 @@ Public Class Search_List_a01
     End Sub
 
     ''' <summary>
-    ''' Double-click confirms through the same path as OK, using the row handle from the last
-    ''' RowClick.
+    ''' Double-click confirms through the same path as OK, using the focused row.
     ''' </summary>
     Private Sub GV_a01_DoubleClick(sender As Object, e As EventArgs) Handles GV_a01.DoubleClick
         ' Simulate Form "BTN_OK" Button Click
