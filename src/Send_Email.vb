@@ -19,7 +19,7 @@ Public Class Send_Email
             Dim richEditPageWidthInPixels As Single = Devexpress.Office.Utils.Units.DocumentsToPixelsF(RichEditControl1.Document.Sections(0).Page.Width, RichEditControl1.DpiX)
             ' Scale the page to fit the control, less a 100 pixel margin. For example, a 766 pixel
             ' control gives 666, and an 816 pixel page gives a zoom of about 0.82.
-            Me.RichEditControl1.Views.PrintLayoutView.ZoomFactor = requiredWidthForOnePage / richEditPageWidthInPixels
+            Me.RichEditControl1.Views.SimpleView.ZoomFactor = requiredWidthForOnePage / richEditPageWidthInPixels
 
 
             Me.PDF_Preview.DocumentFilePath = Me.TXT_Attachment_FileName.Text
