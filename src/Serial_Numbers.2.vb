@@ -53,7 +53,7 @@ Partial Public Class Serial_Numbers
             Grid_Image_Checkbox.ImageOptions.ImageGrayed = My.Resources.question_16x16
             ' With this style the checked, unchecked and grayed images above are drawn in place of
             ' the standard box.
-            Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgImageBox
+            Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.Custom
             ' Registers the editor with the grid so its columns can use it.
             Grid_List.RepositoryItems.Add(Grid_Image_Checkbox)
 
