@@ -390,6 +390,7 @@ Public Class Settings_Apostoles
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Save_Reports_To_DB)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         End Try
 
     End Sub
