@@ -119,7 +119,7 @@ Public Class Settings_DataBase
             LB_DEM.Items.Clear()
 
 
-            Dim Connection As New MySql.Data.MySqlClient.MySqlConnection(With_Port_Str)
+            Using Connection As New MySql.Data.MySqlClient.MySqlConnection(With_Port_Str)
             Dim CMD As MySql.Data.MySqlClient.MySqlCommand
             Dim MyReader As MySql.Data.MySqlClient.MySqlDataReader
 
@@ -136,6 +136,7 @@ Public Class Settings_DataBase
                     LB_DEM.Items.Add(MyReader.Item(0).ToString)
                 End If
             Loop
+            End Using
 
             Connected_To_Server = True
         Catch ex As Exception
@@ -245,7 +246,7 @@ Public Class Settings_DataBase
                         Application.DoEvents()
 
                         Dim With_Port_Str As String = "User Id=" & TXT_DB_User.Text & ";Password=" & TXT_DB_Pass.Text & ";Host=" & TXT_DB_Host.Text & ";Port=" & TXT_DB_Port.Text
-                        Dim Connection As New MySql.Data.MySqlClient.MySqlConnection(With_Port_Str)
+                        Using Connection As New MySql.Data.MySqlClient.MySqlConnection(With_Port_Str)
                         Dim CMD As MySql.Data.MySqlClient.MySqlCommand
                         Dim MyReader As MySql.Data.MySqlClient.MySqlDataReader
 
@@ -285,21 +286,22 @@ Public Class Settings_DataBase
                         Dim strres As String = ""
 
                         Do While MyReader.Read
-                            strres = strres & MyReader.Item(0).ToString
+                            If result.ToString.ToLower = MyReader.Item(0).ToString.ToLower Then strres = result.ToString
                         Loop
                         Connection.Close()
-                        ' The success message appears only when the LIKE rows, joined together,
-                        ' equal the name exactly, case included. If they don't, the method ends
+                        ' The success message appears only when one of the LIKE rows equals the
+                        ' name, ignoring case. If none does, the method ends
                         ' without any message.
                         If result.ToString = strres Then
                             If SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.CloseWaitForm()
                             DevExpress.XtraEditors.XtraMessageBox.Show("Η νέα Data Base [" & result.ToString & "] κατασκευάστηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            ' The PEG index is taken before the refresh, because the refresh
+                            ' The PEG name is taken before the refresh, because the refresh
                             ' clears both lists. The DEM list is then reselected by name so it
                             ' points at the new database.
-                            Dim PEG_Index As Integer = LB_PEG.SelectedIndex
+                            Dim PEG_Name As String = If(LB_PEG.SelectedItem Is Nothing, "", LB_PEG.SelectedItem.ToString)
                             ' The refresh reruns the connection check, which resets Ready_To_Save.
                             BTN_Check_Connection.PerformClick()
+                            Dim PEG_Index As Integer = LB_PEG.FindStringExact(PEG_Name)
                             If PEG_Index > -1 Then
                                 LB_PEG.SetSelected(PEG_Index, True)
                             End If
@@ -308,6 +310,7 @@ Public Class Settings_DataBase
                                 LB_DEM.SetSelected(DEM_Index, True)
                             End If
                         End If
+                        End Using
 
                     End If
                 Else
@@ -450,7 +453,7 @@ Public Class Settings_DataBase
                             Application.DoEvents()
 
                             Dim With_Port_Str As String = "User Id=" & TXT_DB_User.Text & ";Password=" & TXT_DB_Pass.Text & ";Host=" & TXT_DB_Host.Text & ";Port=" & TXT_DB_Port.Text
-                            Dim Connection As New MySql.Data.MySqlClient.MySqlConnection(With_Port_Str)
+                            Using Connection As New MySql.Data.MySqlClient.MySqlConnection(With_Port_Str)
                             Dim CMD As MySql.Data.MySqlClient.MySqlCommand
                             Dim MyReader As MySql.Data.MySqlClient.MySqlDataReader
 
@@ -467,6 +470,7 @@ Public Class Settings_DataBase
                                 strres = strres & MyReader.Item(0).ToString
                             Loop
                             Connection.Close()
+                            End Using
                             If SplashScreenManager1.IsSplashFormVisible Then SplashScreenManager1.CloseWaitForm()
                             DevExpress.XtraEditors.XtraMessageBox.Show("Η διαγραφή της Data Base [" & result.ToString & "] ολοκληρώθηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                             ' The refresh removes the dropped name and clears both selections.
