@@ -25,6 +25,8 @@ Public Class Settings_DataBase_Structure
 
     Private Sub BTN_OK_Click(sender As Object, e As EventArgs) Handles BTN_OK.Click
 
+        Dim objReader As IO.StreamReader = Nothing
+
         Try
 
             Me.Memo_Code.Text = ""
@@ -32,7 +34,7 @@ Public Class Settings_DataBase_Structure
 
             Dim Code As String = ""
 
-            Dim objReader = My.Computer.FileSystem.OpenTextFileReader(Me.MySQL_File)
+            objReader = My.Computer.FileSystem.OpenTextFileReader(Me.MySQL_File)
             Dim LineCount As Integer = 0
 
             While objReader.EndOfStream = False 'Υπολογισμός Σειρών Κώδικα (Απαραίτητος για το loading bar)
@@ -60,7 +62,7 @@ Public Class Settings_DataBase_Structure
 
                     While objReader.EndOfStream = False
 
-                        Code &= objReader.ReadLine()
+                        Code &= If(Code = "", "", vbNewLine) & objReader.ReadLine()
 
                         ' Lines are joined until one ends with ";", so a statement may span
                         ' several lines.
@@ -108,6 +110,9 @@ Public Class Settings_DataBase_Structure
         Catch ex As Exception
             SplashScreenManager.CloseForm(False)
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_OK_Click)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Memo_Errors.Text &= "Error: " & ex.Message & vbNewLine & vbNewLine
+        Finally
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
 
     End Sub
