@@ -263,7 +263,7 @@ Public Class Settings_Labels
             Dim Query_Temp As String = "SELECT " & vbCrLf
             ' Προσθέτει Ονομασίες Πεδίων
             For i = 0 To GV_Report.RowCount - 1 Step 1
-                Query_Temp &= GV_Report.GetRowCellValue(i, "Πεδίο").ToString & " AS `" & GV_Report.GetRowCellValue(i, "Περιγραφή").ToString.Replace("`", "``") & "`"
+                Query_Temp &= "`" & GV_Report.GetRowCellValue(i, "Πεδίο").ToString.Replace("`", "``") & "` AS `" & GV_Report.GetRowCellValue(i, "Περιγραφή").ToString.Replace("`", "``") & "`"
                 Query_Temp &= If(i <> GV_Report.RowCount - 1, ", " & vbCrLf, vbCrLf)
             Next
             ' Preview Πεδίων Πίνακα
