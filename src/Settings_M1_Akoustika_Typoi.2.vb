@@ -78,7 +78,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
             Grid_Image_Checkbox.ImageOptions.ImageUnchecked = My.Resources.cancel_16x16
             ' Used for the indeterminate state of the check editor.
             Grid_Image_Checkbox.ImageOptions.ImageGrayed = My.Resources.question_16x16
-            Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.SvgToggle1
+            Grid_Image_Checkbox.CheckBoxOptions.Style = DevExpress.XtraEditors.Controls.CheckBoxStyle.Custom
             Grid_List.RepositoryItems.Add(Grid_Image_Checkbox)
             '----------------------------------------------------------------------------
 
