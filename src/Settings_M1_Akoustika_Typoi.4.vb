@@ -346,11 +346,12 @@ Partial Public Class Settings_M1_Akoustika_Typoi
             Dim bounds As Rectangle = e.Bounds
             bounds.Inflate(-1, -1)
 
-            Dim f As New Font("Tahoma", 10, FontStyle.Bold)
+            Using f As New Font("Tahoma", 10, FontStyle.Bold), br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+            e.Graphics.FillRectangle(br, bounds)
             e.Appearance.Font = f
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bounds)
+            End Using
             ' Marks the cell as handled so the grid does not paint over it again.
             e.Handled = True
         Catch ex As Exception
@@ -366,12 +367,13 @@ Partial Public Class Settings_M1_Akoustika_Typoi
             Dim bounds As Rectangle = e.Bounds
             bounds.Inflate(-1, -1)
 
-            Dim f As New Font("Tahoma", 10, FontStyle.Bold)
+            Using f As New Font("Tahoma", 10, FontStyle.Bold), br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
             ' Same layout as the view footer, but with a red 1 px frame for row footers.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+            e.Graphics.FillRectangle(br, bounds)
             e.Appearance.Font = f
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bounds)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
@@ -385,7 +387,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
             If e.IsGetData Then
                 Try
 
-                    Dim nr01 As String = GV_List.GetRowCellValue(e.ListSourceRowIndex, "Κωδ.").ToString()
+                    Dim nr01 As String = GV_List.GetListSourceRowCellValue(e.ListSourceRowIndex, "Κωδ.").ToString()
                     ' Pictures are cached by code, so each code is queried only once. A code with
                     ' no picture is not cached and is queried again every time the cell is read.
                     If Not Dic_Images.ContainsKey(nr01) Then
