@@ -96,9 +96,11 @@ Public Class Settings_M1_Akoustika_Typoi_Add_Edit
                     '====================================================================
                     If TMP_DataSet.Tables("Typoi").Rows(0).Item("ΜΚ Εικόνας").ToString <> "-1" Then
                         '====================================================================
-                        Using MS As New System.IO.MemoryStream(CType(TMP_DataSet.Tables("Typoi").Rows(0).Item("Εικόνα"), Byte()))
+                        Using MS As New System.IO.MemoryStream(CType(TMP_DataSet.Tables("Typoi").Rows(0).Item("Εικόνα"), Byte())), Src_Image As Image = Image.FromStream(MS)
                             '====================================================================
-                            PIC_Typos.Image = New Bitmap(Image.FromStream(MS))
+                            Dim Old_Image As Image = PIC_Typos.Image
+                            PIC_Typos.Image = New Bitmap(Src_Image)
+                            If Old_Image IsNot Nothing Then Old_Image.Dispose()
                             '====================================================================
                         End Using
                         '====================================================================
@@ -177,9 +179,11 @@ Public Class Settings_M1_Akoustika_Typoi_Add_Edit
                     ' Rows(0) throws if no gallery row has this id, and the Catch reports it.
                     Dim TMP_DataRow As DataRow = RETURN_TABLE(SQLvar, "Picture").Rows(0)
                     '====================================================================
-                    Using MS As New System.IO.MemoryStream(CType(TMP_DataRow("Pic"), Byte()))
+                    Using MS As New System.IO.MemoryStream(CType(TMP_DataRow("Pic"), Byte())), Src_Image As Image = Image.FromStream(MS)
                         '====================================================================
-                        PIC_Typos.Image = New Bitmap(Image.FromStream(MS))
+                        Dim Old_Image As Image = PIC_Typos.Image
+                        PIC_Typos.Image = New Bitmap(Src_Image)
+                        If Old_Image IsNot Nothing Then Old_Image.Dispose()
                         '====================================================================
                     End Using
                     '====================================================================
