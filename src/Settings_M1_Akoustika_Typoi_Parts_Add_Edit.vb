@@ -654,12 +654,12 @@ Public Class Settings_M1_Akoustika_Typoi_Parts_Add_Edit
                 Exit Sub
             End If
 
-            If CHK_Akoustika_STX2.Checked AndAlso (CHK_COMBO_Akoustika_STX2_Times.EditValue Is Nothing Or CHK_COMBO_Akoustika_STX2_Times.EditValue.ToString = "") Then
+            If CHK_Akoustika_STX2.Checked AndAlso (CHK_COMBO_Akoustika_STX2_Times.EditValue Is Nothing OrElse CHK_COMBO_Akoustika_STX2_Times.EditValue.ToString = "") Then
                 XtraMessageBox.Show("[Προσδιορισμός Ακουστικών] Έχετε ενεργοποιήσει το Τεχνικό Χακακτηριστικό #2# χωρίς να ορίσετε Τιμές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
 
-            If CHK_Akoustika_STX3.Checked AndAlso (CHK_COMBO_Akoustika_STX3_Times.EditValue Is Nothing Or CHK_COMBO_Akoustika_STX3_Times.EditValue.ToString = "") Then
+            If CHK_Akoustika_STX3.Checked AndAlso (CHK_COMBO_Akoustika_STX3_Times.EditValue Is Nothing OrElse CHK_COMBO_Akoustika_STX3_Times.EditValue.ToString = "") Then
                 XtraMessageBox.Show("[Προσδιορισμός Ακουστικών] Έχετε ενεργοποιήσει το Τεχνικό Χακακτηριστικό #3# χωρίς να ορίσετε Τιμές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -686,12 +686,12 @@ Public Class Settings_M1_Akoustika_Typoi_Parts_Add_Edit
                 Exit Sub
             End If
 
-            If CHK_Megafwna_STX1.Checked AndAlso (CHK_COMBO_Megafwna_STX1_Times.EditValue Is Nothing Or CHK_COMBO_Megafwna_STX1_Times.EditValue.ToString = "") Then
+            If CHK_Megafwna_STX1.Checked AndAlso (CHK_COMBO_Megafwna_STX1_Times.EditValue Is Nothing OrElse CHK_COMBO_Megafwna_STX1_Times.EditValue.ToString = "") Then
                 XtraMessageBox.Show("[Προσδιορισμός Part] Έχετε ενεργοποιήσει το Τεχνικό Χακακτηριστικό #1# χωρίς να ορίσετε Τιμές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
 
-            If CHK_Megafwna_STX2.Checked AndAlso (CHK_COMBO_Megafwna_STX2_Times.EditValue Is Nothing Or CHK_COMBO_Megafwna_STX2_Times.EditValue.ToString = "") Then
+            If CHK_Megafwna_STX2.Checked AndAlso (CHK_COMBO_Megafwna_STX2_Times.EditValue Is Nothing OrElse CHK_COMBO_Megafwna_STX2_Times.EditValue.ToString = "") Then
                 XtraMessageBox.Show("[Προσδιορισμός Part] Έχετε ενεργοποιήσει το Τεχνικό Χακακτηριστικό #2# χωρίς να ορίσετε Τιμές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
