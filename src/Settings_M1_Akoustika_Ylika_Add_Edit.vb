@@ -76,7 +76,7 @@ Public Class Settings_M1_Akoustika_Ylika_Add_Edit
                 Select Case Do_Edit
                     Case Is_Ok
                         DATABASE_UPDATE("UPDATE [DEM_DB].m1_akoustika_ylika SET 
-styl    = '" & Combo_Styl.Text & "', 
+styl    = '" & EscapeSTR(Combo_Styl.Text) & "', 
 name    = '" & EscapeSTR(TXT_Perigrafh.Text) & "', 
 enabled =  " & CHK_Enabled.Checked & ", 
 " & GET_REM_For_ERP_Update() & "WHERE nr01 = '" & Do_Edit_ID & "'")
@@ -85,7 +85,7 @@ enabled =  " & CHK_Enabled.Checked & ",
                 ' The trailing SELECT LAST_INSERT_ID() returns the new nr01, which callers read
                 ' from Last_Inserted_ID.
                 Dim MyTMP_SQL As String = "INSERT INTO [DEM_DB].m1_akoustika_ylika (styl, name, enabled, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES ( 
-'" & Combo_Styl.Text & "', 
+'" & EscapeSTR(Combo_Styl.Text) & "', 
 '" & EscapeSTR(TXT_Perigrafh.Text) & "', 
  " & CHK_Enabled.Checked & ", 
 " & GET_REM_For_ERP_Insert() & "); SELECT LAST_INSERT_ID();"
