@@ -159,7 +159,7 @@ Public Class Settings_M1_Ekmageia_Parts_Edit
 				  AND p011 IN ('" & Sql_Text(kwd_Ypoomads) & "')    /* = Κωδικός Υποομάδας ειδών */", Ret_TableName)
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Search_Kwd_Omadas_STX): " & vbCrLf & ex.Message, "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            Return New DataTable
+            Return New DataTable(Ret_TableName)
         End Try
 
     End Function
@@ -358,6 +358,12 @@ Public Class Settings_M1_Ekmageia_Parts_Edit
             If CHK_Megafwna_STX2.Checked = True AndAlso (CHK_COMBO_Megafwna_STX2_Times.EditValue Is Nothing OrElse
                     CHK_COMBO_Megafwna_STX2_Times.EditValue.ToString = "") Then
                 XtraMessageBox.Show("[Προσδιορισμός Part] Έχετε ενεργοποιήσει το Τεχνικό Χακακτηριστικό #2# χωρίς να ορίσετε Τιμές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+
+            If (CHK_Megafwna_STX1.Checked = True AndAlso (GLUE_Megafwna_STX1.EditValue Is Nothing OrElse GLUE_Megafwna_STX1.EditValue.ToString = "")) OrElse
+                (CHK_Megafwna_STX2.Checked = True AndAlso (GLUE_Megafwna_STX2.EditValue Is Nothing OrElse GLUE_Megafwna_STX2.EditValue.ToString = "")) Then
+                XtraMessageBox.Show("[Προσδιορισμός Part] Έχετε ενεργοποιήσει Τεχνικό Χαρακτηριστικό χωρίς να το ορίσετε.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
 
