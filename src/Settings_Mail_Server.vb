@@ -75,8 +75,8 @@ Public Class Settings_Mail_Server
 
             ' Activation depends on the result text containing this exact phrase.
             If Result_Text.Contains("Επιτυχημένη Αποστολή") Then
-                CHK_Enabled.Checked = True
                 Fr_Save_Values_To_Registry(True)
+                CHK_Enabled.Checked = True
             End If
 
         Catch ex As Exception
@@ -108,6 +108,7 @@ Public Class Settings_Mail_Server
 GET_REM_For_ERP_Update() + "WHERE nr01 = '1'")
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
