@@ -38,8 +38,8 @@ Public Class Settings_SMS_Server
             TXT_SMS_Result.Text &= vbNewLine & DateTime.Now.ToString("HH:mm:ss") & If(TXT_SMS_Result.Text.Length > 0, vbNewLine, "") & MSG & vbNewLine
             ' Success is detected only by this phrase appearing in the returned text.
             If MSG.Contains("Επιτυχημένη Αποστολή") Then
-                CHK_Enabled.Checked = True
                 Fr_Save_Values_To_Registry(True)
+                CHK_Enabled.Checked = True
             End If
         Catch ex As Exception
             ' The wait form is closed before the error box is shown; the guard keeps the Finally
@@ -84,7 +84,7 @@ authorization_key      = '" & EscapeSTR(Fr_Encrypt_Me(TXT_SMS_Auth_Key.Text, 14)
 " & GET_REM_For_ERP_Insert() & ");")
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
