@@ -130,6 +130,10 @@ xrwma     = '" & CPE_Xrwma.Color.ToArgb.ToString & "',
                     ' Public so the caller can read the new department's ID after the dialog
                     ' returns OK.
                     Last_Inserted_ID = DATABASE_UPDATE_RETURN_LAST_ID(SQL_Insert)
+                    ' The row now exists, so a later OK on this form updates it instead of inserting
+                    ' another one.
+                    Do_Edit = True
+                    Do_Edit_ID = Last_Inserted_ID
             End Select
 
             ' For a new department this is the ID returned by the insert, so the links attach to
