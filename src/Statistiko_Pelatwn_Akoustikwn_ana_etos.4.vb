@@ -399,23 +399,23 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
 				UNION SELECT
 						'Σύνολο Εργαστηρίου'																																																																									AS `Περιγραφή Ανάλυσης`,	/* Άθροισμα Κατασκευών Ακουστικών (CUSTOM + BTE + RIC) + Κόστος Ανταλλακτικών */
 						@Synolo_Ergasthriou1:=
-							@Kostos_Kataskeywn_CUSTOM1 + @Kostos_Kataskeywn_BTE1 + @Kostos_Kataskeywn_RIC1 +
-							@Kostos_Episkeywn_Ergasia1 + @Kostos_Antallaktikwn_Total1																																																							AS `Year1`,
+							IFNULL(@Kostos_Kataskeywn_CUSTOM1, 0) + IFNULL(@Kostos_Kataskeywn_BTE1, 0) + IFNULL(@Kostos_Kataskeywn_RIC1, 0) +
+							IFNULL(@Kostos_Episkeywn_Ergasia1, 0) + IFNULL(@Kostos_Antallaktikwn_Total1, 0)																																																							AS `Year1`,
 						@Synolo_Ergasthriou2:=
-							@Kostos_Kataskeywn_CUSTOM2 + @Kostos_Kataskeywn_BTE2 + @Kostos_Kataskeywn_RIC2 +
-							@Kostos_Episkeywn_Ergasia2 + @Kostos_Antallaktikwn_Total2																																																							AS `Year2`,
+							IFNULL(@Kostos_Kataskeywn_CUSTOM2, 0) + IFNULL(@Kostos_Kataskeywn_BTE2, 0) + IFNULL(@Kostos_Kataskeywn_RIC2, 0) +
+							IFNULL(@Kostos_Episkeywn_Ergasia2, 0) + IFNULL(@Kostos_Antallaktikwn_Total2, 0)																																																							AS `Year2`,
 						@Synolo_Ergasthriou3:=
-							@Kostos_Kataskeywn_CUSTOM3 + @Kostos_Kataskeywn_BTE3 + @Kostos_Kataskeywn_RIC3 +
-							@Kostos_Episkeywn_Ergasia3 + @Kostos_Antallaktikwn_Total3																																																							AS `Year3`,
+							IFNULL(@Kostos_Kataskeywn_CUSTOM3, 0) + IFNULL(@Kostos_Kataskeywn_BTE3, 0) + IFNULL(@Kostos_Kataskeywn_RIC3, 0) +
+							IFNULL(@Kostos_Episkeywn_Ergasia3, 0) + IFNULL(@Kostos_Antallaktikwn_Total3, 0)																																																							AS `Year3`,
 						@Synolo_Ergasthriou4:=
-							@Kostos_Kataskeywn_CUSTOM4 + @Kostos_Kataskeywn_BTE4 + @Kostos_Kataskeywn_RIC4 +
-							@Kostos_Episkeywn_Ergasia4 + @Kostos_Antallaktikwn_Total4																																																							AS `Year4`,
+							IFNULL(@Kostos_Kataskeywn_CUSTOM4, 0) + IFNULL(@Kostos_Kataskeywn_BTE4, 0) + IFNULL(@Kostos_Kataskeywn_RIC4, 0) +
+							IFNULL(@Kostos_Episkeywn_Ergasia4, 0) + IFNULL(@Kostos_Antallaktikwn_Total4, 0)																																																							AS `Year4`,
 						@Synolo_Ergasthriou5:=
-							@Kostos_Kataskeywn_CUSTOM5 + @Kostos_Kataskeywn_BTE5 + @Kostos_Kataskeywn_RIC5 +
-							@Kostos_Episkeywn_Ergasia5 + @Kostos_Antallaktikwn_Total5																																																							AS `Year5`,
+							IFNULL(@Kostos_Kataskeywn_CUSTOM5, 0) + IFNULL(@Kostos_Kataskeywn_BTE5, 0) + IFNULL(@Kostos_Kataskeywn_RIC5, 0) +
+							IFNULL(@Kostos_Episkeywn_Ergasia5, 0) + IFNULL(@Kostos_Antallaktikwn_Total5, 0)																																																							AS `Year5`,
 						@Synolo_Ergasthriou6:=
-							@Kostos_Kataskeywn_CUSTOM6 + @Kostos_Kataskeywn_BTE6 + @Kostos_Kataskeywn_RIC6 +
-							@Kostos_Episkeywn_Ergasia6 + @Kostos_Antallaktikwn_Total6																																																							AS `Year6`
+							IFNULL(@Kostos_Kataskeywn_CUSTOM6, 0) + IFNULL(@Kostos_Kataskeywn_BTE6, 0) + IFNULL(@Kostos_Kataskeywn_RIC6, 0) +
+							IFNULL(@Kostos_Episkeywn_Ergasia6, 0) + IFNULL(@Kostos_Antallaktikwn_Total6, 0)																																																							AS `Year6`
 						
 
 				UNION SELECT
