@@ -140,6 +140,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
 
         End Try
     End Sub
+    Private ReadOnly Footer_Font As New Font("Tahoma", 10.0F, FontStyle.Bold)
     Private Sub GV_List_ShowCustomizationForm(sender As Object, e As EventArgs) Handles GV_List.ShowCustomizationForm
         GV_List.CustomizationForm.BackColor = Color.LightYellow
         GV_List.CustomizationForm.Text = "Διαχείριση Στηλών"
@@ -173,10 +174,10 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
             newBounds.Inflate(-1, -1)
 
             Const FontSize As Single = 10.0F
-            Dim ArialFont As New Font("Tahoma", FontSize, FontStyle.Bold)
+            Dim ArialFont As Font = Footer_Font
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), newBounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), newBounds)
 
             e.Appearance.Font = ArialFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newBounds)
@@ -214,10 +215,10 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
             newBounds.Inflate(-1, -1)
 
             Const FontSize As Single = 10.0F
-            Dim ArialFont As New Font("Tahoma", FontSize, FontStyle.Bold)
+            Dim ArialFont As Font = Footer_Font
 
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), newBounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), newBounds)
 
             e.Appearance.Font = ArialFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, newBounds)
