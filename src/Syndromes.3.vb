@@ -274,6 +274,9 @@ Partial Public Class Syndromes
                 If Check_User_Access(MainForm.Username, "Συνδρομητικές Υπηρεσίες", "Προβολή Extra Οικονομικών Στοιχείων") = False Then
                     .Bands.Remove(BandConditions)
                     .Columns.Remove(Band_Info_4_Provlepsh_Timhs_Anaglkeshs)
+                    For k As Integer = .GroupSummary.Count - 1 To 0 Step -1
+                        If .GroupSummary(k).FieldName = "Πρόβλεψη Τιμής Ανανέωσης" Then .GroupSummary.RemoveAt(k)
+                    Next
                 End If
             End With
         Catch ex As Exception
