@@ -386,11 +386,12 @@ Partial Public Class Syndromes
             Dim textRect = e.Bounds
             textRect.Inflate(-1, -1)
 
-            Dim font As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), textRect)
-            e.Appearance.Font = font
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, textRect)
+            Using backBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(backBrush, textRect)
+                e.Appearance.Font = Footer_Font
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, textRect)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
