@@ -24,6 +24,8 @@ Imports DevExpress.XtraEditors.Repository
 Partial Public Class Syndromes
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+
     Private Sub GV_List_CustomDrawRowFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell, GV_Ananewseis.CustomDrawRowFooterCell
         Try
 
@@ -57,9 +59,9 @@ Partial Public Class Syndromes
             e.DefaultDraw()
             Dim rect As Rectangle = e.Bounds
             rect.Inflate(-1, -1)
-            Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim fnt As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), rect)
 
 
             e.Appearance.Font = fnt
