@@ -20,6 +20,8 @@ Imports System.IO.File
 Partial Public Class Syndromes_Ananewsh
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
 #Region "Grid Appearance"
 
     Private Sub GV_List_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
@@ -143,11 +145,12 @@ Partial Public Class Syndromes_Ananewsh
             Dim bounds As Rectangle = e.Bounds
             ' The shrunken bounds leave a one-pixel blue frame around the header-coloured fill.
             bounds.Inflate(-1, -1)
-            Dim font1 As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
-            e.Appearance.Font = font1
-            e.Appearance.DrawString(e.Cache, DirectCast(e.Info, DevExpress.Utils.Drawing.FooterCellInfoArgs).DisplayText, bounds)
+            Using brush1 As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(brush1, bounds)
+                e.Appearance.Font = Footer_Font
+                e.Appearance.DrawString(e.Cache, DirectCast(e.Info, DevExpress.Utils.Drawing.FooterCellInfoArgs).DisplayText, bounds)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
@@ -467,7 +470,7 @@ Partial Public Class Syndromes_Ananewsh
 
                         If DT_Enarkshs.DateOnly >= DT_Lhkshs_Prev.DateOnly Then
                             XtraMessageBox.Show("Η [Hμερομηνία 'Εναρξης] δεν μπορεί να είναι ίδια ή μεταγενέστερη της λήξης ανανέωσης." & Chr(13) + Chr(10) & "Θα οριστεί αυτόματα η πιο μακρινή αποδεκτή ημερομηνία.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                            DT_Enarkshs.DateTime = DT_Lhkshs_Prev.DateTime
+                            DT_Enarkshs.DateTime = DT_Lhkshs_Prev.DateTime.AddDays(-1)
                         End If
                         Exit Select
 
