@@ -136,7 +136,13 @@ Sxolia            = '" & EscapeSTR(String_Limit(Memo_Sxolia_Ananewshs.Text, 1000
 '99999', 
 " & GET_REM_For_ERP_Insert() & ")")
 
-            Fr_Add_To_A58(NR01)
+            ' A header whose line cannot be written is removed again, so no order stays without lines.
+            Try
+                Fr_Add_To_A58(NR01)
+            Catch
+                DATABASE_UPDATE("DELETE FROM [PEG_DB].a57 WHERE nr01 = '" & NR01 & "'")
+                Throw
+            End Try
 
         Catch em As Exception
 
@@ -145,6 +151,7 @@ Sxolia            = '" & EscapeSTR(String_Limit(Memo_Sxolia_Ananewshs.Text, 1000
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Add_To_A58_And_I32)." & vbCrLf &
                      "Σφάλμα: " & em.Message & " " & If(em.InnerException IsNot Nothing, em.InnerException.ToString, ""),
                      "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
 
         End Try
 
@@ -197,6 +204,7 @@ Sxolia            = '" & EscapeSTR(String_Limit(Memo_Sxolia_Ananewshs.Text, 1000
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Add_To_A58_And_I32)." & vbCrLf &
                      "Σφάλμα: " & em.Message & " " & If(em.InnerException IsNot Nothing, em.InnerException.ToString, ""),
                      "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
 
         End Try
 
