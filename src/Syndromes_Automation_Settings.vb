@@ -152,9 +152,9 @@ Public Class Syndromes_Automation_Settings
     Private Sub BTN_Task_Add_Click(sender As Object, e As EventArgs) Handles BTN_Task_Add.Click
         Try
             If Mail_Enabled Then
-                ' Credentials are required only when CHK_Enabled is checked. That box is set by
-                ' Fr_Find_Task, not by the user.
-                If CHK_Enabled.Checked And (TXT_Username.Text = "" Or TXT_Password.Text = "") Then
+                ' Credentials are always required, because the task is registered with a password
+                ' logon. CHK_Enabled is set by Fr_Find_Task, not by the user.
+                If TXT_Username.Text = "" Or TXT_Password.Text = "" Then
                     XtraMessageBox.Show(Me, "Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     Exit Sub
                 Else
