@@ -239,6 +239,9 @@ Partial Public Class Syndromes_Send_Info
                 ' forecast value column for a user without the permission.
                 If Check_User_Access(MainForm.Username, "Συνδρομητικές Υπηρεσίες", "Προβολή Extra Οικονομικών Στοιχείων") = False Then
                     .Columns.Remove(Col_Gr_Anagnorismenos_Arithmos_Kartas_Band_Syndromes_List)
+                    For k As Integer = .GroupSummary.Count - 1 To 0 Step -1
+                        If .GroupSummary(k).FieldName = "Πρόβλεψη Τιμής Ανανέωσης" Then .GroupSummary.RemoveAt(k)
+                    Next
                 End If
 
             End With
