@@ -13,6 +13,8 @@ Imports DevExpress.XtraPrinting
 Partial Public Class Syndromes_Send_Info
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
     '----------------------------------------------------------
 
     '----------------------------------------------------------
@@ -264,9 +266,11 @@ Partial Public Class Syndromes_Send_Info
             ' Shrinking by one pixel leaves a one-pixel frame of the blue fill around the
             ' header-coloured inner area.
             rect.Inflate(-1, -1)
-            Dim font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            Using brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(brush, rect)
+            End Using
             e.Appearance.Font = font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
             e.Handled = True
@@ -287,11 +291,13 @@ Partial Public Class Syndromes_Send_Info
             e.DefaultDraw()
             rect = e.Bounds
             rect.Inflate(-1, -1)
-            Dim font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim font = Footer_Font
             ' Group row footers get a red frame, which separates them from the blue-framed total
             ' footer.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rect)
+            Using brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(brush, rect)
+            End Using
             e.Appearance.Font = font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
             e.Handled = True
