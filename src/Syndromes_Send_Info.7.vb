@@ -141,8 +141,9 @@ Partial Public Class Syndromes_Send_Info
 
     Private Sub Grid_List_FocusedViewChanged(sender As Object, e As DevExpress.XtraGrid.ViewFocusEventArgs) Handles Grid_List.FocusedViewChanged
         Try
-            ' Edit is switched off first, so it stays off for any view other than View_Main.
+            ' Edit and Delete are switched off first, so they stay off for any view other than View_Main.
             BTN_Syndromh_Edit.Enabled = False
+            BTN_Syndromh_Delete.Enabled = False
             If e.View Is Nothing Then Exit Sub
 
             Select Case e.View.Name
