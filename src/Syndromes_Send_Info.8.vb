@@ -183,7 +183,7 @@ Partial Public Class Syndromes_Send_Info
             ' The focused view may be the master or a detail level; only the renewals level named
             ' View_Ananewseis is accepted below.
             Dim TMP_View As BandedGridView = If(TypeOf Grid_List.FocusedView Is BandedGridView, CType(Grid_List.FocusedView, BandedGridView), Nothing)
-            If TMP_View.Name <> "View_Ananewseis" OrElse TMP_View.RowCount < 1 OrElse TMP_View.FocusedRowHandle < 0 OrElse TMP_View.GetRowCellValue(TMP_View.FocusedRowHandle, "Κωδ.").ToString = "" Then
+            If TMP_View Is Nothing OrElse TMP_View.Name <> "View_Ananewseis" OrElse TMP_View.RowCount < 1 OrElse TMP_View.FocusedRowHandle < 0 OrElse TMP_View.GetRowCellValue(TMP_View.FocusedRowHandle, "Κωδ.").ToString = "" Then
                 XtraMessageBox.Show("Δεν έχετε επιλέξει εγγραφή.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
@@ -275,6 +275,7 @@ Partial Public Class Syndromes_Send_Info
                     'Delete in DB - Begin
                     SQL_ID_Eidous = RETURN_SINGLE_VALUE("SELECT nr01_yphresias FROM [DEM_DB].m0_syndromes WHERE nr01 = '" & ID_Syndromhs.ToString & "'")
 
+                    If TMP_DataSet.Tables.Contains("Refresh_Katakermatismos_Values") Then TMP_DataSet.Tables.Remove("Refresh_Katakermatismos_Values")
                     If RETURN_SINGLE_VALUE("SELECT katakermatismos_Enabled FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = '" & SQL_ID_Eidous & "'") = True Then
                         ' The years are read before the delete, so the year of the deleted renewal
                         ' is still recalculated. DISTINCT makes each year run once, e.g. renewals
@@ -292,6 +293,8 @@ Partial Public Class Syndromes_Send_Info
                     ' The table exists only when allocation was enabled for the service, so this
                     ' skips the recalculation otherwise.
                     If TMP_DataSet.Tables.Contains("Refresh_Katakermatismos_Values") Then
+                        ' Calc_Them takes the service's split item, not the service.
+                        SQL_ID_Eidous = RETURN_TABLE_PARAMS("SELECT nr01_eidous_katakermatismou FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = @p0", "Eidos", SQL_ID_Eidous).Rows(0)(0).ToString
                         For Each Ek_Row As DataRow In TMP_DataSet.Tables("Refresh_Katakermatismos_Values").Rows
                             Calc_Them(SQL_ID_Eidous, Ek_Row("Έτος").ToString)
                         Next
@@ -354,6 +357,7 @@ Partial Public Class Syndromes_Send_Info
             FROM [DEM_DB].m0_syndromes                  AS `syndromes`
             LEFT JOIN [DEM_DB].m0_syndromes_yphresies   AS `yphresies` ON syndromes.nr01_yphresias = yphresies.nr01
             WHERE yphresies.nr01_eidous_katakermatismou = '" & ID & "'")
+        If String.IsNullOrEmpty(SQL_Eidos_Syndromhs) Then SQL_Eidos_Syndromhs = "NULL"
 
         TMP_SQL_Search = Query_GV_List
 
