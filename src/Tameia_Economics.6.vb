@@ -12,6 +12,8 @@ Partial Public Class Tameia_Economics
 
 #Region " - Declarations - "
 
+    Private ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
 #End Region
 
 #Region " - Footer Row Draws - "
@@ -26,9 +28,11 @@ Partial Public Class Tameia_Economics
             ' Shrinking by one pixel on each side leaves a 1-pixel blue frame around the cell,
             ' filled inside with the header colour.
             irect.Inflate(-1, -1)
-            Dim fn As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim fn As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), irect)
+            Using br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(br, irect)
+            End Using
             e.Appearance.Font = fn
             ' Show the FitlerInfo.DispayText value within the FooterCell.
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, irect)
@@ -44,11 +48,13 @@ Partial Public Class Tameia_Economics
             e.DefaultDraw()
             Dim irect As Rectangle = e.Bounds
             irect.Inflate(-1, -1)
-            Dim fn As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim fn As Font = Footer_Font
             ' Row (group) footers use a red frame, which keeps them apart from the blue
             ' grand-total footer.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), irect)
+            Using br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(br, irect)
+            End Using
             e.Appearance.Font = fn
             ' Show the FitlerInfo.DispayText value within the FooterCell.
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, irect)
