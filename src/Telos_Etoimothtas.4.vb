@@ -246,7 +246,7 @@ Partial Public Class Telos_Etoimothtas
                                     "'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
                     Fr_Load_Row_Filters()
                     Dim SelectedRow As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Input)
-                    LUE_Row_Filter.EditValue = CULng(SelectedRow.Item("Κωδ."))
+                    LUE_Row_Filter.EditValue = SelectedRow.Item("Κωδ.")
 
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
