@@ -11,6 +11,8 @@ Imports System.Drawing.Drawing2D
 Partial Public Class Telos_Etoimothtas
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As Font = New Font("Tahoma", 10.0F, FontStyle.Bold)
+
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
         Dim _Val As Object
         Dim Edit As DevExpress.XtraEditors.TextEdit
@@ -159,7 +161,7 @@ Partial Public Class Telos_Etoimothtas
         Try
             ' Recoloring applies only to headers drawn inside the customization form, and only
             ' when the band has its own header back color.
-            If e.Info.CustomizationForm AndAlso e.Band IsNot Nothing And e.Band.AppearanceHeader.BackColor <> Color.Empty Then
+            If e.Info.CustomizationForm AndAlso e.Band IsNot Nothing AndAlso e.Band.AppearanceHeader.BackColor <> Color.Empty Then
                 e.Appearance.BackColor = e.Band.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
@@ -227,10 +229,12 @@ Partial Public Class Telos_Etoimothtas
             ' leaves a 98x18 fill and a 1-pixel blue frame.
             _Bounds.Inflate(-1, -1)
 
-            Dim _Font As Font = New Font("Tahoma", 10.0F, FontStyle.Bold)
+            Dim _Font As Font = Footer_Font
 
             e.Graphics.FillRectangle(System.Drawing.Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), _Bounds)
+            Using _Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(_Brush, _Bounds)
+            End Using
             e.Appearance.Font = _Font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, _Bounds)
             ' Handled stops the grid from painting its default footer over this one.
@@ -247,11 +251,13 @@ Partial Public Class Telos_Etoimothtas
             Dim _Bounds = e.Bounds
             _Bounds.Inflate(-1, -1)
 
-            Dim _Font As Font = New Font("Tahoma", 10.0F, FontStyle.Bold)
+            Dim _Font As Font = Footer_Font
 
             ' The group footer uses the same layout as the total footer but with a red frame.
             e.Graphics.FillRectangle(System.Drawing.Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), _Bounds)
+            Using _Brush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(_Brush, _Bounds)
+            End Using
             e.Appearance.Font = _Font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, _Bounds)
             e.Handled = True
