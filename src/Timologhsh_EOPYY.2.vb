@@ -124,7 +124,7 @@ Partial Public Class Timologhsh_EOPYY
 
                 FROM [DEM_DB].m1_paraggelies_settings AS `settings`
                 LEFT JOIN [PEG_DB].erpa13   AS `apo`                ON settings.tim_apo                 = apo.nr01                  AND apo.p103 = 1                    /* Από */
-                LEFT JOIN [PEG_DB].erpa13   AS `pros`               ON settings.tim_pros                = pros.nr01                 AND apo.p103 = 1                    /* Προς */
+                LEFT JOIN [PEG_DB].erpa13   AS `pros`               ON settings.tim_pros                = pros.nr01                 AND pros.p103 = 1                   /* Προς */
                 LEFT JOIN [PEG_DB].erpa13   AS `skopoi_diakinhshs`  ON settings.tim_skopos_diakinhshs   = skopoi_diakinhshs.nr01    AND skopoi_diakinhshs.p101 = 1      /* Σκοποί Διακίνησης */
                 LEFT JOIN [PEG_DB].a71      AS `ypokatasthmata`     ON settings.tim_ypokatasthma        = ypokatasthmata.nr01                                           /* Υποκαταστήματα */
                 LEFT JOIN [PEG_DB].a20      AS `oxhmata`            ON settings.tim_oxhma               = oxhmata.nr01                                                  /* Οχήματα Εταιρείας */
@@ -148,6 +148,10 @@ Partial Public Class Timologhsh_EOPYY
             End If
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Load_EOPYY_Settings)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+            For a As Integer = 0 To Me.RibbonPage_Epeksergasia.Groups.Count - 1
+                Me.RibbonPage_Epeksergasia.Groups(a).Enabled = False
+            Next
         End Try
 
     End Sub
