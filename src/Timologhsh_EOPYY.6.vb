@@ -613,17 +613,17 @@ Partial Public Class Timologhsh_EOPYY
                     ' Counts the rows, not distinct names. For example, 37 rows show as "# 37 # ".
                     GV_List.Columns("Επωνυμία").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Επωνυμία", "# {0} # "))
                     ' For example, a total of 1234.5 shows as "1,234.50".
-                    GV_List.Columns("Ποσότητα").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα", "{0:0,0.00 }"))
+                    GV_List.Columns("Ποσότητα").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα", "{0:#,0.00 }"))
 
                     ' Three decimals, matching the column format. For example, 1234.5 shows as
                     ' "1,234.500 € ".
-                    GV_List.Columns("Αρχικό Σύνολο").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Αρχικό Σύνολο", "{0:0,#.000} € "))
+                    GV_List.Columns("Αρχικό Σύνολο").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Αρχικό Σύνολο", "{0:#,0.000} € "))
                     ' Two decimals. For example, 1234.5 shows as "1,234.50 € ".
-                    GV_List.Columns("Έκπτωση (€)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Έκπτωση (€)", "{0:0,#.00} € "))
-                    GV_List.Columns("Επιδότηση ΕΟΠΥΥ (€)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Επιδότηση ΕΟΠΥΥ (€)", "{0:0,#.00} € "))
-                    GV_List.Columns("Τελική Τιμή (Καθαρά)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελική Τιμή (Καθαρά)", "{0:0,#.00} € "))
-                    GV_List.Columns("Τελική Τιμή (Φ.Π.Α)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελική Τιμή (Φ.Π.Α)", "{0:0,#.00} € "))
-                    GV_List.Columns("Τελική Τιμή (Σύνολο)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελική Τιμή (Σύνολο)", "{0:0,#.00} € "))
+                    GV_List.Columns("Έκπτωση (€)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Έκπτωση (€)", "{0:#,0.00} € "))
+                    GV_List.Columns("Επιδότηση ΕΟΠΥΥ (€)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Επιδότηση ΕΟΠΥΥ (€)", "{0:#,0.00} € "))
+                    GV_List.Columns("Τελική Τιμή (Καθαρά)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελική Τιμή (Καθαρά)", "{0:#,0.00} € "))
+                    GV_List.Columns("Τελική Τιμή (Φ.Π.Α)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελική Τιμή (Φ.Π.Α)", "{0:#,0.00} € "))
+                    GV_List.Columns("Τελική Τιμή (Σύνολο)").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελική Τιμή (Σύνολο)", "{0:#,0.00} € "))
 
                 End If
 
