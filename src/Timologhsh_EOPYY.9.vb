@@ -35,11 +35,13 @@ Partial Public Class Timologhsh_EOPYY
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), rec)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), rec)
 
             e.Appearance.Font = fnt
 
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rec)
+
+            fnt.Dispose()
 
             e.Handled = True
 
@@ -280,12 +282,12 @@ Partial Public Class Timologhsh_EOPYY
 #End Region
 #Region "Ribbon"
     Private Sub BAR_TXT_Temaxia_EditValueChanged(sender As Object, e As EventArgs) Handles BAR_TXT_Temaxia.EditValueChanged
-        ' Shares the button with BAR_TXT_2_Kathara_EditValueChanged, so whichever field changed
-        ' last decides its state.
-        BTN_Add_Paraggelia.Enabled = CDec(BAR_TXT_Temaxia.EditValue) > 0
+        ' Shares the button with BAR_TXT_2_Kathara_EditValueChanged, so both fields decide its
+        ' state.
+        BTN_Add_Paraggelia.Enabled = CDec(BAR_TXT_Temaxia.EditValue) > 0 AndAlso CDec(BAR_TXT_2_Kathara.EditValue) > 0
     End Sub
     Private Sub BAR_TXT_2_Kathara_EditValueChanged(sender As Object, e As EventArgs) Handles BAR_TXT_2_Kathara.EditValueChanged
-        BTN_Add_Paraggelia.Enabled = CDec(BAR_TXT_2_Kathara.EditValue) > 0
+        BTN_Add_Paraggelia.Enabled = CDec(BAR_TXT_Temaxia.EditValue) > 0 AndAlso CDec(BAR_TXT_2_Kathara.EditValue) > 0
     End Sub
     Private Sub Spin_Rebate_Poso_EditValueChanged(sender As Object, e As EventArgs) Handles Spin_Rebate_Poso.EditValueChanged
         BTN_Rebate_Refresh.PerformClick()
