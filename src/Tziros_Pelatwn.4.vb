@@ -285,6 +285,12 @@ Partial Public Class Tziros_Pelatwn
                     ' Else branch runs, so colors, widths, alignment and summaries come only from
                     ' what the stored layout holds.
                     .RestoreLayoutFromStream(layoutStream)
+                    GV_List.Columns("Year1").Caption = Year1
+                    GV_List.Columns("Year2").Caption = Year2
+                    GV_List.Columns("Year3").Caption = Year3
+                    GV_List.Columns("Year4").Caption = Year4
+                    GV_List.Columns("Year5").Caption = Year5
+                    GV_List.Columns("Year6").Caption = Year6
 
                 Else
 
@@ -426,6 +432,7 @@ Partial Public Class Tziros_Pelatwn
                 ' These rules are added after the layout branch, so they are applied whether or
                 ' not a layout was restored. Each data bar is scaled across the values of its own
                 ' column, so every year column compares customers only within that year.
+                GV_List.FormatRules.Clear()
                 GV_List.FormatRules.Add(New DevExpress.XtraGrid.GridFormatRule() With {.Column = GV_List.Columns("Τζίρος (Σύνολο)"), .Rule = New FormatConditionRuleDataBar() With {.PredefinedName = "Mint Gradient"}})
                 GV_List.FormatRules.Add(New DevExpress.XtraGrid.GridFormatRule() With {.Column = GV_List.Columns("Τζίρος (Ετήσιος)"), .Rule = New FormatConditionRuleDataBar() With {.PredefinedName = "Mint Gradient"}})
 
