@@ -65,7 +65,7 @@ Partial Public Class Pelates
 					
 				FROM [PEG_DB].a01
 
-				WHERE a01.p0400 IN ([%%Energoi%%])
+				WHERE IFNULL(a01.p0400, '0') IN ([%%Energoi%%])
 				  AND a01.p48	IN ([%%Timokatalogos%%])
 				  AND a01.p02   IN ([%%Tropos_Eisprakshs%%])
 				  AND a01.p03	IN ([%%Kathgoria_1%%])
@@ -252,8 +252,8 @@ Partial Public Class Pelates
 
                 Fr_Load_Row_Filters()
 
-                Dim DRV As DataRowView = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result), DataRowView)
-                LUE_Row_Filter.EditValue = CULng(DRV("Κωδ."))
+                Dim DR As DataRow = TMP_DataSet.Tables("Filters").Select("[Όνομα Φίλτρου] = '" & Result.ToString.Replace("'", "''") & "'", "[Κωδ.] DESC")(0)
+                LUE_Row_Filter.EditValue = CULng(DR("Κωδ."))
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
