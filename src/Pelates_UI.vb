@@ -56,9 +56,9 @@ Partial Public Class Pelates
                     ' Item 6 holds the original value. A list shorter than seven entries throws,
                     ' and the Catch suppresses the tooltip.
                     If Fr_dictionary(key)(6) IsNot Nothing Then
-                        ' The tooltip object combines only the hit type and the row handle, so
-                        ' every cell in one row shares it.
-                        Dim o As Object = hi.HitTest.ToString() & hi.RowHandle.ToString()
+                        ' The tooltip object combines the hit type, the row handle and the
+                        ' column's field name, so each cell has its own.
+                        Dim o As Object = hi.HitTest.ToString() & hi.RowHandle.ToString() & col_name
                         Dim s As String = " Αρχική Τιμή: " & Fr_dictionary(key)(6).ToString
                         info = New ToolTipControlInfo(o, s)
                         info.IconType = ToolTipIconType.Hand
