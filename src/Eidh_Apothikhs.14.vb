@@ -237,7 +237,7 @@ Partial Public Class Eidh_Apothikhs
                     ' The tooltip shows the original value only for a cell with a pending change.
                     If Fr_dictionary(v_Key)(5) IsNot Nothing Then
 
-                        Dim key As Object = hi.HitTest.ToString() & hi.RowHandle.ToString()
+                        Dim key As Object = hi.HitTest.ToString() & hi.RowHandle.ToString() & col
                         Dim text As String = " Αρχική Τιμή: " & Fr_dictionary(v_Key)(5).ToString
                         info = New ToolTipControlInfo(key, text) With {
                             .IconType = ToolTipIconType.Information,
