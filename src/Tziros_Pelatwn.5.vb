@@ -63,7 +63,7 @@ Partial Public Class Tziros_Pelatwn
                 IFNULL((SELECT SUM(IFNULL(t01.p03, 0)) FROM t01 WHERE t01.p01 = a01.p21 AND YEAR(t01.p02) = YEAR(CURRENT_DATE)-5), 0)                                                   AS `Year6`,
                 (SELECT CONCAT(p03, '€ // ', DATEDIFF(CURRENT_DATE, p02), ' Days // ', DATE_FORMAT(p02, '%d/%m/%Y')) FROM t01 WHERE p01= a01.p21 AND p03 > 0 ORDER BY p02 DESC LIMIT 1) AS `Χρέωση`,
                 (SELECT CONCAT(p04, '€ // ', DATEDIFF(CURRENT_DATE, p02), ' Days // ', DATE_FORMAT(p02, '%d/%m/%Y')) FROM t01 WHERE p01= a01.p21 AND p04 > 0 ORDER BY p02 DESC LIMIT 1) AS `Πίστωση`,
-                SUM(IFNULL(t01.p03-t01.p04,0))                                                                                                                                          AS `Υπόλοιπο`,
+                SUM(IFNULL(t01.p03,0)-IFNULL(t01.p04,0))                                                                                                                                AS `Υπόλοιπο`,
                 a01.p27		                                                                                                                                                            AS `Ποσό`,
 		    	a14.p012                                                                                                                                                                AS `Ημέρες`,
 			    a14.p01		                                                                                                                                                            AS `Τρόπος Είσπραξης`
@@ -74,7 +74,7 @@ Partial Public Class Tziros_Pelatwn
             LEFT JOIN i23 ON a01.p48 = i23.p01
             LEFT JOIN a03 ON a01.p03 = a03.p01
             [%%PELATES%%]
-            GROUP BY t01.p01
+            GROUP BY a01.nr01
             [%%Top_10%%]"
 
 
@@ -337,10 +337,13 @@ Partial Public Class Tziros_Pelatwn
 
                 'SET NEW FILTER
                 'GET ROW
-                Dim myRow As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Input)
+                Dim myRow As DataRowView = Nothing
+                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Input.ToString AndAlso (myRow Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(myRow("Κωδ."))) Then myRow = Row
+                Next
                 ' The new row is found by name, so the lookup uses the same name trimmed to 50
                 ' characters that was inserted. Names are not checked for duplicates before the
-                ' insert.
+                ' insert, so of the rows with that name the highest key, the newest, is taken.
                 LUE_Row_Filter.EditValue = CULng(myRow.Item("Κωδ."))
 
                 'SHOW MESSAGE
@@ -388,7 +391,7 @@ Partial Public Class Tziros_Pelatwn
     ''' </summary>
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
-            If LUE_Row_Filter.EditValue Is Nothing Then XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error) : Exit Sub
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error) : Exit Sub
 
             'GET ITEM ID
             Dim TMP_Work_Framework_lvItem As String = LUE_Row_Filter.EditValue.ToString()
