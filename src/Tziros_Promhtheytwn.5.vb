@@ -74,7 +74,7 @@ Partial Public Class Tziros_Promhtheytwn
                 IFNULL((SELECT SUM(IFNULL(t01.p04, 0)) FROM t01 WHERE t01.p01 = a00.p21 AND YEAR(t01.p02) = YEAR(CURRENT_DATE)-5), 0)                                                   AS `Year6`,
                 (SELECT CONCAT(p03, '€ // ', DATEDIFF(CURRENT_DATE, p02), ' Days // ', DATE_FORMAT(p02, '%d/%m/%Y')) FROM t01 WHERE p01= a00.p21 AND p03 > 0 ORDER BY p02 DESC LIMIT 1) AS `Χρέωση`,
                 (SELECT CONCAT(p04, '€ // ', DATEDIFF(CURRENT_DATE, p02), ' Days // ', DATE_FORMAT(p02, '%d/%m/%Y')) FROM t01 WHERE p01= a00.p21 AND p04 > 0 ORDER BY p02 DESC LIMIT 1) AS `Πίστωση`,
-                SUM(IFNULL(t01.p04-t01.p03,0))                                                                                                                                          AS `Υπόλοιπο`,
+                SUM(IFNULL(t01.p04,0)-IFNULL(t01.p03,0))                                                                                                                                AS `Υπόλοιπο`,
                 a00.p27		                                                                                                                                                            AS `Ποσό`,
 		    	a14.p012                                                                                                                                                                AS `Ημέρες`,
 			    a14.p01		                                                                                                                                                            AS `Τρόπος Είσπραξης`
@@ -85,7 +85,7 @@ Partial Public Class Tziros_Promhtheytwn
             LEFT JOIN i23 ON a00.p48 = i23.p01
             LEFT JOIN a05 ON a00.p03 = a05.p01
             [%%PELATES%%]
-            GROUP BY t01.p01
+            GROUP BY a00.nr01
             [%%Top_10%%]"
 
             ' Only the values 1, 2 and 3 are handled. Any other value leaves the [%%PELATES%%]
@@ -319,7 +319,10 @@ Partial Public Class Tziros_Promhtheytwn
 '" & EscapeSTR(Filter_Name.ToString) & "', 
 '" & EscapeSTR(GV_List.ActiveFilterString) & "')")
                 Fr_Load_Row_Filters()
-                Dim selectedRow As DataRowView = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Filter_Name), DataRowView)
+                Dim selectedRow As DataRowView = Nothing
+                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (selectedRow Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(selectedRow("Κωδ."))) Then selectedRow = Row
+                Next
                 ' Selecting the new row applies its filter through EditValueChanged.
                 LUE_Row_Filter.EditValue = CULng(selectedRow("Κωδ."))
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -355,7 +358,7 @@ Partial Public Class Tziros_Promhtheytwn
     Private Sub BTN_Update_Filter_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
 
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
