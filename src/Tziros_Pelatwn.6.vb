@@ -29,7 +29,7 @@ Partial Public Class Tziros_Pelatwn
 #Region "Local Events Handlers (Don't Let raise from Designer)"
     Private Sub BTN_Rename_Filter_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
