@@ -134,6 +134,13 @@ Public Class CustomersTests
                        pel.LUE_Row_Filter.EditValue = CULng(id)
                        Assert.Equal(1, pel.GV_List.RowCount)
                        Assert.Equal(code, CInt(pel.GV_List.GetRowCellValue(0, "Κωδικός")))
+                       ' A filter saved under the name of an older one is the one selected and applied.
+                       pel.GV_List.ActiveFilterString = "[Κωδικός] = " & code
+                       w.Inputs.Enqueue(filterName)
+                       pel.BTN_Save_Filter.PerformClick()
+                       Assert.Equal("[Κωδικός] = " & code, pel.GV_List.ActiveFilterString)
+                       Db.Exec("DELETE FROM [DEM_DB].m0_settings_layout_filters WHERE nr01 = @p0", pel.LUE_Row_Filter.EditValue)
+                       pel.LUE_Row_Filter.EditValue = CULng(id)
                        w.Inputs.Enqueue(filterName & " Β")
                        pel.BTN_Rename_Filter.PerformClick()
                        pel.GV_List.ActiveFilterString = "[Κωδικός] = " & code
@@ -180,6 +187,14 @@ Public Class CustomersTests
                        Assert.Equal(DialogResult.OK, picker.ShowDialog())
                        Assert.Equal(1, listed)
                        Assert.Equal(code, picker.Return_ID)
+                       ' A row chosen from the keyboard, with no click, is the one returned.
+                       Dim keyed As New Search_List_a01 With {.Filter_String = "Πελάτης Επιλογής " & Seq}
+                       w.OnDialog = Sub(f)
+                                        keyed.GV_a01.FocusedRowHandle = 0
+                                        keyed.BTN_OK.PerformClick()
+                                    End Sub
+                       Assert.Equal(DialogResult.OK, keyed.ShowDialog())
+                       Assert.Equal(code, keyed.Return_ID)
                    End Using
                End Sub)
     End Sub
@@ -562,17 +577,26 @@ Public Class CustomersTests
                    Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, MAKEDATE(YEAR(CURRENT_DATE), 1), 40000, 0, 0), " &
                            "(@p0, MAKEDATE(YEAR(CURRENT_DATE) - 1, 1), 25000, 0, 0), (@p0, MAKEDATE(YEAR(CURRENT_DATE), 2), 0, 10000, 0)", acc)
                    Dim recent = NewCustomer("Πελάτης Νέος")
-                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 90000, 0, 0)", Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", recent))
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 90000, 0, 0), (@p0, CURRENT_DATE, NULL, 1000, 0)", Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", recent))
+                   Dim idle = {NewCustomer("Πελάτης Χωρίς Κινήσεις"), NewCustomer("Πελάτης Χωρίς Κινήσεις Β")}
                    Db.Exec("INSERT INTO [PEG_DB].a00 (p19, p21, p0400) VALUES (@p0, @p1, 0)", "Προμηθευτής Τζίρου " & Seq, "50-" & Seq)
                    Dim supplier = Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].a00")
                    Db.Exec("INSERT INTO [PEG_DB].t00 (p01) VALUES (@p0)", "50-" & Seq)
-                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 0, 700, 0), (@p0, CURRENT_DATE, 200, 0, 0)", "50-" & Seq)
+                   Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 0, 700, 0), (@p0, CURRENT_DATE, 200, 0, 0), (@p0, CURRENT_DATE, 100, NULL, 0)", "50-" & Seq)
+                   Db.Exec("INSERT INTO [PEG_DB].a00 (p19, p21, p0400) VALUES (@p0, @p1, 0), (@p2, @p3, 0)", "Προμηθευτής Χωρίς Κινήσεις " & Seq, "50-" & Seq & "-1", "Προμηθευτής Χωρίς Κινήσεις Β " & Seq, "50-" & Seq & "-2")
+                   Dim idleSuppliers = {CInt(supplier) + 1, CInt(supplier) + 2}
                    Using w As New DialogWatcher()
                        Ui.Forms.MainForm.BAR_BTN_Tziros_Pelatwn.PerformClick()
                        Dim t = Ui.Forms.Tziros_Pelatwn
                        Dim h = Row(t.GV_List, "Κωδ.", code)
                        Assert.Equal({65000D, 40000D, 25000D, 55000D}, {"Τζίρος (Σύνολο)", "Year1", "Year2", "Υπόλοιπο"}.Select(Function(c) CDec(t.GV_List.GetRowCellValue(h, c))).ToArray())
-                       Assert.True(Row(t.GV_List, "Κωδ.", recent) >= 0)
+                       Assert.Equal(89000D, CDec(t.GV_List.GetRowCellValue(Row(t.GV_List, "Κωδ.", recent), "Υπόλοιπο")))
+                       Assert.True(idle.All(Function(c) Row(t.GV_List, "Κωδ.", c) >= 0))
+                       ' The no-filter entry is neither updated nor renamed.
+                       t.LUE_Row_Filter.EditValue = "-1"
+                       t.BTN_Update_Filter.PerformClick()
+                       t.BTN_Rename_Filter.PerformClick()
+                       Assert.Equal(2, w.Seen.Where(Function(x) x.Contains("Δεν έχετε επιλέξει φίλτρο.")).Count())
                        t.Chk_Top10.Checked = True
                        t.Spin_Top10_Years.EditValue = 1
                        t.BTN_Refresh.PerformClick()
@@ -586,7 +610,8 @@ Public Class CustomersTests
                        Ui.Forms.MainForm.BAR_BTN_Tziros_Promhtheytwn.PerformClick()
                        Dim s = Ui.Forms.Tziros_Promhtheytwn
                        h = Row(s.GV_List, "Κωδ.", supplier)
-                       Assert.Equal({700D, 700D, 500D}, {"Τζίρος (Σύνολο)", "Year1", "Υπόλοιπο"}.Select(Function(c) CDec(s.GV_List.GetRowCellValue(h, c))).ToArray())
+                       Assert.Equal({700D, 700D, 400D}, {"Τζίρος (Σύνολο)", "Year1", "Υπόλοιπο"}.Select(Function(c) CDec(s.GV_List.GetRowCellValue(h, c))).ToArray())
+                       Assert.True(idleSuppliers.All(Function(c) Row(s.GV_List, "Κωδ.", c) >= 0))
                        s.Close()
                    End Using
                End Sub)
