@@ -370,7 +370,10 @@ Partial Public Class Eidh_Apothikhs
 
                 Call Fr_Load_Row_Filters()
 
-                Dim drv As DataRowView = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(result), DataRowView)
+                Dim drv As DataRowView = Nothing
+                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = result.ToString AndAlso (drv Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(drv("Κωδ."))) Then drv = Filter_Row
+                Next
                 Me.LUE_Row_Filter.EditValue = CULng(drv("Κωδ."))
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
