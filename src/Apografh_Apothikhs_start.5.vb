@@ -35,7 +35,7 @@ Partial Public Class Apografh_Apothikhs_start
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
 
         ' Without a selected filter there is no ID to rename.
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
                                 "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
