@@ -216,7 +216,7 @@ Partial Public Class Yphresies
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
             ' Without a selected filter there is no key to update.
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 DevExpress.XtraEditors.XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -239,7 +239,7 @@ Partial Public Class Yphresies
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
         ' Without a selected filter there is no key to rename.
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             DevExpress.XtraEditors.XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
