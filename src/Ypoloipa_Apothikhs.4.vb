@@ -382,7 +382,7 @@ Partial Public Class Ypoloipa_Apothikhs
         ' check here, so an empty grid filter is stored as it is.
         Try
             ' Έλεγχος Αν Υπάρχει Επιλεγμένο Φίλτρο
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
