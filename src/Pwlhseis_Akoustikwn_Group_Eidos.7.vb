@@ -70,7 +70,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
         Try
             ' Band headers are coloured only inside the column customization form, and only when
             ' the band has a header colour of its own.
-            If e.Info.CustomizationForm AndAlso (e.Band IsNot Nothing And e.Band.AppearanceHeader.BackColor <> Color.Empty) Then
+            If e.Info.CustomizationForm AndAlso (e.Band IsNot Nothing AndAlso e.Band.AppearanceHeader.BackColor <> Color.Empty) Then
                 e.Appearance.BackColor = e.Band.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
@@ -81,7 +81,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
     Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader, GV_Analysh_Ana_Pelath.CustomDrawColumnHeader
         Try
             ' Column headers in the customization form follow the same rule as band headers.
-            If e.Info.CustomizationForm AndAlso (e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
+            If e.Info.CustomizationForm AndAlso (e.Column IsNot Nothing AndAlso e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
                 e.Appearance.BackColor = e.Column.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
@@ -168,12 +168,14 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
             Rec = e.Bounds
             Rec.Inflate(-1, -1)
             Fnt = New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rec)
-            e.Appearance.Font = Fnt
+            Using Fnt
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rec)
+                e.Appearance.Font = Fnt
 
 
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rec)
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rec)
+            End Using
             ' Handled stops the grid from drawing over the custom footer again.
             e.Handled = True
 
@@ -210,11 +212,13 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
             Fnt = New Font("Tahoma", 10, FontStyle.Bold)
             ' Group footers use the same drawing as the view footer, but with a red border instead
             ' of blue.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rec)
-            e.Appearance.Font = Fnt
+            Using Fnt
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rec)
+                e.Appearance.Font = Fnt
 
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rec)
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Rec)
+            End Using
             e.Handled = True
 
         Catch ex As Exception
