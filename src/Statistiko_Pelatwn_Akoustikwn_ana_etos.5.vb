@@ -211,8 +211,11 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
                 Fr_Load_Row_Filters()
 
                 ' The new row is found by its name after the reload. If two saved filters share a
-                ' name, the lookup picks only one of them.
-                Dim CurrentData As DataRowView = CType(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(result), DataRowView)
+                ' name, the one with the highest key, the newest, is taken.
+                Dim CurrentData As DataRowView = Nothing
+                For Each RowView As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If RowView("Όνομα Φίλτρου").ToString = result.ToString AndAlso (CurrentData Is Nothing OrElse CLng(RowView("Κωδ.")) > CLng(CurrentData("Κωδ."))) Then CurrentData = RowView
+                Next
                 LUE_Row_Filter.EditValue = CULng(CurrentData("Κωδ."))
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -269,7 +272,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & CURREN
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
