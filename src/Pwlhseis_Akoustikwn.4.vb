@@ -317,7 +317,11 @@ Partial Public Class Pwlhseis_Akoustikwn
                 ' The lookup is reloaded so the new row and its database key are available.
                 Fr_Load_Row_Filters()
                 '..................................................
-                Dim selectedDrv As DataRowView = DirectCast(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(TMP_Name), DataRowView)
+                ' Names are not unique: of the filters with this name the highest key, the newest, is taken.
+                Dim selectedDrv As DataRowView = Nothing
+                For Each filterDrv As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If filterDrv("Όνομα Φίλτρου").ToString() = TMP_Name.ToString() AndAlso (selectedDrv Is Nothing OrElse CLng(filterDrv("Κωδ.")) > CLng(selectedDrv("Κωδ."))) Then selectedDrv = filterDrv
+                Next
                 ' Selecting the new filter raises EditValueChanged, which reapplies the same
                 ' filter string that was just saved.
                 LUE_Row_Filter.EditValue = CULng(selectedDrv("Κωδ."))
