@@ -245,7 +245,11 @@ Partial Public Class Telos_Etoimothtas
                                     "'" & EscapeSTR(Input.ToString) & "', " & vbNewLine &
                                     "'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
                     Fr_Load_Row_Filters()
-                    Dim SelectedRow As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Input)
+                    ' Names are not unique: of the filters with this name the highest key, the newest, is taken.
+                    Dim SelectedRow As DataRowView = Nothing
+                    For Each FilterRow As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                        If FilterRow.Item("Όνομα Φίλτρου").ToString = Input.ToString AndAlso (SelectedRow Is Nothing OrElse CLng(FilterRow.Item("Κωδ.")) > CLng(SelectedRow.Item("Κωδ."))) Then SelectedRow = FilterRow
+                    Next
                     LUE_Row_Filter.EditValue = SelectedRow.Item("Κωδ.")
 
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
