@@ -53,7 +53,7 @@ Partial Public Class Pwlhseis_Akoustikwn
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Return
         End If
@@ -187,7 +187,7 @@ Partial Public Class Pwlhseis_Akoustikwn
         Try
             ' The header colour is copied only while drawing in the column chooser, so bands there
             ' show the same colour as in the grid.
-            If e.Info.CustomizationForm AndAlso (e.Band IsNot Nothing And e.Band.AppearanceHeader.BackColor <> Color.Empty) Then
+            If e.Info.CustomizationForm AndAlso (e.Band IsNot Nothing AndAlso e.Band.AppearanceHeader.BackColor <> Color.Empty) Then
                 e.Appearance.BackColor = e.Band.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
@@ -199,7 +199,7 @@ Partial Public Class Pwlhseis_Akoustikwn
         Try
             ' The header colour is copied only while drawing in the column chooser, so columns
             ' there show the same colour as in the grid.
-            If e.Info.CustomizationForm AndAlso (e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
+            If e.Info.CustomizationForm AndAlso (e.Column IsNot Nothing AndAlso e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
                 e.Appearance.BackColor = e.Column.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
