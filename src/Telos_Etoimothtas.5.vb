@@ -19,7 +19,7 @@ Partial Public Class Telos_Etoimothtas
         Dim Args As DevExpress.XtraEditors.XtraInputBoxArgs
         Dim QueryString As String
         Dim SelectedFilterNR01 As String
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
             DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -170,7 +170,7 @@ Partial Public Class Telos_Etoimothtas
     End Sub
     Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
         Try
-            If e.Info.CustomizationForm AndAlso e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty Then
+            If e.Info.CustomizationForm AndAlso e.Column IsNot Nothing AndAlso e.Column.AppearanceHeader.BackColor <> Color.Empty Then
                 e.Appearance.BackColor = e.Column.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
