@@ -80,7 +80,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
         Try
             ' Only the column-management window is recoloured, so bands there show the header
             ' colour they have in the grid.
-            If e.Info.CustomizationForm AndAlso e.Band IsNot Nothing And e.Band.AppearanceHeader.BackColor <> Color.Empty Then
+            If e.Info.CustomizationForm AndAlso e.Band IsNot Nothing AndAlso e.Band.AppearanceHeader.BackColor <> Color.Empty Then
                 e.Appearance.BackColor = e.Band.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
@@ -93,7 +93,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
         Try
             ' Same as the band headers: columns in the management window keep their grid header
             ' colour.
-            If e.Info.CustomizationForm AndAlso e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty Then
+            If e.Info.CustomizationForm AndAlso e.Column IsNot Nothing AndAlso e.Column.AppearanceHeader.BackColor <> Color.Empty Then
                 e.Appearance.BackColor = e.Column.AppearanceHeader.BackColor
                 e.Info.AllowColoring = True
             End If
