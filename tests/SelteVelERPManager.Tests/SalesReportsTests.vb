@@ -336,6 +336,19 @@ Public Class SalesReportsTests
                        d.Files.Enqueue(pdf)
                        f.BTN_Export_PDF.PerformClick()
                        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf))
+                       v.ActiveFilterString = "[Στυλ] = 'RIC'"
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       v.ActiveFilterString = "[Στυλ] <> 'RIC'"
+                       Dim second = v.ActiveFilterString
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       Assert.Equal(second, v.ActiveFilterString)
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       d.Inputs.Enqueue("G" & w.T)
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+                       f.LUE_Row_Filter.EditValue = Nothing
                        InPopup(f.PopupContainerControl_Pelates, Sub() f.BTN_Pelates_Uncheck.PerformClick())
                        f.BTN_Refresh.PerformClick()
                        Assert.Equal(0, v.RowCount)
@@ -387,6 +400,19 @@ Public Class SalesReportsTests
                        Assert.Equal(190D, cell("Μεικτός Τζίρος (Calculated)", 1))
                        Assert.Equal(0.75D, cell("RIC", 1))
                        Assert.Equal(0D, cell("RIC", 2))
+                       Assert.Equal(0D, cell("Σύνολο Εργαστηρίου", 1))
+                       v.ActiveFilterString = "[Περιγραφή Ανάλυσης] = 'Τεμάχια'"
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       v.ActiveFilterString = "[Περιγραφή Ανάλυσης] = 'RIC'"
+                       Dim second = v.ActiveFilterString
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       Assert.Equal(second, v.ActiveFilterString)
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       d.Inputs.Enqueue("G" & w.T)
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
                        f.Close()
                    End Using
                End Sub)
@@ -412,6 +438,19 @@ Public Class SalesReportsTests
                        Assert.True(v.RowCount = 2, d.Log)
                        Assert.Equal({3D, 1D}, Col(v, "Τιμολογημένα Τεμάχια"))
                        Assert.Equal(140D, Sum(v, "Τεμάχια x Τιμή Υπερχονδρικής"))
+                       v.ActiveFilterString = "[Κωδικός] = '" & w.Items(0) & "'"
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       v.ActiveFilterString = "[Κωδικός] = '" & w.Items(1) & "'"
+                       Dim second = v.ActiveFilterString
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       Assert.Equal(second, v.ActiveFilterString)
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       d.Inputs.Enqueue("G" & w.T)
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+                       f.LUE_Row_Filter.EditValue = Nothing
                        Dim i = Enumerable.Range(0, f.CHK_LB_Pelates.ItemCount).First(Function(k) f.CHK_LB_Pelates.GetItemValue(k).ToString() = w.Cust.ToString())
                        InPopup(f.PopupContainerControl_Pelates, Sub() f.CHK_LB_Pelates.SetItemChecked(i, True))
                        f.BTN_Refresh.PerformClick()
