@@ -374,6 +374,14 @@ Public Class SalesReportsTests
                        Dim per = DirectCast(v.GetDetailView(0, 0), GridView)
                        Assert.Equal("Cust " & w.T, per.GetRowCellValue(0, "Επωνυμία Πελάτη").ToString())
                        Assert.Equal(150D, Sum(per, "Αξία Κίνησης (Με Φόρους)"))
+                       v.ActiveFilterString = "[Κωδ. Είδους Κίνησης] = '" & w.Items(0) & "'"
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       v.ActiveFilterString = "[Κωδ. Είδους Κίνησης] = '" & w.Items(1) & "'"
+                       Dim second = v.ActiveFilterString
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       Assert.Equal(second, v.ActiveFilterString)
                        f.Close()
                    End Using
                End Sub)
