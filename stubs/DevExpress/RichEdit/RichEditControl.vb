@@ -31,8 +31,13 @@ Namespace DevExpress.XtraRichEdit
         Public Property ZoomFactor As Single = 1.0F
     End Class
 
+    Public Class SimpleView
+        Public Property ZoomFactor As Single = 1.0F
+    End Class
+
     Public Class RichEditViews
         Public ReadOnly Property PrintLayoutView As New PrintLayoutView()
+        Public ReadOnly Property SimpleView As New SimpleView()
     End Class
 
     Public Class RichEditControl
