@@ -948,15 +948,16 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
             ' Shrinking by 1 on each side leaves a 1-pixel border. For example, 100x20 bounds give
             ' a 98x18 inner area starting at offset 1.
             R.Inflate(-1, -1)
-            Dim HighlightItemFont As System.Drawing.Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Using HighlightItemFont As New Font("Tahoma", 10, FontStyle.Bold), HighlightBackBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
-            ' The full bounds are filled blue and the inner area with the header colour, so only
-            ' the border stays blue.
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), R)
+                ' The full bounds are filled blue and the inner area with the header colour, so only
+                ' the border stays blue.
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(HighlightBackBrush, R)
 
-            e.Appearance.Font = HighlightItemFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, R)
+                e.Appearance.Font = HighlightItemFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, R)
+            End Using
             e.Handled = True
             '/// Make Bold and FontSize On Custom Summary Cells.
 
@@ -978,15 +979,16 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
             '/// Make Bold and FontSize On Custom Summary Cells.
             Dim R As Rectangle = e.Bounds
             R.Inflate(-1, -1)
-            Dim HighlightItemFont As System.Drawing.Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Using HighlightItemFont As New Font("Tahoma", 10, FontStyle.Bold), HighlightBackBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
 
-            ' The group footer uses the same scheme as the main footer, with a red border instead
-            ' of blue.
-            e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), R)
+                ' The group footer uses the same scheme as the main footer, with a red border instead
+                ' of blue.
+                e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
+                e.Graphics.FillRectangle(HighlightBackBrush, R)
 
-            e.Appearance.Font = HighlightItemFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, R)
+                e.Appearance.Font = HighlightItemFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, R)
+            End Using
             e.Handled = True
             '/// Make Bold and FontSize On Custom Summary Cells.
 
