@@ -521,7 +521,7 @@ Public Class Settings_Users
 	End Sub
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing Then
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			End If
@@ -540,7 +540,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 		End Try
 	End Sub
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing Then
+		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End If
@@ -747,11 +747,12 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 			e.DefaultDraw()
 			Dim bounds As Rectangle = e.Bounds
 			bounds.Inflate(-1, -1)
-			Dim font As New Font("Tahoma", 10, FontStyle.Bold)
-			e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
-			e.Appearance.Font = font
-			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bounds)
+			Using font As New Font("Tahoma", 10, FontStyle.Bold), backBrush As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+				e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+				e.Graphics.FillRectangle(backBrush, bounds)
+				e.Appearance.Font = font
+				e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bounds)
+			End Using
 			e.Handled = True
 		Catch ex As Exception
 		End Try
