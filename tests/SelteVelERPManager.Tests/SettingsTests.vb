@@ -66,6 +66,16 @@ Public Class SettingsTests
                        Assert.Contains("peg_erp00", f.LB_PEG.Items.Cast(Of Object).Select(Function(o) o.ToString))
                        f.BTN_Create_Database.PerformClick()
                        Assert.True(d.SawText("Η νέα Data Base [" & name & "] κατασκευάστηκε επιτυχώς."), d.Log)
+                       ' A name in capitals, as the offered ERP_Manager, is kept in lower case by the server, and one
+                       ' sorting before the chosen ERP database leaves that choice where it was.
+                       Dim upper = Unique("A11DB")
+                       f.LB_PEG.SelectedItem = "peg_erp00"
+                       d.Inputs.Enqueue(upper)
+                       f.BTN_Create_Database.PerformClick()
+                       Assert.True(d.SawText("Η νέα Data Base [" & upper & "] κατασκευάστηκε επιτυχώς."), d.Log)
+                       Assert.Equal("peg_erp00", f.LB_PEG.SelectedItem)
+                       Assert.Equal(upper.ToLower, f.LB_DEM.SelectedItem)
+                       Db.Exec("DROP DATABASE `" & upper & "`")
                        d.Inputs.Enqueue(name) : d.Inputs.Enqueue("Αναζήτηση σε αποθηκευτικό μέσο")
                        d.Files.Enqueue(Path.Combine(Here, "DB Files", "1.0.0.1.sql"))
                        f.BTN_DataBase_Update.PerformClick()
@@ -227,6 +237,10 @@ Public Class SettingsTests
                            Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE table_name = 'm0_users'")))
                            Assert.True(Check_User_Access(user, "Λογιστήριο", "Εργαζόμενοι / Πρόσβαση στη Φόρμα"))
                            Assert.False(Check_User_Access(user, "Λογιστήριο", "Απόδοση Φ.Π.Α / Πρόσβαση στη Φόρμα"))
+                           f.LUE_Row_Filter.EditValue = "-1"
+                           d.Inputs.Enqueue("Φίλτρο")
+                           f.BTN_Rename_Filter.PerformClick()
+                           Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
                            f.Close()
                        End Using
                    Finally
@@ -283,6 +297,10 @@ Public Class SettingsTests
                        f.BTN_Remove_Record.PerformClick()
                        Assert.True(d.SawText("Η διαγραφή ολοκληρώθηκε επιτυχώς."), d.Log)
                        Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users_tmhmata WHERE nr01 = @p0", id)))
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       d.Inputs.Enqueue("Φίλτρο")
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
                        f.Close()
                        users.Close()
                    End Using
