@@ -44,6 +44,8 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
             e.Graphics.FillRectangle(brush, rect)
             e.Appearance.Font = bFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, rect)
+            brush.Dispose()
+            bFont.Dispose()
             e.Handled = True
 
         Catch ex As Exception
