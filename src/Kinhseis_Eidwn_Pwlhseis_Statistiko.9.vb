@@ -172,7 +172,8 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        Try
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Else
             ' Read before the reload, which resets EditValue to Nothing. The reselect below
@@ -199,6 +200,10 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
                 XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
+        Catch Exception As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & ControlChars.NewLine & "Σφάλμα: " & Exception.Message & " " &
+                                If(Exception.InnerException IsNot Nothing, Exception.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick
