@@ -105,10 +105,12 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
                     'Φόρτωση Φίλτρων
                     Fr_Load_Row_Filters()
 
-                    ' Names are not checked for uniqueness. If another saved filter has the same
-                    ' name, this lookup by display text can select that row instead of the new
-                    ' one.
-                    Dim View As DataRowView = DirectCast(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Filter_Name), DataRowView)
+                    ' Names are not checked for uniqueness. Of the filters with this name, the one
+                    ' with the highest key, the newest, is taken.
+                    Dim View As DataRowView = Nothing
+                    For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                        If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (View Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(View("Κωδ."))) Then View = Row
+                    Next
                     LUE_Row_Filter.EditValue = CULng(View("Κωδ."))
 
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
