@@ -58,7 +58,11 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
                 ' The new filter's key is read back from the reloaded lookup by its display name,
                 ' so the reload must come first. If no row matches, the exception lands in the
                 ' handler below after the insert has already run.
-                Dim Drv As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result_Name)
+                ' Of the filters with this name, the one with the highest key, the newest, is taken.
+                Dim Drv As DataRowView = Nothing
+                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Result_Name.ToString AndAlso (Drv Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(Drv("Κωδ."))) Then Drv = Row
+                Next
                 ' The key is applied as ULong, the same type used when reselecting after an update
                 ' or rename.
                 LUE_Row_Filter.EditValue = CULng(Drv("Κωδ."))
@@ -119,7 +123,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
     ''' Unlike the other filter handlers, this method has no Try block of its own.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
