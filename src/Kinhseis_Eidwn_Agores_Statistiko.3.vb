@@ -24,6 +24,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
             With GV_List
                 .Name = "View_Main"
                 .ViewCaption = "Λίστα Αποτελεσμάτων"
+                .FormatRules.Clear()
                 .Columns.Clear()
                 .Bands.Clear()
                 ' Layouts are stored with appearance, data settings and format rules, so saved
