@@ -22,6 +22,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
 
                 ' Clears existing columns and bands so the view is rebuilt from empty. The name
                 ' lookups below expect each field name to appear only once.
+                .FormatRules.Clear()
                 .Columns.Clear()
                 .Bands.Clear()
 
