@@ -26,6 +26,7 @@ Partial Class Kinhseis_Eidwn_Agores_Statistiko
 
             ' Columns and bands are cleared first so that calling this again does not add a second
             ' copy of each column and band.
+            View_Days.FormatRules.Clear()
             View_Days.Columns.Clear()
             View_Days.Bands.Clear()
 
