@@ -27,6 +27,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             Me.View_Mhnes.Name = "View_Mhnes"
             Me.View_Mhnes.ViewCaption = "Ανάλυση Μηνών"
             ' Columns and bands are cleared first, so the view is rebuilt rather than extended.
+            Me.View_Mhnes.FormatRules.Clear()
             Me.View_Mhnes.Columns.Clear()
             Me.View_Mhnes.Bands.Clear()
 
