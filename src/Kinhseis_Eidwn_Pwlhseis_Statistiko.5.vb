@@ -22,6 +22,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
                 .ViewCaption = "Ανάλυση Ημερών"
                 ' Clearing columns and bands first lets this setup run again without doubling
                 ' bands, columns or per-column settings.
+                .FormatRules.Clear()
                 .Columns.Clear()
                 .Bands.Clear()
 
