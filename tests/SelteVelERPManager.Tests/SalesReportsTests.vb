@@ -202,6 +202,15 @@ Public Class SalesReportsTests
                        Using wb As New ClosedXML.Excel.XLWorkbook(xlsx)
                            Assert.Contains(wb.Worksheets.First().CellsUsed(), Function(c) c.GetString() = "Sub " & w.T)
                        End Using
+                       InPopup(f.PopupContainerControl_Ypoomades, Sub() f.BTN_Ypoomades_Uncheck.PerformClick())
+                       f.BTN_Refresh.PerformClick()
+                       Assert.True(v.RowCount = 1 AndAlso Not d.SawText("Μη Αναμενόμενο Σφάλμα"), d.Log)
+                       v.ActiveFilterString = "[Καθαρή Αξία] >= 0"
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο.") AndAlso Not d.SawText("Μη Αναμενόμενο Σφάλμα"), d.Log)
                        f.Close()
                    End Using
                End Sub)
@@ -221,6 +230,15 @@ Public Class SalesReportsTests
                        Dim f = Open(Ui.Forms.MainForm.BAR_BTN_Kinhseis_Eidwn_Agores_Statistiko, Function() Ui.Forms.Kinhseis_Eidwn_Agores_Statistiko, w.Day, w.Day.AddDays(35))
                        Dim v = f.GV_List
                        YearRow(v, w, d.Log, {100D, 124D, 7D, 100D}, {80D, 20D}, {40D, 40D, 20D}, {40D, 60D})
+                       InPopup(f.PopupContainerControl_Ypoomades, Sub() f.BTN_Ypoomades_Uncheck.PerformClick())
+                       f.BTN_Refresh.PerformClick()
+                       Assert.True(v.RowCount = 1 AndAlso Not d.SawText("Μη Αναμενόμενο Σφάλμα"), d.Log)
+                       v.ActiveFilterString = "[Καθαρή Αξία] >= 0"
+                       d.Inputs.Enqueue("F" & w.T)
+                       f.BTN_Save_Filter.PerformClick()
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο.") AndAlso Not d.SawText("Μη Αναμενόμενο Σφάλμα"), d.Log)
                        InPopup(f.PopupContainerControl_Katasthmata, Sub() f.BTN_Katasthmata_Uncheck.PerformClick())
                        f.BTN_Refresh.PerformClick()
                        Assert.True(d.SawText("Δεν έχετε επιλέξει κανένα κατάστημα"), d.Log)
@@ -499,6 +517,15 @@ Public Class SalesReportsTests
                        d.YesTo = "Θέλετε να διαγράψετε το φίλτρο [G" & w.T & "]"
                        f.BTN_Delete_Filter.PerformClick()
                        Assert.Equal(0, rows().Rows.Count)
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       f.BTN_Rename_Filter.PerformClick()
+                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+                       For Each item In w.Items
+                           v.ActiveFilterString = "[Κωδικός Είδους Κίνησης] = '" & item & "'"
+                           d.Inputs.Enqueue("H" & w.T)
+                           f.BTN_Save_Filter.PerformClick()
+                       Next
+                       Assert.Equal(CULng(rows().Compute("MAX(nr01)", "")), CULng(f.LUE_Row_Filter.EditValue))
                        v.Columns("Επωνυμία Πελάτη").Visible = False
                        f.Close()
                        Ui.Pump(200)
