@@ -17,7 +17,7 @@ Partial Public Class Misthodosia_Add_Mass
             Dim D_Empl_ID As String = GV_List.GetRowCellValue(I, "ID Εργαζόμενου").ToString
             '-----------------------------------------------------------------------------------------------------
 
-            Select Case Combo_Typos.EditValue.ToString
+            Select Case D_Typos
                 Case "Μισθοδοσία"
                     ' Monthly salary counts as already recorded only for the same year, month,
                     ' type and employee.
@@ -62,8 +62,8 @@ ergazomenos_nr01 = '" & EscapeSTR(D_Empl_ID) & "'")) > 0 Then
                 '[%%Mhnas%%]'                                             AS `Μήνας`,
                 '[%%Typos%%]'                                             AS `Τύπος`,
                 t07.p02                                                   AS `Κατάστημα Εργασίας`,
-                M0_ergazomenoi.nr01                                       AS `ID Εργαζόμενου`,
-                CONCAT(M0_ergazomenoi.epwnymo, ' ', M0_ergazomenoi.onoma) AS `Εργαζόμενος`,
+                m0_ergazomenoi.nr01                                       AS `ID Εργαζόμενου`,
+                CONCAT(m0_ergazomenoi.epwnymo, ' ', m0_ergazomenoi.onoma) AS `Εργαζόμενος`,
                 [%%Paroxh1%%]                                             AS `Παροχή 1`,
                 [%%Paroxh2%%]                                             AS `Παροχή 2`,
                 [%%Paroxh3%%]                                             AS `Παροχή 3`,
@@ -82,11 +82,11 @@ ergazomenos_nr01 = '" & EscapeSTR(D_Empl_ID) & "'")) > 0 Then
                 [%%FMY%%]                                                 AS `Σύνολο Φ.Μ.Υ`,                                       
                 [%%Synolo_Plhrwmwn%%]                                     AS `Σύνολο Πληρωμών (Από Εργοδότη)`
 
-            FROM [DEM_DB].M0_ergazomenoi
+            FROM [DEM_DB].m0_ergazomenoi
             LEFT JOIN [PEG_DB].t07 ON m0_ergazomenoi.katasthma_id = t07.p01
-            LEFT JOIN [DEM_DB].m0_ergazomenoi_misthos AS `Misthos` ON m0_ergazomenoi.nr01 = misthos.ergazomenos_nr01
+            LEFT JOIN [DEM_DB].m0_ergazomenoi_misthos AS `misthos` ON m0_ergazomenoi.nr01 = misthos.ergazomenos_nr01
             WHERE enabled = True
-            ORDER BY M0_ergazomenoi.nr01"
+            ORDER BY m0_ergazomenoi.nr01"
 
             '-------------------------------------------------------------------------------------------------------------
             SQL_Query = SQL_Query.Replace("[%%Etos%%]", EscapeSTR(Spin_Year.EditValue.ToString))
@@ -355,13 +355,15 @@ ergazomenos_nr01 = '" & EscapeSTR(D_Empl_ID) & "'")) > 0 Then
 '" & EscapeSTR(CStr(GV_List.ActiveFilterString)) & "')")
 
             Fr_Load_Row_Filters()
-            ' The new row is found by its name because its key is only known after the reload.
-            ' Names are not unique-checked before the insert, so with a duplicate name the lookup
-            ' can return an earlier filter that has the same name.
-            Dim NewFilterID As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(InputResult)
+            ' The new row is found by its name and the highest key, because its key is only known
+            ' after the reload and names are not unique.
+            Dim NewFilterID As ULong = 0
+            For Each FilterRow As DataRow In TMP_DataSet.Tables("Filters").Rows
+                If FilterRow("Όνομα Φίλτρου").ToString = InputResult.ToString Then NewFilterID = Math.Max(NewFilterID, CULng(FilterRow("Κωδ.")))
+            Next
             ' Setting the key selects the new filter, and EditValueChanged applies its criteria to
             ' the grid.
-            LUE_Row_Filter.EditValue = CULng(NewFilterID("Κωδ."))
+            LUE_Row_Filter.EditValue = NewFilterID
 
             XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
