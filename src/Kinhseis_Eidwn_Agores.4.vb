@@ -296,7 +296,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
         Try
             ' Only data rows qualify (group rows have negative handles); the stock menu is cleared
             ' and replaced by the three copy items.
-            If e.MenuType = GridMenuType.User AndAlso e.HitInfo.Column IsNot Nothing AndAlso e.HitInfo.RowHandle > -1 Then
+            If e.MenuType = GridMenuType.Row AndAlso e.HitInfo.Column IsNot Nothing AndAlso e.HitInfo.RowHandle > -1 Then
                 e.Menu.Items.Clear()
                 ' The check state is read from Copy_Headers_Enabled so the choice survives each
                 ' time the menu is rebuilt.
