@@ -53,6 +53,24 @@ Public Class PayrollTests
         Return CDec(view.GetRowCellValue(Row(view, field, value), column))
     End Function
 
+    ''' <summary>A right click on a cell: the grid builds its row menu (the form adds its items) and the test takes it instead of showing it.</summary>
+    Private Shared Function RightClick(grid As DevExpress.XtraGrid.GridControl, view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String) As DevExpress.XtraGrid.Menu.GridViewMenu
+        Dim menu As DevExpress.XtraGrid.Menu.GridViewMenu = Nothing
+        Dim take = Sub(s As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
+                       menu = e.Menu
+                       e.Allow = False
+                   End Sub
+        AddHandler view.PopupMenuShowing, take
+        view.FocusedRowHandle = handle
+        view.FocusedColumn = view.Columns(field)
+        Ui.Pump(100)
+        Dim dgv = Ui.AllControls(grid).OfType(Of DataGridView)().First()
+        Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is view.Columns(field)).Index, handle, False)
+        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
+        RemoveHandler view.PopupMenuShowing, take
+        Return menu
+    End Function
+
     <Fact>
     Public Sub Employees_are_added_edited_and_deleted_from_the_list()
         Ui.Run(Sub()
@@ -134,6 +152,8 @@ Public Class PayrollTests
                    Dim name = "", emp = NewEmployee(name)
                    Dim labels = Db.Table("SELECT paroxh1, paroxh2, paroxh3 FROM [DEM_DB].m0_ergazomenoi_misthos_paroxes WHERE nr01 = 1").Rows(0).ItemArray
                    Try
+                       ' The labels are saved even when their settings row is missing.
+                       Db.Exec("DELETE FROM [DEM_DB].m0_ergazomenoi_misthos_paroxes WHERE nr01 = 1")
                        Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
                            r.On(Of Paroxes_Edit)(Sub(d)
                                                      d.Chk_Paroxh1.Checked = True : d.TXT_Paroxh1.Text = "Κάρτα " & Seq
@@ -147,7 +167,9 @@ Public Class PayrollTests
                            Assert.Equal("Κάρτα " & Seq & "|", String.Join("|", Db.Table("SELECT paroxh1, paroxh2 FROM [DEM_DB].m0_ergazomenoi_misthos_paroxes WHERE nr01 = 1").Rows(0).ItemArray))
 
                            Dim costs As String = Nothing, caption As String = Nothing, listed As Object() = Nothing
+                           Dim keyless = CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthos WHERE IFNULL(ergazomenos_nr01, 0) = 0"))
                            r.On(Of Misthos_Ergazomenou_Add_Edit)(Sub(d)
+                                                                     d.BTN_OK.PerformClick()
                                                                      d.LUE_Ergazomenoi.EditValue = emp
                                                                      caption = d.Lab_Paroxh1.Text
                                                                      d.Spin_Paroxh1.EditValue = 50 : d.Spin_Bonus.EditValue = 100 : d.Spin_Misthos.EditValue = 1000
@@ -163,7 +185,8 @@ Public Class PayrollTests
                                                             m.BTN_Add_Record.PerformClick()
                                                         End Sub)
                            erg.BTN_Rythmish_Misthwn.PerformClick()
-                           r.Check("Υπάρχει ήδη ρύθμιση μισθού για τον συγκεκριμένο εργαζόμενο")
+                           r.Check("Παρακαλώ επιλέξτε εργαζόμενο", "Υπάρχει ήδη ρύθμιση μισθού για τον συγκεκριμένο εργαζόμενο")
+                           Assert.Equal(keyless, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthos WHERE IFNULL(ergazomenos_nr01, 0) = 0")))
                            Assert.Equal("Παροχή 1 - Κάρτα " & Seq & ":", caption)
                            ' 50 x 12 + (1100 + 500) x 14 = 23000 a year; 23000 / 12 = 1916.67 a month; / 160 hours = 11.98.
                            Assert.Equal("1650|23000|1916,67|11,98", costs)
@@ -192,6 +215,7 @@ Public Class PayrollTests
                            erg.Close()
                        End Using
                    Finally
+                       Db.Exec("INSERT IGNORE INTO [DEM_DB].m0_ergazomenoi_misthos_paroxes (nr01) VALUES (1)")
                        Db.Exec("UPDATE [DEM_DB].m0_ergazomenoi_misthos_paroxes SET paroxh1 = @p0, paroxh2 = @p1, paroxh3 = @p2 WHERE nr01 = 1", labels)
                    End Try
                End Sub)
@@ -245,6 +269,15 @@ Public Class PayrollTests
                        Assert.Equal("550,00|Διόρθωση", String.Join("|", Db.Table("SELECT misthos, info FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE nr01 = @p0", gift).Rows(0).ItemArray))
                        Assert.Equal(550D, Cell(m.GV_List, "Κωδ.", gift, "Μισθός"))
 
+                       ' A right-click on a row gives the copy and add/edit/delete items; its edit item opens that row.
+                       r.On(Of Misthodosia_Add_Edit)(Sub(d) shown.Add(d.Combo_Typos.Text & "|" & d.Spin_Misthos.Value))
+                       Dim menu = RightClick(m.Grid_List, m.GV_List, Row(m.GV_List, "Κωδ.", pay), "Κωδ.")
+                       Assert.Equal("Ενεργοποίηση Κεφαλίδων|Αντιγραφή|Αντιγραφή (Formated)|Προσθήκη Μισθοδοσίας|Διαχείριση Μισθοδοσίας|Διαγραφή Μισθοδοσίας",
+                                    String.Join("|", menu.Items.Cast(Of DevExpress.Utils.Menu.DXMenuItem)().Select(Function(i) i.Caption)))
+                       GetType(DevExpress.Utils.Menu.DXMenuItem).GetMethod("GenerateClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).
+                           Invoke(menu.Items.Cast(Of DevExpress.Utils.Menu.DXMenuItem)().First(Function(i) i.Caption = "Διαχείριση Μισθοδοσίας"), Nothing)
+                       Assert.Equal("Μισθοδοσία|1000", shown.Last)
+
                        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "jobs18_" & Seq & ".xlsx")
                        r.Files.Enqueue(xlsx) : r.MessageAnswer = DialogResult.No
                        m.BTN_Export_XLSX.PerformClick()
@@ -287,6 +320,10 @@ Public Class PayrollTests
                                                          d.GV_List.SetRowCellValue(Row(d.GV_List, "ID Εργαζόμενου", a), "Ποσό Πληρωμής", 300D)
                                                          d.GV_List.SetRowCellValue(Row(d.GV_List, "ID Εργαζόμενου", b), "Μισθός", 1200D)
                                                          listed &= " " & Cell(d.GV_List, "ID Εργαζόμενου", b, "Σύνολο Πληρωμών (Από Εργοδότη)")
+                                                         ' A cleared amount counts as zero in the totals.
+                                                         d.GV_List.SetRowCellValue(Row(d.GV_List, "ID Εργαζόμενου", b), "Bonus", DBNull.Value)
+                                                         listed &= " " & Cell(d.GV_List, "ID Εργαζόμενου", b, "Σύνολο Πληρωμών (Από Εργοδότη)")
+                                                         d.GV_List.SetRowCellValue(Row(d.GV_List, "ID Εργαζόμενου", b), "Bonus", 100D)
                                                          d.BTN_Add_Mass.PerformClick()
                                                      End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
@@ -294,7 +331,7 @@ Public Class PayrollTests
                        Ui.Forms.Misthodosia.BTN_Add_Mass.PerformClick()
                        r.Check("Ο μισθός του εργαζόμενου [" & nc & " Α] είναι μηδενικός.", "Θέλετε να διαγράψετε την εγγραφή μισθοδοσίας του Εργαζόμενου [" & nc & " Α] ?",
                                "Καταχωρήθηκε επιτυχώς, [Μισθοδοσία] για [2] εργαζόμενους.")
-                       Assert.Equal(a & ":T " & b & ":T " & c & ":T 1850", listed)
+                       Assert.Equal(a & ":T " & b & ":T " & c & ":T 1850 1750", listed)
                        Assert.Equal(a & "|Μισθοδοσία|1000,00 " & b & "|Μισθοδοσία|1200,00",
                                     String.Join(" ", Db.Table("SELECT ergazomenos_nr01, typos, misthos FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE year = 1995 AND month = 3 AND ergazomenos_nr01 IN (@p0, @p1, @p2) ORDER BY ergazomenos_nr01", a, b, c).Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
                        Assert.Equal("300,00|Πληρωμή από Καταχώρηση Μαζικής Μισθοδοσίας", String.Join("|", Db.Table("SELECT poso, sxolia FROM [DEM_DB].m0_ergazomenoi_misthodosia_plhrwmes WHERE ergazomenos_nr01 = @p0", a).Rows(0).ItemArray))
