@@ -72,7 +72,7 @@ Partial Public Class Misthodosia_Add_Mass
 
             Next
 
-            XtraMessageBox.Show(Me, "Καταχωρήθηκε επιτυχώς, [" & Combo_Typos.EditValue.ToString & "] για [" & GV_List.RowCount & "] εργαζόμενους.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            XtraMessageBox.Show(Me, "Καταχωρήθηκε επιτυχώς, [" & GV_List.GetRowCellValue(0, "Τύπος").ToString & "] για [" & GV_List.RowCount & "] εργαζόμενους.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.DialogResult = DialogResult.OK
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Add_Click)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
