@@ -593,10 +593,12 @@ Public Class Misthos_Ergazomenou
                     "'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
 
                 Fr_Load_Row_Filters()
-                ' Names are not unique; lookup by display text takes the first matching row, which
-                ' with a repeated name may be an older filter.
-                Dim REP_LUE_Data As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(ΑpodexiΌnοματοςΦίλτρου)
-                LUE_Row_Filter.EditValue = CULng(REP_LUE_Data("Κωδ."))
+                ' Names are not unique, so the new filter is the row with this name and the highest key.
+                Dim NewFilterID As ULong = 0
+                For Each FilterRow As DataRow In TMP_DataSet.Tables("Filters").Rows
+                    If FilterRow("Όνομα Φίλτρου").ToString = ΑpodexiΌnοματοςΦίλτρου.ToString Then NewFilterID = Math.Max(NewFilterID, CULng(FilterRow("Κωδ.")))
+                Next
+                LUE_Row_Filter.EditValue = NewFilterID
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
