@@ -417,12 +417,15 @@ Partial Public Class Serial_Numbers
                 'arxikopoihthike
                 Fr_Load_Row_Filters()
                 ' After the reload the new entry is found by its name, using the same shortened
-                ' text that was stored. Names are not unique, so with duplicates the first
-                ' matching row is selected.
-                Dim row As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(result)
+                ' text that was stored. Names are not unique, so with duplicates the highest key
+                ' (the newest row) is selected.
+                Dim newKey As ULong = 0
+                For Each row As DataRow In TMP_DataSet.Tables("Filters").Rows
+                    If row("Όνομα Φίλτρου").ToString = result.ToString AndAlso row("Κωδ.").ToString <> "-1" Then newKey = Math.Max(newKey, CULng(row("Κωδ.")))
+                Next
                 ' Setting the key raises EditValueChanged, which applies the saved filter to the
                 ' grid.
-                LUE_Row_Filter.EditValue = CULng(row("Κωδ."))
+                LUE_Row_Filter.EditValue = newKey
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
