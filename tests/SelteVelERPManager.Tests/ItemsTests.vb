@@ -86,6 +86,7 @@ Public Class ItemsTests
     ''' <summary>Saves the grid's filter twice under one name, with a different filter each time: the filter just saved is
     ''' the one applied.</summary>
     Private Shared Sub SaveFilterTwiceUnderOneName(w As DialogWatcher, view As GridView, save As DevExpress.XtraBars.BarButtonItem, name As String, pno As String)
+        Dim before = w.Seen.Count
         w.Answer = Function(d) DialogResult.OK
         w.OnDialog = Sub(d)
                          Dim ed = Ui.AllControls(d).OfType(Of DevExpress.XtraEditors.BaseEdit)().FirstOrDefault()
@@ -97,7 +98,7 @@ Public Class ItemsTests
             Assert.Equal(flt, view.ActiveFilterString)
         Next
         Assert.Equal(2L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_settings_layout_filters WHERE type = 'Filter' AND name = @p0", name)))
-        Assert.False(w.SawText("Μη Αναμενόμενο Σφάλμα"), w.Log)
+        Assert.False(w.Seen.Skip(before).Any(Function(s) s.Contains("Μη Αναμενόμενο Σφάλμα")), w.Log)
         w.OnDialog = Nothing
         view.ActiveFilterString = ""
     End Sub
@@ -652,6 +653,7 @@ Public Class ItemsTests
                        f.RDG_Diathesimothta.EditValue = "3"
                        f.BTN_Refresh.PerformClick()
                        Assert.Equal(0D, CDec(f.GV_List.GetRowCellValue(Row(f.GV_List, "Serial Number", sn2), "Τεμάχια")))
+                       SaveFilterTwiceUnderOneName(w, f.GV_List, f.BTN_Save_Filter, "Φίλτρο " & pno, pno)
                        f.Close()
                    End Using
                End Sub)

@@ -293,6 +293,20 @@ Public Class PayrollTests
                        m.BTN_Refresh.PerformClick()
                        Assert.Equal("-1 " & gift.ToString, Row(m.GV_List, "Κωδ.", pay) & " " & m.GV_List.GetRowCellValue(Row(m.GV_List, "ID Εργαζόμενου", emp), "Κωδ.").ToString)
                        r.Check()
+                       ' A filter saved under the name of an older one is the one selected and applied; the no-filter row is none to update.
+                       m.GV_List.ActiveFilterString = "[Κωδ.] >= 0"
+                       r.Inputs.Enqueue("Φίλτρο " & Seq)
+                       m.BTN_Save_Filter.PerformClick()
+                       m.GV_List.ActiveFilterString = "[Κωδ.] >= 1"
+                       Dim newer = m.GV_List.ActiveFilterString
+                       r.Inputs.Enqueue("Φίλτρο " & Seq)
+                       m.BTN_Save_Filter.PerformClick()
+                       Assert.Equal(newer, m.GV_List.ActiveFilterString)
+                       m.LUE_Row_Filter.EditValue = "-1"
+                       m.BTN_Update_Filter.PerformClick()
+                       r.Check("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Δεν έχετε επιλέξει φίλτρο.")
+                       Assert.False(r.SawText("Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου."), r.Log)
+                       m.LUE_Row_Filter.EditValue = Nothing
                        m.Close()
                    End Using
                End Sub)
@@ -608,6 +622,22 @@ Public Class PayrollTests
                        f.BTN_Remove_Record.PerformClick()
                        r.Check("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & paid.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_asfalistika_tameia_apodosh WHERE nr01 = @p0", paid)))
+                       ' A filter saved under the name of an older one is the one selected and applied; the no-filter row is none to update or rename.
+                       f.GV_List.ActiveFilterString = "[Χρέωση] >= 0"
+                       r.Inputs.Enqueue("Φίλτρο " & Seq)
+                       f.BTN_Save_Filter.PerformClick()
+                       f.GV_List.ActiveFilterString = "[Χρέωση] >= 1"
+                       Dim newer = f.GV_List.ActiveFilterString
+                       r.Inputs.Enqueue("Φίλτρο " & Seq)
+                       f.BTN_Save_Filter.PerformClick()
+                       Assert.Equal(newer, f.GV_List.ActiveFilterString)
+                       f.LUE_Row_Filter.EditValue = "-1"
+                       f.BTN_Update_Filter.PerformClick()
+                       r.Inputs.Enqueue("Άλλο " & Seq)
+                       f.BTN_Rename_Filter.PerformClick()
+                       r.Check("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Δεν έχετε επιλέξει φίλτρο.")
+                       Assert.Equal(2, r.Seen.Where(Function(x) x.Contains("Δεν έχετε επιλέξει φίλτρο.")).Count)
+                       f.LUE_Row_Filter.EditValue = Nothing
                        f.Close()
                    End Using
                End Sub)
