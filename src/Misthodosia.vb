@@ -74,7 +74,7 @@ Partial Public Class Misthodosia
     Private Copy_Headers_Enabled As Boolean = False
     Dim Query_GV_List As String = ""
 
-    Dim SQL_Table_Name As String = "M0_ergazomenoi_misthodosia"
+    Dim SQL_Table_Name As String = "m0_ergazomenoi_misthodosia"
     Dim Paroxh1_Name As String
     Dim Paroxh2_Name As String
     Dim Paroxh3_Name As String
