@@ -913,7 +913,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return -1
         End Function
 
-        Friend Function GetDataSourceRowIndex(rowHandle As Integer) As Integer
+        Public Function GetDataSourceRowIndex(rowHandle As Integer) As Integer
             Return ListIndexOf(rowHandle)
         End Function
 
@@ -931,7 +931,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return _list(li)
         End Function
 
-        Friend Function GetDataRow(rowHandle As Integer) As DataRow
+        Public Function GetDataRow(rowHandle As Integer) As DataRow
             Dim r = GetRow(rowHandle)
             If TypeOf r Is DataRowView Then Return DirectCast(r, DataRowView).Row
             Return TryCast(r, DataRow)
