@@ -131,7 +131,8 @@ Public Class OrdersTests
 
     ''' <summary>A new order from the orders list: the item found through the warehouse search list, two pieces at the
     ''' customer's price list, are written as ERP order a57 with its line a58 and this program's m1_paraggelies rows,
-    ''' and the list shows the order; an order without items, or a search before the customer is chosen, is refused.</summary>
+    ''' and the list shows the order; an order without items, or a search before the customer is chosen, is refused.
+    ''' With a removed line hidden, editing the line shown first changes that line, not the removed one.</summary>
     <Fact>
     Public Sub Paraggelies_add_order_with_item_search()
         Ui.Run(Sub()
@@ -142,7 +143,26 @@ Public Class OrdersTests
                                                              f.GV_List.FocusedRowHandle = RowOf(f.GV_List, "Κωδικός", o.Item)
                                                              Press(f.Grid_List, Keys.Enter)
                                                          End Sub)
+                       Dim stepNo = 0, edited = ""
                        d.On(Of Paraggelies_Add_Edit)(Sub(f)
+                                                      stepNo += 1
+                                                      If stepNo = 1 Then
+                                                          f.LUE_Pelaths.EditValue = o.Customer
+                                                          For Each q In {1D, 1D}
+                                                              f.TXT_Search.Text = o.Item
+                                                              f.BTN_Anazhthsh.PerformClick()
+                                                              f.SPIN_Eidos_Posothta.EditValue = q
+                                                              f.BTN_Add_To_List.PerformClick()
+                                                          Next
+                                                          RowMenu(f.Grid_List, f.GV_List, 0, "Διαγραφή Εγγραφής")
+                                                          f.Chk_Show_Deleted.Checked = False
+                                                          RowMenu(f.Grid_List, f.GV_List, 0, "Διαχείριση Εγγραφής")
+                                                          f.SPIN_Eidos_Posothta.EditValue = 2D
+                                                          f.BTN_Add_To_List.PerformClick()
+                                                          edited = String.Join(" ", CType(f.Grid_List.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("Α/Α").ToString() & ":" & Num(r("Ποσότητα"))))
+                                                          f.Close()
+                                                          Return
+                                                      End If
                                                       f.BTN_OK.PerformClick()
                                                       f.TXT_Search.Text = "Eidos " & o.T
                                                       f.BTN_Anazhthsh.PerformClick()
@@ -156,9 +176,11 @@ Public Class OrdersTests
                        Dim list = Ui.Forms.Paraggelies
                        Ui.Pump(300)
                        list.BTN_Add_Record.PerformClick()
+                       list.BTN_Add_Record.PerformClick()
                        Dim shown = {"Πελάτης", "Κατάσταση", "Αρχική Αξία", "Φ.Π.Α", "Σύνολο (Μετά Έκπτωσης & Φόρων)"}.Select(Function(c) Num0(list.GV_List.GetRowCellValue(list.GV_List.FocusedRowHandle, c))).ToArray()
                        list.Close()
                        d.Check("Η Παραγγελία δεν έχει κανένα Είδος.", "Δεν έχετε ορίσει Πελάτη / Παραστατικό / Καθεστώς Φ.Π.Α / Τιμοκατάλογο.")
+                       Assert.Equal("-1:1 2:2", edited)
                        Assert.Equal({"Pelaths " & o.T, "Energh " & o.T, "200", "48", "248"}, shown)
                    End Using
                    Dim head = Db.Table("SELECT a57.nr01, a57.p03, a57.p05, a57.p09, a57.p590, a57.p703, a57.p0121, a57.p0109 FROM [PEG_DB].a57 JOIN [DEM_DB].m1_paraggelies ON m1_paraggelies.mk_a57 = a57.nr01 WHERE a57.p03 = @p0", o.Customer.ToString()).Rows
