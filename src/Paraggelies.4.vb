@@ -366,7 +366,7 @@ Partial Public Class Paraggelies
 
                 ' Επιλογή Καταχωρημένου Φίλτρου
                 Dim Drv As DataRowView = DirectCast(REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Result), DataRowView)
-                Me.LUE_Row_Filter.EditValue = CType(Drv.Item("Κωδ."), ULong)
+                Me.LUE_Row_Filter.EditValue = Drv.Item("Κωδ.")
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.",
                                 "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -410,7 +410,7 @@ Partial Public Class Paraggelies
     End Sub
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
-            If Me.LUE_Row_Filter.EditValue Is Nothing Then
+            If Me.LUE_Row_Filter.EditValue Is Nothing OrElse Me.LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
                                     "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
             End If
@@ -425,7 +425,7 @@ Partial Public Class Paraggelies
             Call Fr_Load_Row_Filters()
 
             ' Reselecting raises EditValueChanged, which applies the stored filter text again.
-            Me.LUE_Row_Filter.EditValue = CULng(Filter_Code)
+            Me.LUE_Row_Filter.EditValue = Filter_Code
 
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.",
                                 "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -437,7 +437,7 @@ Partial Public Class Paraggelies
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If Me.LUE_Row_Filter.EditValue Is Nothing Then
+        If Me.LUE_Row_Filter.EditValue Is Nothing OrElse Me.LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
                                 "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
         End If
@@ -464,7 +464,7 @@ Partial Public Class Paraggelies
 
             Call Fr_Load_Row_Filters()
 
-            Me.LUE_Row_Filter.EditValue = CULng(Current_Filter_Code)
+            Me.LUE_Row_Filter.EditValue = Current_Filter_Code
 
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
                                 "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
