@@ -132,18 +132,24 @@ Public Class OrdersTests
     ''' <summary>A new order from the orders list: the item found through the warehouse search list, two pieces at the
     ''' customer's price list, are written as ERP order a57 with its line a58 and this program's m1_paraggelies rows,
     ''' and the list shows the order; an order without items, or a search before the customer is chosen, is refused.
-    ''' With a removed line hidden, editing the line shown first changes that line, not the removed one.</summary>
+    ''' With a removed line hidden, editing the line shown first changes that line, not the removed one; an item whose
+    ''' subgroup has an adult subsidy of 50% without a cap keeps its subsidy of 0.40 on a price of 0.80.</summary>
     <Fact>
     Public Sub Paraggelies_add_order_with_item_search()
         Ui.Run(Sub()
                    Db.Connect(OrderUser)
                    Dim o As New Orders()
+                   Dim ypoomada = NewId("INSERT INTO [PEG_DB].i22 (p00, p01) VALUES (@p0, '')", "Ypoomada " & o.T)
+                   Db.Exec("INSERT INTO [PEG_DB].i00 (pno, name, p01, p9000, p9001, p9902, p9908, fpa, timh1, timh2, timh3, timh4, ps01, p203) VALUES (@p0, @p1, @p2, '', '', @p3, 0, 7, 0.5, 0.8, 0.8, 0.8, 0, 0);" &
+                           "INSERT INTO [PEG_DB].i01_tot1 (code, xoros, ypolp) VALUES (@p0, @p4, 5);" &
+                           "INSERT INTO [DEM_DB].m1_paraggelies_pososta_settings (kat1_max_poso, kat1_pososto, kat2_max_poso, kat2_pososto, ypoomades) VALUES (0, 0.5, 0, 0, @p5)",
+                           "S" & o.T, "Mpataria " & o.T, "BS" & o.T, ypoomada, o.Code, "[" & ypoomada & "]")
                    Using d As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        d.On(Of Common_Apothikh_Search_List)(Sub(f)
                                                              f.GV_List.FocusedRowHandle = RowOf(f.GV_List, "Κωδικός", o.Item)
                                                              Press(f.Grid_List, Keys.Enter)
                                                          End Sub)
-                       Dim stepNo = 0, edited = ""
+                       Dim stepNo = 0, edited = "", subsidy = ""
                        d.On(Of Paraggelies_Add_Edit)(Sub(f)
                                                       stepNo += 1
                                                       If stepNo = 1 Then
@@ -163,6 +169,15 @@ Public Class OrdersTests
                                                           f.Close()
                                                           Return
                                                       End If
+                                                      If stepNo = 2 Then
+                                                          f.LUE_Pelaths.EditValue = o.Customer
+                                                          f.CHK_Times_Me_FPA.Checked = True
+                                                          f.TXT_Search.Text = "S" & o.T
+                                                          f.BTN_Anazhthsh.PerformClick()
+                                                          subsidy = f.CHK_Enhlhkas.Checked & " " & Num(f.Spin_Eidos_Synolo.Value) & " " & Num(f.SPIN_Ekp2_Poso.Value)
+                                                          f.Close()
+                                                          Return
+                                                      End If
                                                       f.BTN_OK.PerformClick()
                                                       f.TXT_Search.Text = "Eidos " & o.T
                                                       f.BTN_Anazhthsh.PerformClick()
@@ -177,10 +192,12 @@ Public Class OrdersTests
                        Ui.Pump(300)
                        list.BTN_Add_Record.PerformClick()
                        list.BTN_Add_Record.PerformClick()
+                       list.BTN_Add_Record.PerformClick()
                        Dim shown = {"Πελάτης", "Κατάσταση", "Αρχική Αξία", "Φ.Π.Α", "Σύνολο (Μετά Έκπτωσης & Φόρων)"}.Select(Function(c) Num0(list.GV_List.GetRowCellValue(list.GV_List.FocusedRowHandle, c))).ToArray()
                        list.Close()
                        d.Check("Η Παραγγελία δεν έχει κανένα Είδος.", "Δεν έχετε ορίσει Πελάτη / Παραστατικό / Καθεστώς Φ.Π.Α / Τιμοκατάλογο.")
                        Assert.Equal("-1:1 2:2", edited)
+                       Assert.Equal("True 0.8 0.4", subsidy)
                        Assert.Equal({"Pelaths " & o.T, "Energh " & o.T, "200", "48", "248"}, shown)
                    End Using
                    Dim head = Db.Table("SELECT a57.nr01, a57.p03, a57.p05, a57.p09, a57.p590, a57.p703, a57.p0121, a57.p0109 FROM [PEG_DB].a57 JOIN [DEM_DB].m1_paraggelies ON m1_paraggelies.mk_a57 = a57.nr01 WHERE a57.p03 = @p0", o.Customer.ToString()).Rows
