@@ -82,7 +82,7 @@ Public Class Apothikh_Eidh_Import
                 If Ffdlg.ShowDialog() = DialogResult.OK Then
                     TXT_Arxeio_Excel.EditValue = Path.GetFileName(Ffdlg.FileName)
 
-                    Using Stream As New System.IO.FileStream(Ffdlg.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                    Using Stream As New System.IO.FileStream(Ffdlg.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                         Excel_Control.LoadDocument(Stream, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
                         Workbook = Excel_Control.Document
                     End Using
