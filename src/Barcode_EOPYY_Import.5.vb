@@ -231,9 +231,9 @@ Partial Public Class Barcode_EOPYY_Import
                 ' before the new workbook is read.
                 Combo_Fyllo_Excel.EditValue = Nothing
 
-                ' The file is opened for reading only. A locked file raises an error and the
-                ' handler below shows it.
-                Using fs As New FileStream(Dialog.FileName, FileMode.Open, FileAccess.Read)
+                ' The file is opened for reading only and shares access with other programs. A
+                ' file locked by another program raises an error and the handler below shows it.
+                Using fs As New FileStream(Dialog.FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                     Excel_Control.LoadDocument(fs, DocumentFormat.Xlsx)
 
                     Dim workbook As IWorkbook = Excel_Control.Document
