@@ -195,7 +195,10 @@ Partial Public Class Paraggelies_Add_Edit
             CHK_Anhlikos.Checked = False
 
             TXT_Info_Epidot.Text = "Το Είδος δεν Επιδοτείται"
-            TXT_Info_Epidot.Font = New Font(TXT_Info_Epidot.Font.FontFamily, TXT_Info_Epidot.Font.Size, FontStyle.Regular)
+            Dim Old_Font As Font = Info_Epidot_Font
+            Info_Epidot_Font = New Font(TXT_Info_Epidot.Font.FontFamily, TXT_Info_Epidot.Font.Size, FontStyle.Regular)
+            TXT_Info_Epidot.Font = Info_Epidot_Font
+            If Old_Font IsNot Nothing Then Old_Font.Dispose()
 
             TXT_Info_Epidot_FPA_Disabled.Text = ""
 
