@@ -647,11 +647,12 @@ Public Class Paraggelies_Allagh_Katasthma
             ' frame.
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim myFont As New Font("Tahoma", 10, FontStyle.Bold)
-            e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
-            e.Appearance.Font = myFont
-            e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            Using myFont As New Font("Tahoma", 10, FontStyle.Bold), br As New SolidBrush(e.Column.AppearanceHeader.BackColor)
+                e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
+                e.Graphics.FillRectangle(br, r)
+                e.Appearance.Font = myFont
+                e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            End Using
 
             e.Handled = True
 
