@@ -133,7 +133,8 @@ Public Class OrdersTests
     ''' customer's price list, are written as ERP order a57 with its line a58 and this program's m1_paraggelies rows,
     ''' and the list shows the order; an order without items, or a search before the customer is chosen, is refused.
     ''' With a removed line hidden, editing the line shown first changes that line, not the removed one; an item whose
-    ''' subgroup has an adult subsidy of 50% without a cap keeps its subsidy of 0.40 on a price of 0.80.</summary>
+    ''' subgroup has an adult subsidy of 50% without a cap keeps its subsidy of 0.40 on a price of 0.80. The list's
+    ''' no-filter entry is refused as a filter to update.</summary>
     <Fact>
     Public Sub Paraggelies_add_order_with_item_search()
         Ui.Run(Sub()
@@ -190,12 +191,14 @@ Public Class OrdersTests
                        Ui.Forms.MainForm.BAR_BTN_Paraggelies_Pelatwn.PerformClick()
                        Dim list = Ui.Forms.Paraggelies
                        Ui.Pump(300)
+                       list.LUE_Row_Filter.EditValue = "-1"
+                       list.BTN_Update_Filter.PerformClick()
                        list.BTN_Add_Record.PerformClick()
                        list.BTN_Add_Record.PerformClick()
                        list.BTN_Add_Record.PerformClick()
                        Dim shown = {"Πελάτης", "Κατάσταση", "Αρχική Αξία", "Φ.Π.Α", "Σύνολο (Μετά Έκπτωσης & Φόρων)"}.Select(Function(c) Num0(list.GV_List.GetRowCellValue(list.GV_List.FocusedRowHandle, c))).ToArray()
                        list.Close()
-                       d.Check("Η Παραγγελία δεν έχει κανένα Είδος.", "Δεν έχετε ορίσει Πελάτη / Παραστατικό / Καθεστώς Φ.Π.Α / Τιμοκατάλογο.")
+                       d.Check("Η Παραγγελία δεν έχει κανένα Είδος.", "Δεν έχετε ορίσει Πελάτη / Παραστατικό / Καθεστώς Φ.Π.Α / Τιμοκατάλογο.", "Δεν έχετε επιλέξει φίλτρο.")
                        Assert.Equal("-1:1 2:2", edited)
                        Assert.Equal("True 0.8 0.4", subsidy)
                        Assert.Equal({"Pelaths " & o.T, "Energh " & o.T, "200", "48", "248"}, shown)
