@@ -199,10 +199,7 @@ Partial Public Class MainForm
                             ' Process.Start still runs after Close because closing the main form
                             ' only ends the message loop once this handler returns.
                             Me.Close()
-                            ' Credentials are wrapped in % so the new instance sees exactly two
-                            ' extra arguments, which the startup-argument check strips and hands
-                            ' to the login form.
-                            Process.Start(Application.ExecutablePath(), "%" & Username & "% %" & Userpassword & "%")
+                            Process.Start(Application.ExecutablePath())
                             Exit Sub
                         End If
                     End If
