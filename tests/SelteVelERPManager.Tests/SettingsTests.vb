@@ -434,6 +434,23 @@ Public Class SettingsTests
             Dim layouts = "SELECT MD5(CONCAT(email_kartela_analytikh, email_kartela_synoptikh)) FROM {0}.m0_settings_apostoles_email_sms WHERE nr01 = 1"
             Assert.Equal(Db.Scalar(String.Format(layouts, "[DEM_DB]")), Db.Scalar(String.Format(layouts, "`" & name & "`")))
             Db.Exec("DROP DATABASE `" & name & "`")
+            ' A database without a stored version: the start offers the upgrade, finds no script for it and, when the
+            ' user cancels, stops at its final check, with no error on the way.
+            Db.Exec("UPDATE [DEM_DB].a0_ver SET cur_ver = '' WHERE nr01 = 1")
+            d.Files.Enqueue(Path.Combine(Path.GetTempPath(), Unique("t10up") & ".sql"))
+            d.OnText("Δεν βρέθηκε αρχείο αναβάθμισης στον Update Server.", Sub(m)
+                                                                              m.DialogResult = DialogResult.Cancel
+                                                                              m.Close()
+                                                                          End Sub)
+            Try
+                main = Ui.Forms.MainForm
+                main.GetType().GetMethod("MainForm_Shown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {main, EventArgs.Empty})
+            Finally
+                Db.Exec("UPDATE [DEM_DB].a0_ver SET cur_ver = '1.0.0.1' WHERE nr01 = 1")
+            End Try
+            Assert.True(d.SawText("Η έκδοση της Βάσης Δεδομένων [v0], διαφέρει από την έκδοση της Εφαρμογής [v1.0.0.1]"), d.Log)
+            Assert.True(d.SawText("Η λειτουργία της εφαρμογής θα διακοπεί."), d.Log)
+            d.Check()
         End Using
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(SqlKey, False)
     End Sub
