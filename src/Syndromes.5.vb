@@ -64,7 +64,7 @@ Partial Public Class Syndromes
                 CAST(
                     IF(Syndromes.energh = '1',
                         IFNULL(
-                            (SELECT DATE_ADD(MAX(Hm_Lhkshs), INTERVAL 1 DAY) FROM erp_manager.m0_syndromes_ananewseis WHERE nr01_syndromhs = Syndromes.nr01),
+                            (SELECT DATE_ADD(MAX(Hm_Lhkshs), INTERVAL 1 DAY) FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = Syndromes.nr01),
                             IF(Syndromes.Schedule_Enabled = TRUE, Syndromes.Schedule_Date, '')
                         ),
                     '')
