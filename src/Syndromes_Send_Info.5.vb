@@ -39,7 +39,7 @@ Partial Public Class Syndromes_Send_Info
                 CAST(
                     IF(Syndromes.energh = '1',
                         IFNULL(
-                            (SELECT DATE_ADD(MAX(Hm_Lhkshs), INTERVAL 1 DAY) FROM erp_manager.m0_syndromes_ananewseis WHERE nr01_syndromhs = Syndromes.nr01),
+                            (SELECT DATE_ADD(MAX(Hm_Lhkshs), INTERVAL 1 DAY) FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = Syndromes.nr01),
                             IF(Syndromes.Schedule_Enabled = TRUE, Syndromes.Schedule_Date, '')
                         ),
                     '')
@@ -142,7 +142,7 @@ Partial Public Class Syndromes_Send_Info
         ' The LEFT JOIN to the send queue does not remove renewals on its own. This FIND_IN_SET
         ' against the concatenated queue codes keeps only renewals of queued subscriptions, and
         ' the list is bounded by group_concat_max_len.
-        substitutedQuery_ananewseis = substitutedQuery_ananewseis.Replace("[%%WHERE%%]", "WHERE FIND_IN_SET (ananewseis.nr01_Syndromhs,  (SELECT GROUP_CONCAT(nr01_syndromhs) FROM `erp_manager`.m0_syndromes_automations_to_send)) ")
+        substitutedQuery_ananewseis = substitutedQuery_ananewseis.Replace("[%%WHERE%%]", "WHERE FIND_IN_SET (ananewseis.nr01_Syndromhs,  (SELECT GROUP_CONCAT(nr01_syndromhs) FROM [DEM_DB].m0_syndromes_automations_to_send)) ")
         substitutedQuery_ananewseis = substitutedQuery_ananewseis.Replace("[%%HAVING%%]", "")
         substitutedQuery_ananewseis = substitutedQuery_ananewseis.Replace("[%%GROUP%%]", "")
         substitutedQuery_ananewseis = substitutedQuery_ananewseis.Replace("[%%ORDER%%]", "ORDER BY ananewseis.Hm_Ananewshs, ananewseis.nr01")
