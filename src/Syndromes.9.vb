@@ -59,6 +59,9 @@ Partial Public Class Syndromes
                                     'Get - _ KWD__YPhresias
                                     KWD__YPhresias = RETURN_SINGLE_VALUE("SELECT nr01_yphresias FROM [DEM_DB].m0_syndromes WHERE nr01 = '" & Syndromh.ToString & "'")
 
+                                    ' The year list of an earlier delete is removed first, so it is neither
+                                    ' reused for a service without split nor added twice to the DataSet.
+                                    If TMP_DataSet.Tables.Contains("Refresh_Katakermatismos_Values") Then TMP_DataSet.Tables.Remove("Refresh_Katakermatismos_Values")
                                     If CBool(RETURN_SINGLE_VALUE("SELECT katakermatismos_Enabled FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = '" & KWD__YPhresias & "'")) Then
                                         ' The years are read before the delete so that the year of
                                         ' the renewal being removed is still included; after the
@@ -67,11 +70,6 @@ Partial Public Class Syndromes
                                         ' example, with renewals in 2023 and 2024, deleting the
                                         ' only 2024 renewal still refreshes 2024.
                                         Dim distinctYearsQuery As String = "SELECT DISTINCT YEAR(Hm_Ananewshs) AS `Έτος` FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = '" & Syndromh & "'"
-
-                                        ' The previous year list is removed first, because adding
-                                        ' a second table with the same name to the DataSet would
-                                        ' fail.
-                                        If TMP_DataSet.Tables.Contains("Refresh_Katakermatismos_Values") Then TMP_DataSet.Tables.Remove("Refresh_Katakermatismos_Values")
                                         TMP_DataSet.Tables.Add(RETURN_TABLE(distinctYearsQuery, "Refresh_Katakermatismos_Values"))
                                     End If
 
@@ -157,6 +155,8 @@ Partial Public Class Syndromes
             FROM [DEM_DB].m0_syndromes                  AS `syndromes`
             LEFT JOIN [DEM_DB].m0_syndromes_yphresies   AS `yphresies` ON syndromes.nr01_yphresias = yphresies.nr01
             WHERE yphresies.nr01_eidous_katakermatismou = '" & ID & "'")
+        ' No subscription gives an empty list; IN (NULL) then matches no row instead of failing.
+        If IDs_String = "" Then IDs_String = "NULL"
 
         Dim Query As String = Query_GV_List
         Query = Query.Replace("[%%WHERE%%]", "WHERE Syndromes.nr01 IN (" & IDs_String & ")")
@@ -169,6 +169,7 @@ Partial Public Class Syndromes
 
     Public Sub Fr_Search_After_Add_Edit_GV_Ananewseis(ID As String)
         Dim Query As String = Query_GV_Ananewseis
+        If ID = "" Then ID = "NULL"
         ' RDG_Energa value "1" selects both active and inactive subscriptions ('0', '1'), "2"
         ' selects active only ('1'), and any other value selects inactive only ('0'). ID can be a
         ' comma-separated list of renewal codes.
