@@ -71,7 +71,8 @@ Partial Public Class Syndromes_Ananewsh
                       "    FROM [PEG_DB].a58" & vbNewLine &
                       "    LEFT JOIN [PEG_DB].a57 ON a58.p00  = a57.nr01           /* Παραγγελία */" & vbNewLine &
                       "    WHERE a58.p00 = '" & New_ID & "'" & vbNewLine &
-                      "    ) AS `Table1`"
+                      "    ) AS `Table1`" & vbNewLine &
+                      "ORDER BY `Κωδ.`"
 
             ' DataSet.Tables.Add throws if a table with the same name already exists, so any table
             ' left by an earlier run is removed first.
@@ -98,7 +99,7 @@ Partial Public Class Syndromes_Ananewsh
             ' [6] Ενημέρωση Σειράς Γραμμών της Παραγγελίας
             Dim r_Count As Integer = 1
 
-            ' Lines are numbered 1..N into vd100 in the order the rows come back in A58_Merge.
+            ' Lines are numbered 1..N into vd100 by line code, so the added line comes last.
             For Each REM_Row As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
                 Call DATABASE_UPDATE("UPDATE [PEG_DB].a58 SET vd100 = '" & r_Count.ToString() & "' WHERE nr01 = '" & REM_Row("Κωδ.").ToString & "'")
                 r_Count += 1
