@@ -296,7 +296,7 @@ Public Class SubscriptionsTests
     ''' <summary>
     ''' Automation settings (Syndromes → notices → Ρύθμιση): the mail test stores mail row 2 through the program's own
     ''' settings functions and sends a message to the SMTP; adding the task without its program beside the application
-    ''' gives the program's message, with it the daily task is registered in the Task Scheduler and the run settings are
+    ''' gives the program's message, so does adding it without the Windows password, with both the daily task is registered in the Task Scheduler and the run settings are
     ''' stored; removing it unregisters it; OK closes the dialog.
     ''' </summary>
     <Fact>
@@ -312,7 +312,7 @@ Public Class SubscriptionsTests
                        s.BTN_Automations.PerformClick()
                        Ui.Pump(800)
                        Dim f = Ui.Forms.Syndromes_Send_Info
-                       Dim report = "", state1 = "", state2 = "", state3 = "", result As DialogResult
+                       Dim report = "", state0 = "", state1 = "", state2 = "", state3 = "", result As DialogResult
                        Using w = Watch(Sub(d)
                                            Dim a = DirectCast(d, Syndromes_Automation_Settings)
                                            a.TXT_Email_Sender_Address.Text = "notices@example.test"
@@ -331,6 +331,10 @@ Public Class SubscriptionsTests
                                            a.BTN_Task_Add.PerformClick()
                                            state1 = a.TXT_Task_State.Text
                                            File.WriteAllText(taskExe, "")
+                                           a.TXT_Password.Text = ""
+                                           a.BTN_Task_Add.PerformClick()
+                                           state0 = a.TXT_Task_State.Text
+                                           a.TXT_Password.Text = "tasks-pass"
                                            a.BTN_Task_Add.PerformClick()
                                            state2 = a.TXT_Task_State.Text
                                            a.BTN_Task_Remove.PerformClick()
@@ -340,12 +344,13 @@ Public Class SubscriptionsTests
                                        End Sub)
                            f.BTN_Rythmish.PerformClick()
                            Assert.True(w.SawText("Το αρχείο εκτέλεσης του ERP Manager Syndromes Automation δεν βρέθηκε."), w.Log)
+                           Assert.True(w.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία"), w.Log)
                        End Using
                        Assert.Contains("Επιτυχημένη Αποστολή", report)
                        Assert.Single(Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Where(Function(m) File.ReadAllText(m).Contains("X-Envelope-To: notices@example.test")))
                        Dim stored = Mod_Check_Settings.Mail_Server_Settings_Load(2)
                        Assert.Equal({"True", "notices@example.test", "127.0.0.1", port.ToString}, {stored(0), stored(1), stored(5), stored(6)})
-                       Assert.Equal({"Δεν υπάρχει Task.", "Το Task είναι Kαταχωρημένο.", "Δεν υπάρχει Task."}, {state1, state2, state3})
+                       Assert.Equal({"Δεν υπάρχει Task.", "Δεν υπάρχει Task.", "Το Task είναι Kαταχωρημένο.", "Δεν υπάρχει Task."}, {state1, state0, state2, state3})
                        Assert.Equal(DialogResult.OK, result)
                        Assert.Equal("06:30:00", Db.Scalar("SELECT wra_ekteleshs FROM [DEM_DB].m0_syndromes_automations_settings WHERE nr01 = 1"))
                        Assert.Equal(30, CInt(Db.Scalar("SELECT hmeres1 FROM [DEM_DB].m0_syndromes_automations_settings_timer WHERE nr01 = 1")))
@@ -608,7 +613,7 @@ Public Class SubscriptionsTests
 
     ''' <summary>
     ''' Rights (Check_User_Access, as the user editor stores them): without form access the ribbon item refuses; with
-    ''' access only, the list hides the financial columns and add, edit, delete, renewal and the services catalogue
+    ''' access only, the list and the notices list hide the financial columns and their group sums, and add, edit, delete, renewal and the services catalogue
     ''' refuse; a renewal right without the user's order defaults closes the renewal form with the program's message
     ''' and stores nothing; an edited subscription is stored only with the subscription right to register edits.
     ''' </summary>
@@ -619,6 +624,7 @@ Public Class SubscriptionsTests
                    Db.Connect(U)
                    Db.Exec("DELETE FROM [DEM_DB].m0_users_access WHERE user_id = @p0", U)
                    Db.Exec("DELETE FROM [DEM_DB].m0_syndromes_paraggelies_settings WHERE peg_user = @p0", U)
+                   Db.Exec("DELETE FROM [DEM_DB].m0_settings_layout_filters WHERE Type = 'Layout' AND User = @p0", U)
                    Dim customer, item As Integer
                    Dim service = NewService(10D, 20D, customer, item)
                    Dim id = Insert("INSERT INTO [DEM_DB].m0_syndromes (energh, nr01_pelath, nr01_ypokatasthmatos, nr01_yphresias, timh_agoras, timh_pwlhshs) VALUES (1, @p0, '-1', @p1, 10, 20)", customer, service)
@@ -629,6 +635,12 @@ Public Class SubscriptionsTests
                    Grant(U, "Συνδρομητικές Υπηρεσίες", "Πρόσβαση στη Φόρμα")
                    Dim f = OpenSyndromes()
                    Assert.Null(f.GV_List.Columns("Πρόβλεψη Τιμής Ανανέωσης"))
+                   Assert.DoesNotContain(f.GV_List.GroupSummary, Function(g) g.FieldName = "Πρόβλεψη Τιμής Ανανέωσης")
+                   f.BTN_Automations.PerformClick()
+                   Ui.Pump(800)
+                   Assert.Null(Ui.Forms.Syndromes_Send_Info.GV_List.Columns("Πρόβλεψη Τιμής Ανανέωσης"))
+                   Assert.DoesNotContain(Ui.Forms.Syndromes_Send_Info.GV_List.GroupSummary, Function(g) g.FieldName = "Πρόβλεψη Τιμής Ανανέωσης")
+                   Ui.Forms.Syndromes_Send_Info.Close()
                    Focus(f.GV_List, id)
                    Using w = Watch()
                        For Each b In {f.BTN_Syndromh_add, f.BTN_Syndromh_Edit, f.BTN_Syndromh_Delete, f.BTN_Ananewsh_Syndromhs, f.BTN_Yphresies_Show}
@@ -691,7 +703,8 @@ Public Class SubscriptionsTests
 
     ''' <summary>
     ''' Credit renewal: a credit of one unit against the running renewal is stored with quantity -1, ending with the
-    ''' renewal it credits, and its order takes the user's credit document type with the credit's amount.
+    ''' renewal it credits, and its order takes the user's credit document type with the credit's amount. A start on or
+    ''' after the running renewal's end is set to the day before that end.
     ''' </summary>
     <Fact>
     Public Sub Credit_renewal_orders_with_credit_document()
@@ -708,15 +721,21 @@ Public Class SubscriptionsTests
                    Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_ananewseis (nr01_syndromhs, hm_ananewshs, hm_lhkshs, typos_ananewshs, periodos_num, periodos_type, posothta, timh_agoras, synolo_agoras, timh_pwlhshs, synolo_pwlhshs) VALUES (@p0, @p1, @p2, 'Ανανέωση', 1, 'Έτη', 2, 10, 20, 20, 40)", id, Date.Today.AddMonths(-6), ends)
                    Dim f = OpenSyndromes()
                    Focus(f.GV_List, id)
+                   Dim corrected As Date
                    Using w = Watch(Sub(d)
                                        Dim a = DirectCast(d, Syndromes_Ananewsh)
                                        a.Combo_Typos_Ananewshs.SelectedIndex = a.Combo_Typos_Ananewshs.Properties.Items.IndexOf("Πίστωση")
+                                       a.DT_Enarkshs.DateTime = ends.AddDays(3)
+                                       corrected = a.DT_Enarkshs.DateTime
+                                       a.DT_Enarkshs.DateTime = Date.Today
                                        a.RDG_Paraggelia.EditValue = "1"
                                        a.BTN_OK.PerformClick()
                                    End Sub)
                        f.BTN_Ananewsh_Syndromhs.PerformClick()
                        Assert.False(w.SawText("Σφάλμα:"), w.Log)
+                       Assert.True(w.SawText("δεν μπορεί να είναι ίδια ή μεταγενέστερη της λήξης"), w.Log)
                    End Using
+                   Assert.Equal(ends.AddDays(-1), corrected)
                    Dim r = Db.Table("SELECT posothta, hm_lhkshs, synolo_pwlhshs FROM [DEM_DB].m0_syndromes_ananewseis WHERE nr01_syndromhs = @p0 AND typos_ananewshs = 'Πίστωση'", id)
                    Assert.Equal(1, r.Rows.Count)
                    Assert.Equal(-1, CInt(r.Rows(0)(0)))
@@ -731,7 +750,8 @@ Public Class SubscriptionsTests
 
     ''' <summary>
     ''' Purchases of a split item (its Agores rows in the services catalogue): moving a purchase from 2025 to 2026 by
-    ''' editing it recomputes both years' cost per renewal, and deleting it clears the year's cost.
+    ''' editing it recomputes both years' cost per renewal, and deleting it clears the year's cost. Editing the purchase of a
+    ''' split item that no subscription uses refreshes the lists without an error.
     ''' </summary>
     <Fact>
     Public Sub Purchase_edit_and_delete_recompute_yearly_cost()
@@ -747,6 +767,9 @@ Public Class SubscriptionsTests
                        Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_ananewseis (nr01_syndromhs, hm_ananewshs, hm_lhkshs, typos_ananewshs, periodos_num, periodos_type, posothta, synolo_pwlhshs) VALUES (@p0, @p1, @p1, 'Ανανέωση', 1, 'Έτη', 1, 100)", id, New Date(y, 2, 1))
                    Next
                    Dim purchase = Insert("INSERT INTO [DEM_DB].m0_syndromes_eidh_katakermatismou_agores (nr01_eidous, hm_agoras, timh_agoras) VALUES (@p0, '2025-03-01', 600)", split)
+                   Dim unsold = Insert("INSERT INTO [DEM_DB].m0_syndromes_eidh_katakermatismou (perigrafh, enabled) VALUES ('Κατακερματισμός χωρίς συνδρομές', 1)")
+                   Db.Exec("UPDATE [DEM_DB].m0_syndromes_yphresies SET katakermatismos_enabled = 1, nr01_eidous_katakermatismou = @p0 WHERE nr01 = @p1", unsold, NewService(0D, 100D, customer, item))
+                   Dim unsoldPurchase = Insert("INSERT INTO [DEM_DB].m0_syndromes_eidh_katakermatismou_agores (nr01_eidous, hm_agoras, timh_agoras) VALUES (@p0, '2025-03-01', 300)", unsold)
                    Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_eidh_katakermatismou_times_etous (nr01_eidous, etos, kostos_tem, ananewseis) VALUES (@p0, 2025, 600, 1)", split)
                    Dim cost = Function() String.Join(",", Db.Table("SELECT CONCAT(etos, ':', kostos_tem) FROM [DEM_DB].m0_syndromes_eidh_katakermatismou_times_etous WHERE nr01_eidous = @p0 ORDER BY etos", split).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
                    Dim afterEdit = ""
@@ -767,6 +790,12 @@ Public Class SubscriptionsTests
                                        afterEdit = cost()
                                        Focus(dv, purchase)
                                        y.BTN_Agores_Eidous_Delete.PerformClick()
+                                       h = y.GV_List.LocateByDisplayText(0, y.GV_List.Columns("Κωδ. Υπηρεσίας Κατακερματισμού"), unsold.ToString)
+                                       y.GV_List.ExpandMasterRow(h, 2)
+                                       dv = DirectCast(y.GV_List.GetDetailView(h, 2), DevExpress.XtraGrid.Views.Grid.GridView)
+                                       y.Grid_List.FocusedView = dv
+                                       Focus(dv, unsoldPurchase)
+                                       y.BTN_Agores_Edit.PerformClick()
                                        y.Close()
                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
