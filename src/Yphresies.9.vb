@@ -20,6 +20,8 @@ Imports DevExpress.XtraPrinting
 Partial Public Class Yphresies
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
     'Αντιγραφή Δεδομένων Πινακα με Κεφαλίδες Μενού Δεξιού Κλικ
 
     Private Sub BTN_Export_PDF_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_PDF.ItemClick
@@ -209,11 +211,11 @@ Partial Public Class Yphresies
             ' Shrinking by one pixel on each side leaves a one-pixel blue frame, e.g. 100×20
             ' bounds give a 98×18 inner area starting at (1,1).
             drawbounds.Inflate(-1, -1)
-            Dim thisfont As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim thisfont As Font = Footer_Font
             ' The whole cell is filled blue, then the inner area takes the column header colour,
             ' so the footer matches its header.
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), drawbounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), drawbounds)
             e.Appearance.Font = thisfont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, drawbounds)
             e.Handled = True
@@ -236,9 +238,9 @@ Partial Public Class Yphresies
             e.DefaultDraw()
             Dim drawbounds As Rectangle = e.Bounds
             drawbounds.Inflate(-1, -1)
-            Dim thisfont As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim thisfont As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), drawbounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), drawbounds)
             e.Appearance.Font = thisfont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, drawbounds)
             e.Handled = True
