@@ -10,6 +10,8 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Yphresies_Add_Edit
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
 #Region "Load Default Values"
     Private Sub Fr_Load_Defaults()
         Try
@@ -344,12 +346,12 @@ Partial Public Class Yphresies_Add_Edit
             Rect2.Inflate(-1, -1)
 
 
-            Dim DisplayFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim DisplayFont As Font = Footer_Font
             '' Fill The Rectangle First With the Desired Color
 
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect2)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rect2)
 
             ' Draw The Text 
             e.Appearance.Font = DisplayFont
@@ -383,12 +385,12 @@ Partial Public Class Yphresies_Add_Edit
             Rect2.Inflate(-1, -1)
 
 
-            Dim DisplayFont As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim DisplayFont As Font = Footer_Font
             '' Fill The Rectangle First With the Desired Color
 
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
 
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Rect2)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Rect2)
 
             ' Draw The Text 
             e.Appearance.Font = DisplayFont
