@@ -17,6 +17,8 @@ Imports System.Windows.Forms
 Partial Public Class Yphresies_Kerdos
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private Shared ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
     ''' <summary>
     ''' Shared by both banded views. Over a data cell, the grid's own row menu is replaced by header
     ''' toggle, plain copy and formatted copy.
@@ -72,9 +74,9 @@ Partial Public Class Yphresies_Kerdos
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim New_Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim New_Font As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
             e.Appearance.Font = New_Font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
 
@@ -94,10 +96,10 @@ Partial Public Class Yphresies_Kerdos
             e.DefaultDraw()
             Dim r As Rectangle = e.Bounds
             r.Inflate(-1, -1)
-            Dim New_Font As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim New_Font As Font = Footer_Font
             ' Group footers use a red frame, unlike the blue frame on the total footer.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
             e.Appearance.Font = New_Font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
 
