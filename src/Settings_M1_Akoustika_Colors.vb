@@ -19,6 +19,7 @@ Partial Public Class Settings_M1_Akoustika_Colors
 	' Data
 	ReadOnly TMP_DataSet As New DataSet
 	Dim Copy_Headers_Enabled As Boolean = False
+	ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
 
 	' Queries
 	Dim Query_GV_List As String = ""
@@ -595,7 +596,7 @@ Partial Public Class Settings_M1_Akoustika_Colors
 	'-----------------------------------------
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing Then
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			End If
@@ -622,7 +623,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 	' EVENT FOR RENAMING THE NAME OF ROW FILTER
 	'------------------------------------------
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing Then
+		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End If
@@ -906,10 +907,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			' leaves a blue border; a 100x20 cell gives a 98x18 inner area.
 			Dim Bounds As Rectangle = e.Bounds
 			Bounds.Inflate(-1, -1)
-			Dim Footer_Font_Style As New Font("Tahoma", 10, FontStyle.Bold)
+			Dim Footer_Font_Style As Font = Footer_Font
 
 			e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
+			e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
 			e.Appearance.Font = Footer_Font_Style
 			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
 			e.Handled = True
@@ -929,11 +930,11 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			e.DefaultDraw()
 			Dim Bounds As Rectangle = e.Bounds
 			Bounds.Inflate(-1, -1)
-			Dim Footer_Font_Style As New Font("Tahoma", 10, FontStyle.Bold)
+			Dim Footer_Font_Style As Font = Footer_Font
 
 			' Group footers use the same drawing with a red border.
 			e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
+			e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
 			e.Appearance.Font = Footer_Font_Style
 			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
 			e.Handled = True
@@ -1206,10 +1207,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 
 					XtraMessageBox.Show(Me, "Η διαγραφή ολοκληρώθηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 				End If
-			Else
-				Unlock_Record_After_Edit(SQL_Table_Name, Code_ID)
 			End If
+			Unlock_Record_After_Edit(SQL_Table_Name, Code_ID)
 		Catch ex As Exception
+			Unlock_Record_After_Edit(SQL_Table_Name, Code_ID)
 			XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " & Code_ID & Chr(13) & Chr(10) & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 		End Try
 	End Sub
