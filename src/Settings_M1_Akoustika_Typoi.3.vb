@@ -382,7 +382,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
         ' Ενημέρωση του Φίλτρου με Νέα Στοιχεία
         '
         Try
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
                 ' Captured before the reload because Fr_Load_Row_Filters sets
@@ -412,34 +412,38 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" + Temp_E
         '
         ' Μετονομασία του Φίλτρου
         '
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Else
-            ' Captured before the reload for the same reason as in BTN_Update_Filter_ItemClick, so
-            ' the renamed filter can be selected again.
-            Dim Temp_EditValue As String = LUE_Row_Filter.EditValue.ToString
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Else
+                ' Captured before the reload for the same reason as in BTN_Update_Filter_ItemClick, so
+                ' the renamed filter can be selected again.
+                Dim Temp_EditValue As String = LUE_Row_Filter.EditValue.ToString
 
-            Dim Temp_text As TextEdit = New TextEdit
-            Dim Temp_Input As New XtraInputBoxArgs
-            Temp_Input.Caption = "Μετονομασία Φίλτρου"
-            Temp_Input.Prompt = "Νέο Όνομα Φίλτρου:"
-            Temp_Input.Editor = Temp_text
-            Temp_Input.DefaultButtonIndex = 0
-            Dim Chk_Dialog As Object = XtraInputBox.Show(Temp_Input)
-            If Chk_Dialog IsNot Nothing Then
-                ' Περιορισμός του RESULT στους 50 χαρακτήρες.
-                Chk_Dialog = SelteVel_ERP_Manager.String_Limit(Chk_Dialog.ToString, 50)
+                Dim Temp_text As TextEdit = New TextEdit
+                Dim Temp_Input As New XtraInputBoxArgs
+                Temp_Input.Caption = "Μετονομασία Φίλτρου"
+                Temp_Input.Prompt = "Νέο Όνομα Φίλτρου:"
+                Temp_Input.Editor = Temp_text
+                Temp_Input.DefaultButtonIndex = 0
+                Dim Chk_Dialog As Object = XtraInputBox.Show(Temp_Input)
+                If Chk_Dialog IsNot Nothing Then
+                    ' Περιορισμός του RESULT στους 50 χαρακτήρες.
+                    Chk_Dialog = SelteVel_ERP_Manager.String_Limit(Chk_Dialog.ToString, 50)
 
-                ' Ενημέρωση της Βάσης
-                SelteVel_ERP_Manager.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Chk_Dialog.ToString) & "' WHERE nr01 = '" + Temp_EditValue + "'")
+                    ' Ενημέρωση της Βάσης
+                    SelteVel_ERP_Manager.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Chk_Dialog.ToString) & "' WHERE nr01 = '" + Temp_EditValue + "'")
 
-                ' Ανανεωση LookUpEditor των Προεπιλεγμένων Φίλτρων του Πίνακα
-                Fr_Load_Row_Filters()
-                LUE_Row_Filter.EditValue = CULng(Temp_EditValue)
+                    ' Ανανεωση LookUpEditor των Προεπιλεγμένων Φίλτρων του Πίνακα
+                    Fr_Load_Row_Filters()
+                    LUE_Row_Filter.EditValue = CULng(Temp_EditValue)
 
-                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             End If
-        End If
+        Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." + vbNewLine + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 End Class
