@@ -48,7 +48,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
                     Next
 
                     Grid_Row_Index = Me.GV_List.LocateByDisplayText(0, CType(Me.GV_List.Columns("Κωδ."), GridColumn), Last_ID_Inserted.ToString)
-                    If Grid_Row_Index > 0 Then
+                    If Grid_Row_Index >= 0 Then
                         Me.GV_List.ClearSelection()
                         Me.GV_List.SelectRow(Grid_Row_Index)
                         Me.GV_List.FocusedRowHandle = Grid_Row_Index
@@ -230,13 +230,13 @@ Partial Public Class Settings_M1_Akoustika_Typoi
 
 
                     If Dic_Images.ContainsKey(Remove_ID.ToString) Then Dic_Images.Remove(Remove_ID.ToString)
+                    Unlock_Record_After_Edit(SQL_Table_Name, Remove_ID)
                     XtraMessageBox.Show(Me, "Η διαγραφή ολοκληρώθηκε επιτυχώς.",
                                         "Μήνυμα Ενημέρωσης",
                                         MessageBoxButtons.OK,
                                         MessageBoxIcon.Information)
                 Else
-                    ' THIS ROUTINE HAS NO FINALLY, SO EACH CANCELLED CONFIRMATION MUST RELEASE THE
-                    ' LOCK ITSELF.
+                    ' THIS ROUTINE HAS NO FINALLY, SO EACH PATH MUST RELEASE THE LOCK ITSELF.
                     Unlock_Record_After_Edit(SQL_Table_Name, Remove_ID)
                 End If
             Else
@@ -244,6 +244,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
             End If
 
         Catch Exception_ex As Exception
+            Unlock_Record_After_Edit(SQL_Table_Name, Remove_ID)
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " & Remove_ID & vbNewLine &
                                 "Σφάλμα: " & Exception_ex.Message & " " & If(Exception_ex.InnerException IsNot Nothing, Exception_ex.InnerException.ToString, ""),
                                 "Μήνυμα Σφάλματος",
