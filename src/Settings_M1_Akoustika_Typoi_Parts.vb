@@ -34,6 +34,7 @@ Public Class Settings_M1_Akoustika_Typoi_Parts
     ''' in Fr_Arxikopoihsh_View_Main.
     ''' </summary>
     Dim Copy_Headers_Enabled As Boolean = False
+    ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
     Dim Query_GV_List As String = ""
     ''' <summary>
     ''' Table name used for record locking and for the delete statement.
@@ -471,8 +472,8 @@ Public Class Settings_M1_Akoustika_Typoi_Parts
                     '---------------------------Grid Band 2---------------------------
                     .Columns("[Part] Υποομάδα Ειδών").Width = 110 * MainForm.X_Ratio
 
-                    .Columns("[Part] Τεχν. Χαρ. 1").Width = 180 * MainForm.X_Ratio
-                    .Columns("[Part] Τιμές Τεχν. Χαρ. 1").Width = 110 * MainForm.X_Ratio
+                    .Columns("[Part] Τεχν. Χαρ. 1").Width = 110 * MainForm.X_Ratio
+                    .Columns("[Part] Τιμές Τεχν. Χαρ. 1").Width = 180 * MainForm.X_Ratio
 
                     .Columns("[Part] Τεχν. Χαρ. 2").Width = 110 * MainForm.X_Ratio
                     .Columns("[Part] Τιμές Τεχν. Χαρ. 2").Width = 180 * MainForm.X_Ratio
@@ -903,7 +904,7 @@ Public Class Settings_M1_Akoustika_Typoi_Parts
         Try
 
             'Αν δεν έχει επιλεγεί ΦΙΛΤΡΟ στο δεξί κουτί, τότε θα επιστρέψει
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -931,7 +932,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
         'Αν δεν έχει επιλεγεί ΦΙΛΤΡΟ στο δεξί κουτί, τότε θα επιστρέψει
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -1219,9 +1220,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
             bounds.Inflate(-1, -1)
 
             'Περγράγωμα
-            Dim Cell_Font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim Cell_Font As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
 
             'Γέμισμα cell with Text
             e.Appearance.Font = Cell_Font
@@ -1246,10 +1247,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
             bounds.Inflate(-1, -1)
 
             'Περγράγωμα
-            Dim Cell_Font As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim Cell_Font As Font = Footer_Font
             ' Group footers use the same drawing, with a red frame instead of blue.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
 
             'Γέμισμα cell with Text
             e.Appearance.Font = Cell_Font
@@ -1533,15 +1534,13 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
                     Next
 
                     DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Η διαγραφή ολοκληρώθηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Else
-                    ' Either No answer releases the lock taken above.
-                    Unlock_Record_After_Edit(SQL_Table_Name, ID)
                 End If
-            Else
-                Unlock_Record_After_Edit(SQL_Table_Name, ID)
             End If
+            ' Every answer releases the lock taken above.
+            Unlock_Record_After_Edit(SQL_Table_Name, ID)
 
         Catch ex As Exception
+            Unlock_Record_After_Edit(SQL_Table_Name, ID)
             DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " & ID & vbCrLf &
                                                      "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
