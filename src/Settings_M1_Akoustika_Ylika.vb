@@ -15,6 +15,7 @@ Public Class Settings_M1_Akoustika_Ylika
 	''' name when it is reloaded.
 	''' </summary>
 	ReadOnly TMP_DataSet As DataSet = New DataSet
+	ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
 
 	''' <summary>
 	''' This mirrors the menu check item, because the row popup menu is rebuilt every time it opens.
@@ -584,7 +585,7 @@ Public Class Settings_M1_Akoustika_Ylika
 	Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
 
 		Try
-			If LUE_Row_Filter.EditValue Is Nothing Then
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Exit Sub
 			End If
@@ -614,7 +615,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
 
-		If LUE_Row_Filter.EditValue Is Nothing Then
+		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 			Exit Sub
 		End If
@@ -913,10 +914,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			' around the header-colored fill.
 			Bounds.Inflate(-1, -1)
 
-			Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+			Dim fnt As Font = Footer_Font
 
 			e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
+			e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
 			e.Appearance.Font = fnt
 
 			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
@@ -939,10 +940,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 			' frame.
 			Bounds.Inflate(-1, -1)
 
-			Dim fnt As Font = New Font("Tahoma", 10, FontStyle.Bold)
+			Dim fnt As Font = Footer_Font
 
 			e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-			e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
+			e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
 			e.Appearance.Font = fnt
 
 			e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
@@ -1183,8 +1184,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 				Exit Sub
 			End If
 
-			' Deletion needs two confirmations, and answering No to either one releases the record
-			' lock.
+			' Deletion needs two confirmations. The record lock is released on every path.
 			If XtraMessageBox.Show("Θέλετε να διαγράψετε τα στοιχεία του Υλικού [Κωδ. " & ID & "] και όλες τις συχετισμένες κινήσεις ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 
 				If XtraMessageBox.Show("Η κίνηση είνα οριστική και αμετάκλητη. Θέλετε να προχωρήσετε ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -1199,14 +1199,12 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 					Next
 
 					XtraMessageBox.Show(Me, "Η διαγραφή ολοκληρώθηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-				Else
-					Unlock_Record_After_Edit(SQL_Table_Name, ID)
 				End If
-			Else
-				Unlock_Record_After_Edit(SQL_Table_Name, ID)
 			End If
+			Unlock_Record_After_Edit(SQL_Table_Name, ID)
 
 		Catch ex As Exception
+			Unlock_Record_After_Edit(SQL_Table_Name, ID)
 			XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Remove_Record_GV_List). // ID = " & ID & vbNewLine &
 								"Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""),
 								"Μήνυμα Σφάλματος",
