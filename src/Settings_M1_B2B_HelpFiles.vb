@@ -34,6 +34,9 @@ Public Class Settings_M1_B2B_HelpFiles
     'Μεταβλητή Αναφορά Πίνακα SQL
     Dim SQL_Table_Name As String = "m1_b2b_helpfiles"
 
+    'Γραμματοσειρά κελιών Footer
+    Private ReadOnly Footer_Font As New Font("Tahoma", 10, FontStyle.Bold)
+
     'Repository Checkbox για το Grid
     Private ReadOnly Grid_Image_Checkbox As New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit With {
         .AllowGrayed = True,
@@ -697,7 +700,7 @@ Public Class Settings_M1_B2B_HelpFiles
         Try
 
             'Δεν κάνουμε απολύτως τίποτα όταν δεν έχουμε επιλέξει Filter...
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -727,7 +730,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
 
         'Δεν κάνουμε απολύτως τίποτα όταν δεν έχουμε επιλέξει Filter...
-        If LUE_Row_Filter.EditValue Is Nothing Then
+        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
             XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If
@@ -1042,9 +1045,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
             ' Filling the full bounds in blue and then the inset rectangle in the header colour
             ' leaves a one-pixel blue border. For example, 80x20 bounds give a 78x18 inner area.
             RectF.Inflate(-1, -1)
-            Dim F As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim F As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), RectF)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), RectF)
             e.Appearance.Font = F
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, RectF)
             e.Handled = True
@@ -1062,9 +1065,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
             e.DefaultDraw()
             Dim RectF As System.Drawing.Rectangle = e.Bounds
             RectF.Inflate(-1, -1)
-            Dim F As New Font("Tahoma", 10, FontStyle.Bold)
+            Dim F As Font = Footer_Font
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), RectF)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), RectF)
             e.Appearance.Font = F
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, RectF)
             e.Handled = True
