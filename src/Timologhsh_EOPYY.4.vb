@@ -328,22 +328,22 @@ Partial Public Class Timologhsh_EOPYY
                         ' A Count summary on the name column counts the visible rows, shown as "#
                         ' 12 # ".
                         .Item("Επωνυμία").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Count, "Επωνυμία", "# {0} # "))
-                        ' "0,0.00" forces at least two integer digits, so 5 shows as "05.00". The
-                        ' sum appears only if the user makes the hidden quantity column visible.
-                        .Item("Ποσότητα").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Ποσότητα", "{0:0,0.00 }"))
-                        ' "0,#" shows at least one integer digit and groups thousands, so 1234.5
+                        ' "#,0.00" shows 5 as "5.00". The sum appears only if the user makes the
+                        ' hidden quantity column visible.
+                        .Item("Ποσότητα").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Ποσότητα", "{0:#,0.00 }"))
+                        ' "#,0" shows at least one integer digit and groups thousands, so 1234.5
                         ' shows as "1,234.500 €". The group and decimal signs follow the current
                         ' culture.
-                        .Item("Αρχικό Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Αρχικό Σύνολο", "{0:0,#.000} € "))
-                        .Item("Τελική Τιμή (Καθαρά)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Τελική Τιμή (Καθαρά)", "{0:0,#.00} € "))
-                        .Item("Τελική Τιμή (Φ.Π.Α)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Τελική Τιμή (Φ.Π.Α)", "{0:0,#.00} € "))
-                        .Item("Τελική Τιμή (Σύνολο)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Τελική Τιμή (Σύνολο)", "{0:0,#.00} € "))
+                        .Item("Αρχικό Σύνολο").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Αρχικό Σύνολο", "{0:#,0.000} € "))
+                        .Item("Τελική Τιμή (Καθαρά)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Τελική Τιμή (Καθαρά)", "{0:#,0.00} € "))
+                        .Item("Τελική Τιμή (Φ.Π.Α)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Τελική Τιμή (Φ.Π.Α)", "{0:#,0.00} € "))
+                        .Item("Τελική Τιμή (Σύνολο)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "Τελική Τιμή (Σύνολο)", "{0:#,0.00} € "))
                         ' A Custom summary has no value of its own. It shows only what the view's
                         ' CustomSummaryCalculate handler puts into it.
                         .Item("Επιλογή").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Custom, "Επιλογή", "# {0} # "))
-                        .Item("ΕΟΠΥΥ (Καθαρά)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "ΕΟΠΥΥ (Καθαρά)", "{0:0,#.0000} € "))
-                        .Item("ΕΟΠΥΥ (Φ.Π.Α)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "ΕΟΠΥΥ (Φ.Π.Α)", "{0:0,#.0000} € "))
-                        .Item("ΕΟΠΥΥ (Σύνολο)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "ΕΟΠΥΥ (Σύνολο)", "{0:0,#.00} € "))
+                        .Item("ΕΟΠΥΥ (Καθαρά)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "ΕΟΠΥΥ (Καθαρά)", "{0:#,0.0000} € "))
+                        .Item("ΕΟΠΥΥ (Φ.Π.Α)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "ΕΟΠΥΥ (Φ.Π.Α)", "{0:#,0.0000} € "))
+                        .Item("ΕΟΠΥΥ (Σύνολο)").Summary.Add(New GridColumnSummaryItem(SummaryItemType.Sum, "ΕΟΠΥΥ (Σύνολο)", "{0:#,0.00} € "))
                     End With
                 End If
                 ' Runs after the layout restore, so edit rights are set here on every load
