@@ -367,19 +367,19 @@ Partial Public Class Timologhsh_EOPYY
                     ' Counting on the customer name gives the number of rows. With 12 rows the
                     ' footer reads "# 12 # ".
                     .Columns("Επωνυμία").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Επωνυμία", .SummaryType = DevExpress.Data.SummaryItemType.Count, .DisplayFormat = "# {0} # "})
-                    ' In "0,0.00" the comma groups thousands and the two zeros force at least two
-                    ' integer digits. So 1234.5 shows as "1,234.50" and 5.5 as "05.50". Separators
+                    ' In "#,0.00" the comma groups thousands and the zero keeps at least one
+                    ' integer digit. So 1234.5 shows as "1,234.50" and 5.5 as "5.50". Separators
                     ' follow the current culture.
-                    .Columns("Ποσότητα").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Ποσότητα", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,0.00 }"})
-                    ' In "0,#.000" the zero keeps at least one integer digit and three decimals
+                    .Columns("Ποσότητα").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Ποσότητα", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.00 }"})
+                    ' In "#,0.000" the zero keeps at least one integer digit and three decimals
                     ' are kept. So 1234.5 shows as "1,234.500" and 0.5 as "0.500".
-                    .Columns("Αρχικό Σύνολο").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Αρχικό Σύνολο", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,#.000} € "})
+                    .Columns("Αρχικό Σύνολο").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Αρχικό Σύνολο", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.000} € "})
                     ' The euro sums use two decimals, so 1234.567 shows as "1,234.57 €".
-                    .Columns("Έκπτωση (€)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Έκπτωση (€)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,#.00} € "})
-                    .Columns("Επιδότηση ΕΟΠΥΥ (€)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Επιδότηση ΕΟΠΥΥ (€)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,#.00} € "})
-                    .Columns("Τελική Τιμή (Καθαρά)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Τελική Τιμή (Καθαρά)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,#.00} € "})
-                    .Columns("Τελική Τιμή (Φ.Π.Α)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Τελική Τιμή (Φ.Π.Α)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,#.00} € "})
-                    .Columns("Τελική Τιμή (Σύνολο)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Τελική Τιμή (Σύνολο)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:0,#.00} € "})
+                    .Columns("Έκπτωση (€)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Έκπτωση (€)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.00} € "})
+                    .Columns("Επιδότηση ΕΟΠΥΥ (€)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Επιδότηση ΕΟΠΥΥ (€)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.00} € "})
+                    .Columns("Τελική Τιμή (Καθαρά)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Τελική Τιμή (Καθαρά)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.00} € "})
+                    .Columns("Τελική Τιμή (Φ.Π.Α)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Τελική Τιμή (Φ.Π.Α)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.00} € "})
+                    .Columns("Τελική Τιμή (Σύνολο)").Summary.Add(New GridColumnSummaryItem With {.FieldName = "Τελική Τιμή (Σύνολο)", .SummaryType = DevExpress.Data.SummaryItemType.Sum, .DisplayFormat = "{0:#,0.00} € "})
                 End If
 
             End With
