@@ -508,8 +508,8 @@ Public Class OrdersTests
 #Region "Health-fund (EOPYY) invoicing"
 
     ''' <summary>EOPYY invoicing: a subsidised retail sale line of the user's retail document type and store is listed;
-    ''' marking it sets its EOPYY amounts (the subsidy, split by its VAT rate), which the grid's footer totals; the
-    ''' export writes them as a Windows-1253 CSV, and the new order for the health fund (the user's insurer
+    ''' marking it sets its EOPYY amounts (the subsidy, split by its VAT rate), which the grid's footer totals (a
+    ''' quantity of one shows as 1.00, without a leading zero); the export writes them as a Windows-1253 CSV, and the new order for the health fund (the user's insurer
     ''' defaults) carries the totals and a line linked to the sale line. For a user without order defaults it says so and
     ''' locks its editing tools.</summary>
     <Fact>
@@ -523,7 +523,7 @@ Public Class OrdersTests
                    Dim line = NewId("INSERT INTO [PEG_DB].i01 (p06, p07, p01, p02, p03, p04, p010, p010a, p011, fp011, p309, p306, p305, p610) VALUES (@p0, 2, @p1, 'Akoustiko Ελληνικά', 1, 1240, 0, 24.19, 758.06, 181.94, 1, 0, @p2, @p3)",
                                     doc, o.Item, CInt(o.Code) + 800000, o.Code)
                    Dim csv = Path.Combine(Path.GetTempPath(), "eopyy-" & o.T & ".csv")
-                   Dim totals As String = ""
+                   Dim totals As String = "", quantity As String = ""
                    Using d As New Driver() With {.MessageAnswer = DialogResult.Yes}
                        d.OnText("Αποθήκευση Αρχείου", Sub(f) Ui.FileDialogAccept(f, csv))
                        Ui.Forms.MainForm.BAR_BTN_Timologhsh_EOPYY.PerformClick()
@@ -540,6 +540,7 @@ Public Class OrdersTests
                        Using bmp As New Bitmap(form.Grid_List.Width, form.Grid_List.Height)
                            form.Grid_List.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
                        End Using
+                       quantity = form.GV_List.Columns("Ποσότητα").SummaryText
                        form.BTN_Rebate_Refresh.PerformClick()
                        totals = String.Join("|", {form.BAR_TXT_Temaxia, form.BAR_TXT_1_Kathara, form.BAR_TXT_1_FPA, form.BAR_TXT_2_Synolo}.Select(Function(b) Num(b.EditValue)))
                        form.BTN_Export_CSV.PerformClick()
@@ -548,6 +549,7 @@ Public Class OrdersTests
                        d.Check("Δεν βρέθηκαν ρυθμίσεις για τον χρήστη", "Η παραγγέλια καταχωρήθηκε επιτυχώς.")
                    End Using
                    Assert.Equal("1|241.9355|58.0645|300", totals)
+                   Assert.Equal((1D).ToString("0.00 "), quantity)
                    Dim content = File.ReadAllText(csv, System.Text.Encoding.GetEncoding(1253))
                    Assert.Contains("1;" & o.Item & ";Akoustiko Ελληνικά;1;241,9355;0;0;0;0;0;0;SN:  ;0;0;0;0;;" & line & ";", content)
                    Assert.Equal(System.Text.Encoding.GetEncoding(1253).GetBytes("Ελληνικά"), File.ReadAllBytes(csv).Skip(content.IndexOf("Ελληνικά")).Take(8).ToArray())
@@ -890,7 +892,8 @@ Public Class OrdersTests
         Assert.Equal({name, name & " B"}, shown)
     End Sub
 
-    ''' <summary>Materials, through AddAndRename: the edited material keeps its style, the user and no lock.</summary>
+    ''' <summary>Materials, through AddAndRename: the edited material keeps its style, the user and no lock; a confirmed
+    ''' delete removes it and leaves no lock either.</summary>
     <Fact>
     Public Sub Akoustika_Ylika_add_edit_and_empty_description()
         Ui.Run(Sub()
@@ -901,14 +904,24 @@ Public Class OrdersTests
                                              f.Combo_Styl.Text = "RIC"
                                              f.CHK_Enabled.Checked = True
                                          End Sub)
-                   Dim row = Db.Table("SELECT styl, enabled, remfuser FROM [DEM_DB].m1_akoustika_ylika WHERE name = @p0", name & " B").Rows(0)
+                   Dim row = Db.Table("SELECT nr01, styl, enabled, remfuser FROM [DEM_DB].m1_akoustika_ylika WHERE name = @p0", name & " B").Rows(0)
                    Assert.Equal("RIC", row("styl"))
                    Assert.Equal("tester", row("remfuser"))
+                   Using d As New Driver() With {.YesTo = ""}
+                       d.On(Of Settings_M1_Akoustika_Ylika)(Sub(f)
+                                                             f.GV_List.FocusedRowHandle = RowOf(f.GV_List, "Κωδ.", row("nr01").ToString())
+                                                             f.BTN_Remove_Record.PerformClick()
+                                                         End Sub)
+                       Ui.Forms.MainForm.BAR_BTN_Settings_M1_Akoystika_Ylika.PerformClick()
+                       d.Check("Η διαγραφή ολοκληρώθηκε επιτυχώς.")
+                   End Using
+                   Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m1_akoustika_ylika WHERE nr01 = @p0", row("nr01"))))
                    Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_akoustika_ylika'")))
                End Sub)
     End Sub
 
-    ''' <summary>Colours, through AddAndRename: a colour keeps its style and ARGB value, which the edit changes.</summary>
+    ''' <summary>Colours, through AddAndRename: a colour keeps its style and ARGB value, which the edit changes; a delete
+    ''' answered No at the second question keeps it and leaves no lock; renaming the no-filter entry is refused.</summary>
     <Fact>
     Public Sub Akoustika_Colors_add_edit_and_empty_description()
         Ui.Run(Sub()
@@ -919,9 +932,21 @@ Public Class OrdersTests
                                              f.Combo_Styl.Text = "BTE"
                                              f.CPE_Xrwma.Color = If(f.Do_Edit, Color.Blue, Color.Red)
                                          End Sub)
-                   Dim row = Db.Table("SELECT styl, xrwma FROM [DEM_DB].m1_akoustika_colors WHERE name = @p0", name & " B").Rows(0)
+                   Dim row = Db.Table("SELECT nr01, styl, xrwma FROM [DEM_DB].m1_akoustika_colors WHERE name = @p0", name & " B").Rows(0)
                    Assert.Equal("BTE", row("styl"))
                    Assert.Equal(Color.Blue.ToArgb(), CInt(row("xrwma")))
+                   Using d As New Driver("Xwris " & name) With {.YesTo = "Θέλετε να διαγράψετε τα στοιχεία του χρώματος"}
+                       d.On(Of Settings_M1_Akoustika_Colors)(Sub(f)
+                                                              f.GV_List.FocusedRowHandle = RowOf(f.GV_List, "Κωδ.", row("nr01").ToString())
+                                                              f.BTN_Remove_Record.PerformClick()
+                                                              f.LUE_Row_Filter.EditValue = "-1"
+                                                              f.BTN_Rename_Filter.PerformClick()
+                                                          End Sub)
+                       Ui.Forms.MainForm.BAR_BTN_Settings_M1_Akoustika_Colors.PerformClick()
+                       d.Check("Η κίνηση είνα οριστική", "Δεν έχετε επιλέξει φίλτρο.")
+                   End Using
+                   Assert.Equal(1L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m1_akoustika_colors WHERE nr01 = @p0", row("nr01"))))
+                   Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_locked_recs WHERE Table_Name = 'm1_akoustika_colors' AND Rec_Num = @p0", row("nr01"))))
                End Sub)
     End Sub
 
@@ -937,7 +962,8 @@ Public Class OrdersTests
     End Sub
 
     ''' <summary>Hearing-aid types: a type that charges an ERP item stores the item's id and code and the discount;
-    ''' charging without an item, or leaving out the description, is refused.</summary>
+    ''' charging without an item, or leaving out the description, is refused. The new type gets the focus, also when
+    ''' the list shows it first; renaming the no-filter entry is refused.</summary>
     <Fact>
     Public Sub Akoustika_Typoi_add_with_charged_item_and_errors()
         Ui.Run(Sub()
@@ -945,8 +971,9 @@ Public Class OrdersTests
                    Dim t = Tag(), name = "Typos " & t
                    Db.Exec("INSERT INTO [PEG_DB].i00 (pno, name) VALUES (@p0, @p1)", "P" & t, "Eidos " & t)
                    Dim itemId = CInt(Db.Scalar("SELECT nr01 FROM [PEG_DB].i00 WHERE pno = @p0", "P" & t))
-                   Dim shown As String = ""
-                   Using d As New Driver()
+                   Db.Exec("INSERT INTO [DEM_DB].m1_akoustika_typoi (name, styl, picture) VALUES (@p0, 'BTE', -1)", "Palios " & name)
+                   Dim shown As String = "", focused As String = ""
+                   Using d As New Driver("Xwris " & name)
                        Dim stepNo = 0
                        d.On(Of Settings_M1_Akoustika_Typoi_Add_Edit)(Sub(f)
                                                                       stepNo += 1
@@ -961,15 +988,27 @@ Public Class OrdersTests
                                                                   End Sub)
                        d.On(Of Settings_M1_Akoustika_Typoi)(Sub(f)
                                                              f.BTN_Add_Record.PerformClick()
+                                                             ' Two clicks on the code header sort it newest first, so the new type comes first, above
+                                                             ' the older type that has the focus.
+                                                             Dim dgv = Ui.AllControls(f.Grid_List).OfType(Of DataGridView)().First()
+                                                             Dim col = dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) DirectCast(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = "Κωδ.").Index
+                                                             For i = 1 To 2
+                                                                 GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New DataGridViewCellMouseEventArgs(col, -1, 3, 3, New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))})
+                                                             Next
+                                                             f.GV_List.FocusedRowHandle = RowOf(f.GV_List, "Περιγραφή", "Palios " & name)
                                                              f.BTN_Add_Record.PerformClick()
+                                                             focused = Cell(f.GV_List, "Περιγραφή")
                                                              f.BTN_Refresh.PerformClick()
                                                              Dim h = RowOf(f.GV_List, "Περιγραφή", name)
                                                              shown = If(f.GV_List.GetRowCellValue(h, "Περιγραφή Είδους Τιμολόγησης"), "").ToString()
+                                                             f.LUE_Row_Filter.EditValue = "-1"
+                                                             f.BTN_Rename_Filter.PerformClick()
                                                          End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Settings_M1_Kat_Typoi.PerformClick()
-                       d.Check("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία.", "δεν έχετε επιλέξει είδος προς χρέωση.")
+                       d.Check("Δεν έχετε συμπληρώσει όλα τα απαραίτητα στοιχεία.", "δεν έχετε επιλέξει είδος προς χρέωση.", "Δεν έχετε επιλέξει φίλτρο.")
                    End Using
                    Assert.Equal("Eidos " & t, shown)
+                   Assert.Equal(name, focused)
                    Dim row = Db.Table("SELECT styl, mk_eidous_erp, kwd_eidous_erp, ekptwsh, xrewsh_eidous_erp FROM [DEM_DB].m1_akoustika_typoi WHERE name = @p0", name).Rows(0)
                    Assert.Equal("Custom", row("styl"))
                    Assert.Equal(itemId, CInt(row("mk_eidous_erp")))
@@ -1089,7 +1128,8 @@ Public Class OrdersTests
     End Sub
 
     ''' <summary>B2B help files: a help document added with its text is listed; editing loads the stored document back
-    ''' and renames it; an empty description is refused; a confirmed deletion removes it.</summary>
+    ''' and renames it; an empty description is refused; updating the no-filter entry is refused; a confirmed deletion
+    ''' removes it.</summary>
     <Fact>
     Public Sub B2B_HelpFiles_add_edit_remove()
         Ui.Run(Sub()
@@ -1116,10 +1156,12 @@ Public Class OrdersTests
                        list.BTN_Edit_Record.PerformClick()
                        Assert.Equal(name & " B", Cell(list.GV_List, "Περιγραφή"))
                        Assert.Equal(name & " B", Db.Scalar("SELECT perigrafh FROM [DEM_DB].m1_b2b_helpfiles WHERE nr01 = @p0", id))
+                       list.LUE_Row_Filter.EditValue = "-1"
+                       list.BTN_Update_Filter.PerformClick()
                        d.MessageAnswer = DialogResult.Yes
                        list.BTN_Remove_Record.PerformClick()
                        list.Close()
-                       d.Check("Δεν έχετε συμπληρώσει την περιγραφή.")
+                       d.Check("Δεν έχετε συμπληρώσει την περιγραφή.", "Δεν έχετε επιλέξει φίλτρο.")
                        Assert.Contains("Odhgies B2B " & name, loadedText)
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m1_b2b_helpfiles WHERE nr01 = @p0", id)))
                    End Using
