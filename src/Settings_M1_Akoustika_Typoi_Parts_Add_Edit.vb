@@ -664,6 +664,12 @@ Public Class Settings_M1_Akoustika_Typoi_Parts_Add_Edit
                 Exit Sub
             End If
 
+            If (CHK_Akoustika_STX2.Checked AndAlso (GLUE_Akoustika_STX2.EditValue Is Nothing OrElse GLUE_Akoustika_STX2.EditValue.ToString = "")) OrElse
+                (CHK_Akoustika_STX3.Checked AndAlso (GLUE_Akoustika_STX3.EditValue Is Nothing OrElse GLUE_Akoustika_STX3.EditValue.ToString = "")) Then
+                XtraMessageBox.Show("[Προσδιορισμός Ακουστικών] Έχετε ενεργοποιήσει Τεχνικό Χαρακτηριστικό χωρίς να το ορίσετε.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
             ' STX1 to STX3 must name different characteristics, so each pair is compared.
             If GLUE_Akoustika_STX2.EditValue IsNot Nothing AndAlso GLUE_Akoustika_STX1.EditValue.ToString = GLUE_Akoustika_STX2.EditValue.ToString Then
                 XtraMessageBox.Show("[Προσδιορισμός Ακουστικών] Έχετε ορίσει πολλαπλές φορές το ίδιο Τεχνικό Χαρακτηριστικό", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -693,6 +699,12 @@ Public Class Settings_M1_Akoustika_Typoi_Parts_Add_Edit
 
             If CHK_Megafwna_STX2.Checked AndAlso (CHK_COMBO_Megafwna_STX2_Times.EditValue Is Nothing OrElse CHK_COMBO_Megafwna_STX2_Times.EditValue.ToString = "") Then
                 XtraMessageBox.Show("[Προσδιορισμός Part] Έχετε ενεργοποιήσει το Τεχνικό Χακακτηριστικό #2# χωρίς να ορίσετε Τιμές.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Exit Sub
+            End If
+
+            If (CHK_Megafwna_STX1.Checked AndAlso (GLUE_Megafwna_STX1.EditValue Is Nothing OrElse GLUE_Megafwna_STX1.EditValue.ToString = "")) OrElse
+                (CHK_Megafwna_STX2.Checked AndAlso (GLUE_Megafwna_STX2.EditValue Is Nothing OrElse GLUE_Megafwna_STX2.EditValue.ToString = "")) Then
+                XtraMessageBox.Show("[Προσδιορισμός Part] Έχετε ενεργοποιήσει Τεχνικό Χαρακτηριστικό χωρίς να το ορίσετε.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit Sub
             End If
 
