@@ -555,7 +555,10 @@ Partial Public Class Settings_M1_Akoustika_Colors
 
 				Call Fr_Load_Row_Filters()
 
-				Dim DataView_Record As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByDisplayValue(Value)
+				Dim DataView_Record As DataRowView = Nothing
+				For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
+					If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Value.ToString AndAlso (DataView_Record Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(DataView_Record("Κωδ."))) Then DataView_Record = Filter_Row
+				Next
 				' Selecting the new key applies the filter through
 				' LUE_Row_Filter_EditValueChanged.
 				LUE_Row_Filter.EditValue = CULng(DataView_Record("Κωδ."))
