@@ -250,7 +250,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
     End Sub
     Private Sub BTN_Update_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Update_Filter.ItemClick
         Try
-            If LUE_Row_Filter.EditValue Is Nothing Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
                 XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
