@@ -253,9 +253,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
             bGroundRectangle.Inflate(-1, -1)
             Dim myFont As Font = New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(CType(e.Column.AppearanceHeader.BackColor, Color)), bGroundRectangle)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(CType(e.Column.AppearanceHeader.BackColor, Color)), bGroundRectangle)
             e.Appearance.Font = myFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bGroundRectangle)
+            myFont.Dispose()
             ' Handled stops the grid from painting this cell again over the custom drawing.
             e.Handled = True
         Catch ex As Exception
@@ -277,9 +278,10 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
             bGroundRectangle.Inflate(-1, -1)
             Dim myFont As Font = New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(CType(e.Column.AppearanceHeader.BackColor, Color)), bGroundRectangle)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(CType(e.Column.AppearanceHeader.BackColor, Color)), bGroundRectangle)
             e.Appearance.Font = myFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bGroundRectangle)
+            myFont.Dispose()
             e.Handled = True
         Catch ex As Exception
 
