@@ -330,9 +330,10 @@ Partial Public Class Tziros_Pelatwn
             ' colour, which leaves a 1-pixel blue frame. For example, 100x20 bounds give a 98x18
             ' fill starting at offset 1,1.
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
             e.Appearance.Font = Font1
             e.Appearance.DrawString(e.Cache, (TryCast(e.Info, FooterCellInfoArgs).DisplayText), bounds)
+            Font1.Dispose()
 
             e.Handled = True
 
@@ -358,9 +359,10 @@ Partial Public Class Tziros_Pelatwn
             ' The same frame as the total footer, but red, so group footers can be told apart from
             ' the grid totals.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), bounds)
             e.Appearance.Font = Font1
             e.Appearance.DrawString(e.Cache, (TryCast(e.Info, FooterCellInfoArgs).DisplayText), bounds)
+            Font1.Dispose()
 
             e.Handled = True
 
