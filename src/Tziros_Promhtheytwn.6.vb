@@ -238,11 +238,12 @@ Partial Public Class Tziros_Promhtheytwn
             ' Fill the cell border, then the inner rectangle with the header color.
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
 
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
 
             e.Appearance.Font = FntBold
 
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            FntBold.Dispose()
 
             ' Handled stops the grid from drawing the cell again over the custom painting.
             e.Handled = True
@@ -271,10 +272,11 @@ Partial Public Class Tziros_Promhtheytwn
             ' Fill the cell border, then the inner rectangle with the header color.
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
 
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), r)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), r)
             e.Appearance.Font = FntBold
 
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, r)
+            FntBold.Dispose()
 
             e.Handled = True
 
