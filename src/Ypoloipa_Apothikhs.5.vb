@@ -270,9 +270,10 @@ Partial Public Class Ypoloipa_Apothikhs
             Bounds.Inflate(-1, -1)
             Dim font = New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
             e.Appearance.Font = font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
+            font.Dispose()
             ' Handled stops the grid from drawing the default footer over the custom one.
             e.Handled = True
 
@@ -294,9 +295,10 @@ Partial Public Class Ypoloipa_Apothikhs
             Bounds.Inflate(-1, -1)
             Dim font = New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), Bounds)
             e.Appearance.Font = font
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, Bounds)
+            font.Dispose()
             e.Handled = True
 
         Catch ex As Exception
