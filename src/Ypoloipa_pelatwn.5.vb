@@ -80,10 +80,11 @@ Partial Public Class Ypoloipa_pelatwn
                     h_Rectangle.Inflate(-1, -1)
                     newFont = New Font("Tahoma", 10, FontStyle.Bold)
                     e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-                    e.Graphics.FillRectangle(New SolidBrush(e.Column.AppearanceHeader.BackColor), h_Rectangle)
+                    e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), h_Rectangle)
 
                     e.Appearance.Font = newFont
                     e.Appearance.DrawString(e.Cache, e.Info.DisplayText, h_Rectangle)
+                    newFont.Dispose()
                     e.Handled = True
             End Select
         Catch ex As Exception
