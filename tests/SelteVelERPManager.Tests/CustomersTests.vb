@@ -715,24 +715,6 @@ Public Class CustomersTests
         s.BTN_Cancel.PerformClick()
     End Sub
 
-    ''' <summary>A right click on a cell: the grid builds its row menu (the form adds its items) and the test takes it instead of showing it.</summary>
-    Private Shared Function RightClick(grid As DevExpress.XtraGrid.GridControl, view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String) As DevExpress.XtraGrid.Menu.GridViewMenu
-        Dim menu As DevExpress.XtraGrid.Menu.GridViewMenu = Nothing
-        Dim take = Sub(s As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
-                       menu = e.Menu
-                       e.Allow = False
-                   End Sub
-        AddHandler view.PopupMenuShowing, take
-        view.FocusedRowHandle = handle
-        view.FocusedColumn = view.Columns(field)
-        Ui.Pump(100)
-        Dim dgv = Find(Of DataGridView)(grid)
-        Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = field).Index, handle, False)
-        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
-        RemoveHandler view.PopupMenuShowing, take
-        Return menu
-    End Function
-
     ''' <summary>A click on a menu item (what the shown menu does when the user picks it).</summary>
     Private Shared Sub Click(item As DevExpress.Utils.Menu.DXMenuItem)
         GetType(DevExpress.Utils.Menu.DXMenuItem).GetMethod("GenerateClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(item, Nothing)

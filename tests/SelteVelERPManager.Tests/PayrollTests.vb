@@ -53,24 +53,6 @@ Public Class PayrollTests
         Return CDec(view.GetRowCellValue(Row(view, field, value), column))
     End Function
 
-    ''' <summary>A right click on a cell: the grid builds its row menu (the form adds its items) and the test takes it instead of showing it.</summary>
-    Private Shared Function RightClick(grid As DevExpress.XtraGrid.GridControl, view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String) As DevExpress.XtraGrid.Menu.GridViewMenu
-        Dim menu As DevExpress.XtraGrid.Menu.GridViewMenu = Nothing
-        Dim take = Sub(s As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
-                       menu = e.Menu
-                       e.Allow = False
-                   End Sub
-        AddHandler view.PopupMenuShowing, take
-        view.FocusedRowHandle = handle
-        view.FocusedColumn = view.Columns(field)
-        Ui.Pump(100)
-        Dim dgv = Ui.AllControls(grid).OfType(Of DataGridView)().First()
-        Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is view.Columns(field)).Index, handle, False)
-        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
-        RemoveHandler view.PopupMenuShowing, take
-        Return menu
-    End Function
-
     <Fact>
     Public Sub Employees_are_added_edited_and_deleted_from_the_list()
         Ui.Run(Sub()

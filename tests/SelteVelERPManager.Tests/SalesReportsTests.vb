@@ -321,6 +321,24 @@ Public Class SalesReportsTests
         Return w
     End Function
 
+    ''' <summary>Two filters saved under one name: the newer one is the one applied. Given the rename button, renaming the
+    ''' no-filter entry is refused.</summary>
+    Private Shared Sub SaveTwoFiltersUnderOneName(d As Driver, name As String, v As GridView, first As String, second As String,
+                                                  save As DevExpress.XtraBars.BarButtonItem, lue As DevExpress.XtraBars.BarEditItem,
+                                                  Optional rename As DevExpress.XtraBars.BarButtonItem = Nothing)
+        For Each flt In {first, second}
+            v.ActiveFilterString = flt
+            d.Inputs.Enqueue(name)
+            save.PerformClick()
+        Next
+        Assert.Equal(second, v.ActiveFilterString)
+        If rename Is Nothing Then Return
+        lue.EditValue = "-1"
+        d.Inputs.Enqueue("G" & name)
+        rename.PerformClick()
+        Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+    End Sub
+
     ''' <summary>A user working in a filter popup: it is shown, the action runs, and on closing the popup control
     ''' loses focus (its Leave collects the checks).</summary>
     Private Shared Sub InPopup(c As Control, action As Action)
@@ -354,18 +372,7 @@ Public Class SalesReportsTests
                        d.Files.Enqueue(pdf)
                        f.BTN_Export_PDF.PerformClick()
                        Assert.StartsWith("%PDF", IO.File.ReadAllText(pdf))
-                       v.ActiveFilterString = "[Στυλ] = 'RIC'"
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       v.ActiveFilterString = "[Στυλ] <> 'RIC'"
-                       Dim second = v.ActiveFilterString
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       Assert.Equal(second, v.ActiveFilterString)
-                       f.LUE_Row_Filter.EditValue = "-1"
-                       d.Inputs.Enqueue("G" & w.T)
-                       f.BTN_Rename_Filter.PerformClick()
-                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+                       SaveTwoFiltersUnderOneName(d, "F" & w.T, v, "[Στυλ] = 'RIC'", "[Στυλ] <> 'RIC'", f.BTN_Save_Filter, f.LUE_Row_Filter, f.BTN_Rename_Filter)
                        f.LUE_Row_Filter.EditValue = Nothing
                        InPopup(f.PopupContainerControl_Pelates, Sub() f.BTN_Pelates_Uncheck.PerformClick())
                        f.BTN_Refresh.PerformClick()
@@ -392,14 +399,7 @@ Public Class SalesReportsTests
                        Dim per = DirectCast(v.GetDetailView(0, 0), GridView)
                        Assert.Equal("Cust " & w.T, per.GetRowCellValue(0, "Επωνυμία Πελάτη").ToString())
                        Assert.Equal(150D, Sum(per, "Αξία Κίνησης (Με Φόρους)"))
-                       v.ActiveFilterString = "[Κωδ. Είδους Κίνησης] = '" & w.Items(0) & "'"
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       v.ActiveFilterString = "[Κωδ. Είδους Κίνησης] = '" & w.Items(1) & "'"
-                       Dim second = v.ActiveFilterString
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       Assert.Equal(second, v.ActiveFilterString)
+                       SaveTwoFiltersUnderOneName(d, "F" & w.T, v, "[Κωδ. Είδους Κίνησης] = '" & w.Items(0) & "'", "[Κωδ. Είδους Κίνησης] = '" & w.Items(1) & "'", f.BTN_Save_Filter, f.LUE_Row_Filter)
                        f.Close()
                    End Using
                End Sub)
@@ -427,18 +427,7 @@ Public Class SalesReportsTests
                        Assert.Equal(0.75D, cell("RIC", 1))
                        Assert.Equal(0D, cell("RIC", 2))
                        Assert.Equal(0D, cell("Σύνολο Εργαστηρίου", 1))
-                       v.ActiveFilterString = "[Περιγραφή Ανάλυσης] = 'Τεμάχια'"
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       v.ActiveFilterString = "[Περιγραφή Ανάλυσης] = 'RIC'"
-                       Dim second = v.ActiveFilterString
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       Assert.Equal(second, v.ActiveFilterString)
-                       f.LUE_Row_Filter.EditValue = "-1"
-                       d.Inputs.Enqueue("G" & w.T)
-                       f.BTN_Rename_Filter.PerformClick()
-                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+                       SaveTwoFiltersUnderOneName(d, "F" & w.T, v, "[Περιγραφή Ανάλυσης] = 'Τεμάχια'", "[Περιγραφή Ανάλυσης] = 'RIC'", f.BTN_Save_Filter, f.LUE_Row_Filter, f.BTN_Rename_Filter)
                        f.Close()
                    End Using
                End Sub)
@@ -464,18 +453,7 @@ Public Class SalesReportsTests
                        Assert.True(v.RowCount = 2, d.Log)
                        Assert.Equal({3D, 1D}, Col(v, "Τιμολογημένα Τεμάχια"))
                        Assert.Equal(140D, Sum(v, "Τεμάχια x Τιμή Υπερχονδρικής"))
-                       v.ActiveFilterString = "[Κωδικός] = '" & w.Items(0) & "'"
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       v.ActiveFilterString = "[Κωδικός] = '" & w.Items(1) & "'"
-                       Dim second = v.ActiveFilterString
-                       d.Inputs.Enqueue("F" & w.T)
-                       f.BTN_Save_Filter.PerformClick()
-                       Assert.Equal(second, v.ActiveFilterString)
-                       f.LUE_Row_Filter.EditValue = "-1"
-                       d.Inputs.Enqueue("G" & w.T)
-                       f.BTN_Rename_Filter.PerformClick()
-                       Assert.True(d.SawText("Δεν έχετε επιλέξει φίλτρο."), d.Log)
+                       SaveTwoFiltersUnderOneName(d, "F" & w.T, v, "[Κωδικός] = '" & w.Items(0) & "'", "[Κωδικός] = '" & w.Items(1) & "'", f.BTN_Save_Filter, f.LUE_Row_Filter, f.BTN_Rename_Filter)
                        f.LUE_Row_Filter.EditValue = Nothing
                        Dim i = Enumerable.Range(0, f.CHK_LB_Pelates.ItemCount).First(Function(k) f.CHK_LB_Pelates.GetItemValue(k).ToString() = w.Cust.ToString())
                        InPopup(f.PopupContainerControl_Pelates, Sub() f.CHK_LB_Pelates.SetItemChecked(i, True))

@@ -67,6 +67,24 @@ Friend Module Ui
         Return True
     End Function
 
+    ''' <summary>A right click on a cell: the grid builds its row menu (the form adds its items) and the test takes it instead of showing it.</summary>
+    Public Function RightClick(grid As DevExpress.XtraGrid.GridControl, view As DevExpress.XtraGrid.Views.Grid.GridView, handle As Integer, field As String) As DevExpress.XtraGrid.Menu.GridViewMenu
+        Dim menu As DevExpress.XtraGrid.Menu.GridViewMenu = Nothing
+        Dim take = Sub(s As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
+                       menu = e.Menu
+                       e.Allow = False
+                   End Sub
+        AddHandler view.PopupMenuShowing, take
+        view.FocusedRowHandle = handle
+        view.FocusedColumn = view.Columns(field)
+        Ui.Pump(100)
+        Dim dgv = Ui.AllControls(grid).OfType(Of DataGridView)().First()
+        Dim r = dgv.GetCellDisplayRectangle(dgv.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is view.Columns(field)).Index, handle, False)
+        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(dgv, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + 5, 0)})
+        RemoveHandler view.PopupMenuShowing, take
+        Return menu
+    End Function
+
     ''' <summary>Lets the message loop run for a while (timers, painting, posted events).</summary>
     Public Sub Pump(Optional milliseconds As Integer = 200)
         Dim until = Date.Now.AddMilliseconds(milliseconds)
