@@ -53,6 +53,16 @@ Public Class PayrollTests
         Return CDec(view.GetRowCellValue(Row(view, field, value), column))
     End Function
 
+    ''' <summary>Two filters saved under one name: the newer one is the one selected and applied.</summary>
+    Private Shared Sub SaveTwoFiltersUnderOneName(r As Driver, view As DevExpress.XtraGrid.Views.Grid.GridView, save As DevExpress.XtraBars.BarButtonItem, first As String, second As String)
+        For Each flt In {first, second}
+            view.ActiveFilterString = flt
+            r.Inputs.Enqueue("Φίλτρο " & Seq)
+            save.PerformClick()
+        Next
+        Assert.Equal(second, view.ActiveFilterString)
+    End Sub
+
     <Fact>
     Public Sub Employees_are_added_edited_and_deleted_from_the_list()
         Ui.Run(Sub()
@@ -276,14 +286,7 @@ Public Class PayrollTests
                        Assert.Equal("-1 " & gift.ToString, Row(m.GV_List, "Κωδ.", pay) & " " & m.GV_List.GetRowCellValue(Row(m.GV_List, "ID Εργαζόμενου", emp), "Κωδ.").ToString)
                        r.Check()
                        ' A filter saved under the name of an older one is the one selected and applied; the no-filter row is none to update.
-                       m.GV_List.ActiveFilterString = "[Κωδ.] >= 0"
-                       r.Inputs.Enqueue("Φίλτρο " & Seq)
-                       m.BTN_Save_Filter.PerformClick()
-                       m.GV_List.ActiveFilterString = "[Κωδ.] >= 1"
-                       Dim newer = m.GV_List.ActiveFilterString
-                       r.Inputs.Enqueue("Φίλτρο " & Seq)
-                       m.BTN_Save_Filter.PerformClick()
-                       Assert.Equal(newer, m.GV_List.ActiveFilterString)
+                       SaveTwoFiltersUnderOneName(r, m.GV_List, m.BTN_Save_Filter, "[Κωδ.] >= 0", "[Κωδ.] >= 1")
                        m.LUE_Row_Filter.EditValue = "-1"
                        m.BTN_Update_Filter.PerformClick()
                        r.Check("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Δεν έχετε επιλέξει φίλτρο.")
@@ -539,15 +542,8 @@ Public Class PayrollTests
                        Assert.Equal("-300,00 €", f.TLS_Item_Ypoloipo_Synoliko.Text)
                        r.Check()
                        ' A filter saved under the name of an older one is the one selected and applied.
-                       f.GV_List.ActiveFilterString = "[Κωδ.] >= 0"
-                       r.Inputs.Enqueue("Φίλτρο " & Seq)
-                       f.BTN_Save_Filter.PerformClick()
-                       f.GV_List.ActiveFilterString = "[Κωδ.] >= 1"
-                       Dim newer = f.GV_List.ActiveFilterString
-                       r.Inputs.Enqueue("Φίλτρο " & Seq)
-                       f.BTN_Save_Filter.PerformClick()
+                       SaveTwoFiltersUnderOneName(r, f.GV_List, f.BTN_Save_Filter, "[Κωδ.] >= 0", "[Κωδ.] >= 1")
                        r.Check("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.")
-                       Assert.Equal(newer, f.GV_List.ActiveFilterString)
                        f.LUE_Row_Filter.EditValue = Nothing
                        f.Close()
                    End Using
@@ -605,14 +601,7 @@ Public Class PayrollTests
                        r.Check("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & paid.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_asfalistika_tameia_apodosh WHERE nr01 = @p0", paid)))
                        ' A filter saved under the name of an older one is the one selected and applied; the no-filter row is none to update or rename.
-                       f.GV_List.ActiveFilterString = "[Χρέωση] >= 0"
-                       r.Inputs.Enqueue("Φίλτρο " & Seq)
-                       f.BTN_Save_Filter.PerformClick()
-                       f.GV_List.ActiveFilterString = "[Χρέωση] >= 1"
-                       Dim newer = f.GV_List.ActiveFilterString
-                       r.Inputs.Enqueue("Φίλτρο " & Seq)
-                       f.BTN_Save_Filter.PerformClick()
-                       Assert.Equal(newer, f.GV_List.ActiveFilterString)
+                       SaveTwoFiltersUnderOneName(r, f.GV_List, f.BTN_Save_Filter, "[Χρέωση] >= 0", "[Χρέωση] >= 1")
                        f.LUE_Row_Filter.EditValue = "-1"
                        f.BTN_Update_Filter.PerformClick()
                        r.Inputs.Enqueue("Άλλο " & Seq)
