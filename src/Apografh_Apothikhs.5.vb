@@ -151,10 +151,7 @@ Partial Public Class Apografh_Apothikhs
                 Fr_Load_Row_Filters()
                 ' The insert returns no key, so after the reload the new row is found again by its
                 ' display name; of rows with the same name the highest key, the newest, is taken.
-                Dim _selected_Row As System.Data.DataRowView = Nothing
-                For Each Filter_Row As System.Data.DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Όνομα Φίλτρου").ToString = _result.ToString AndAlso (_selected_Row Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(_selected_Row("Κωδ."))) Then _selected_Row = Filter_Row
-                Next
+                Dim _selected_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), _result)
                 ' Setting the key re-applies the saved filter through
                 ' LUE_Row_Filter_EditValueChanged.
                 LUE_Row_Filter.EditValue = CULng(_selected_Row("Κωδ."))

@@ -353,10 +353,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                 Call Fr_Load_Row_Filters()
                 ' The new row's key is found by name after the reload. Names are not unique, so
                 ' of the rows with this name the highest key, the one just inserted, is taken.
-                Dim REP_LUE_Row_Filter_View As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (REP_LUE_Row_Filter_View Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(REP_LUE_Row_Filter_View("Κωδ."))) Then REP_LUE_Row_Filter_View = Filter_Row
-                Next
+                Dim REP_LUE_Row_Filter_View As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' Keys are held as ULong, the same type used when the update handler restores the
                 ' selection.
                 LUE_Row_Filter.EditValue = CULng(REP_LUE_Row_Filter_View("Κωδ."))

@@ -310,10 +310,7 @@ Partial Public Class Apografh_Apothikhs_start
                 Call Fr_Load_Row_Filters()
 
                 ' Εμφάνιση του νέου Filter στο Αναδυόμενο μενού
-                Dim New_Favorite As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Όνομα Φίλτρου").ToString = New_Filter_Name.ToString AndAlso (New_Favorite Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(New_Favorite("Κωδ."))) Then New_Favorite = Filter_Row
-                Next
+                Dim New_Favorite As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), New_Filter_Name)
                 ' Selecting the new row re-applies its filter through EditValueChanged, since the
                 ' reload above cleared it.
                 LUE_Row_Filter.EditValue = CULng(New_Favorite("Κωδ."))

@@ -306,12 +306,8 @@ Partial Public Class Astheneis
                 ' highest code with this display name is taken.
                 Fr_Load_Row_Filters()
 
-                Dim TMP_New_Code As ULong = 0
-                For Each TMP_Row As DataRow In TMP_DataSet.Tables("Filters").Rows
-                    If TMP_Row("Όνομα Φίλτρου").ToString = TMP_Input_Box.ToString AndAlso TMP_Row("Κωδ.").ToString <> "-1" Then
-                        TMP_New_Code = Math.Max(TMP_New_Code, CULng(TMP_Row("Κωδ.")))
-                    End If
-                Next
+                Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), TMP_Input_Box)
+                Dim TMP_New_Code As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
                 ' The code is set as a number, as the other filter handlers set it. Setting it fires
                 ' EditValueChanged, which re-applies the saved filter.
                 LUE_Row_Filter.EditValue = TMP_New_Code

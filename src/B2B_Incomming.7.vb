@@ -206,10 +206,7 @@ Partial Public Class B2B_Incomming
 
                     ' The insert returns no id, so the new row is found again by its name. If two
                     ' filters share a name, the one with the highest key, the newest, is taken.
-                    Dim DRV As DataRowView = Nothing
-                    For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (DRV Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(DRV("Κωδ."))) Then DRV = Row
-                    Next
+                    Dim DRV As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                     ' Setting EditValue raises EditValueChanged, which applies the saved filter
                     ' string from the reloaded table. The key is set as the text of the key column.
                     LUE_Row_Filter.EditValue = DRV.Item("Κωδ.")

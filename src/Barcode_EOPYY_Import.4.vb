@@ -140,10 +140,7 @@ Partial Public Class Barcode_EOPYY_Import
                 Fr_Load_Row_Filters()
 
                 '// Αντικατάσταση Επιλεγμένου
-                Dim FILTER_ROW As DataRowView = Nothing
-                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (FILTER_ROW Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(FILTER_ROW("Κωδ."))) Then FILTER_ROW = Row
-                Next
+                Dim FILTER_ROW As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' The new row is found by its display name. If other filters of this user have the
                 ' same name, the row with the highest key, the newest one, is selected. If no row matches,
                 ' FILTER_ROW is Nothing and the Catch runs, but the insert has already been

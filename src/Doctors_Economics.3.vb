@@ -296,11 +296,7 @@ UNION ALL
 					Call Fr_Load_Row_Filters()
 					' After the reload the new row is found by its name (of rows with that name the
 					' highest key, the newest), and it becomes the selection.
-					Dim New_Key As Long = -1
-					For Each dr_Filter As DataRow In TMP_DataSet.Tables("Filters").Rows
-						If dr_Filter.Item("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso CLng(dr_Filter.Item("Κωδ.")) > New_Key Then New_Key = CLng(dr_Filter.Item("Κωδ."))
-					Next
-					LUE_Row_Filter.EditValue = CULng(New_Key)
+					LUE_Row_Filter.EditValue = CULng(Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Filter_Name)("Κωδ."))
 					XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 				End If
 			End If

@@ -638,7 +638,7 @@ Public Class Doctors_List
                 ' The new row is found by its display name because the insert returns no id. Names
                 ' are not checked for uniqueness, so of the rows with this name the highest id (the
                 ' newest) is taken.
-                LUE_Row_Filter.EditValue = TMP_DataSet.Tables("Filters").Rows.Cast(Of DataRow)().Where(Function(r) r("Όνομα Φίλτρου").ToString = TMP_Result.ToString AndAlso r("Κωδ.").ToString <> "-1").Max(Function(r) CULng(r("Κωδ.")))
+                LUE_Row_Filter.EditValue = CULng(Newest_Filter_Row(TMP_DataSet.Tables("Filters"), TMP_Result)("Κωδ."))
 
                 ' OK MESSAGE
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -202,10 +202,8 @@ Partial Public Class Doctors_Report
 			Call Fr_Load_Row_Filters()
 			' The new row's key is not returned by the insert, so the row is found again by its
 			' name after the reload. Among rows with that name, the highest key is the newest.
-			Dim New_Key As ULong = 0
-			For Each Filter_Row As System.Data.DataRow In TMP_DataSet.Tables("Filters").Rows
-				If Filter_Row.Item("Όνομα Φίλτρου").ToString() = Input_Box_Data.ToString() AndAlso Filter_Row.Item("Κωδ.").ToString() <> "-1" AndAlso CULng(Filter_Row.Item("Κωδ.")) > New_Key Then New_Key = CULng(Filter_Row.Item("Κωδ."))
-			Next
+			Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Input_Box_Data)
+			Dim New_Key As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
 			LUE_Row_Filter.EditValue = New_Key
 			DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
 		Catch ex As Exception

@@ -370,10 +370,7 @@ Partial Public Class Eidh_Apothikhs
 
                 Call Fr_Load_Row_Filters()
 
-                Dim drv As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = result.ToString AndAlso (drv Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(drv("Κωδ."))) Then drv = Filter_Row
-                Next
+                Dim drv As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), result)
                 Me.LUE_Row_Filter.EditValue = CULng(drv("Κωδ."))
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -605,10 +605,7 @@ Public Class Eidh_Sysxetizomena_Eidh
 				Fr_Load_Row_Filters()
 
 				'/ Επιστροφή DataRowView από το Display Value της επιλεγμένης Γραμμής
-				Dim SelectedDRV As DataRowView = Nothing
-				For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-					If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = USER_Result.ToString AndAlso (SelectedDRV Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(SelectedDRV("Κωδ."))) Then SelectedDRV = Filter_Row
-				Next
+				Dim SelectedDRV As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), USER_Result)
 
 				'/ Ενημέφωση Τιμής
 				LUE_Row_Filter.EditValue = CULng(SelectedDRV("Κωδ."))

@@ -202,10 +202,7 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
                 Call Fr_Load_Row_Filters()
                 ' The new row is found by its name. If two saved filters share a name, the one
                 ' with the highest key, the newest, is taken.
-                Dim DRV_Filter As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Dialog_Result.ToString AndAlso (DRV_Filter Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(DRV_Filter("Κωδ."))) Then DRV_Filter = Filter_Row
-                Next
+                Dim DRV_Filter As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Dialog_Result)
                 ' Selecting the new id fires EditValueChanged, which applies the stored filter
                 ' string to the grid.
                 LUE_Row_Filter.EditValue = CULng(DRV_Filter.Item("Κωδ."))

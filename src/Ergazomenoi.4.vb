@@ -251,7 +251,7 @@ Partial Public Class Ergazomenoi
                 ' duplicates, so of the filters with this name the highest key (the newest) is taken.
                 ' Setting EditValue fires EditValueChanged, which applies the saved filter to the
                 ' grid.
-                LUE_Row_Filter.EditValue = TMP_DataSet.Tables("Filters").Rows.Cast(Of DataRow)().Where(Function(r) r.Item("Όνομα Φίλτρου").ToString = Result.ToString).Max(Function(r) CULng(r.Item("Κωδ.")))
+                LUE_Row_Filter.EditValue = CULng(Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)("Κωδ."))
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception

@@ -317,7 +317,7 @@ Partial Public Class Ergazomenoi_Economics
                 ' The new row's key is not returned by the insert, so after reloading the list it
                 ' is found by its display name; of the rows with that name the highest key (the
                 ' newest) is taken.
-                Dim SelectedRow As Data.DataRow = TMP_DataSet.Tables("Filters").Rows.Cast(Of Data.DataRow)().Where(Function(r) r("Όνομα Φίλτρου").ToString = result.ToString AndAlso r("Κωδ.").ToString <> "-1").OrderBy(Function(r) CULng(r("Κωδ."))).Last()
+                Dim SelectedRow As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), result)
                 ' Setting the key selects the new filter and, through EditValueChanged, applies
                 ' it.
                 LUE_Row_Filter.EditValue = SelectedRow("Κωδ.")

@@ -401,10 +401,7 @@ Partial Public Class Foros_Economics
                 Fr_Load_Row_Filters()
 
                 ' Get New Row
-                Dim DRV As DataRow = Nothing
-                For Each R As DataRow In TMP_DataSet.Tables("Filters").Rows
-                    If R("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (DRV Is Nothing OrElse CLng(R("Κωδ.")) > CLng(DRV("Κωδ."))) Then DRV = R
-                Next
+                Dim DRV As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' Select Edited Row
                 LUE_Row_Filter.EditValue = DRV("Κωδ.").ToString
 

@@ -391,10 +391,7 @@ Partial Public Class Fpa_Economics
                 ' The reload brings in the new row with its generated nr01. Selecting that row
                 ' applies the same filter text again after the reload cleared it.
                 Fr_Load_Row_Filters()
-                Dim DV As DataRow = Nothing
-                For Each R As DataRow In TMP_DataSet.Tables("Filters").Rows
-                    If R("Όνομα Φίλτρου").ToString = result.ToString AndAlso (DV Is Nothing OrElse CLng(R("Κωδ.")) > CLng(DV("Κωδ."))) Then DV = R
-                Next
+                Dim DV As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), result)
                 LUE_Row_Filter.EditValue = DV("Κωδ.").ToString
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

@@ -90,10 +90,7 @@ Partial Public Class Image_Gallery
 
                     ' The insert returns no id, so the new row is found by the name just typed,
                     ' after it was cut to 50 characters.
-                    Dim Selected_Row As DataRowView = Nothing
-                    For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = New_Filter_Name.ToString AndAlso (Selected_Row Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(Selected_Row("Κωδ."))) Then Selected_Row = Filter_Row
-                    Next
+                    Dim Selected_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), New_Filter_Name)
                     ' The key is converted to ULong so that EditValue equals the lookup's key
                     ' values. Setting it raises EditValueChanged, which applies the saved filter.
                     LUE_Row_Filter.EditValue = CULng(Selected_Row.Item("Κωδ."))

@@ -276,10 +276,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 					Fr_Load_Row_Filters()
 
 					' Of the filters with this name, the one with the highest key, the newest, is taken.
-					Dim myrow As DataRowView = Nothing
-					For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-						If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = nf.ToString AndAlso (myrow Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(myrow("Κωδ."))) Then myrow = Row
-					Next
+					Dim myrow As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), nf)
 
 					LUE_Row_Filter.EditValue = myrow("Κωδ.")
 

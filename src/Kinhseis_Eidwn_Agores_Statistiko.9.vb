@@ -153,10 +153,8 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
 			Fr_Load_Row_Filters()
 
 			'SET VALUE TO LUE_Row_Filter 
-			Dim newKey As ULong = 0
-			For Each row As DataRow In TMP_DataSet.Tables("Filters").Rows
-				If row("Κωδ.").ToString <> "-1" AndAlso row("Όνομα Φίλτρου").ToString = Dialog_Result AndAlso CULng(row("Κωδ.")) > newKey Then newKey = CULng(row("Κωδ."))
-			Next
+			Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Dialog_Result)
+			Dim newKey As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
 			LUE_Row_Filter.EditValue = newKey
 
 			XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -59,10 +59,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
                 ' so the reload must come first. If no row matches, the exception lands in the
                 ' handler below after the insert has already run.
                 ' Of the filters with this name, the one with the highest key, the newest, is taken.
-                Dim Drv As DataRowView = Nothing
-                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Result_Name.ToString AndAlso (Drv Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(Drv("Κωδ."))) Then Drv = Row
-                Next
+                Dim Drv As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result_Name)
                 ' The key is applied as ULong, the same type used when reselecting after an update
                 ' or rename.
                 LUE_Row_Filter.EditValue = CULng(Drv("Κωδ."))

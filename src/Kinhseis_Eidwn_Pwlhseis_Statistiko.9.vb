@@ -107,10 +107,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
 
                     ' Names are not checked for uniqueness. Of the filters with this name, the one
                     ' with the highest key, the newest, is taken.
-                    Dim View As DataRowView = Nothing
-                    For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (View Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(View("Κωδ."))) Then View = Row
-                    Next
+                    Dim View As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Filter_Name)
                     LUE_Row_Filter.EditValue = CULng(View("Κωδ."))
 
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -285,10 +285,8 @@ Partial Public Class Misthodosia
 '" & EscapeSTR(GV_List.ActiveFilterString) & "')")
 			Fr_Load_Row_Filters()
 			' The new row is found by its name and the highest key, because the insert does not return its key.
-			Dim New_Nr01 As ULong = 0
-			For Each filter_row As DataRow In TMP_DataSet.Tables("Filters").Rows
-				If filter_row("Όνομα Φίλτρου").ToString = res.ToString AndAlso filter_row("Κωδ.").ToString <> "-1" AndAlso CULng(filter_row("Κωδ.")) > New_Nr01 Then New_Nr01 = CULng(filter_row("Κωδ."))
-			Next
+			Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), res)
+			Dim New_Nr01 As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
 			LUE_Row_Filter.EditValue = New_Nr01
 			XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 

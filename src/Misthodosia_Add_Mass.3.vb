@@ -357,10 +357,8 @@ ergazomenos_nr01 = '" & EscapeSTR(D_Empl_ID) & "'")) > 0 Then
             Fr_Load_Row_Filters()
             ' The new row is found by its name and the highest key, because its key is only known
             ' after the reload and names are not unique.
-            Dim NewFilterID As ULong = 0
-            For Each FilterRow As DataRow In TMP_DataSet.Tables("Filters").Rows
-                If FilterRow("Όνομα Φίλτρου").ToString = InputResult.ToString Then NewFilterID = Math.Max(NewFilterID, CULng(FilterRow("Κωδ.")))
-            Next
+            Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), InputResult)
+            Dim NewFilterID As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
             ' Setting the key selects the new filter, and EditValueChanged applies its criteria to
             ' the grid.
             LUE_Row_Filter.EditValue = NewFilterID

@@ -594,10 +594,8 @@ Public Class Misthos_Ergazomenou
 
                 Fr_Load_Row_Filters()
                 ' Names are not unique, so the new filter is the row with this name and the highest key.
-                Dim NewFilterID As ULong = 0
-                For Each FilterRow As DataRow In TMP_DataSet.Tables("Filters").Rows
-                    If FilterRow("Όνομα Φίλτρου").ToString = ΑpodexiΌnοματοςΦίλτρου.ToString Then NewFilterID = Math.Max(NewFilterID, CULng(FilterRow("Κωδ.")))
-                Next
+                Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), ΑpodexiΌnοματοςΦίλτρου)
+                Dim NewFilterID As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
                 LUE_Row_Filter.EditValue = NewFilterID
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

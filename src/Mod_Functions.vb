@@ -34,6 +34,19 @@ Module Mod_Functions
     End Function
 
     ''' <summary>
+    ''' The saved filter with this name and the highest key, the newest, from a form's filter table (columns Κωδ. and
+    ''' Όνομα Φίλτρου); the no-filter row (-1) is never returned. A filter is saved without taking its new key and names
+    ''' may repeat, so after the reload the newest row of the name is the one just saved.
+    ''' </summary>
+    Public Function Newest_Filter_Row(ByVal Filters As DataTable, ByVal Filter_Name As Object) As DataRowView
+        Dim Newest As DataRowView = Nothing
+        For Each Filter_Row As DataRowView In Filters.DefaultView
+            If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (Newest Is Nothing OrElse CLng(Filter_Row("Κωδ.")) > CLng(Newest("Κωδ."))) Then Newest = Filter_Row
+        Next
+        Return Newest
+    End Function
+
+    ''' <summary>
     ''' Returns an escaped string for use as U-Input on the MySQL database
     ''' </summary>
     Public Function EscapeSTR(ByVal Source_STR As String) As String

@@ -365,10 +365,7 @@ Partial Public Class Paraggelies
                 Call Fr_Load_Row_Filters()
 
                 ' Επιλογή Καταχωρημένου Φίλτρου
-                Dim Drv As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (Drv Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(Drv("Κωδ."))) Then Drv = Filter_Row
-                Next
+                Dim Drv As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 Me.LUE_Row_Filter.EditValue = Drv.Item("Κωδ.")
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.",

@@ -265,10 +265,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 '" + Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) + "')")
 
 			Fr_Load_Row_Filters()
-			Dim Selected_Filter As DataRowView = Nothing
-			For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-				If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Filter_Title.ToString AndAlso (Selected_Filter Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(Selected_Filter("Κωδ."))) Then Selected_Filter = Filter_Row
-			Next
+			Dim Selected_Filter As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Filter_Title)
 			LUE_Row_Filter.EditValue = Selected_Filter("Κωδ.")
 			XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 

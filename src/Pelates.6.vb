@@ -252,7 +252,7 @@ Partial Public Class Pelates
 
                 Fr_Load_Row_Filters()
 
-                Dim DR As DataRow = TMP_DataSet.Tables("Filters").Select("[Όνομα Φίλτρου] = '" & Result.ToString.Replace("'", "''") & "'", "[Κωδ.] DESC")(0)
+                Dim DR As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 LUE_Row_Filter.EditValue = CULng(DR("Κωδ."))
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -318,10 +318,7 @@ Partial Public Class Pwlhseis_Akoustikwn
                 Fr_Load_Row_Filters()
                 '..................................................
                 ' Names are not unique: of the filters with this name the highest key, the newest, is taken.
-                Dim selectedDrv As DataRowView = Nothing
-                For Each filterDrv As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If filterDrv("Όνομα Φίλτρου").ToString() = TMP_Name.ToString() AndAlso (selectedDrv Is Nothing OrElse CLng(filterDrv("Κωδ.")) > CLng(selectedDrv("Κωδ."))) Then selectedDrv = filterDrv
-                Next
+                Dim selectedDrv As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), TMP_Name)
                 ' Selecting the new filter raises EditValueChanged, which reapplies the same
                 ' filter string that was just saved.
                 LUE_Row_Filter.EditValue = CULng(selectedDrv("Κωδ."))

@@ -182,12 +182,8 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
                     Call Fr_Load_Row_Filters()
                     ' Names are not unique, so among the saved rows with this name the one with the
                     ' highest code, which is the row just inserted, is the one selected.
-                    Dim NewCode As ULong = 0
-                    For Each FilterRow As DataRow In TMP_DataSet.Tables("Filters").Rows
-                        If FilterRow("Όνομα Φίλτρου").ToString() = Result.ToString() AndAlso FilterRow("Κωδ.").ToString() <> "-1" Then
-                            NewCode = Math.Max(NewCode, CType(FilterRow("Κωδ."), ULong))
-                        End If
-                    Next
+                    Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
+                    Dim NewCode As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
                     ' The key is cast to ULong to match the type of the lookup's key value. A
                     ' String code would not find the row.
                     LUE_Row_Filter.EditValue = NewCode

@@ -419,10 +419,8 @@ Partial Public Class Serial_Numbers
                 ' After the reload the new entry is found by its name, using the same shortened
                 ' text that was stored. Names are not unique, so with duplicates the highest key
                 ' (the newest row) is selected.
-                Dim newKey As ULong = 0
-                For Each row As DataRow In TMP_DataSet.Tables("Filters").Rows
-                    If row("Όνομα Φίλτρου").ToString = result.ToString AndAlso row("Κωδ.").ToString <> "-1" Then newKey = Math.Max(newKey, CULng(row("Κωδ.")))
-                Next
+                Dim New_Filter_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), result)
+                Dim newKey As ULong = If(New_Filter_Row Is Nothing, 0UL, CULng(New_Filter_Row("Κωδ.")))
                 ' Setting the key raises EditValueChanged, which applies the saved filter to the
                 ' grid.
                 LUE_Row_Filter.EditValue = newKey

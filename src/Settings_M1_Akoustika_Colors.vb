@@ -555,10 +555,7 @@ Partial Public Class Settings_M1_Akoustika_Colors
 
 				Call Fr_Load_Row_Filters()
 
-				Dim DataView_Record As DataRowView = Nothing
-				For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-					If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Value.ToString AndAlso (DataView_Record Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(DataView_Record("Κωδ."))) Then DataView_Record = Filter_Row
-				Next
+				Dim DataView_Record As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Value)
 				' Selecting the new key applies the filter through
 				' LUE_Row_Filter_EditValueChanged.
 				LUE_Row_Filter.EditValue = CULng(DataView_Record("Κωδ."))

@@ -326,10 +326,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
                     Fr_Load_Row_Filters()
 
                     ' Επιλέγεται Αυτόματα το Νέο Φίλτρο
-                    Dim Temp_Rdv As DataRowView = Nothing
-                    For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Chk_Dialog.ToString AndAlso (Temp_Rdv Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(Temp_Rdv("Κωδ."))) Then Temp_Rdv = Filter_Row
-                    Next
+                    Dim Temp_Rdv As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Chk_Dialog)
                     ' The row is found by its display name, using the name after the 50-character
                     ' limit. That way it matches the name written by the INSERT, not the text the
                     ' user typed.

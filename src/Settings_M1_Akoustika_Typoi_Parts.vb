@@ -856,10 +856,7 @@ Public Class Settings_M1_Akoustika_Typoi_Parts
                 ' The new row is found by its name, since no key is taken from the INSERT. Names
                 ' are not checked for duplicates, so of the rows with this name the highest key,
                 ' the newest, is taken.
-                Dim DRV As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (DRV Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(DRV("Κωδ."))) Then DRV = Filter_Row
-                Next
+                Dim DRV As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' Reselecting after the reload re-applies the filter as stored, through
                 ' LUE_Row_Filter_EditValueChanged.
                 LUE_Row_Filter.EditValue = CULng(DRV.Item("Κωδ."))

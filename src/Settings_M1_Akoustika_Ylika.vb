@@ -534,10 +534,7 @@ Public Class Settings_M1_Akoustika_Ylika
 				' The row is found by its display name, so if two saved filters share a name, the
 				' one with the highest key, the newest, is selected. The name is passed through String_Limit before both the
 				' insert and this lookup, so both use the same text.
-				Dim DRV As DataRowView = Nothing
-				For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-					If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (DRV Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(DRV("Κωδ."))) Then DRV = Filter_Row
-				Next
+				Dim DRV As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
 
 				' The key is set with CULng, the same conversion used after update and rename, so
 				' the lookup by key value finds the row.

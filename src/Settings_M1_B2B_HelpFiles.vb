@@ -644,10 +644,7 @@ Public Class Settings_M1_B2B_HelpFiles
                 Fr_Load_Row_Filters()
 
                 'Επιλέγει το νέο φίλτρο στο Grid
-                Dim V As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (V Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(V("Κωδ."))) Then V = Filter_Row
-                Next
+                Dim V As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' Setting EditValue raises LUE_Row_Filter_EditValueChanged, which applies the
                 ' saved expression to the grid.
                 LUE_Row_Filter.EditValue = CULng(V.Item("Κωδ."))

@@ -591,10 +591,7 @@ Public Class Settings_Tmhmata
                 ' The new filter is found again by its stored name, since its id is not known
                 ' here. If two filters share that name, the one with the highest key, the
                 ' newest, is selected.
-                Dim Dt_Row As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (Dt_Row Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(Dt_Row("Κωδ."))) Then Dt_Row = Filter_Row
-                Next
+                Dim Dt_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' The same CULng conversion is used after update and rename, so the lookup matches
                 ' the key of the reloaded row.
                 LUE_Row_Filter.EditValue = CULng(Dt_Row("Κωδ."))

@@ -488,10 +488,7 @@ Public Class Settings_Users
 '" & Mod_Functions.EscapeSTR(result.ToString) & "', 
 '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "')")
 				Fr_Load_Row_Filters()
-				Dim row_v As DataRowView = Nothing
-				For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-					If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = result.ToString AndAlso (row_v Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(row_v("Κωδ."))) Then row_v = Filter_Row
-				Next
+				Dim row_v As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), result)
 				LUE_Row_Filter.EditValue = CULng(row_v("Κωδ."))
 				XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 			End If

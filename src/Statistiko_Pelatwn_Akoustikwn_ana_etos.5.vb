@@ -212,10 +212,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
 
                 ' The new row is found by its name after the reload. If two saved filters share a
                 ' name, the one with the highest key, the newest, is taken.
-                Dim CurrentData As DataRowView = Nothing
-                For Each RowView As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If RowView("Όνομα Φίλτρου").ToString = result.ToString AndAlso (CurrentData Is Nothing OrElse CLng(RowView("Κωδ.")) > CLng(CurrentData("Κωδ."))) Then CurrentData = RowView
-                Next
+                Dim CurrentData As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), result)
                 LUE_Row_Filter.EditValue = CULng(CurrentData("Κωδ."))
 
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -416,10 +416,7 @@ Partial Public Class Syndromes
 
                 ' The new filter is found by its name. If this user already saved a filter with
                 ' the same name on this form, the row with the highest key, the newest, is taken.
-                Dim drv As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = retval.ToString AndAlso (drv Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(drv("Κωδ."))) Then drv = Filter_Row
-                Next
+                Dim drv As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), retval)
                 LUE_Row_Filter.EditValue = CULng(drv.Item("Κωδ."))
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If

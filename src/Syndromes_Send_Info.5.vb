@@ -340,10 +340,7 @@ Partial Public Class Syndromes_Send_Info
 
                     ' Finds the new row by its name, since the insert returns no key. This selects
                     ' it, and through EditValueChanged it applies the saved filter.
-                    Dim DR_Selected_Filter As DataRowView = Nothing
-                    For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = ANS.ToString AndAlso (DR_Selected_Filter Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(DR_Selected_Filter("Κωδ."))) Then DR_Selected_Filter = Filter_Row
-                    Next
+                    Dim DR_Selected_Filter As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), ANS)
                     LUE_Row_Filter.EditValue = CULng(DR_Selected_Filter("Κωδ."))
 
                     XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -48,10 +48,7 @@ Partial Public Class Tameia_Economics
                     Fr_Load_Row_Filters()
                     ' Names are not checked for uniqueness, so of the rows with this name the one
                     ' with the highest key, the newest, is taken.
-                    Dim FLTR_New_Row As DataRowView = Nothing
-                    For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (FLTR_New_Row Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(FLTR_New_Row("Κωδ."))) Then FLTR_New_Row = Filter_Row
-                    Next
+                    Dim FLTR_New_Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Filter_Name)
                     ' The key is set as ULong so it matches the lookup key values; setting
                     ' EditValue raises EditValueChanged, which applies the stored filter.
                     LUE_Row_Filter.EditValue = CULng(FLTR_New_Row("Κωδ."))

@@ -246,10 +246,7 @@ Partial Public Class Telos_Etoimothtas
                                     "'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
                     Fr_Load_Row_Filters()
                     ' Names are not unique: of the filters with this name the highest key, the newest, is taken.
-                    Dim SelectedRow As DataRowView = Nothing
-                    For Each FilterRow As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                        If FilterRow.Item("Όνομα Φίλτρου").ToString = Input.ToString AndAlso (SelectedRow Is Nothing OrElse CLng(FilterRow.Item("Κωδ.")) > CLng(SelectedRow.Item("Κωδ."))) Then SelectedRow = FilterRow
-                    Next
+                    Dim SelectedRow As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Input)
                     LUE_Row_Filter.EditValue = SelectedRow.Item("Κωδ.")
 
                     XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

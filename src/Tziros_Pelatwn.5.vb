@@ -337,10 +337,7 @@ Partial Public Class Tziros_Pelatwn
 
                 'SET NEW FILTER
                 'GET ROW
-                Dim myRow As DataRowView = Nothing
-                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Input.ToString AndAlso (myRow Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(myRow("Κωδ."))) Then myRow = Row
-                Next
+                Dim myRow As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Input)
                 ' The new row is found by name, so the lookup uses the same name trimmed to 50
                 ' characters that was inserted. Names are not checked for duplicates before the
                 ' insert, so of the rows with that name the highest key, the newest, is taken.

@@ -319,10 +319,7 @@ Partial Public Class Tziros_Promhtheytwn
 '" & EscapeSTR(Filter_Name.ToString) & "', 
 '" & EscapeSTR(GV_List.ActiveFilterString) & "')")
                 Fr_Load_Row_Filters()
-                Dim selectedRow As DataRowView = Nothing
-                For Each Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Row("Κωδ.").ToString <> "-1" AndAlso Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (selectedRow Is Nothing OrElse CULng(Row("Κωδ.")) > CULng(selectedRow("Κωδ."))) Then selectedRow = Row
-                Next
+                Dim selectedRow As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Filter_Name)
                 ' Selecting the new row applies its filter through EditValueChanged.
                 LUE_Row_Filter.EditValue = CULng(selectedRow("Κωδ."))
                 XtraMessageBox.Show(Me, "Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

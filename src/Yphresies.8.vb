@@ -175,10 +175,7 @@ Partial Public Class Yphresies
                 Fr_Load_Row_Filters()
 
                 '- Set Newly inserted as Active
-                Dim RowView As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Result.ToString AndAlso (RowView Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(RowView("Κωδ."))) Then RowView = Filter_Row
-                Next
+                Dim RowView As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Result)
                 ' Setting the key raises EditValueChanged, which applies the stored string. That
                 ' string is the one just saved, so the grid keeps showing the same rows.
                 LUE_Row_Filter.EditValue = CULng(RowView("Κωδ."))

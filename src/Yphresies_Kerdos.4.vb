@@ -151,10 +151,7 @@ Partial Public Class Yphresies_Kerdos
                 ' The new row is found by its name, so the lookup must use the same 50-character
                 ' value that was inserted. The key is set as CULng, the same conversion used after
                 ' update and rename.
-                Dim selectedRow As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = filterName.ToString AndAlso (selectedRow Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(selectedRow("Κωδ."))) Then selectedRow = Filter_Row
-                Next
+                Dim selectedRow As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), filterName)
                 LUE_Row_Filter.EditValue = CULng(selectedRow("Κωδ."))
 
                 XtraMessageBox.Show("Το νέο φίλτρο αποθηκεύτηκε επιτυχώς.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -328,10 +328,7 @@ Partial Public Class Ypoloipa_Apothikhs
                 Fr_Load_Row_Filters()
 
                 ' Select Μόνο Αυτό Το Φίλτρο
-                Dim Row As DataRowView = Nothing
-                For Each Filter_Row As DataRowView In TMP_DataSet.Tables("Filters").DefaultView
-                    If Filter_Row("Κωδ.").ToString <> "-1" AndAlso Filter_Row("Όνομα Φίλτρου").ToString = Filter_Name.ToString AndAlso (Row Is Nothing OrElse CULng(Filter_Row("Κωδ.")) > CULng(Row("Κωδ."))) Then Row = Filter_Row
-                Next
+                Dim Row As DataRowView = Newest_Filter_Row(TMP_DataSet.Tables("Filters"), Filter_Name)
                 ' If the user already has a filter with the same name, the one with the highest
                 ' key, the newest, is taken. The key is set as a ULong, so
                 ' it has to match the type of the Κωδ. column or the lookup finds no row.
