@@ -9,11 +9,6 @@ Public Class Search_List_a01
 #Region ""
 
     ''' <summary>
-    ''' Only RowClick updates this, so it stays -1 until the user clicks a row. Focus moved by
-    ''' keyboard does not change it.
-    ''' </summary>
-    Private Row_Handle As Integer = -1
-    ''' <summary>
     ''' Set by the caller before the form loads. It seeds the find panel text. In VB a Nothing
     ''' string compares equal to "", so Nothing ends up as an empty filter.
     ''' </summary>
@@ -432,15 +427,6 @@ Public Class Search_List_a01
     Private Sub GV_a01_DoubleClick(sender As Object, e As EventArgs) Handles GV_a01.DoubleClick
         ' Simulate Form "BTN_OK" Button Click
         BTN_OK.PerformClick()
-    End Sub
-
-    Private Sub GV_a01_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) _
-        Handles GV_a01.RowClick
-        Try
-            Row_Handle = e.RowHandle
-        Catch ex As Exception
-            Row_Handle = -1
-        End Try
     End Sub
 
 #End Region
