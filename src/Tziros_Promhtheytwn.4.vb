@@ -413,6 +413,8 @@ Partial Public Class Tziros_Promhtheytwn
 
 #Region "Format Rules"
 
+                .FormatRules.Clear()
+
                 '-------------------------------------------------Τζίρος (Σύνολο)
                 .FormatRules.Add(New GridFormatRule With {
                         .Column = GV_List.Columns("Τζίρος (Σύνολο)"),
