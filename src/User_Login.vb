@@ -10,6 +10,13 @@ Public Class User_Login
 
     Private Sub User_Login_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
+            '_________________________________________________________________________
+            '_________________________________________________________________________
+            'Check για Συγχρονισμούς CLOUD
+            Call Fr_Sync_Users_DataBase()
+            '_________________________________________________________________________
+            '_________________________________________________________________________
+
             '-_-_-_-_-_-_-_-_-_-_-_-_-_-_-_-_
             If User_From_Argument <> "" Or Pass_From_Argument <> "" Then
                 TXT_User.Text = User_From_Argument
@@ -17,13 +24,6 @@ Public Class User_Login
                 BTN_OK.PerformClick()
             End If
             '-_-_-_-_-_-_-_-_-_-_-_-_-_-_-_-_
-
-            '_________________________________________________________________________
-            '_________________________________________________________________________
-            'Check για Συγχρονισμούς CLOUD
-            Call Fr_Sync_Users_DataBase()
-            '_________________________________________________________________________
-            '_________________________________________________________________________
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (User_Login_Load)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -80,12 +80,12 @@ Public Class User_Login
                         "'" & EscapeSTR(Row("us0_remfuser").ToString) & "')"
                     )
                     '___________________________
-                ElseIf CDate(Row("us0_remdatetime")) > CDate(Row("users_remdatetime")) Then
+                ElseIf Not IsDBNull(Row("us0_remdatetime")) AndAlso CDate(Row("us0_remdatetime")) > CDate(Row("users_remdatetime")) Then
                     DATABASE_UPDATE(
                         "UPDATE [DEM_DB].m0_users SET " & vbNewLine &
                         "nickname = '" & EscapeSTR(Row("us0_p100").ToString) & "', " & vbNewLine &
                         "username = '" & EscapeSTR(Row("us0_p01").ToString) & "', " & vbNewLine &
-                        "remdate  = '" & If(Row("us0_remdate").ToString <> "", CDate(Row("us0_remdate")).ToString("yyyy-MM-dd"), "") & "', " & vbNewLine &
+                        "remdate  = '" & If(Row("us0_remdate").ToString <> "", CDate(Row("us0_remdate")).ToString("yyyy-MM-dd"), "0100-01-01") & "', " & vbNewLine &
                         "remtime  = '" & If(Row("us0_remtime").ToString = "", "", Row("us0_remtime").ToString) & "', " & vbNewLine &
                         "remuser  = '" & EscapeSTR(Row("us0_remuser").ToString) & "' " & vbNewLine &
                         "WHERE peg_nr01 = '" & Row("us0_nr01").ToString & "'"
