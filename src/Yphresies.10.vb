@@ -156,7 +156,7 @@ Partial Public Class Yphresies
                             ' Κέρδος and Πωλήσεις columns, so those summaries must exist on the
                             ' view. Example: profit 250 and sales 1000 give (250 / 1000) * 100 =
                             ' 25.
-                            e.TotalValue = (CType(G1.Columns("Κέρδος").SummaryItem.SummaryValue, Decimal) / CType(G1.Columns("Πωλήσεις").SummaryItem.SummaryValue, Decimal)) * 100
+                            e.TotalValue = If(CType(G1.Columns("Πωλήσεις").SummaryItem.SummaryValue, Decimal) = 0, 0, (CType(G1.Columns("Κέρδος").SummaryItem.SummaryValue, Decimal) / CType(G1.Columns("Πωλήσεις").SummaryItem.SummaryValue, Decimal)) * 100)
                     End Select
 
                 Case "View_Katakermatismenes_Yphresies"
@@ -190,8 +190,8 @@ Partial Public Class Yphresies
                                     Dim Total_Ananewseis As Decimal = CType(G1.Columns("Ανανεώσεις").SummaryItem.SummaryValue, Decimal)
                                     ' Average profit per renewal is total profit divided by total
                                     ' renewals. Example: 1200 over 4 renewals gives 300. A zero
-                                    ' total profit returns 0 directly.
-                                    e.TotalValue = If(Total_Kerdos = 0, 0, (Total_Kerdos / Total_Ananewseis))
+                                    ' total of renewals returns 0 directly.
+                                    e.TotalValue = If(Total_Ananewseis = 0, 0, (Total_Kerdos / Total_Ananewseis))
                             End Select
                     End Select
             End Select
