@@ -304,25 +304,25 @@ Partial Public Class Yphresies
                     Next
 
                     ' Icons are listed from the highest threshold down, each meaning "greater or
-                    ' equal", so 80 gets the first arrow, 60 the second, 30 the third and 10 the
-                    ' last.
+                    ' equal", and are fractions like the stored values, so 0.80 (80 %) gets the first
+                    ' arrow, 0.60 the second, 0.30 the third and 0.10 the last.
                     Dim C_IS_4 = New FormatConditionIconSetIcon() With
                             {
-                                .Value = 75,
+                                .Value = 0.75D,
                                 .ValueComparison = FormatConditionComparisonType.GreaterOrEqual
                             }
                     C_IS_4.PredefinedName = "Arrows4_1.png"
 
                     Dim C_IS_3 = New FormatConditionIconSetIcon() With
                             {
-                                .Value = 50,
+                                .Value = 0.5D,
                                 .ValueComparison = FormatConditionComparisonType.GreaterOrEqual
                             }
                     C_IS_3.PredefinedName = "Arrows4_2.png"
 
                     Dim C_IS_2 = New FormatConditionIconSetIcon() With
                             {
-                                .Value = 25,
+                                .Value = 0.25D,
                                 .ValueComparison = FormatConditionComparisonType.GreaterOrEqual
                             }
                     C_IS_2.PredefinedName = "Arrows4_3.png"
