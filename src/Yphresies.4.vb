@@ -223,24 +223,24 @@ Partial Public Class Yphresies
             Ekdoshs_Kerdos.OptionsColumn.AllowMerge = DefaultBoolean.True
             Ekdoshs_Pososto_Kerdous.OptionsColumn.AllowMerge = DefaultBoolean.True
 
-            'ΑΦΑΙΡΩ ΤΙΣ ΣΤΗΛΕΣ ΜΕ ΤΑ EXTRA ΟΙΚONOMIKA ΣΤΟΙΧΕΙΑ
-            If Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") = False Then
-                ' This check comes after the layout restore, so a saved layout cannot bring these
-                ' columns back. The columns are removed rather than hidden, so they are not
-                ' offered for re-showing, and their footer summaries go with them. An exception
-                ' earlier in the method jumps to Catch and skips this removal.
-                GV_Katakermatismenes_Yphresies.Columns.Remove(Ekdoshs_Agores)
-                GV_Katakermatismenes_Yphresies.Columns.Remove(Ekdoshs_Polhseis)
-                GV_Katakermatismenes_Yphresies.Columns.Remove(Ekdoshs_Kerdos)
-                GV_Katakermatismenes_Yphresies.Columns.Remove(Ekdoshs_Pososto_Kerdous)
-            End If
-
         Catch ex As Exception
             ' Any failure stops setup at the step that threw. The user sees the message together
             ' with the inner exception text, if there is one.
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Grid_Arxikopoihsh_Yphresies_Me_Katakermatismo)." & vbNewLine &
                                     "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""),
                                 "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            'ΑΦΑΙΡΩ ΤΙΣ ΣΤΗΛΕΣ ΜΕ ΤΑ EXTRA ΟΙΚONOMIKA ΣΤΟΙΧΕΙΑ
+            If Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") = False Then
+                ' This check comes after the layout restore, so a saved layout cannot bring these
+                ' columns back. The columns are removed rather than hidden, so they are not
+                ' offered for re-showing, and their footer summaries go with them. It runs in
+                ' Finally, so an exception earlier in the method does not skip this removal.
+                For Each Extra_Field_Name In {"Αγορές", "Πωλήσεις", "Κέρδος", "Ποσοστό Κέρδους"}
+                    Dim Extra_Col = GV_Katakermatismenes_Yphresies.Columns.ColumnByFieldName(Extra_Field_Name)
+                    If Extra_Col IsNot Nothing Then GV_Katakermatismenes_Yphresies.Columns.Remove(Extra_Col)
+                Next
+            End If
         End Try
     End Sub
 End Class
