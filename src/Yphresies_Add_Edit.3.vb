@@ -194,13 +194,13 @@ Partial Public Class Yphresies_Add_Edit
                     Next
                     'Προσαρμογή Εμφάνισης του Πλέγματος με την προσθήκη Κατανεμημένων Συνόλων.
                     'Έγχρωμο Εικονίδιο Βέλους (Green=Καλά, Blue=Χαλα)
-                    Dim Icon_1 As New FormatConditionIconSetIcon With {.Value = 75, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
+                    Dim Icon_1 As New FormatConditionIconSetIcon With {.Value = 0.75D, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     Icon_1.PredefinedName = "Arrows4_1.png"
                     'Γκρι Εικονίδιο Βέλους (Green=Καλά, Blue=Χαλα)
-                    Dim Icon_2 As New FormatConditionIconSetIcon With {.Value = 50, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
+                    Dim Icon_2 As New FormatConditionIconSetIcon With {.Value = 0.5D, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     Icon_2.PredefinedName = "Arrows4_2.png"
                     'Έγχρωμο Εικονίδιο Βέλους (Green=Καλά, Blue=Χαλα)
-                    Dim Icon_3 As New FormatConditionIconSetIcon With {.Value = 25, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
+                    Dim Icon_3 As New FormatConditionIconSetIcon With {.Value = 0.25D, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     Icon_3.PredefinedName = "Arrows4_3.png"
                     'Γκρι Εικονίδιο Βέλους (Green=Καλά, Blue=Χαλα)
                     Dim Icon_4 As New FormatConditionIconSetIcon With {.Value = 0, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
@@ -268,6 +268,10 @@ Partial Public Class Yphresies_Add_Edit
                 Col_Grid_First_Year_Sale_Total_Earnings_Percentage_Value.OptionsColumn.AllowMerge = If(CHK_Katakermatismos.Checked Or RDG_Typos.EditValue.ToString = "2", DefaultBoolean.True, DefaultBoolean.False)
                 'Απόκρυψη Ενότητας - Μπάντας με Οικονομικά στοιχεία αν δεν έχει δικαιώματα σε αυτά ο Χρήστης.
                 If Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Διαχείριση Υπηρεσίας -> Προβολή Extra Οικονομικών Στοιχείων") = False Then
+                    For Each column As BandedGridColumn In Band_2.Columns
+                        column.Visible = False
+                        column.OptionsColumn.ShowInCustomizationForm = False
+                    Next
                     .Bands.Remove(Band_2)
                 End If
             End With
