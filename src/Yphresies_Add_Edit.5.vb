@@ -149,8 +149,8 @@ Partial Public Class Yphresies_Add_Edit
         Try
             ' Setting EditValue to "" elsewhere, as CHK_Mono_Energa_CheckedChanged and
             ' RDG_Typos_EditValueChanged do, lands here and zeroes both prices. A Nothing value
-            ' throws and is reported by the catch below.
-            If LUE_Eidh_ERP.EditValue.ToString = "" Then
+            ' is treated the same way.
+            If LUE_Eidh_ERP.EditValue Is Nothing OrElse LUE_Eidh_ERP.EditValue.ToString = "" Then
                 TXT_Kwdikos_Eidous_ERP.EditValue = ""
                 SPIN_i00_Tim_Agoras.EditValue = 0
                 SPIN_i00_Tim_Pwlhshs.EditValue = 0
@@ -170,7 +170,7 @@ Partial Public Class Yphresies_Add_Edit
 
     Private Sub LUE_Eidh_Katakermatismou_EditValueChanged(sender As Object, e As EventArgs) Handles LUE_Eidh_Katakermatismou.EditValueChanged
         Try
-            If LUE_Eidh_Katakermatismou.EditValue.ToString <> "" Then
+            If LUE_Eidh_Katakermatismou.EditValue IsNot Nothing AndAlso LUE_Eidh_Katakermatismou.EditValue.ToString <> "" Then
                 Dim SelectRow As DataRowView = TryCast(LUE_Eidh_Katakermatismou.GetSelectedDataRow(), DataRowView)
                 TXT_Kwdikos_Eidous_Katakermatismou.EditValue = SelectRow.Item("Κωδικός").ToString()
             End If
@@ -344,9 +344,10 @@ timh_pwlhshs = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(TimesList(1)
                 Spin_Periodikothta.Value = 1
                 COMBO_Periodikothta.EditValue = Nothing
                 ' If the box was checked, this raises CHK_Katakermatismos_CheckedChanged. Because
-                ' the type is already "2", that handler then overwrites Yphresia_Type with
-                ' "Είδος".
+                ' the type is already "2", that handler then sets Yphresia_Type to "Είδος", so
+                ' it is set again afterwards.
                 CHK_Katakermatismos.Checked = False
+                Yphresia_Type = "Κατακερματισμού"
                 LUE_Eidh_ERP.EditValue = ""
                 TXT_Aitiologia_Timologhshs.Enabled = False
                 Memo_Plhrhs_Perigrafh.Enabled = False
