@@ -194,13 +194,13 @@ Partial Public Class Yphresies_Kerdos
 
                     Next
 
-                    ' The icon list is checked from 75 down to 0, and the first threshold the
+                    ' The icon list is checked from 0.75 down to 0, and the first threshold the
                     ' value meets picks the icon.
-                    Dim ColIcon1 As New FormatConditionIconSetIcon() With {.Value = 75, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
+                    Dim ColIcon1 As New FormatConditionIconSetIcon() With {.Value = 0.75D, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     ColIcon1.PredefinedName = "Arrows4_1.png"
-                    Dim ColIcon2 As New FormatConditionIconSetIcon() With {.Value = 50, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
+                    Dim ColIcon2 As New FormatConditionIconSetIcon() With {.Value = 0.5D, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     ColIcon2.PredefinedName = "Arrows4_2.png"
-                    Dim ColIcon3 As New FormatConditionIconSetIcon() With {.Value = 25, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
+                    Dim ColIcon3 As New FormatConditionIconSetIcon() With {.Value = 0.25D, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     ColIcon3.PredefinedName = "Arrows4_3.png"
                     Dim ColIcon4 As New FormatConditionIconSetIcon() With {.Value = 0, .ValueComparison = FormatConditionComparisonType.GreaterOrEqual}
                     ColIcon4.PredefinedName = "Arrows4_4.png"
@@ -307,6 +307,8 @@ Partial Public Class Yphresies_Kerdos
         ' Worked example: sales 1000, Αγορές Α 600 and Αγορές Β 100 give purchases 700, profit 300
         ' and margin 0.3. In MySQL a year with zero sales divides by zero and the margin comes
         ' back NULL.
+        ' Αγορές Β sums the year's purchases of the split items of the checked services renewed in
+        ' that year, each item once.
         Dim SQL_Query As String = "SET SESSION group_concat_max_len = 1000000;
             SELECT
                 `Έτος`,
@@ -325,7 +327,7 @@ Partial Public Class Yphresies_Kerdos
                     IFNULL(SUM(ananewseis.synolo_pwlhshs), 0)                              AS `Πωλήσεις`,
                     IFNULL(SUM(ananewseis.synolo_agoras), 0)                               AS `Αγορές Α`,
 
-                    (SELECT IFNULL(SUM(timh_agoras), 0) FROM [DEM_DB].m0_syndromes_eidh_katakermatismou_agores WHERE YEAR(hm_agoras) = YEAR(ananewseis.hm_ananewshs) AND nr01_eidous = yphresies.nr01_eidous_katakermatismou) AS `Αγορές Β` 
+                    (SELECT IFNULL(SUM(timh_agoras), 0) FROM [DEM_DB].m0_syndromes_eidh_katakermatismou_agores WHERE YEAR(hm_agoras) = YEAR(MIN(ananewseis.hm_ananewshs)) AND nr01_eidous IN (SELECT y2.nr01_eidous_katakermatismou FROM [DEM_DB].m0_syndromes_ananewseis AS a2 JOIN [DEM_DB].m0_syndromes AS s2 ON a2.nr01_syndromhs = s2.nr01 JOIN [DEM_DB].m0_syndromes_yphresies AS y2 ON s2.nr01_yphresias = y2.nr01 WHERE y2.nr01 IN (" & String.Join(",", Yphresies_IDs) & ") AND YEAR(a2.hm_ananewshs) = YEAR(MIN(ananewseis.hm_ananewshs)))) AS `Αγορές Β` 
 
                 FROM [DEM_DB].m0_syndromes                  AS `syndromes`
                 LEFT JOIN [DEM_DB].m0_syndromes_ananewseis  AS `ananewseis`  ON syndromes.nr01           = ananewseis.nr01_Syndromhs
