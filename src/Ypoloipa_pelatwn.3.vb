@@ -356,7 +356,7 @@ Partial Public Class Ypoloipa_pelatwn
                 _GV_List.Columns("Τηλέφωνο Λογιστηρίου").Width = 220 * My.Forms.MainForm.X_Ratio
                 ' The footer under Επωνυμία counts the rows rather than summing a value.
                 _Col_Perigrafh.Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(SummaryItemType.Count, "Επωνυμία", "# {0} # "))
-                _Col_Sunolo.Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(SummaryItemType.Sum, "Σύνολο", "{0:0,#.##} € "))
+                _Col_Sunolo.Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(SummaryItemType.Sum, "Σύνολο", "{0:0,#.00} € "))
                 ' The Sum always shows two decimals, while the percentage item uses "#.##" and
                 ' drops trailing zeros. For example, 1234.5 shows as 1,234.50 € here and 12.5
                 ' shows as 12.5 %. Group and decimal separators follow the current culture.
