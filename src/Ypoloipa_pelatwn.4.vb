@@ -23,7 +23,7 @@ Partial Public Class Ypoloipa_pelatwn
 
     ''' <summary>
     ''' Builds and runs the balance query and rebinds the grid. Any exception ends the method with
-    ''' no message, and the grid keeps whatever data source it already had.
+    ''' an error message, and the grid keeps whatever data source it already had.
     ''' </summary>
     Private Sub Fr_Run_Refresh_Query()
         Try
@@ -111,6 +111,8 @@ Partial Public Class Ypoloipa_pelatwn
             Grid_List.DataSource = TMP_DataSet.Tables("View_Main")
 
         Catch ex As Exception
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Run_Refresh_Query).
+Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
     End Sub
 
