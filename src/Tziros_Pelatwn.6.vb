@@ -381,7 +381,8 @@ Partial Public Class Tziros_Pelatwn
         Select Case e.Column.FieldName
             Case "Ποσό"
                 ' A Ποσό cell is shown red when it is lower than the same row's Υπόλοιπο.
-                If CDbl(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) < CDbl(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) Then
+                ' A row with an empty Ποσό or Υπόλοιπο is left uncoloured.
+                If Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) AndAlso Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) AndAlso CDbl(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) < CDbl(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) Then
                     e.Appearance.BackColor = Color.Red
                 End If
 
