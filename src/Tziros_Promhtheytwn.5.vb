@@ -103,10 +103,10 @@ Partial Public Class Tziros_Promhtheytwn
             ' years are kept. They are ranked by yearly turnover and cut to the chosen count.
             If Chk_Top10.Checked Then
 
-                ' The cutoff is built as year/month/day without zero padding. For example, on 7
-                ' March 2025 with 3 years it becomes '2022/3/7'. The HAVING takes the
-                ' placeholder's place, so the ORDER BY and LIMIT are appended after it.
-                sql = sql.Replace("[%%Top_10%%]", " HAVING `1η Κίνηση Λογαριασμού` < '" & (CInt(Date.Now.Year.ToString) - CInt(Spin_Top10_Years.EditValue)).ToString & "/" & Date.Now.Month.ToString & "/" & Date.Now.Day.ToString & "'")
+                ' The cutoff is built as year-month-day with zero padding. For example, on 7
+                ' March 2025 with 3 years it becomes '2022-03-07' (on 29 February, the 28th). The
+                ' HAVING takes the placeholder's place, so the ORDER BY and LIMIT are appended after it.
+                sql = sql.Replace("[%%Top_10%%]", " HAVING `1η Κίνηση Λογαριασμού` < '" & Date.Now.AddYears(-CInt(Spin_Top10_Years.EditValue)).ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "'")
                 sql &= " ORDER BY `Τζίρος (Ετήσιος)` DESC LIMIT " & CInt(Spin_Top10_Count.EditValue)
             Else
                 ' Without top-N mode there is no HAVING and no LIMIT. Every account is listed by
