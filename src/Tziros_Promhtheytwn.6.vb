@@ -294,9 +294,8 @@ Partial Public Class Tziros_Promhtheytwn
                 Case "Ποσό"
 
                     ' Highlights the amount in red when it is below the balance of the same row.
-                    ' Both cells must hold numbers; CType throws on DBNull, and this handler has
-                    ' no Try.
-                    If CType(GV_List.GetRowCellValue(e.RowHandle, "Ποσό"), Double) < CType(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο"), Double) Then
+                    ' A row with an empty Ποσό or Υπόλοιπο is left uncoloured.
+                    If Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) AndAlso Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) AndAlso CType(GV_List.GetRowCellValue(e.RowHandle, "Ποσό"), Double) < CType(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο"), Double) Then
                         e.Appearance.BackColor = Color.Red
                     End If
 
