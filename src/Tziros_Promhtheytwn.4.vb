@@ -246,6 +246,13 @@ Partial Public Class Tziros_Promhtheytwn
                     ' The layout is restored only after all bands and columns exist, so the stored
                     ' settings can be matched to columns by name.
                     GV_List.RestoreLayoutFromStream(layoutMemoryStreamMAIN)
+                    ' The stored captions name the years of the day the layout was saved.
+                    .Columns("Year1").Caption = Year1
+                    .Columns("Year2").Caption = Year2
+                    .Columns("Year3").Caption = Year3
+                    .Columns("Year4").Caption = Year4
+                    .Columns("Year5").Caption = Year5
+                    .Columns("Year6").Caption = Year6
 
                 Else
 
