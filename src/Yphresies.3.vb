@@ -417,17 +417,6 @@ Partial Public Class Yphresies
 
                 End If
 
-                ' This check runs after the layout is restored or the defaults are applied, so a
-                ' saved layout can never bring the financial columns back. Removing them also
-                ' drops their footer summaries and the icon rule bound to the profit percentage
-                ' column. It runs on every build, whether or not a layout was found.
-                If Not Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") Then
-                    .Columns.Remove(Col_Agores)
-                    .Columns.Remove(Col_Polhseis)
-                    .Columns.Remove(Col_Kerdos)
-                    .Columns.Remove(Col_Posostiaio_Kerdos)
-                End If
-
             End With
         Catch ex As Exception
             ' Any failure stops the build where it happened, so the grid may be left with only
@@ -435,6 +424,17 @@ Partial Public Class Yphresies
             ' outer message alone often does not show the cause.
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Arxikopoihsh_View_Main)." &
  vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' This check runs after the layout is restored or the defaults are applied, so a
+            ' saved layout can never bring the financial columns back. Removing them also
+            ' drops their footer summaries and the icon rule bound to the profit percentage
+            ' column. It runs in Finally, so an exception earlier in the method does not skip it.
+            If Not Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") Then
+                For Each Extra_Field_Name In {"Αγορές", "Πωλήσεις", "Κέρδος", "Ποσοστό Κέρδους"}
+                    Dim Extra_Col = GV_List.Columns.ColumnByFieldName(Extra_Field_Name)
+                    If Extra_Col IsNot Nothing Then GV_List.Columns.Remove(Extra_Col)
+                Next
+            End If
         End Try
 
     End Sub
