@@ -376,7 +376,7 @@ Public Class SubscriptionsTests
                    Dim item = NewItem(12D, 30D, code)
                    Dim desc = "Υπηρεσία " & code
                    Dim id = 0, edited = ""
-                   Dim listed As Object() = Nothing
+                   Dim listed As Object() = Nothing, pct As Object = Nothing
                    Dim s = OpenSyndromes()
                    Using w = Watch(Sub(d)
                                        Dim y = TryCast(d, Yphresies)
@@ -391,6 +391,9 @@ Public Class SubscriptionsTests
                                            edited = CStr(Db.Scalar("SELECT perigrafh FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = @p0", id))
                                            Focus(y.GV_List, id)
                                            y.BTN_Yphresia_Delete.PerformClick()
+                                           y.GV_List.ActiveFilterString = "[Κωδ.] = " & id
+                                           pct = y.GV_List.Columns("Ποσοστό Κέρδους").SummaryItem.SummaryValue
+                                           y.GV_List.ActiveFilterString = ""
                                            y.Close()
                                        ElseIf a.Do_Edit Then
                                            a.TXT_Perigrafh.Text = desc & " (β)"
@@ -412,6 +415,7 @@ Public Class SubscriptionsTests
                    Assert.Equal({"6x  Μήνες", code, "12", "30"}, listed.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture).Replace(".00", "")))
                    Assert.Equal(0L, Convert.ToInt64(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01 = @p0", id)))
                    Assert.Equal(0L, Convert.ToInt64(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_syndromes WHERE nr01_yphresias = @p0", id)))
+                   Assert.Equal(0D, pct) ' profit % footer of a list with no sales
                    s.Close()
                End Sub)
     End Sub
