@@ -579,6 +579,7 @@ Public Class CustomersTests
                    Dim recent = NewCustomer("Πελάτης Νέος")
                    Db.Exec("INSERT INTO [PEG_DB].t01 (p01, p02, p03, p04, p303) VALUES (@p0, CURRENT_DATE, 90000, 0, 0), (@p0, CURRENT_DATE, NULL, 1000, 0)", Db.Scalar("SELECT p21 FROM [PEG_DB].a01 WHERE nr01 = @p0", recent))
                    Dim idle = {NewCustomer("Πελάτης Χωρίς Κινήσεις"), NewCustomer("Πελάτης Χωρίς Κινήσεις Β")}
+                   Db.Exec("UPDATE [PEG_DB].a01 SET p27 = NULL WHERE nr01 = @p0", idle(0))
                    Db.Exec("INSERT INTO [PEG_DB].a00 (p19, p21, p0400) VALUES (@p0, @p1, 0)", "Προμηθευτής Τζίρου " & Seq, "50-" & Seq)
                    Dim supplier = Db.Scalar("SELECT MAX(nr01) FROM [PEG_DB].a00")
                    Db.Exec("INSERT INTO [PEG_DB].t00 (p01) VALUES (@p0)", "50-" & Seq)
@@ -592,6 +593,8 @@ Public Class CustomersTests
                        Assert.Equal({65000D, 40000D, 25000D, 55000D}, {"Τζίρος (Σύνολο)", "Year1", "Year2", "Υπόλοιπο"}.Select(Function(c) CDec(t.GV_List.GetRowCellValue(h, c))).ToArray())
                        Assert.Equal(89000D, CDec(t.GV_List.GetRowCellValue(Row(t.GV_List, "Κωδ.", recent), "Υπόλοιπο")))
                        Assert.True(idle.All(Function(c) Row(t.GV_List, "Κωδ.", c) >= 0))
+                       ' A row without a credit amount (Ποσό) is styled without an error.
+                       CellStyle(t, t.GV_List, Row(t.GV_List, "Κωδ.", idle(0)))
                        ' The no-filter entry is neither updated nor renamed.
                        t.LUE_Row_Filter.EditValue = "-1"
                        t.BTN_Update_Filter.PerformClick()
@@ -612,6 +615,10 @@ Public Class CustomersTests
                        h = Row(s.GV_List, "Κωδ.", supplier)
                        Assert.Equal({700D, 700D, 400D}, {"Τζίρος (Σύνολο)", "Year1", "Υπόλοιπο"}.Select(Function(c) CDec(s.GV_List.GetRowCellValue(h, c))).ToArray())
                        Assert.True(idleSuppliers.All(Function(c) Row(s.GV_List, "Κωδ.", c) >= 0))
+                       CellStyle(s, s.GV_List, Row(s.GV_List, "Κωδ.", idleSuppliers(0)))
+                       ' Restore Layout builds the view again: its nine data bars are not added twice.
+                       s.BTN_Restore_Layout.PerformClick()
+                       Assert.Equal(9, s.GV_List.FormatRules.Count)
                        s.Close()
                    End Using
                End Sub)
@@ -713,6 +720,11 @@ Public Class CustomersTests
         s.BTN_Report_Kartela_Analytikh_Restore.PerformClick()
         s.BTN_Report_Kartela_Synoptikh_Restore.PerformClick()
         s.BTN_Cancel.PerformClick()
+    End Sub
+
+    ''' <summary>The Ποσό cell's RowCellStyle handler on row h (the stand-in grid's painting swallows what a handler throws).</summary>
+    Private Shared Sub CellStyle(f As Form, v As DevExpress.XtraGrid.Views.Grid.GridView, h As Integer)
+        f.GetType().GetMethod("GV_List_RowCellStyle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {v, New DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs(h, v.Columns("Ποσό"), v.GetRowCellValue(h, "Ποσό"), New DevExpress.Utils.AppearanceObject())})
     End Sub
 
     ''' <summary>A click on a menu item (what the shown menu does when the user picks it).</summary>
