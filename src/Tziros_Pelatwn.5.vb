@@ -93,9 +93,9 @@ Partial Public Class Tziros_Pelatwn
             If Chk_Top10.Checked = True Then
                 ' HAVING is used because the first-movement column is a select-list alias, which
                 ' WHERE cannot see. The cutoff is today with the year moved back by the spin
-                ' value. Example: 3 years on 15 March 2024 gives '2021/3/15'. Customers with no
+                ' value. Example: 3 years on 15 March 2024 gives '2021-03-15'. Customers with no
                 ' movements have a NULL first date, so the comparison fails and they drop out.
-                SQL_Query = SQL_Query.Replace("[%%Top_10%%]", " HAVING `1η Κίνηση Λογαριασμού` < '" & (CInt(CDate(Date.Now()).Year.ToString()) - CInt(Spin_Top10_Years.EditValue)).ToString() & "/" & CDate(Date.Now()).Month.ToString() & "/" & CDate(Date.Now()).Day.ToString() & "'")
+                SQL_Query = SQL_Query.Replace("[%%Top_10%%]", " HAVING `1η Κίνηση Λογαριασμού` < '" & Date.Now.AddYears(-CInt(Spin_Top10_Years.EditValue)).ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "'")
                 ' The Top placeholder is at the very end of the query, so ORDER BY and LIMIT can
                 ' be appended after it. Top mode ranks by yearly turnover, not by total.
                 SQL_Query = SQL_Query & " ORDER BY `Τζίρος (Ετήσιος)` DESC LIMIT " & CInt(Spin_Top10_Count.EditValue)
