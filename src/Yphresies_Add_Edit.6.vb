@@ -33,7 +33,7 @@ Partial Public Class Yphresies_Add_Edit
                         Exit Sub
                     End If
 
-                    If CInt(Mod_SQL_Functions.RETURN_SINGLE_VALUE("SELECT COUNT(nr01) FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01_i00 = '" & LUE_Eidh_ERP.EditValue.ToString & "'")) > 1 Then
+                    If CInt(Mod_SQL_Functions.RETURN_SINGLE_VALUE("SELECT COUNT(nr01) FROM [DEM_DB].m0_syndromes_yphresies WHERE nr01_i00 = '" & LUE_Eidh_ERP.EditValue.ToString & "'")) > If(Do_Edit, 1, 0) Then
                         If XtraMessageBox.Show("Το είδος αποθήκης υπάρχει ήδη σε άλλη υπηρεσία. Θέλετε να προχωρήσετε ? ", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
                             Exit Sub
                         End If
@@ -160,7 +160,7 @@ enabled   = '" & If(CHK_Enabled.Checked, "1", "0") & "',
 
         Public ReadOnly Property Selected_Codes As Generic.List(Of String)
             Get
-                Return New List(Of String) From {Spin_Agora.Value.ToString("F2", My.Forms.Yphresies_Add_Edit.US_Culture.NumberFormat), Spin_Pwlhsh.Value.ToString("F2", My.Forms.Yphresies_Add_Edit.US_Culture.NumberFormat), If(Code_List IsNot Nothing, Code_List.EditValue.ToString, "")}
+                Return New List(Of String) From {Spin_Agora.Value.ToString("F2", My.Forms.Yphresies_Add_Edit.US_Culture.NumberFormat), Spin_Pwlhsh.Value.ToString("F2", My.Forms.Yphresies_Add_Edit.US_Culture.NumberFormat), If(Code_List.EditValue IsNot Nothing, Code_List.EditValue.ToString, "")}
             End Get
         End Property
 
