@@ -225,33 +225,38 @@ Partial Public Class Yphresies_Kerdos
     ''' Changes only the name of the selected filter; the stored expression is left as it is.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim SelectedFilterCode As String = LUE_Row_Filter.EditValue.ToString()
+            Dim SelectedFilterCode As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim Name_Edit = New DevExpress.XtraEditors.TextEdit
-        Dim InputBoxArgs As New DevExpress.XtraEditors.XtraInputBoxArgs()
-        InputBoxArgs.Caption = "Μετονομασία Φίλτρου"
-        InputBoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
-        InputBoxArgs.Editor = Name_Edit
-        InputBoxArgs.DefaultButtonIndex = 0
+            Dim Name_Edit = New DevExpress.XtraEditors.TextEdit
+            Dim InputBoxArgs As New DevExpress.XtraEditors.XtraInputBoxArgs()
+            InputBoxArgs.Caption = "Μετονομασία Φίλτρου"
+            InputBoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
+            InputBoxArgs.Editor = Name_Edit
+            InputBoxArgs.DefaultButtonIndex = 0
 
-        Dim filterName As Object = DevExpress.XtraEditors.XtraInputBox.Show(InputBoxArgs)
-        If filterName IsNot Nothing Then
+            Dim filterName As Object = DevExpress.XtraEditors.XtraInputBox.Show(InputBoxArgs)
+            If filterName IsNot Nothing Then
 
-            filterName = String_Limit(filterName.ToString, 50)
+                filterName = String_Limit(filterName.ToString, 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(filterName.ToString) & "' WHERE nr01 = '" & SelectedFilterCode & "'")
-            Fr_Load_Row_Filters()
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(filterName.ToString) & "' WHERE nr01 = '" & SelectedFilterCode & "'")
+                Fr_Load_Row_Filters()
 
-            LUE_Row_Filter.EditValue = CULng(SelectedFilterCode)
+                LUE_Row_Filter.EditValue = CULng(SelectedFilterCode)
 
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        End If
+            End If
+
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
 
     End Sub
 
