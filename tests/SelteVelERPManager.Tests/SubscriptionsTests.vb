@@ -375,6 +375,8 @@ Public Class SubscriptionsTests
                    Dim code As String = Nothing
                    Dim item = NewItem(12D, 30D, code)
                    Dim desc = "Υπηρεσία " & code
+                   ' One service already sells the item, so adding another asks first.
+                   Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_yphresies (perigrafh, enabled, nr01_i00, katakermatismos_enabled) VALUES ('Άλλη', 1, @p0, 0)", item)
                    Dim id = 0, edited = ""
                    Dim listed As Object() = Nothing, pct As Object = Nothing
                    Dim s = OpenSyndromes()
@@ -409,6 +411,7 @@ Public Class SubscriptionsTests
                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
                        Assert.True(w.SawText("Δεν έχετε συμπληρώσει όλα τα απαραίτητα πεδία"), w.Log)
+                       Assert.True(w.Seen.Where(Function(t) t.Contains("Το είδος αποθήκης υπάρχει ήδη σε άλλη υπηρεσία")).Count() = 2, w.Log) ' on add and on edit
                        Assert.False(w.SawText("STEP FAILED"), w.Log)
                    End Using
                    Assert.Equal(desc & " (β)", edited)
@@ -499,7 +502,18 @@ Public Class SubscriptionsTests
                    For Each r In {({"2025-01-01", "Ανανέωση", "1", "40", "100"}), ({"2026-01-01", "Ανανέωση", "2", "80", "200"}), ({"2026-06-01", "Πίστωση", "-1", "-40", "-100"})}
                        Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_ananewseis (nr01_syndromhs, hm_ananewshs, hm_lhkshs, typos_ananewshs, periodos_num, periodos_type, posothta, synolo_agoras, synolo_pwlhshs) VALUES (@p0, @p1, @p1, @p2, 1, 'Έτη', @p3, @p4, @p5)", id, r(0), r(1), r(2), r(3), r(4))
                    Next
-                   Dim rows As DataTable = Nothing
+                   ' Two split services with items of their own: a year's purchases B are those of the items renewed that year.
+                   Dim pair(1) As Integer
+                   For n = 0 To 1
+                       Dim it = Insert("INSERT INTO [DEM_DB].m0_syndromes_eidh_katakermatismou (perigrafh, enabled) VALUES ('Κέρδος Β', 1)")
+                       pair(n) = Insert("INSERT INTO [DEM_DB].m0_syndromes_yphresies (perigrafh, enabled, nr01_i00, periodos_pos, periodos_type, katakermatismos_enabled, nr01_eidous_katakermatismou) VALUES ('Κέρδος Β', 1, @p0, 1, 'Έτη', 1, @p1)", item, it)
+                       Dim sb = Insert("INSERT INTO [DEM_DB].m0_syndromes (energh, nr01_pelath, nr01_ypokatasthmatos, nr01_yphresias) VALUES (1, @p0, '-1', @p1)", customer, pair(n))
+                       For Each day In If(n = 0, {"2026-01-01"}, {"2025-01-01", "2026-01-01"})
+                           Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_ananewseis (nr01_syndromhs, hm_ananewshs, hm_lhkshs, typos_ananewshs, periodos_num, periodos_type, posothta, synolo_agoras, synolo_pwlhshs) VALUES (@p0, @p1, @p1, 'Ανανέωση', 1, 'Έτη', 1, 0, 100)", sb, day)
+                       Next
+                       Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_eidh_katakermatismou_agores (hm_agoras, nr01_eidous, timh_agoras) VALUES ('2025-03-01', @p0, @p1), ('2026-03-01', @p0, @p2)", it, If(n = 0, 1000, 30), If(n = 0, 100, 300))
+                   Next
+                   Dim rows As DataTable = Nothing, split As DataTable = Nothing
                    Dim s = OpenSyndromes()
                    Using w = Watch(Sub(d)
                                        Dim y = DirectCast(d, Yphresies)
@@ -518,6 +532,14 @@ Public Class SubscriptionsTests
                                        k.Grid_List.Focus()
                                        k.BTN_Refresh.PerformClick()
                                        rows = k.TMP_DataSet.Tables("View_Main").Copy()
+                                       k.CHK_LB_Yphresies.Focus()
+                                       k.BTN_Yphresies_Uncheck.PerformClick()
+                                       For Each p In pair
+                                           k.CHK_LB_Yphresies.SetItemChecked(Enumerable.Range(0, k.CHK_LB_Yphresies.ItemCount).First(Function(n) CInt(k.CHK_LB_Yphresies.GetItemValue(n)) = p), True)
+                                       Next
+                                       k.Grid_List.Focus()
+                                       k.BTN_Refresh.PerformClick()
+                                       split = k.TMP_DataSet.Tables("View_Main").Copy()
                                        k.Close()
                                        y.Close()
                                    End Sub)
@@ -527,6 +549,8 @@ Public Class SubscriptionsTests
                    End Using
                    Assert.Equal({"2025 1 1 40.00 100.00 60.00", "2026 1 1 40.00 100.00 60.00"},
                                 rows.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Take(6).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))))
+                   Assert.Equal({"2025 1 1 30.00 100.00 70.00", "2026 2 2 400.00 200.00 -200.00"},
+                                split.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray.Take(6).Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))))
                    s.Close()
                End Sub)
     End Sub
@@ -584,7 +608,7 @@ Public Class SubscriptionsTests
                    For Each id In subs
                        Db.Exec("INSERT INTO [DEM_DB].m0_syndromes_ananewseis (nr01_syndromhs, hm_ananewshs, hm_lhkshs, typos_ananewshs, periodos_num, periodos_type, posothta, synolo_agoras, synolo_pwlhshs) VALUES (@p0, '2026-01-01', '2026-12-31', 'Ανανέωση', 1, 'Έτη', 1, 10, 20)", id)
                    Next
-                   Dim listed = 0
+                   Dim listed = 0, asked = 0
                    Dim s = OpenSyndromes()
                    Using w = Watch(Sub(d)
                                        Dim y = TryCast(d, Yphresies)
@@ -596,11 +620,15 @@ Public Class SubscriptionsTests
                                            Dim a = DirectCast(d, Yphresies_Add_Edit)
                                            listed = a.GV_List.RowCount
                                            a.BTN_Sync_Times.PerformClick()
+                                           a.BTN_Sync_Times.PerformClick()
                                            a.BTN_Cancel.PerformClick()
                                        End If
                                    End Sub)
                        w.On(Of XtraMessageBoxForm)(Sub(d)
+                                                       ' The first price dialog is confirmed with no subscription ticked.
                                                        If Not Ui.AllControls(d).OfType(Of Yphresies_Add_Edit.Set_Prices_Layout)().Any() Then Return
+                                                       asked += 1
+                                                       If asked = 1 Then Return
                                                        Dim spins = Ui.AllControls(d).OfType(Of SpinEdit)().ToList()
                                                        spins(0).Value = 15
                                                        spins(1).Value = 35
@@ -608,6 +636,7 @@ Public Class SubscriptionsTests
                                                    End Sub)
                        s.BTN_Yphresies_Show.PerformClick()
                        Assert.True(w.SawText("Η αλλαγή τιμών ολοκληρώθηκε επιτυχώς."), w.Log)
+                       Assert.False(w.SawText("Σφάλμα:"), w.Log)
                    End Using
                    Assert.Equal(3, listed)
                    Assert.Equal({"15.00/35.00", "10.00/20.00", "15.00/35.00"}, subs.Select(Function(id) CStr(Db.Scalar("SELECT CONCAT(timh_agoras, '/', timh_pwlhshs) FROM [DEM_DB].m0_syndromes WHERE nr01 = @p0", id))))
