@@ -11,6 +11,7 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property [ReadOnly] As Boolean
         Public Property AllowMerge As DefaultBoolean = DefaultBoolean.Default
         Public Property AllowSort As DefaultBoolean = DefaultBoolean.Default
+        Public Property ShowInCustomizationForm As Boolean = True
     End Class
 
     ''' <summary>A column's own filter, as criteria text (e.g. "[Α/Α] > -1").</summary>
