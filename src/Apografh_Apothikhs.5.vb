@@ -208,28 +208,32 @@ Value = '{EscapeSTR(GV_List.ActiveFilterString)}' WHERE nr01 = '{_selended_Row_I
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        Dim _selended_Row_ID As String = LUE_Row_Filter.EditValue.ToString
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            Dim _selended_Row_ID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim _edit_box As New TextEdit
-        Dim _args As XtraInputBoxArgs
-        _args = New XtraInputBoxArgs
-        _args.Caption = "Μετονομασία Φίλτρου"
-        _args.Prompt = "Νέο Όνομα Φίλτρου:"
-        _args.Editor = _edit_box
-        _args.DefaultButtonIndex = 0
-        Dim _result As Object = XtraInputBox.Show(_args)
-        If _result IsNot Nothing Then
-            _result = Mod_Functions.String_Limit(_result.ToString, 50)
-            ' The rename changes only Name, and the stored filter Value is kept.
-            DATABASE_UPDATE($"UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '{EscapeSTR(_result.ToString)}' WHERE nr01 = '{_selended_Row_ID}'")
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(_selended_Row_ID)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+            Dim _edit_box As New TextEdit
+            Dim _args As XtraInputBoxArgs
+            _args = New XtraInputBoxArgs
+            _args.Caption = "Μετονομασία Φίλτρου"
+            _args.Prompt = "Νέο Όνομα Φίλτρου:"
+            _args.Editor = _edit_box
+            _args.DefaultButtonIndex = 0
+            Dim _result As Object = XtraInputBox.Show(_args)
+            If _result IsNot Nothing Then
+                _result = Mod_Functions.String_Limit(_result.ToString, 50)
+                ' The rename changes only Name, and the stored filter Value is kept.
+                DATABASE_UPDATE($"UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '{EscapeSTR(_result.ToString)}' WHERE nr01 = '{_selended_Row_ID}'")
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(_selended_Row_ID)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 #Region "EXPORT"

@@ -28,32 +28,36 @@ Partial Public Class Apografh_Apothikhs_Start_Online
 #Region "Row Filters"
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Selected_RowFilter As String = LUE_Row_Filter.EditValue.ToString
+            Dim Selected_RowFilter As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim teRename As New TextEdit
-        Dim args As New XtraInputBoxArgs With {
-            .Caption = "Μετονομασία Φίλτρου",
-            .Prompt = "Νέο Όνομα Φίλτρου:",
-            .Editor = teRename
-        }
-        args.DefaultButtonIndex = 0
-        Dim result = XtraInputBox.Show(args)
-        If result IsNot Nothing Then
-            result = Mod_Functions.String_Limit(result.ToString, 50)
+            Dim teRename As New TextEdit
+            Dim args As New XtraInputBoxArgs With {
+                .Caption = "Μετονομασία Φίλτρου",
+                .Prompt = "Νέο Όνομα Φίλτρου:",
+                .Editor = teRename
+            }
+            args.DefaultButtonIndex = 0
+            Dim result = XtraInputBox.Show(args)
+            If result IsNot Nothing Then
+                result = Mod_Functions.String_Limit(result.ToString, 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & result.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & Selected_RowFilter & "'")
-            Fr_Load_Row_Filters()
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & result.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & Selected_RowFilter & "'")
+                Fr_Load_Row_Filters()
 
-            LUE_Row_Filter.EditValue = CULng(Selected_RowFilter)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                LUE_Row_Filter.EditValue = CULng(Selected_RowFilter)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

@@ -33,51 +33,55 @@ Partial Public Class Apografh_Apothikhs_start
     ' ***************************************************************
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        ' Without a selected filter there is no ID to rename.
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
-                                "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            ' Without a selected filter there is no ID to rename.
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
+                                    "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' The ID is captured before the filter list is reloaded, so the same filter can be
-        ' reselected afterwards.
-        Dim FilterID As String = LUE_Row_Filter.EditValue.ToString
+            ' The ID is captured before the filter list is reloaded, so the same filter can be
+            ' reselected afterwards.
+            Dim FilterID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim TE_Edit As New DevExpress.XtraEditors.TextEdit
+            Dim TE_Edit As New DevExpress.XtraEditors.TextEdit
 
-        ' Show a simple input box and capture the resulting string.
-        Dim XIBA As New DevExpress.XtraEditors.XtraInputBoxArgs
-        XIBA.Caption = "Μετονομασία Φίλτρου"
-        XIBA.Prompt = "Νέο Όνομα Φίλτρου:"
-        XIBA.Editor = TE_Edit
-        XIBA.DefaultButtonIndex = 0
+            ' Show a simple input box and capture the resulting string.
+            Dim XIBA As New DevExpress.XtraEditors.XtraInputBoxArgs
+            XIBA.Caption = "Μετονομασία Φίλτρου"
+            XIBA.Prompt = "Νέο Όνομα Φίλτρου:"
+            XIBA.Editor = TE_Edit
+            XIBA.DefaultButtonIndex = 0
 
-        ' Cancel returns Nothing and skips the update. An empty entry is not Nothing, so an empty
-        ' name is still saved.
-        Dim userInput As Object = DevExpress.XtraEditors.XtraInputBox.Show(XIBA)
+            ' Cancel returns Nothing and skips the update. An empty entry is not Nothing, so an empty
+            ' name is still saved.
+            Dim userInput As Object = DevExpress.XtraEditors.XtraInputBox.Show(XIBA)
 
-        ' Ελέγχουμε αν υπάρχει είσοδος
-        If userInput IsNot Nothing Then
+            ' Ελέγχουμε αν υπάρχει είσοδος
+            If userInput IsNot Nothing Then
 
-            userInput = Mod_Functions.String_Limit(userInput.ToString(), 50)
+                userInput = Mod_Functions.String_Limit(userInput.ToString(), 50)
 
-            ' Ενημερώνουμε την επιλεγμένη εγγραφή με το νέο όνομα
-            Dim Command_SQL As String = "UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySqlHelper.EscapeString(userInput.ToString()) & "' WHERE nr01 = '" & MySqlHelper.EscapeString(FilterID) & "'"
-            ' Both the name and the ID are spliced into the SQL text, so each passes through
-            ' MySqlHelper.EscapeString first. The row is matched on nr01 only.
-            Call Mod_SQL_Functions.DATABASE_UPDATE(Command_SQL)
+                ' Ενημερώνουμε την επιλεγμένη εγγραφή με το νέο όνομα
+                Dim Command_SQL As String = "UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySqlHelper.EscapeString(userInput.ToString()) & "' WHERE nr01 = '" & MySqlHelper.EscapeString(FilterID) & "'"
+                ' Both the name and the ID are spliced into the SQL text, so each passes through
+                ' MySqlHelper.EscapeString first. The row is matched on nr01 only.
+                Call Mod_SQL_Functions.DATABASE_UPDATE(Command_SQL)
 
-            ' The list is reloaded so the lookup shows the new name.
-            Fr_Load_Row_Filters()
+                ' The list is reloaded so the lookup shows the new name.
+                Fr_Load_Row_Filters()
 
-            ' The saved ID is converted to ULong so it matches the lookup's key values. If
-            ' FilterID is not numeric, CULng throws here, after the new name has already been
-            ' written.
-            LUE_Row_Filter.EditValue = CULng(FilterID)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                ' The saved ID is converted to ULong so it matches the lookup's key values. If
+                ' FilterID is not numeric, CULng throws here, after the new name has already been
+                ' written.
+                LUE_Row_Filter.EditValue = CULng(FilterID)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

@@ -376,32 +376,36 @@ Partial Public Class Astheneis
     ''' Renames the selected filter and keeps the same filter string.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim TMP_Filter_Code As String = LUE_Row_Filter.EditValue.ToString
-        Dim Tmp_TextBox_Filter_Name As New TextEdit
+            Dim TMP_Filter_Code As String = LUE_Row_Filter.EditValue.ToString
+            Dim Tmp_TextBox_Filter_Name As New TextEdit
 
-        Dim Tmp_Input_BoxArgs = New XtraInputBoxArgs()
-        Tmp_Input_BoxArgs.Caption = "Μετονομασία Φίλτρου"
-        Tmp_Input_BoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
-        Tmp_Input_BoxArgs.Editor = Tmp_TextBox_Filter_Name
-        Tmp_Input_BoxArgs.DefaultButtonIndex = 0
+            Dim Tmp_Input_BoxArgs = New XtraInputBoxArgs()
+            Tmp_Input_BoxArgs.Caption = "Μετονομασία Φίλτρου"
+            Tmp_Input_BoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
+            Tmp_Input_BoxArgs.Editor = Tmp_TextBox_Filter_Name
+            Tmp_Input_BoxArgs.DefaultButtonIndex = 0
 
-        Dim TMP_Input_Box As Object = XtraInputBox.Show(Tmp_Input_BoxArgs)
-        If TMP_Input_Box IsNot Nothing Then
-            ' Same 50-character cut as when a filter is saved.
-            TMP_Input_Box = String_Limit(TMP_Input_Box.ToString(), 50)
+            Dim TMP_Input_Box As Object = XtraInputBox.Show(Tmp_Input_BoxArgs)
+            If TMP_Input_Box IsNot Nothing Then
+                ' Same 50-character cut as when a filter is saved.
+                TMP_Input_Box = String_Limit(TMP_Input_Box.ToString(), 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(TMP_Input_Box.ToString) & "' WHERE nr01 = '" & TMP_Filter_Code & "'")
-            ' The reload clears the selection, so the code taken before the rename is used to
-            ' select the filter again.
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(TMP_Filter_Code)
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(TMP_Input_Box.ToString) & "' WHERE nr01 = '" & TMP_Filter_Code & "'")
+                ' The reload clears the selection, so the code taken before the rename is used to
+                ' select the filter again.
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(TMP_Filter_Code)
 
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 End Class

@@ -215,40 +215,44 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString()) & "' WHERE nr01 = '" & Foun
     ''' Renames the selected filter, reloads the list and selects the same key again.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        '// Έλεγχος για Επιλεγμένο Filter
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            '// Έλεγχος για Επιλεγμένο Filter
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Found_ID = LUE_Row_Filter.EditValue.ToString
-        If Found_ID = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            Dim Found_ID = LUE_Row_Filter.EditValue.ToString
+            If Found_ID = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        '// Ενημέρωση Ονόματος
-        Dim Input As New TextEdit
-        Dim MyArgs As New XtraInputBoxArgs
-        MyArgs.Caption = "Μετονομασία Φίλτρου"
-        MyArgs.Prompt = "Νέο Όνομα Φίλτρου:"
-        MyArgs.Editor = Input
-        MyArgs.DefaultButtonIndex = 0
-        Dim Result As Object = XtraInputBox.Show(MyArgs)
+            '// Ενημέρωση Ονόματος
+            Dim Input As New TextEdit
+            Dim MyArgs As New XtraInputBoxArgs
+            MyArgs.Caption = "Μετονομασία Φίλτρου"
+            MyArgs.Prompt = "Νέο Όνομα Φίλτρου:"
+            MyArgs.Editor = Input
+            MyArgs.DefaultButtonIndex = 0
+            Dim Result As Object = XtraInputBox.Show(MyArgs)
 
-        If Result IsNot Nothing Then
-            Result = String_Limit(Result.ToString, 50)
+            If Result IsNot Nothing Then
+                Result = String_Limit(Result.ToString, 50)
 
-            '// Ενημέρωση Βάσης
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & Found_ID & "'")
+                '// Ενημέρωση Βάσης
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & Found_ID & "'")
 
-            '// Ανανέωση Φίλτρων
-            Fr_Load_Row_Filters()
+                '// Ανανέωση Φίλτρων
+                Fr_Load_Row_Filters()
 
-            LUE_Row_Filter.EditValue = Found_ID
+                LUE_Row_Filter.EditValue = Found_ID
 
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

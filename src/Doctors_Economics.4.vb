@@ -11,35 +11,39 @@ Partial Public Class Doctors_Economics
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' The ID is read before the reload, which replaces the lookup's contents.
-        Dim SelectedLayoutID As String = LUE_Row_Filter.EditValue.ToString
+            ' The ID is read before the reload, which replaces the lookup's contents.
+            Dim SelectedLayoutID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim _TextBox As New TextEdit
-        Dim _Args As New XtraInputBoxArgs
-        _Args.Caption = "Μετονομασία Φίλτρου"
-        _Args.Prompt = "Νέο Όνομα Φίλτρου:"
-        _Args.Editor = _TextBox
-        _Args.DefaultButtonIndex = 0
+            Dim _TextBox As New TextEdit
+            Dim _Args As New XtraInputBoxArgs
+            _Args.Caption = "Μετονομασία Φίλτρου"
+            _Args.Prompt = "Νέο Όνομα Φίλτρου:"
+            _Args.Editor = _TextBox
+            _Args.DefaultButtonIndex = 0
 
-        Dim result = XtraInputBox.Show(_Args)
-        ' Nothing means the input box was cancelled, and then nothing is written.
-        If result IsNot Nothing Then
-            result = String_Limit(result.ToString, 50)
-            ' The new name is escaped before it goes between quotes, so apostrophes in a filter
-            ' name cannot end the SQL string early.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(result.ToString) & "' WHERE nr01 = '" & SelectedLayoutID & "'")
-            ' Reloading the filter list resets the lookup, so the ID kept before the reload is put
-            ' back afterwards.
-            Fr_Load_Row_Filters()
-            ' CULng throws on an ID that is not numeric; the error is not caught here.
-            LUE_Row_Filter.EditValue = CULng(SelectedLayoutID)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+            Dim result = XtraInputBox.Show(_Args)
+            ' Nothing means the input box was cancelled, and then nothing is written.
+            If result IsNot Nothing Then
+                result = String_Limit(result.ToString, 50)
+                ' The new name is escaped before it goes between quotes, so apostrophes in a filter
+                ' name cannot end the SQL string early.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(result.ToString) & "' WHERE nr01 = '" & SelectedLayoutID & "'")
+                ' Reloading the filter list resets the lookup, so the ID kept before the reload is put
+                ' back afterwards.
+                Fr_Load_Row_Filters()
+                ' CULng throws on an ID that is not numeric; the error is not caught here.
+                LUE_Row_Filter.EditValue = CULng(SelectedLayoutID)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

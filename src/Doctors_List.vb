@@ -722,43 +722,47 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & SavedF
     ''' Renames the selected saved filter. The new name is also cut to 50 characters.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        ' CHECK IF FILTER EXISTS
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            ' CHECK IF FILTER EXISTS
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' DEFINE FILTER_ID A
-        Dim SavedFilter_ID As String = LUE_Row_Filter.EditValue.ToString
-        If SavedFilter_ID = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            ' DEFINE FILTER_ID A
+            Dim SavedFilter_ID As String = LUE_Row_Filter.EditValue.ToString
+            If SavedFilter_ID = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' DEFINE NEW FILTER NAME INPUT BOX
-        Dim TextEditor As New TextEdit
-        Dim TMP_Input_Args As DevExpress.XtraEditors.XtraInputBoxArgs = New DevExpress.XtraEditors.XtraInputBoxArgs
-        TMP_Input_Args.Caption = "Μετονομασία Φίλτρου" : TMP_Input_Args.Prompt = "Νέο Όνομα Φίλτρου:" : TMP_Input_Args.Editor = TextEditor : TMP_Input_Args.DefaultButtonIndex = 0
-        Dim TMP_Result As Object = XtraInputBox.Show(TMP_Input_Args)
+            ' DEFINE NEW FILTER NAME INPUT BOX
+            Dim TextEditor As New TextEdit
+            Dim TMP_Input_Args As DevExpress.XtraEditors.XtraInputBoxArgs = New DevExpress.XtraEditors.XtraInputBoxArgs
+            TMP_Input_Args.Caption = "Μετονομασία Φίλτρου" : TMP_Input_Args.Prompt = "Νέο Όνομα Φίλτρου:" : TMP_Input_Args.Editor = TextEditor : TMP_Input_Args.DefaultButtonIndex = 0
+            Dim TMP_Result As Object = XtraInputBox.Show(TMP_Input_Args)
 
-        If TMP_Result IsNot Nothing Then
-            ' ΟΡΙΟ ΟΝΟΜΑΤΟΣ ΣΕ 50 ΧΑΡΑΚΤΗΡΕΣ
-            TMP_Result = String_Limit(TMP_Result.ToString, 50)
+            If TMP_Result IsNot Nothing Then
+                ' ΟΡΙΟ ΟΝΟΜΑΤΟΣ ΣΕ 50 ΧΑΡΑΚΤΗΡΕΣ
+                TMP_Result = String_Limit(TMP_Result.ToString, 50)
 
-            ' SQL UPDATE
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(TMP_Result.ToString) & "' WHERE nr01 = '" & SavedFilter_ID & "'")
+                ' SQL UPDATE
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(TMP_Result.ToString) & "' WHERE nr01 = '" & SavedFilter_ID & "'")
 
-            ' UPDATE FILTERS + SELECT RENAMED
-            Fr_Load_Row_Filters()
-            ' The renamed filter is selected again by id for the same reason: the reload set the
-            ' selection to Nothing.
-            LUE_Row_Filter.EditValue = CULng(SavedFilter_ID)
+                ' UPDATE FILTERS + SELECT RENAMED
+                Fr_Load_Row_Filters()
+                ' The renamed filter is selected again by id for the same reason: the reload set the
+                ' selection to Nothing.
+                LUE_Row_Filter.EditValue = CULng(SavedFilter_ID)
 
-            ' OK MESSAGE
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                ' OK MESSAGE
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

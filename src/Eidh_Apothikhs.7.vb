@@ -97,38 +97,42 @@ Partial Public Class Eidh_Apothikhs
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Fltr_ID As String = LUE_Row_Filter.EditValue.ToString()
+            Dim Fltr_ID As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim textEdit1 As TextEdit = New TextEdit()
-        Dim args As XtraInputBoxArgs = New XtraInputBoxArgs()
-        args.Caption = "Μετονομασία Φίλτρου"
-        args.Prompt = "Νέο Όνομα Φίλτρου:"
-        args.Editor = textEdit1
-        args.DefaultButtonIndex = 0
+            Dim textEdit1 As TextEdit = New TextEdit()
+            Dim args As XtraInputBoxArgs = New XtraInputBoxArgs()
+            args.Caption = "Μετονομασία Φίλτρου"
+            args.Prompt = "Νέο Όνομα Φίλτρου:"
+            args.Editor = textEdit1
+            args.DefaultButtonIndex = 0
 
-        Dim result As Object = XtraInputBox.Show(args)
-        ' XtraInputBox returns Nothing on Cancel, and nothing is changed in that case.
-        If result Is Nothing Then Exit Sub
+            Dim result As Object = XtraInputBox.Show(args)
+            ' XtraInputBox returns Nothing on Cancel, and nothing is changed in that case.
+            If result Is Nothing Then Exit Sub
 
-        ' The new name is capped at 50 characters before saving.
-        result = String_Limit(result.ToString(), 50)
+            ' The new name is capped at 50 characters before saving.
+            result = String_Limit(result.ToString(), 50)
 
-        DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString()) & "' WHERE nr01 = '" & Fltr_ID & "'")
+            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString()) & "' WHERE nr01 = '" & Fltr_ID & "'")
 
-        Fr_Load_Row_Filters()
+            Fr_Load_Row_Filters()
 
-        ' The rename reloads the lookup, so the same key is selected again as ULong.
-        LUE_Row_Filter.EditValue = CULng(Fltr_ID)
+            ' The rename reloads the lookup, so the same key is selected again as ULong.
+            LUE_Row_Filter.EditValue = CULng(Fltr_ID)
 
-        XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
-                                "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
+                                    "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLS.ItemClick

@@ -678,38 +678,42 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Edited
 		End Try
 	End Sub
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
-		End If
+		Try
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
+			End If
 
-		'/ Αποθήκευση τιμής πεδίου
-		Dim Edited_Filter_Record_ID As String = LUE_Row_Filter.EditValue.ToString
+			'/ Αποθήκευση τιμής πεδίου
+			Dim Edited_Filter_Record_ID As String = LUE_Row_Filter.EditValue.ToString
 
-		'/ Ρυθμίσεις XtraInputBox
-		Dim Input_Edit_Box As New TextEdit
-		Dim inputBoxArgs As New XtraInputBoxArgs()
-		inputBoxArgs.Caption = "Μετονομασία Φίλτρου"
-		inputBoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
-		inputBoxArgs.Editor = Input_Edit_Box
-		inputBoxArgs.DefaultButtonIndex = 0
-		Dim USER_Result As Object = XtraInputBox.Show(inputBoxArgs)
+			'/ Ρυθμίσεις XtraInputBox
+			Dim Input_Edit_Box As New TextEdit
+			Dim inputBoxArgs As New XtraInputBoxArgs()
+			inputBoxArgs.Caption = "Μετονομασία Φίλτρου"
+			inputBoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
+			inputBoxArgs.Editor = Input_Edit_Box
+			inputBoxArgs.DefaultButtonIndex = 0
+			Dim USER_Result As Object = XtraInputBox.Show(inputBoxArgs)
 
-		'/ Έλεγχος αποτελέσματος
-		If USER_Result IsNot Nothing Then
-			USER_Result = String_Limit(USER_Result.ToString, 50)
+			'/ Έλεγχος αποτελέσματος
+			If USER_Result IsNot Nothing Then
+				USER_Result = String_Limit(USER_Result.ToString, 50)
 
-			'/ Αποθήκευση Προφίλ στον Server
-			DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(USER_Result.ToString) & "' WHERE nr01 = '" & Edited_Filter_Record_ID & "'")
+				'/ Αποθήκευση Προφίλ στον Server
+				DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(USER_Result.ToString) & "' WHERE nr01 = '" & Edited_Filter_Record_ID & "'")
 
-			'/ Επαναφόρτωση Φίλτρων
-			Fr_Load_Row_Filters()
+				'/ Επαναφόρτωση Φίλτρων
+				Fr_Load_Row_Filters()
 
-			'/ Ενημέφωση Τιμής
-			LUE_Row_Filter.EditValue = CULng(Edited_Filter_Record_ID)
+				'/ Ενημέφωση Τιμής
+				LUE_Row_Filter.EditValue = CULng(Edited_Filter_Record_ID)
 
-			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-		End If
+				XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			End If
+		Catch ex As Exception
+			XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End Try
 	End Sub
 
 #End Region

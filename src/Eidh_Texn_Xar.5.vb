@@ -213,32 +213,36 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & ROW_ID
 
 #Region "Μετονομασία Επιλεγμένου Φίλτρου Γραμμών"
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        'Επιβεβαίωση Επιλεγμένου Φίλτρου
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        Else
-            'Μετονομασία Επιλεγμένου Φίλτρου
-            Const Input_MaxLength As Integer = 50
-            ' The key is taken before the input box and the reload, because the reload clears
-            ' EditValue.
-            Dim ROW_ID As String = LUE_Row_Filter.EditValue.ToString
-            Dim edit As New TextEdit
-            Dim args As New XtraInputBoxArgs
-            args.Caption = "Μετονομασία Φίλτρου"
-            args.Prompt = "Νέο Όνομα Φίλτρου:"
-            args.Editor = edit
-            args.DefaultButtonIndex = 0
-            Dim result As Object = XtraInputBox.Show(args)
+        Try
+            'Επιβεβαίωση Επιλεγμένου Φίλτρου
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            Else
+                'Μετονομασία Επιλεγμένου Φίλτρου
+                Const Input_MaxLength As Integer = 50
+                ' The key is taken before the input box and the reload, because the reload clears
+                ' EditValue.
+                Dim ROW_ID As String = LUE_Row_Filter.EditValue.ToString
+                Dim edit As New TextEdit
+                Dim args As New XtraInputBoxArgs
+                args.Caption = "Μετονομασία Φίλτρου"
+                args.Prompt = "Νέο Όνομα Φίλτρου:"
+                args.Editor = edit
+                args.DefaultButtonIndex = 0
+                Dim result As Object = XtraInputBox.Show(args)
 
-            If result IsNot Nothing Then
-                result = String_Limit(result.ToString, Input_MaxLength)
-                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & ROW_ID & "'")
-                Fr_Load_Row_Filters()
-                LUE_Row_Filter.EditValue = CULng(ROW_ID)
-                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                If result IsNot Nothing Then
+                    result = String_Limit(result.ToString, Input_MaxLength)
+                    DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & ROW_ID & "'")
+                    Fr_Load_Row_Filters()
+                    LUE_Row_Filter.EditValue = CULng(ROW_ID)
+                    XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
             End If
-        End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 

@@ -196,36 +196,40 @@ Partial Public Class Eidh_markup
     ''' message box.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' Taken before reloading, because Fr_Load_Row_Filters sets EditValue to Nothing.
-        Dim CodeValue As String = LUE_Row_Filter.EditValue.ToString()
+            ' Taken before reloading, because Fr_Load_Row_Filters sets EditValue to Nothing.
+            Dim CodeValue As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim fname As New DevExpress.XtraEditors.TextEdit
-        Dim fnarg As New DevExpress.XtraEditors.XtraInputBoxArgs With {
-            .Caption = "Μετονομασία Φίλτρου",
-            .Prompt = "Νέο Όνομα Φίλτρου:",
-            .Editor = fname,
-            .DefaultButtonIndex = 0
-        }
+            Dim fname As New DevExpress.XtraEditors.TextEdit
+            Dim fnarg As New DevExpress.XtraEditors.XtraInputBoxArgs With {
+                .Caption = "Μετονομασία Φίλτρου",
+                .Prompt = "Νέο Όνομα Φίλτρου:",
+                .Editor = fname,
+                .DefaultButtonIndex = 0
+            }
 
-        Dim xresult = XtraInputBox.Show(fnarg)
-        If xresult IsNot Nothing Then
-            xresult = String_Limit(xresult.ToString, 50)
+            Dim xresult = XtraInputBox.Show(fnarg)
+            If xresult IsNot Nothing Then
+                xresult = String_Limit(xresult.ToString, 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET " &
-                            "Name = '" & EscapeSTR(xresult.ToString) & "' WHERE nr01 = '" & CodeValue & "'")
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET " &
+                                "Name = '" & EscapeSTR(xresult.ToString) & "' WHERE nr01 = '" & CodeValue & "'")
 
-            Call Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(CodeValue)
+                Call Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(CodeValue)
 
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

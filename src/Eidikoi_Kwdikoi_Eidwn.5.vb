@@ -290,37 +290,41 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        ' The id is copied before the reload, because Fr_Load_Row_Filters sets EditValue to
-        ' Nothing.
-        Dim Q_Filter_ID As String = LUE_Row_Filter.EditValue.ToString
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            ' The id is copied before the reload, because Fr_Load_Row_Filters sets EditValue to
+            ' Nothing.
+            Dim Q_Filter_ID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim Filter_Name As New TextEdit
+            Dim Filter_Name As New TextEdit
 
-        'Rem Create an XtraBaseArgs object
-        Dim args As XtraInputBoxArgs = New XtraInputBoxArgs With
-              {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = Filter_Name, .DefaultButtonIndex = 0}
+            'Rem Create an XtraBaseArgs object
+            Dim args As XtraInputBoxArgs = New XtraInputBoxArgs With
+                  {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = Filter_Name, .DefaultButtonIndex = 0}
 
-        Dim Dialog_Result As Object = XtraInputBox.Show(args)
+            Dim Dialog_Result As Object = XtraInputBox.Show(args)
 
-        If Dialog_Result IsNot Nothing Then
+            If Dialog_Result IsNot Nothing Then
 
-            Dialog_Result = String_Limit(Dialog_Result.ToString(), 50)
+                Dialog_Result = String_Limit(Dialog_Result.ToString(), 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" + EscapeSTR(Dialog_Result.ToString) + "' WHERE nr01 = '" & Q_Filter_ID & "'")
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" + EscapeSTR(Dialog_Result.ToString) + "' WHERE nr01 = '" & Q_Filter_ID & "'")
 
-            Call Fr_Load_Row_Filters()
-            ' Reselecting the same id keeps the renamed filter active in the grid.
-            LUE_Row_Filter.EditValue = CULng(Q_Filter_ID)
+                Call Fr_Load_Row_Filters()
+                ' Reselecting the same id keeps the renamed filter active in the grid.
+                LUE_Row_Filter.EditValue = CULng(Q_Filter_ID)
 
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
 
-        End If
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles BTN_Export_XLS.ItemClick

@@ -305,34 +305,38 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & tmp_Se
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim tmp_Selected_Row As String = LUE_Row_Filter.EditValue.ToString
+            Dim tmp_Selected_Row As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim TEXT_BOX As New TextEdit()
-        Dim xtraInputBoxArgs1 As New XtraInputBoxArgs() With {
-                .Caption = "Μετονομασία Φίλτρου",
-                .Prompt = "Νέο Όνομα Φίλτρου:",
-                .Editor = TEXT_BOX,
-                .DefaultButtonIndex = 0
-            }
+            Dim TEXT_BOX As New TextEdit()
+            Dim xtraInputBoxArgs1 As New XtraInputBoxArgs() With {
+                    .Caption = "Μετονομασία Φίλτρου",
+                    .Prompt = "Νέο Όνομα Φίλτρου:",
+                    .Editor = TEXT_BOX,
+                    .DefaultButtonIndex = 0
+                }
 
-        Dim Result As Object = XtraInputBox.Show(xtraInputBoxArgs1)
-        ' Cancelling leaves the stored name unchanged.
-        If Result Is Nothing Then
-            Exit Sub
-        End If
+            Dim Result As Object = XtraInputBox.Show(xtraInputBoxArgs1)
+            ' Cancelling leaves the stored name unchanged.
+            If Result Is Nothing Then
+                Exit Sub
+            End If
 
-        Result = String_Limit(Result.ToString, 50)
+            Result = String_Limit(Result.ToString, 50)
 
-        DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & tmp_Selected_Row & "'")
-        Fr_Load_Row_Filters()
+            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & tmp_Selected_Row & "'")
+            Fr_Load_Row_Filters()
 
-        LUE_Row_Filter.EditValue = CULng(tmp_Selected_Row)
-        XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            LUE_Row_Filter.EditValue = CULng(tmp_Selected_Row)
+            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 End Class

@@ -43,32 +43,36 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 	End Sub
 
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
-		End If
+		Try
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
+			End If
 
-		' The id is read before the reload so the same filter can be selected again afterwards.
-		Dim Id_In As String
-		Id_In = LUE_Row_Filter.EditValue.ToString
+			' The id is read before the reload so the same filter can be selected again afterwards.
+			Dim Id_In As String
+			Id_In = LUE_Row_Filter.EditValue.ToString
 
-		Dim TE As New TextEdit
-		Dim Args As XtraInputBoxArgs = New XtraInputBoxArgs()
-		Args.Caption = "Μετονομασία Φίλτρου"
-		Args.Prompt = "Νέο Όνομα Φίλτρου:"
-		Args.Editor = TE
-		Args.DefaultButtonIndex = 0
+			Dim TE As New TextEdit
+			Dim Args As XtraInputBoxArgs = New XtraInputBoxArgs()
+			Args.Caption = "Μετονομασία Φίλτρου"
+			Args.Prompt = "Νέο Όνομα Φίλτρου:"
+			Args.Editor = TE
+			Args.DefaultButtonIndex = 0
 
-		Dim _RES As Object = XtraInputBox.Show(Args)
-		If _RES IsNot Nothing Then
-			' XtraInputBox returns Nothing only on cancel. An empty entry is still saved as an
-			' empty name, cut to at most 50 characters.
-			_RES = String_Limit(_RES.ToString, 50)
-			DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(_RES.ToString) & "' WHERE nr01 = '" & EscapeSTR(Id_In) & "'")
-			Fr_Load_Row_Filters()
-			LUE_Row_Filter.EditValue = CULng(Id_In)
-			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-		End If
+			Dim _RES As Object = XtraInputBox.Show(Args)
+			If _RES IsNot Nothing Then
+				' XtraInputBox returns Nothing only on cancel. An empty entry is still saved as an
+				' empty name, cut to at most 50 characters.
+				_RES = String_Limit(_RES.ToString, 50)
+				DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(_RES.ToString) & "' WHERE nr01 = '" & EscapeSTR(Id_In) & "'")
+				Fr_Load_Row_Filters()
+				LUE_Row_Filter.EditValue = CULng(Id_In)
+				XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			End If
+		Catch ex As Exception
+			XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End Try
 	End Sub
 #End Region
 

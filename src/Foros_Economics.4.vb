@@ -26,37 +26,41 @@ Partial Public Class Foros_Economics
 
     'Μετονομασία Φίλτρου
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        Dim tmp_Filter_ID As String
+            Dim tmp_Filter_ID As String
 
-        ' The rename needs a selected filter. Its ID is kept as text here, the type of the lookup's
-        ' key column, and selected again after the list reloads.
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return
-        Else
-            tmp_Filter_ID = LUE_Row_Filter.EditValue.ToString
-        End If
+            ' The rename needs a selected filter. Its ID is kept as text here, the type of the lookup's
+            ' key column, and selected again after the list reloads.
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            Else
+                tmp_Filter_ID = LUE_Row_Filter.EditValue.ToString
+            End If
 
-        Dim textEdit As New TextEdit
-        Dim xtraInputBoxArgs As New XtraInputBoxArgs
-        xtraInputBoxArgs.Caption = "Μετονομασία Φίλτρου"
-        xtraInputBoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
-        xtraInputBoxArgs.Editor = textEdit
-        xtraInputBoxArgs.DefaultButtonIndex = 0
-        Dim obj As Object = XtraInputBox.Show(xtraInputBoxArgs)
-        ' XtraInputBox returns Nothing when the dialog is cancelled, and then nothing is changed.
-        If obj IsNot Nothing Then
-            obj = Mod_Functions.String_Limit(obj.ToString, 50)
-            ' Both the new name and the filter ID have backslashes and single quotes doubled,
-            ' because they are placed inside MySQL string literals.
-            Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & obj.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & tmp_Filter_ID.Replace("\", "\\").Replace("'", "''") & "'")
-            Fr_Load_Row_Filters()
-            ' This restores the selection after the filter list is reloaded.
-            LUE_Row_Filter.EditValue = tmp_Filter_ID
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+            Dim textEdit As New TextEdit
+            Dim xtraInputBoxArgs As New XtraInputBoxArgs
+            xtraInputBoxArgs.Caption = "Μετονομασία Φίλτρου"
+            xtraInputBoxArgs.Prompt = "Νέο Όνομα Φίλτρου:"
+            xtraInputBoxArgs.Editor = textEdit
+            xtraInputBoxArgs.DefaultButtonIndex = 0
+            Dim obj As Object = XtraInputBox.Show(xtraInputBoxArgs)
+            ' XtraInputBox returns Nothing when the dialog is cancelled, and then nothing is changed.
+            If obj IsNot Nothing Then
+                obj = Mod_Functions.String_Limit(obj.ToString, 50)
+                ' Both the new name and the filter ID have backslashes and single quotes doubled,
+                ' because they are placed inside MySQL string literals.
+                Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & obj.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & tmp_Filter_ID.Replace("\", "\\").Replace("'", "''") & "'")
+                Fr_Load_Row_Filters()
+                ' This restores the selection after the filter list is reloaded.
+                LUE_Row_Filter.EditValue = tmp_Filter_ID
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 

@@ -60,53 +60,57 @@ Partial Public Class Fpa_Economics
     ''' the handler.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
 
-        ' Έλεγχος αν υπάρχει επιλεγμένο φίλτρο
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            ' Έλεγχος αν υπάρχει επιλεγμένο φίλτρο
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' Ανάκτηση του ID του επιλεγμένου φίλτρου
-        Dim filterId As String = LUE_Row_Filter.EditValue.ToString()
+            ' Ανάκτηση του ID του επιλεγμένου φίλτρου
+            Dim filterId As String = LUE_Row_Filter.EditValue.ToString()
 
-        ' Δημιουργία The TextEdit control
-        Dim inputEditor As New TextEdit()
+            ' Δημιουργία The TextEdit control
+            Dim inputEditor As New TextEdit()
 
-        ' Δημιουργία The XtraInputBoxArgs
-        Dim inputArgs As XtraInputBoxArgs = New XtraInputBoxArgs()
-        inputArgs.Caption = "Μετονομασία Φίλτρου"
-        inputArgs.Prompt = "Νέο Όνομα Φίλτρου:"
-        inputArgs.Editor = inputEditor
-        ' Index 0 makes the first button the default, so Enter confirms the input.
-        inputArgs.DefaultButtonIndex = 0
+            ' Δημιουργία The XtraInputBoxArgs
+            Dim inputArgs As XtraInputBoxArgs = New XtraInputBoxArgs()
+            inputArgs.Caption = "Μετονομασία Φίλτρου"
+            inputArgs.Prompt = "Νέο Όνομα Φίλτρου:"
+            inputArgs.Editor = inputEditor
+            ' Index 0 makes the first button the default, so Enter confirms the input.
+            inputArgs.DefaultButtonIndex = 0
 
-        ' Εμφάνιξή The Input Box and Πάρε the User's Input Value
-        Dim filterName As Object = XtraInputBox.Show(inputArgs)
-
-
-        ' Προετοιμασία και εκτέλεση του SQL query
-        If filterName IsNot Nothing Then
-
-            ' The name goes through String_Limit with 50 before it is written. When the input box
-            ' returns Nothing, no update is made.
-            filterName = String_Limit(filterName.ToString, 50)
-
-            Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(filterName.ToString) & "' WHERE nr01 = '" & EscapeSTR(filterId) & "'")
+            ' Εμφάνιξή The Input Box and Πάρε the User's Input Value
+            Dim filterName As Object = XtraInputBox.Show(inputArgs)
 
 
-            ' Επαναφόρτωση των διαθέσιμων φίλτρων στο LookUpEdit
-            Call Fr_Load_Row_Filters()
+            ' Προετοιμασία και εκτέλεση του SQL query
+            If filterName IsNot Nothing Then
 
-            ' Διατήρηση της επιλογής στο ComboBox μετά την επαναφόρτωση
-            LUE_Row_Filter.EditValue = filterId
+                ' The name goes through String_Limit with 50 before it is written. When the input box
+                ' returns Nothing, no update is made.
+                filterName = String_Limit(filterName.ToString, 50)
 
-            ' Προβολή μηνύματος επιτυχίας
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(filterName.ToString) & "' WHERE nr01 = '" & EscapeSTR(filterId) & "'")
 
-        End If
 
+                ' Επαναφόρτωση των διαθέσιμων φίλτρων στο LookUpEdit
+                Call Fr_Load_Row_Filters()
+
+                ' Διατήρηση της επιλογής στο ComboBox μετά την επαναφόρτωση
+                LUE_Row_Filter.EditValue = filterId
+
+                ' Προβολή μηνύματος επιτυχίας
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+            End If
+
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

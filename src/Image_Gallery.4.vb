@@ -191,45 +191,49 @@ Partial Public Class Image_Gallery
     ''' limit as saving.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        'Check if Selected
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+            'Check if Selected
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-        Else
+            Else
 
-            'Get ID
-            Dim Selected_ID As String = LUE_Row_Filter.EditValue.ToString
+                'Get ID
+                Dim Selected_ID As String = LUE_Row_Filter.EditValue.ToString
 
-            'Input New Filter Name
-            Dim FilterName_Input As New TextEdit
-            Dim New_Filter_Name As Object = XtraInputBox.Show(New XtraInputBoxArgs With {
-                .Caption = "Μετονομασία Φίλτρου",
-                .Prompt = "Νέο Όνομα Φίλτρου:",
-                .Editor = FilterName_Input,
-                .DefaultButtonIndex = 0
-            })
+                'Input New Filter Name
+                Dim FilterName_Input As New TextEdit
+                Dim New_Filter_Name As Object = XtraInputBox.Show(New XtraInputBoxArgs With {
+                    .Caption = "Μετονομασία Φίλτρου",
+                    .Prompt = "Νέο Όνομα Φίλτρου:",
+                    .Editor = FilterName_Input,
+                    .DefaultButtonIndex = 0
+                })
 
-            'Check if escape is pressed
-            If New_Filter_Name IsNot Nothing Then
+                'Check if escape is pressed
+                If New_Filter_Name IsNot Nothing Then
 
-                'Check Filter Name Length
-                New_Filter_Name = String_Limit(New_Filter_Name.ToString, 50)
+                    'Check Filter Name Length
+                    New_Filter_Name = String_Limit(New_Filter_Name.ToString, 50)
 
-                'Update Config DB 
-                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(New_Filter_Name.ToString) & "' WHERE nr01 = '" & Selected_ID & "'")
+                    'Update Config DB 
+                    DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(New_Filter_Name.ToString) & "' WHERE nr01 = '" & Selected_ID & "'")
 
-                ' After the reload the renamed filter is selected again by its id, as in update.
-                Fr_Load_Row_Filters()
-                LUE_Row_Filter.EditValue = CULng(Selected_ID)
+                    ' After the reload the renamed filter is selected again by its id, as in update.
+                    Fr_Load_Row_Filters()
+                    LUE_Row_Filter.EditValue = CULng(Selected_ID)
 
-                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+                End If
 
             End If
 
-        End If
-
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

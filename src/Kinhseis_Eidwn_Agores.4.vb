@@ -76,43 +76,47 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        Dim Row_Filter_Nr As String
-        Dim Row_Caption As Object
+        Try
+            Dim Row_Filter_Nr As String
+            Dim Row_Caption As Object
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' Get selected filter
-        Row_Filter_Nr = LUE_Row_Filter.EditValue.ToString
+            ' Get selected filter
+            Row_Filter_Nr = LUE_Row_Filter.EditValue.ToString
 
-        Dim tcAge As New TextEdit
-        Dim args As New XtraInputBoxArgs
+            Dim tcAge As New TextEdit
+            Dim args As New XtraInputBoxArgs
 
-        args.Caption = "Μετονομασία Φίλτρου"
-        args.Prompt = "Νέο Όνομα Φίλτρου:"
-        ' The editor supplies the input control shown in the box.
-        args.Editor = tcAge
-        args.DefaultButtonIndex = 0
+            args.Caption = "Μετονομασία Φίλτρου"
+            args.Prompt = "Νέο Όνομα Φίλτρου:"
+            ' The editor supplies the input control shown in the box.
+            args.Editor = tcAge
+            args.DefaultButtonIndex = 0
 
-        Row_Caption = XtraInputBox.Show(args)
+            Row_Caption = XtraInputBox.Show(args)
 
-        ' XtraInputBox returns Nothing when the box is cancelled, which leaves the filter
-        ' unchanged.
-        If Row_Caption Is Nothing Then
-            Exit Sub
-        End If
+            ' XtraInputBox returns Nothing when the box is cancelled, which leaves the filter
+            ' unchanged.
+            If Row_Caption Is Nothing Then
+                Exit Sub
+            End If
 
-        Row_Caption = String_Limit(Row_Caption.ToString, 50)
-        Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Row_Caption.ToString) & "' WHERE nr01 = '" & Row_Filter_Nr & "'")
+            Row_Caption = String_Limit(Row_Caption.ToString, 50)
+            Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Row_Caption.ToString) & "' WHERE nr01 = '" & Row_Filter_Nr & "'")
 
-        ' Reload filters and re-focus on selected
-        Fr_Load_Row_Filters()
-        LUE_Row_Filter.EditValue = Row_Filter_Nr
+            ' Reload filters and re-focus on selected
+            Fr_Load_Row_Filters()
+            LUE_Row_Filter.EditValue = Row_Filter_Nr
 
-        XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

@@ -220,34 +220,38 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & ID & "
 		End Try
 	End Sub
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
-		End If
+		Try
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
+			End If
 
-		Dim ID As String = LUE_Row_Filter.EditValue.ToString
+			Dim ID As String = LUE_Row_Filter.EditValue.ToString
 
-		Dim Txt_Value As New TextEdit
-		Dim args As XtraInputBoxArgs = New XtraInputBoxArgs()
-		args.Caption = "Μετονομασία Φίλτρου"
-		args.Prompt = "Νέο Όνομα Φίλτρου:"
-		args.Editor = Txt_Value
-		args.DefaultButtonIndex = 0
-		Dim result As Object = XtraInputBox.Show(args)
-		If result Is Nothing Then Exit Sub
+			Dim Txt_Value As New TextEdit
+			Dim args As XtraInputBoxArgs = New XtraInputBoxArgs()
+			args.Caption = "Μετονομασία Φίλτρου"
+			args.Prompt = "Νέο Όνομα Φίλτρου:"
+			args.Editor = Txt_Value
+			args.DefaultButtonIndex = 0
+			Dim result As Object = XtraInputBox.Show(args)
+			If result Is Nothing Then Exit Sub
 
-		result = String_Limit(result.ToString, 50)
-		Dim Dialog_Result = result.ToString
+			result = String_Limit(result.ToString, 50)
+			Dim Dialog_Result = result.ToString
 
-		DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Dialog_Result) & "' WHERE nr01 = '" & ID & "'")
+			DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Dialog_Result) & "' WHERE nr01 = '" & ID & "'")
 
-		'LOAD DEFAULT ROW FILTERS
-		Fr_Load_Row_Filters()
+			'LOAD DEFAULT ROW FILTERS
+			Fr_Load_Row_Filters()
 
-		LUE_Row_Filter.EditValue = CULng(ID)
+			LUE_Row_Filter.EditValue = CULng(ID)
 
-		XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+		Catch ex As Exception
+			XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End Try
 	End Sub
 	Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick
 		Try

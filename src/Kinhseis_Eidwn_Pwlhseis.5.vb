@@ -120,29 +120,33 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
     ''' Unlike the other filter handlers, this method has no Try block of its own.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        Dim Selected_Filter_ID As String = LUE_Row_Filter.EditValue.ToString
-        Dim Filter_Name As New TextEdit
-        Dim Xtra_Input_Name As New XtraInputBoxArgs
-        Xtra_Input_Name.Caption = "Μετονομασία Φίλτρου"
-        Xtra_Input_Name.Prompt = "Νέο Όνομα Φίλτρου:"
-        Xtra_Input_Name.Editor = Filter_Name
-        Xtra_Input_Name.DefaultButtonIndex = 0
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            Dim Selected_Filter_ID As String = LUE_Row_Filter.EditValue.ToString
+            Dim Filter_Name As New TextEdit
+            Dim Xtra_Input_Name As New XtraInputBoxArgs
+            Xtra_Input_Name.Caption = "Μετονομασία Φίλτρου"
+            Xtra_Input_Name.Prompt = "Νέο Όνομα Φίλτρου:"
+            Xtra_Input_Name.Editor = Filter_Name
+            Xtra_Input_Name.DefaultButtonIndex = 0
 
-        Dim Result_Name = XtraInputBox.Show(Xtra_Input_Name)
-        If Result_Name IsNot Nothing Then
-            ' Uses the same 50-character limit as a new filter.
-            Result_Name = String_Limit(Result_Name.ToString, 50)
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result_Name.ToString) & "' WHERE nr01 = '" & Selected_Filter_ID & "'")
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(Selected_Filter_ID)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        Else
-            Exit Sub
-        End If
+            Dim Result_Name = XtraInputBox.Show(Xtra_Input_Name)
+            If Result_Name IsNot Nothing Then
+                ' Uses the same 50-character limit as a new filter.
+                Result_Name = String_Limit(Result_Name.ToString, 50)
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result_Name.ToString) & "' WHERE nr01 = '" & Selected_Filter_ID & "'")
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(Selected_Filter_ID)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Else
+                Exit Sub
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     ''' <summary>

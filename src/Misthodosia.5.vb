@@ -28,38 +28,42 @@ Partial Public Class Misthodosia
     ''' Renames the selected saved row filter in the database, then reselects it in the lookup.
     ''' </summary>
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Selected_Filter_Item_Value As String
-        Selected_Filter_Item_Value = LUE_Row_Filter.EditValue.ToString
+            Dim Selected_Filter_Item_Value As String
+            Selected_Filter_Item_Value = LUE_Row_Filter.EditValue.ToString
 
-        Dim TextEditor As New TextEdit
-        Dim Box_Args As New XtraInputBoxArgs()
-        Box_Args.Caption = "Μετονομασία Φίλτρου"
-        Box_Args.Prompt = "Νέο Όνομα Φίλτρου:"
-        Box_Args.Editor = TextEditor
-        Box_Args.DefaultButtonIndex = 0
+            Dim TextEditor As New TextEdit
+            Dim Box_Args As New XtraInputBoxArgs()
+            Box_Args.Caption = "Μετονομασία Φίλτρου"
+            Box_Args.Prompt = "Νέο Όνομα Φίλτρου:"
+            Box_Args.Editor = TextEditor
+            Box_Args.DefaultButtonIndex = 0
 
-        Dim RetVal As Object
-        RetVal = XtraInputBox.Show(Box_Args)
-        ' XtraInputBox returns Nothing on Cancel. An empty entry is not Nothing, so it is stored
-        ' as an empty name.
-        If RetVal Is Nothing = False Then
-            RetVal = String_Limit(RetVal.ToString, 50)
-            ' The new name goes inside a quoted SQL literal, so it is escaped with
-            ' MySqlHelper.EscapeString first.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" + MySql.Data.MySqlClient.MySqlHelper.EscapeString(RetVal.ToString) + "' WHERE nr01 = '" + Selected_Filter_Item_Value + "'")
-            ' Reload before setting EditValue so the lookup already holds the renamed row.
-            Fr_Load_Row_Filters()
-            'Set Selected Value
-            LUE_Row_Filter.EditValue = CType(Selected_Filter_Item_Value, System.UInt64)
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+            Dim RetVal As Object
+            RetVal = XtraInputBox.Show(Box_Args)
+            ' XtraInputBox returns Nothing on Cancel. An empty entry is not Nothing, so it is stored
+            ' as an empty name.
+            If RetVal Is Nothing = False Then
+                RetVal = String_Limit(RetVal.ToString, 50)
+                ' The new name goes inside a quoted SQL literal, so it is escaped with
+                ' MySqlHelper.EscapeString first.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" + MySql.Data.MySqlClient.MySqlHelper.EscapeString(RetVal.ToString) + "' WHERE nr01 = '" + Selected_Filter_Item_Value + "'")
+                ' Reload before setting EditValue so the lookup already holds the renamed row.
+                Fr_Load_Row_Filters()
+                'Set Selected Value
+                LUE_Row_Filter.EditValue = CType(Selected_Filter_Item_Value, System.UInt64)
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

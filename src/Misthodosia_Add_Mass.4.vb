@@ -49,38 +49,42 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Filter
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Filter_ID As String = LUE_Row_Filter.EditValue.ToString
-        Dim TXT As New TextEdit
-        Dim args As New XtraInputBoxArgs()
-        args.Caption = "Μετονομασία Φίλτρου"
-        args.Prompt = "Νέο Όνομα Φίλτρου:"
-        args.Editor = TXT
+            Dim Filter_ID As String = LUE_Row_Filter.EditValue.ToString
+            Dim TXT As New TextEdit
+            Dim args As New XtraInputBoxArgs()
+            args.Caption = "Μετονομασία Φίλτρου"
+            args.Prompt = "Νέο Όνομα Φίλτρου:"
+            args.Editor = TXT
 
-        args.DefaultButtonIndex = 0
-        Dim result As Object = XtraInputBox.Show(args)
+            args.DefaultButtonIndex = 0
+            Dim result As Object = XtraInputBox.Show(args)
 
 
-        ' Nothing comes back when the input box is dismissed, and then no rename happens.
-        If result IsNot Nothing Then
+            ' Nothing comes back when the input box is dismissed, and then no rename happens.
+            If result IsNot Nothing Then
 
-            ' The new name is cut to 50 characters before it is stored.
-            result = String_Limit(result.ToString, 50)
+                ' The new name is cut to 50 characters before it is stored.
+                result = String_Limit(result.ToString, 50)
 
-            Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & Filter_ID & "'")
+                Call DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & Filter_ID & "'")
 
-            Call Fr_Load_Row_Filters()
+                Call Fr_Load_Row_Filters()
 
-            LUE_Row_Filter.EditValue = CULng(Filter_ID)
+                LUE_Row_Filter.EditValue = CULng(Filter_ID)
 
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

@@ -652,28 +652,32 @@ Public Class Misthos_Ergazomenou
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim SelectedFilterID As String = LUE_Row_Filter.EditValue.ToString
+            Dim SelectedFilterID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim Text_Box_Input As New TextEdit() : Dim InputBoxArgs As New XtraInputBoxArgs
-        With InputBoxArgs
-            .Caption = "Μετονομασία Φίλτρου" : .Prompt = "Νέο Όνομα Φίλτρου:" : .Editor = Text_Box_Input : .DefaultButtonIndex = 0
-        End With
-        Dim ΑpodexiΌnοματοςΦίλτρου = XtraInputBox.Show(InputBoxArgs)
+            Dim Text_Box_Input As New TextEdit() : Dim InputBoxArgs As New XtraInputBoxArgs
+            With InputBoxArgs
+                .Caption = "Μετονομασία Φίλτρου" : .Prompt = "Νέο Όνομα Φίλτρου:" : .Editor = Text_Box_Input : .DefaultButtonIndex = 0
+            End With
+            Dim ΑpodexiΌnοματοςΦίλτρου = XtraInputBox.Show(InputBoxArgs)
 
-        If ΑpodexiΌnοματοςΦίλτρου Is Nothing = False Then
-            ΑpodexiΌnοματοςΦίλτρου = Mod_Functions.String_Limit(ΑpodexiΌnοματοςΦίλτρου.ToString, 50)
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(ΑpodexiΌnοματοςΦίλτρου.ToString) & "' WHERE nr01 = '" & SelectedFilterID & "'")
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(SelectedFilterID)
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+            If ΑpodexiΌnοματοςΦίλτρου Is Nothing = False Then
+                ΑpodexiΌnοματοςΦίλτρου = Mod_Functions.String_Limit(ΑpodexiΌnοματοςΦίλτρου.ToString, 50)
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(ΑpodexiΌnοματοςΦίλτρου.ToString) & "' WHERE nr01 = '" & SelectedFilterID & "'")
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(SelectedFilterID)
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     ' ΣΤ. Εξαγωγή δεδομένων σε Excel.

@@ -437,39 +437,43 @@ Partial Public Class Paraggelies
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If Me.LUE_Row_Filter.EditValue Is Nothing OrElse Me.LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
-                                "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
-        End If
+        Try
+            If Me.LUE_Row_Filter.EditValue Is Nothing OrElse Me.LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.",
+                                    "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
+            End If
 
-        ' The code is kept before the dialog and the reload because Fr_Load_Row_Filters clears the
-        ' selection, and it is needed again to reselect the renamed row.
-        Dim Current_Filter_Code = Me.LUE_Row_Filter.EditValue.ToString
-        Dim TextEdit = New TextEdit
-        Dim Args = New XtraInputBoxArgs
+            ' The code is kept before the dialog and the reload because Fr_Load_Row_Filters clears the
+            ' selection, and it is needed again to reselect the renamed row.
+            Dim Current_Filter_Code = Me.LUE_Row_Filter.EditValue.ToString
+            Dim TextEdit = New TextEdit
+            Dim Args = New XtraInputBoxArgs
 
-        Args.Caption = "Μετονομασία Φίλτρου"
-        Args.Prompt = "Νέο Όνομα Φίλτρου:"
-        Args.Editor = TextEdit
-        Args.DefaultButtonIndex = 0
+            Args.Caption = "Μετονομασία Φίλτρου"
+            Args.Prompt = "Νέο Όνομα Φίλτρου:"
+            Args.Editor = TextEdit
+            Args.DefaultButtonIndex = 0
 
-        Dim Result = XtraInputBox.Show(Args)
+            Dim Result = XtraInputBox.Show(Args)
 
-        ' A cancelled dialog returns Nothing and leaves the name unchanged.
-        If Result IsNot Nothing Then
+            ' A cancelled dialog returns Nothing and leaves the name unchanged.
+            If Result IsNot Nothing Then
 
-            Result = String_Limit(Result.ToString, 50)
+                Result = String_Limit(Result.ToString, 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & Current_Filter_Code & "'")
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & Current_Filter_Code & "'")
 
-            Call Fr_Load_Row_Filters()
+                Call Fr_Load_Row_Filters()
 
-            Me.LUE_Row_Filter.EditValue = Current_Filter_Code
+                Me.LUE_Row_Filter.EditValue = Current_Filter_Code
 
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
-                                "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
+                                    "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        End If
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

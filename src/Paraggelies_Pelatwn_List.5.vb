@@ -21,46 +21,50 @@ Partial Public Class Paraggelies_Pelatwn_List
 #Region "FILTERS BUTTONS"
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
 
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
 
-        End If
+            End If
 
-        Dim ID As String = LUE_Row_Filter.EditValue.ToString
+            Dim ID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim Edit As New TextEdit
-        Dim args As New XtraInputBoxArgs()
+            Dim Edit As New TextEdit
+            Dim args As New XtraInputBoxArgs()
 
-        args.Caption = "Μετονομασία Φίλτρου"
-        args.Prompt = "Νέο Όνομα Φίλτρου:"
-        args.Editor = Edit
-        args.DefaultButtonIndex = 0
+            args.Caption = "Μετονομασία Φίλτρου"
+            args.Prompt = "Νέο Όνομα Φίλτρου:"
+            args.Editor = Edit
+            args.DefaultButtonIndex = 0
 
-        Dim Result = XtraInputBox.Show(args)
+            Dim Result = XtraInputBox.Show(args)
 
-        ' A null result means the input box was cancelled, so nothing is renamed.
-        If Result Is Nothing Then
-            Exit Sub
-        End If
+            ' A null result means the input box was cancelled, so nothing is renamed.
+            If Result Is Nothing Then
+                Exit Sub
+            End If
 
-        ' Keeps the name within 50 characters before it is stored.
-        Result = String_Limit(Result.ToString, 50)
+            ' Keeps the name within 50 characters before it is stored.
+            Result = String_Limit(Result.ToString, 50)
 
-        ' Backslashes and single quotes are doubled so that the name stays inside the SQL string
-        ' literal.
-        DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Result.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & ID & "'")
+            ' Backslashes and single quotes are doubled so that the name stays inside the SQL string
+            ' literal.
+            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Result.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & ID & "'")
 
-        Fr_Load_Row_Filters()
+            Fr_Load_Row_Filters()
 
-        ' Reselects the renamed filter after the list is reloaded. CULng requires the stored ID to
-        ' be numeric.
-        LUE_Row_Filter.EditValue = CULng(ID)
+            ' Reselects the renamed filter after the list is reloaded. CULng requires the stored ID to
+            ' be numeric.
+            LUE_Row_Filter.EditValue = CULng(ID)
 
-        XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

@@ -20,36 +20,40 @@ Partial Public Class Pelates
 #Region "Event Handlers"
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Filter_ID As String = LUE_Row_Filter.EditValue.ToString
-        Dim Current_Filter_Name As New TextEdit
-        Dim Info As New XtraInputBoxArgs() With {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = Current_Filter_Name, .DefaultButtonIndex = 0}
-        Dim result As Object = XtraInputBox.Show(Info)
-        ' Nothing means the input box was cancelled; the name is left unchanged.
-        If result IsNot Nothing Then
+            Dim Filter_ID As String = LUE_Row_Filter.EditValue.ToString
+            Dim Current_Filter_Name As New TextEdit
+            Dim Info As New XtraInputBoxArgs() With {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = Current_Filter_Name, .DefaultButtonIndex = 0}
+            Dim result As Object = XtraInputBox.Show(Info)
+            ' Nothing means the input box was cancelled; the name is left unchanged.
+            If result IsNot Nothing Then
 
-            ' The new name is cut to at most 50 characters before it is stored.
-            result = Mod_Functions.String_Limit(result.ToString, 50)
+                ' The new name is cut to at most 50 characters before it is stored.
+                result = Mod_Functions.String_Limit(result.ToString, 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & result.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & Filter_ID.Replace("\", "\\").Replace("'", "''") & "'")
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & result.ToString.Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & Filter_ID.Replace("\", "\\").Replace("'", "''") & "'")
 
-            ' Reloading the filter list clears the selection, so the renamed filter is selected
-            ' again by its id.
-            Fr_Load_Row_Filters()
+                ' Reloading the filter list clears the selection, so the renamed filter is selected
+                ' again by its id.
+                Fr_Load_Row_Filters()
 
-            ' The lookup's keys are numeric, so the id held as text is converted back before
-            ' reselecting.
-            LUE_Row_Filter.EditValue = CULng(Filter_ID)
+                ' The lookup's keys are numeric, so the id held as text is converted back before
+                ' reselecting.
+                LUE_Row_Filter.EditValue = CULng(Filter_ID)
 
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        End If
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLS.ItemClick

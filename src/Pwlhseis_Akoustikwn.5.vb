@@ -53,29 +53,33 @@ Partial Public Class Pwlhseis_Akoustikwn
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
-            Return
-        End If
-        Dim filterId As String = LUE_Row_Filter.EditValue.ToString()
-        Dim editor As New TextEdit()
-        Dim args As New XtraInputBoxArgs()
-        args.Caption = "Μετονομασία Φίλτρου"
-        args.Prompt = "Νέο Όνομα Φίλτρου:"
-        args.Editor = editor
-        args.DefaultButtonIndex = 0
-        Dim newName As Object = XtraInputBox.Show(args)
-        If newName IsNot Nothing Then
-            ' Cancel returns Nothing and leaves the filter untouched. Otherwise the name is cut to
-            ' 50 characters before saving.
-            newName = Mod_Functions.String_Limit(newName.ToString(), 50)
-            Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Mod_Functions.EscapeSTR(newName.ToString()) & "' WHERE nr01 = '" & filterId & "'")
-            Fr_Load_Row_Filters()
-            ' Reloading the filters resets the lookup, so the renamed filter is selected again
-            ' using its numeric key.
-            LUE_Row_Filter.EditValue = CULng(filterId)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Return
+            End If
+            Dim filterId As String = LUE_Row_Filter.EditValue.ToString()
+            Dim editor As New TextEdit()
+            Dim args As New XtraInputBoxArgs()
+            args.Caption = "Μετονομασία Φίλτρου"
+            args.Prompt = "Νέο Όνομα Φίλτρου:"
+            args.Editor = editor
+            args.DefaultButtonIndex = 0
+            Dim newName As Object = XtraInputBox.Show(args)
+            If newName IsNot Nothing Then
+                ' Cancel returns Nothing and leaves the filter untouched. Otherwise the name is cut to
+                ' 50 characters before saving.
+                newName = Mod_Functions.String_Limit(newName.ToString(), 50)
+                Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Mod_Functions.EscapeSTR(newName.ToString()) & "' WHERE nr01 = '" & filterId & "'")
+                Fr_Load_Row_Filters()
+                ' Reloading the filters resets the lookup, so the renamed filter is selected again
+                ' using its numeric key.
+                LUE_Row_Filter.EditValue = CULng(filterId)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

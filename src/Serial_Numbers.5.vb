@@ -43,28 +43,32 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
-            Exit Sub
-        End If
-        Dim FILTER_NR01 As String = LUE_Row_Filter.EditValue.ToString
-        Dim Edit_TXT As New TextEdit
-        Dim input_Arguments As New XtraInputBoxArgs
-        input_Arguments.Caption = "Μετονομασία Φίλτρου"
-        input_Arguments.Prompt = "Νέο Όνομα Φίλτρου:"
-        input_Arguments.Editor = Edit_TXT
-        input_Arguments.DefaultButtonIndex = 0
-        Dim dialogResult = XtraInputBox.Show(input_Arguments)
-        ' XtraInputBox returns Nothing when the dialog is cancelled, so nothing is renamed.
-        If dialogResult IsNot Nothing Then
-            dialogResult = String_Limit(dialogResult.ToString, 50)
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(dialogResult.ToString) & "' WHERE nr01 = '" & FILTER_NR01 & "'")
-            '
-            Fr_Load_Row_Filters()
-            ' Reselects the renamed filter after the reload, as the update handler does.
-            LUE_Row_Filter.EditValue = CULng(FILTER_NR01)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Exit Sub
+            End If
+            Dim FILTER_NR01 As String = LUE_Row_Filter.EditValue.ToString
+            Dim Edit_TXT As New TextEdit
+            Dim input_Arguments As New XtraInputBoxArgs
+            input_Arguments.Caption = "Μετονομασία Φίλτρου"
+            input_Arguments.Prompt = "Νέο Όνομα Φίλτρου:"
+            input_Arguments.Editor = Edit_TXT
+            input_Arguments.DefaultButtonIndex = 0
+            Dim dialogResult = XtraInputBox.Show(input_Arguments)
+            ' XtraInputBox returns Nothing when the dialog is cancelled, so nothing is renamed.
+            If dialogResult IsNot Nothing Then
+                dialogResult = String_Limit(dialogResult.ToString, 50)
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(dialogResult.ToString) & "' WHERE nr01 = '" & FILTER_NR01 & "'")
+                '
+                Fr_Load_Row_Filters()
+                ' Reselects the renamed filter after the reload, as the update handler does.
+                LUE_Row_Filter.EditValue = CULng(FILTER_NR01)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

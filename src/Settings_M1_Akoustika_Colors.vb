@@ -623,35 +623,39 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 	' EVENT FOR RENAMING THE NAME OF ROW FILTER
 	'------------------------------------------
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
-		End If
+		Try
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
+			End If
 
-		' The ID is captured before the reload for the same reason as in the update handler: the
-		' reload resets EditValue.
-		Dim Current_Filter_ID As String = LUE_Row_Filter.EditValue.ToString
+			' The ID is captured before the reload for the same reason as in the update handler: the
+			' reload resets EditValue.
+			Dim Current_Filter_ID As String = LUE_Row_Filter.EditValue.ToString
 
-		' Τι να περιμένει και ποιο ονόμα να αθοθηκεύσει στο ComboBox Field
-		Dim ComboBox_Value As New TextEdit
-		Dim XtraInput As New XtraInputBoxArgs
-		XtraInput.Caption = "Μετονομασία Φίλτρου"
-		XtraInput.Prompt = "Νέο Όνομα Φίλτρου:"
-		XtraInput.Editor = ComboBox_Value
-		XtraInput.DefaultButtonIndex = 0
+			' Τι να περιμένει και ποιο ονόμα να αθοθηκεύσει στο ComboBox Field
+			Dim ComboBox_Value As New TextEdit
+			Dim XtraInput As New XtraInputBoxArgs
+			XtraInput.Caption = "Μετονομασία Φίλτρου"
+			XtraInput.Prompt = "Νέο Όνομα Φίλτρου:"
+			XtraInput.Editor = ComboBox_Value
+			XtraInput.DefaultButtonIndex = 0
 
-		Dim Value As Object = XtraInputBox.Show(XtraInput)
+			Dim Value As Object = XtraInputBox.Show(XtraInput)
 
-		If Value IsNot Nothing Then
-			' ΠΕΡΙΟΡΙΣΜΟΣ ΣΕ 50 ΧΑΡΑΚΤΗΡΕΣ
-			Value = String_Limit(Value.ToString, 50)
-			DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Value.ToString) & "' WHERE nr01 = '" & EscapeSTR(Current_Filter_ID) & "'")
+			If Value IsNot Nothing Then
+				' ΠΕΡΙΟΡΙΣΜΟΣ ΣΕ 50 ΧΑΡΑΚΤΗΡΕΣ
+				Value = String_Limit(Value.ToString, 50)
+				DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Value.ToString) & "' WHERE nr01 = '" & EscapeSTR(Current_Filter_ID) & "'")
 
-			Call Fr_Load_Row_Filters()
+				Call Fr_Load_Row_Filters()
 
-			LUE_Row_Filter.EditValue = CULng(Current_Filter_ID)
-			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-		End If
+				LUE_Row_Filter.EditValue = CULng(Current_Filter_ID)
+				XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			End If
+		Catch ex As Exception
+			XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End Try
 	End Sub
 
 

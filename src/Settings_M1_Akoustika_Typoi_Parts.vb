@@ -931,38 +931,42 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        'Αν δεν έχει επιλεγεί ΦΙΛΤΡΟ στο δεξί κουτί, τότε θα επιστρέψει
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            'Αν δεν έχει επιλεγεί ΦΙΛΤΡΟ στο δεξί κουτί, τότε θα επιστρέψει
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' The key is read before the reload, which clears the selection.
-        Dim Nr01 As String = LUE_Row_Filter.EditValue.ToString
+            ' The key is read before the reload, which clears the selection.
+            Dim Nr01 As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim TEB As New TextEdit
-        Dim ARGS As New XtraInputBoxArgs With {
-            .Caption = "Μετονομασία Φίλτρου",
-            .Prompt = "Νέο Όνομα Φίλτρου:",
-            .Editor = TEB,
-            .DefaultButtonIndex = 0
-            }
+            Dim TEB As New TextEdit
+            Dim ARGS As New XtraInputBoxArgs With {
+                .Caption = "Μετονομασία Φίλτρου",
+                .Prompt = "Νέο Όνομα Φίλτρου:",
+                .Editor = TEB,
+                .DefaultButtonIndex = 0
+                }
 
-        Dim Result = XtraInputBox.Show(ARGS)
+            Dim Result = XtraInputBox.Show(ARGS)
 
-        If Result IsNot Nothing Then
-            Result = String_Limit(Result.ToString, 50)
+            If Result IsNot Nothing Then
+                Result = String_Limit(Result.ToString, 50)
 
-            '----------------------Αποθήκευση στο δίσκο----------------------
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & Nr01 & "'")
+                '----------------------Αποθήκευση στο δίσκο----------------------
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & Nr01 & "'")
 
-            'Ανανεώνει το repositoriItemLookupEdit
-            Fr_Load_Row_Filters()
+                'Ανανεώνει το repositoriItemLookupEdit
+                Fr_Load_Row_Filters()
 
-            ' Reselects the renamed filter, and its filter text is applied again with it.
-            LUE_Row_Filter.EditValue = CULng(Nr01)
-            DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                ' Reselects the renamed filter, and its filter text is applied again with it.
+                LUE_Row_Filter.EditValue = CULng(Nr01)
+                DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

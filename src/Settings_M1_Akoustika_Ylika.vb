@@ -614,37 +614,41 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 	End Sub
 
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+		Try
 
-		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
-		End If
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
+			End If
 
-		Dim TMP_Id As String = LUE_Row_Filter.EditValue.ToString()
+			Dim TMP_Id As String = LUE_Row_Filter.EditValue.ToString()
 
-		Dim Result As Object = Nothing
+			Dim Result As Object = Nothing
 
-		Dim TX As New TextEdit
-		Dim Form As New XtraInputBoxArgs
+			Dim TX As New TextEdit
+			Dim Form As New XtraInputBoxArgs
 
-		Form.Caption = "Μετονομασία Φίλτρου"
-		Form.Prompt = "Νέο Όνομα Φίλτρου:"
-		Form.Editor = TX
-		Form.DefaultButtonIndex = 0
-		Result = XtraInputBox.Show(Form)
+			Form.Caption = "Μετονομασία Φίλτρου"
+			Form.Prompt = "Νέο Όνομα Φίλτρου:"
+			Form.Editor = TX
+			Form.DefaultButtonIndex = 0
+			Result = XtraInputBox.Show(Form)
 
-		If Result IsNot Nothing Then
+			If Result IsNot Nothing Then
 
-			Result = String_Limit(Result.ToString, 50)
+				Result = String_Limit(Result.ToString, 50)
 
-			DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & EscapeSTR(TMP_Id) & "'")
+				DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & EscapeSTR(TMP_Id) & "'")
 
-			Fr_Load_Row_Filters()
+				Fr_Load_Row_Filters()
 
-			LUE_Row_Filter.EditValue = CULng(TMP_Id)
+				LUE_Row_Filter.EditValue = CULng(TMP_Id)
 
-			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-		End If
+				XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			End If
+		Catch ex As Exception
+			XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End Try
 	End Sub
 
 	Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

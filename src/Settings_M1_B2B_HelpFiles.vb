@@ -728,45 +728,49 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
 
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        'Δεν κάνουμε απολύτως τίποτα όταν δεν έχουμε επιλέξει Filter...
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            'Δεν κάνουμε απολύτως τίποτα όταν δεν έχουμε επιλέξει Filter...
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        'Κωδικός επιλεγμένου φίλτρου...
-        Dim V_ID As String = LUE_Row_Filter.EditValue.ToString
+            'Κωδικός επιλεγμένου φίλτρου...
+            Dim V_ID As String = LUE_Row_Filter.EditValue.ToString
 
-        'Εφαρμόζουμε το νέο όνομα
-        Dim Input_Val As New TextEdit()
-        Dim Args As New XtraInputBoxArgs With {
-                .Caption = "Μετονομασία Φίλτρου",
-                .Prompt = "Νέο Όνομα Φίλτρου:",
-                .Editor = Input_Val,
-                .DefaultButtonIndex = 0}
+            'Εφαρμόζουμε το νέο όνομα
+            Dim Input_Val As New TextEdit()
+            Dim Args As New XtraInputBoxArgs With {
+                    .Caption = "Μετονομασία Φίλτρου",
+                    .Prompt = "Νέο Όνομα Φίλτρου:",
+                    .Editor = Input_Val,
+                    .DefaultButtonIndex = 0}
 
-        'Λαμβάνουμε το αποτέλεσμα
-        Dim Result As Object = XtraInputBox.Show(Args)
+            'Λαμβάνουμε το αποτέλεσμα
+            Dim Result As Object = XtraInputBox.Show(Args)
 
-        If Result IsNot Nothing Then
+            If Result IsNot Nothing Then
 
-            'Έλεγχος Μεγέθους Name (Max 50 Χαρακτήρες)
-            Result = String_Limit(Result.ToString, 50)
+                'Έλεγχος Μεγέθους Name (Max 50 Χαρακτήρες)
+                Result = String_Limit(Result.ToString, 50)
 
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & V_ID & "'")
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & V_ID & "'")
 
-            'Φόρτωση Φίλτρων
-            Fr_Load_Row_Filters()
+                'Φόρτωση Φίλτρων
+                Fr_Load_Row_Filters()
 
-            'Επιλέγει το ενημερωμένο φίλτρο στο Grid
-            LUE_Row_Filter.EditValue = CULng(V_ID)
+                'Επιλέγει το ενημερωμένο φίλτρο στο Grid
+                LUE_Row_Filter.EditValue = CULng(V_ID)
 
-            'Μήνυμα Ενημέρωσης
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                'Μήνυμα Ενημέρωσης
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        End If
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     'Αντιγραφή του Grid σε Excel FILE

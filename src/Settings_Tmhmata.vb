@@ -661,37 +661,41 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
     End Sub
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End If
 
-        ' The id is read before Fr_Load_Row_Filters, because that call resets the lookup to
-        ' Nothing.
-        Dim ID As String = LUE_Row_Filter.EditValue.ToString()
+            ' The id is read before Fr_Load_Row_Filters, because that call resets the lookup to
+            ' Nothing.
+            Dim ID As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim Edit_Box As TextEdit = New TextEdit()
-        Dim Input_Box_Args As New XtraInputBoxArgs
-        Input_Box_Args.Caption = "Μετονομασία Φίλτρου"
-        Input_Box_Args.Prompt = "Νέο Όνομα Φίλτρου:"
-        Input_Box_Args.Editor = Edit_Box
-        Input_Box_Args.DefaultButtonIndex = 0
+            Dim Edit_Box As TextEdit = New TextEdit()
+            Dim Input_Box_Args As New XtraInputBoxArgs
+            Input_Box_Args.Caption = "Μετονομασία Φίλτρου"
+            Input_Box_Args.Prompt = "Νέο Όνομα Φίλτρου:"
+            Input_Box_Args.Editor = Edit_Box
+            Input_Box_Args.DefaultButtonIndex = 0
 
-        Dim Result As Object = XtraInputBox.Show(Input_Box_Args)
+            Dim Result As Object = XtraInputBox.Show(Input_Box_Args)
 
-        If Result IsNot Nothing Then
+            If Result IsNot Nothing Then
 
-            Result = Mod_Functions.String_Limit(Result.ToString(), 50)
+                Result = Mod_Functions.String_Limit(Result.ToString(), 50)
 
-            Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Mod_Functions.EscapeSTR(Result.ToString()) & "' WHERE nr01 = '" & ID & "'")
+                Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Mod_Functions.EscapeSTR(Result.ToString()) & "' WHERE nr01 = '" & ID & "'")
 
-            Fr_Load_Row_Filters()
+                Fr_Load_Row_Filters()
 
-            LUE_Row_Filter.EditValue = CULng(ID)
+                LUE_Row_Filter.EditValue = CULng(ID)
 
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 

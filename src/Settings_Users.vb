@@ -539,29 +539,33 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 		End Try
 	End Sub
 	Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-		If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-			XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-			Exit Sub
-		End If
+		Try
+			If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+				XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+				Exit Sub
+			End If
 
-		Dim Selected_Filter As String = LUE_Row_Filter.EditValue.ToString
+			Dim Selected_Filter As String = LUE_Row_Filter.EditValue.ToString
 
-		Dim TextEdit As New TextEdit()
-		Dim args = New XtraInputBoxArgs With {
-			.Caption = "Μετονομασία Φίλτρου",
-			.Prompt = "Νέο Όνομα Φίλτρου:",
-			.Editor = TextEdit,
-			.DefaultButtonIndex = 0
-		}
-		Dim result = XtraInputBox.Show(args)
-		If result IsNot Nothing Then
-			result = Mod_Functions.String_Limit(result.ToString, 50)
-			Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Mod_Functions.EscapeSTR(result.ToString) & "' WHERE nr01 = '" & Selected_Filter & "'")
-			Fr_Load_Row_Filters()
-			LUE_Row_Filter.EditValue = CULng(Selected_Filter)
-			XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-		End If
+			Dim TextEdit As New TextEdit()
+			Dim args = New XtraInputBoxArgs With {
+				.Caption = "Μετονομασία Φίλτρου",
+				.Prompt = "Νέο Όνομα Φίλτρου:",
+				.Editor = TextEdit,
+				.DefaultButtonIndex = 0
+			}
+			Dim result = XtraInputBox.Show(args)
+			If result IsNot Nothing Then
+				result = Mod_Functions.String_Limit(result.ToString, 50)
+				Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & Mod_Functions.EscapeSTR(result.ToString) & "' WHERE nr01 = '" & Selected_Filter & "'")
+				Fr_Load_Row_Filters()
+				LUE_Row_Filter.EditValue = CULng(Selected_Filter)
+				XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+			End If
 
+		Catch ex As Exception
+			XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+		End Try
 	End Sub
 	Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick
 		Try

@@ -269,35 +269,39 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & CURREN
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        ' The key is read before Fr_Load_Row_Filters, because that call resets
-        ' LUE_Row_Filter.EditValue to Nothing.
-        Dim CURRENT_KEY_ROW As String = LUE_Row_Filter.EditValue.ToString
+            ' The key is read before Fr_Load_Row_Filters, because that call resets
+            ' LUE_Row_Filter.EditValue to Nothing.
+            Dim CURRENT_KEY_ROW As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim NameTextBox As New TextEdit
+            Dim NameTextBox As New TextEdit
 
-        Dim dlg As New XtraInputBoxArgs
-        dlg.Caption = "Μετονομασία Φίλτρου"
-        dlg.Prompt = "Νέο Όνομα Φίλτρου:"
-        dlg.Editor = NameTextBox
-        dlg.DefaultButtonIndex = 0
-        Dim result As Object = XtraInputBox.Show(dlg)
+            Dim dlg As New XtraInputBoxArgs
+            dlg.Caption = "Μετονομασία Φίλτρου"
+            dlg.Prompt = "Νέο Όνομα Φίλτρου:"
+            dlg.Editor = NameTextBox
+            dlg.DefaultButtonIndex = 0
+            Dim result As Object = XtraInputBox.Show(dlg)
 
-        If result IsNot Nothing Then
-            ' The name is cut to 50 characters before it is stored.
-            result = String_Limit(result.ToString, 50)
+            If result IsNot Nothing Then
+                ' The name is cut to 50 characters before it is stored.
+                result = String_Limit(result.ToString, 50)
 
-            Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & CURRENT_KEY_ROW & "'")
+                Mod_SQL_Functions.DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & CURRENT_KEY_ROW & "'")
 
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(CURRENT_KEY_ROW)
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(CURRENT_KEY_ROW)
 
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 #End Region
 

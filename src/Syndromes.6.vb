@@ -87,43 +87,47 @@ Partial Public Class Syndromes
 
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.",
-                                "Μήνυμα Σφάλματος",
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.",
+                                    "Μήνυμα Σφάλματος",
+                                    MessageBoxButtons.OK,
+                                    MessageBoxIcon.Error)
+                Exit Sub
+            End If
+
+            Dim id As String = LUE_Row_Filter.EditValue.ToString
+
+            Dim inputBox As New DevExpress.XtraEditors.TextEdit()
+            Dim inputBoxArgs As New XtraInputBoxArgs With {
+                                                            .Caption = "Μετονομασία Φίλτρου",
+                                                            .Prompt = "Νέο Όνομα Φίλτρου:",
+                                                            .Editor = inputBox,
+                                                            .DefaultButtonIndex = 0
+                                                        }
+
+            Dim result = XtraInputBox.Show(inputBoxArgs)
+
+            If result IsNot Nothing Then
+
+                result = String_Limit(result.ToString, 50)
+
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & id & "'")
+
+                Call Fr_Load_Row_Filters()
+
+                LUE_Row_Filter.EditValue = CULng(id)
+
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
+                               "Μήνυμα Ενημέρωσης",
                                 MessageBoxButtons.OK,
-                                MessageBoxIcon.Error)
-            Exit Sub
-        End If
+                                MessageBoxIcon.Information)
+            End If
 
-        Dim id As String = LUE_Row_Filter.EditValue.ToString
-
-        Dim inputBox As New DevExpress.XtraEditors.TextEdit()
-        Dim inputBoxArgs As New XtraInputBoxArgs With {
-                                                        .Caption = "Μετονομασία Φίλτρου",
-                                                        .Prompt = "Νέο Όνομα Φίλτρου:",
-                                                        .Editor = inputBox,
-                                                        .DefaultButtonIndex = 0
-                                                    }
-
-        Dim result = XtraInputBox.Show(inputBoxArgs)
-
-        If result IsNot Nothing Then
-
-            result = String_Limit(result.ToString, 50)
-
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(result.ToString) & "' WHERE nr01 = '" & id & "'")
-
-            Call Fr_Load_Row_Filters()
-
-            LUE_Row_Filter.EditValue = CULng(id)
-
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
-                           "Μήνυμα Ενημέρωσης",
-                            MessageBoxButtons.OK,
-                            MessageBoxIcon.Information)
-        End If
-
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #Region "Export (1)"

@@ -20,32 +20,36 @@ Partial Public Class Syndromes_Send_Info
     '----------------------------------------------------------
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        ' The key is kept before the reload so the same filter can be selected again afterwards.
-        Dim _key = LUE_Row_Filter.EditValue.ToString
-        Dim InBox_Input As New TextEdit
-        Dim InBox As New XtraInputBoxArgs() With {
-                .Caption = "Μετονομασία Φίλτρου",
-                .Prompt = "Νέο Όνομα Φίλτρου:",
-                .Editor = InBox_Input
-            }
-        InBox.DefaultButtonIndex = 0
-        Dim Response_Value = XtraInputBox.Show(InBox)
-        ' The input box returns Nothing on Cancel, which leaves the filter unchanged.
-        If Response_Value IsNot Nothing Then
-            ' The new name is cut to at most 50 characters before it is stored.
-            Response_Value = String_Limit(Response_Value.ToString, 50)
-            ' The name is escaped because it is placed inside a quoted SQL literal.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Response_Value.ToString) & "' WHERE nr01 = '" & _key & "'")
-            Fr_Load_Row_Filters()
-            ' Fr_Load_Row_Filters rebuilds the list, so the saved key is assigned back as a ULong
-            ' to put the renamed filter in the editor.
-            LUE_Row_Filter.EditValue = CULng(_key)
-            XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            ' The key is kept before the reload so the same filter can be selected again afterwards.
+            Dim _key = LUE_Row_Filter.EditValue.ToString
+            Dim InBox_Input As New TextEdit
+            Dim InBox As New XtraInputBoxArgs() With {
+                    .Caption = "Μετονομασία Φίλτρου",
+                    .Prompt = "Νέο Όνομα Φίλτρου:",
+                    .Editor = InBox_Input
+                }
+            InBox.DefaultButtonIndex = 0
+            Dim Response_Value = XtraInputBox.Show(InBox)
+            ' The input box returns Nothing on Cancel, which leaves the filter unchanged.
+            If Response_Value IsNot Nothing Then
+                ' The new name is cut to at most 50 characters before it is stored.
+                Response_Value = String_Limit(Response_Value.ToString, 50)
+                ' The name is escaped because it is placed inside a quoted SQL literal.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Response_Value.ToString) & "' WHERE nr01 = '" & _key & "'")
+                Fr_Load_Row_Filters()
+                ' Fr_Load_Row_Filters rebuilds the list, so the saved key is assigned back as a ULong
+                ' to put the renamed filter in the editor.
+                LUE_Row_Filter.EditValue = CULng(_key)
+                XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     '----------------------------------------------------------

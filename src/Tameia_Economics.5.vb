@@ -117,30 +117,34 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & DCode 
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        ' The key is kept before the input box and the reload so the renamed filter can be
-        ' selected again.
-        Dim DCode As String = LUE_Row_Filter.EditValue.ToString()
+        Try
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            ' The key is kept before the input box and the reload so the renamed filter can be
+            ' selected again.
+            Dim DCode As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim TXT_New_Filter_Name As New DevExpress.XtraEditors.TextEdit
-        Dim BOX_New_Filter_Name = New XtraInputBoxArgs With {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = TXT_New_Filter_Name, .DefaultButtonIndex = 0}
-        Dim Filter_Name As Object = XtraInputBox.Show(BOX_New_Filter_Name)
-        If Not Filter_Name Is Nothing Then
-            'Rename Filter
-            Filter_Name = String_Limit(Filter_Name.ToString, 50)
-            ' Only the name changes; the stored filter value stays as it was.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Filter_Name.ToString) & "' WHERE nr01 = '" & DCode & "'")
+            Dim TXT_New_Filter_Name As New DevExpress.XtraEditors.TextEdit
+            Dim BOX_New_Filter_Name = New XtraInputBoxArgs With {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = TXT_New_Filter_Name, .DefaultButtonIndex = 0}
+            Dim Filter_Name As Object = XtraInputBox.Show(BOX_New_Filter_Name)
+            If Not Filter_Name Is Nothing Then
+                'Rename Filter
+                Filter_Name = String_Limit(Filter_Name.ToString, 50)
+                ' Only the name changes; the stored filter value stays as it was.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Filter_Name.ToString) & "' WHERE nr01 = '" & DCode & "'")
 
-            'Update Data
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(DCode)
-            DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
-                                                                    "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                'Update Data
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(DCode)
+                DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
+                                                                        "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        End If
+            End If
+        Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
 #End Region

@@ -14,37 +14,41 @@ Partial Public Class Telos_Etoimothtas
     Private Shared ReadOnly Footer_Font As Font = New Font("Tahoma", 10.0F, FontStyle.Bold)
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        Dim _Val As Object
-        Dim Edit As DevExpress.XtraEditors.TextEdit
-        Dim Args As DevExpress.XtraEditors.XtraInputBoxArgs
-        Dim QueryString As String
-        Dim SelectedFilterNR01 As String
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
-            DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        SelectedFilterNR01 = LUE_Row_Filter.EditValue.ToString()
-        Edit = New DevExpress.XtraEditors.TextEdit
-        Args = New DevExpress.XtraEditors.XtraInputBoxArgs
-        Args.Caption = "Μετονομασία Φίλτρου"
-        Args.Prompt = "Νέο Όνομα Φίλτρου:"
-        Args.Editor = Edit
-        Args.DefaultButtonIndex = 0
-        _Val = DevExpress.XtraEditors.XtraInputBox.Show(Args)
-        ' The input box returns Nothing when the user cancels, and the filter is then left
-        ' unchanged.
-        If _Val Is Nothing Then Exit Sub
-        _Val = String_Limit(_Val.ToString, 50)
-        ' The backslash is doubled as well as the quote, because MySQL treats a backslash inside a
-        ' quoted literal as an escape. A trailing backslash would otherwise escape the closing
-        ' quote.
-        QueryString = "UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & _Val.ToString().Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & SelectedFilterNR01 & "'"
-        DATABASE_UPDATE(QueryString)
-        Fr_Load_Row_Filters()
-        ' Reloading the filters rebinds the lookup and drops its selection. The key is put back as
-        ' a ULong, not as the string captured above.
-        LUE_Row_Filter.EditValue = CULng(SelectedFilterNR01)
-        DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Try
+            Dim _Val As Object
+            Dim Edit As DevExpress.XtraEditors.TextEdit
+            Dim Args As DevExpress.XtraEditors.XtraInputBoxArgs
+            Dim QueryString As String
+            Dim SelectedFilterNR01 As String
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then
+                DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            SelectedFilterNR01 = LUE_Row_Filter.EditValue.ToString()
+            Edit = New DevExpress.XtraEditors.TextEdit
+            Args = New DevExpress.XtraEditors.XtraInputBoxArgs
+            Args.Caption = "Μετονομασία Φίλτρου"
+            Args.Prompt = "Νέο Όνομα Φίλτρου:"
+            Args.Editor = Edit
+            Args.DefaultButtonIndex = 0
+            _Val = DevExpress.XtraEditors.XtraInputBox.Show(Args)
+            ' The input box returns Nothing when the user cancels, and the filter is then left
+            ' unchanged.
+            If _Val Is Nothing Then Exit Sub
+            _Val = String_Limit(_Val.ToString, 50)
+            ' The backslash is doubled as well as the quote, because MySQL treats a backslash inside a
+            ' quoted literal as an escape. A trailing backslash would otherwise escape the closing
+            ' quote.
+            QueryString = "UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & _Val.ToString().Replace("\", "\\").Replace("'", "''") & "' WHERE nr01 = '" & SelectedFilterNR01 & "'"
+            DATABASE_UPDATE(QueryString)
+            Fr_Load_Row_Filters()
+            ' Reloading the filters rebinds the lookup and drops its selection. The key is put back as
+            ' a ULong, not as the string captured above.
+            LUE_Row_Filter.EditValue = CULng(SelectedFilterNR01)
+            DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick
         Dim sfd As XtraSaveFileDialog

@@ -28,41 +28,45 @@ Partial Public Class Tziros_Pelatwn
 
 #Region "Local Events Handlers (Don't Let raise from Designer)"
     Private Sub BTN_Rename_Filter_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim Filter_id As String = LUE_Row_Filter.EditValue.ToString()
+            Dim Filter_id As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim TE As New TextEdit
-        Dim xInputBoxArgs As New XtraInputBoxArgs With {
-           .Caption = "Μετονομασία Φίλτρου",
-           .Prompt = "Νέο Όνομα Φίλτρου:",
-           .Editor = TE,
-           .DefaultButtonIndex = 0
-        }
+            Dim TE As New TextEdit
+            Dim xInputBoxArgs As New XtraInputBoxArgs With {
+               .Caption = "Μετονομασία Φίλτρου",
+               .Prompt = "Νέο Όνομα Φίλτρου:",
+               .Editor = TE,
+               .DefaultButtonIndex = 0
+            }
 
-        Dim Result = XtraInputBox.Show(xInputBoxArgs)
+            Dim Result = XtraInputBox.Show(xInputBoxArgs)
 
-        ' A Nothing result leaves the name unchanged. Any other result is passed through
-        ' String_Limit with 50 and then saved.
-        If Result IsNot Nothing Then
-            Result = String_Limit(Result.ToString(), 50)
+            ' A Nothing result leaves the name unchanged. Any other result is passed through
+            ' String_Limit with 50 and then saved.
+            If Result IsNot Nothing Then
+                Result = String_Limit(Result.ToString(), 50)
 
-            ' Both values are escaped because they are joined straight into the SQL text.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Result.ToString()) & "' WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Filter_id) & "'")
-            ' The filter list is reloaded before the id is reselected, so the lookup shows the new
-            ' name. CULng throws if the stored id is not numeric.
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(Filter_id)
+                ' Both values are escaped because they are joined straight into the SQL text.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Result.ToString()) & "' WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Filter_id) & "'")
+                ' The filter list is reloaded before the id is reselected, so the lookup shows the new
+                ' name. CULng throws if the stored id is not numeric.
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(Filter_id)
 
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
-                                "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK,
-                                MessageBoxIcon.Information)
-        End If
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.",
+                                    "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK,
+                                    MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

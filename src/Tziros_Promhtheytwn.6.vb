@@ -12,32 +12,36 @@ Partial Public Class Tziros_Promhtheytwn
 #Region "BarButtons"
 
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
 
-        Dim ToD_Name As String = LUE_Row_Filter.EditValue.ToString()
+            Dim ToD_Name As String = LUE_Row_Filter.EditValue.ToString()
 
-        Dim Name_Inputbox_Edit As New DevExpress.XtraEditors.TextEdit
-        ' DefaultButtonIndex 0 makes the first button the default.
-        Dim Name_Inputbox_Args As New DevExpress.XtraEditors.XtraInputBoxArgs With {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = Name_Inputbox_Edit, .DefaultButtonIndex = 0}
-        Dim Name_Inputbox_Result As Object = XtraInputBox.Show(Name_Inputbox_Args)
+            Dim Name_Inputbox_Edit As New DevExpress.XtraEditors.TextEdit
+            ' DefaultButtonIndex 0 makes the first button the default.
+            Dim Name_Inputbox_Args As New DevExpress.XtraEditors.XtraInputBoxArgs With {.Caption = "Μετονομασία Φίλτρου", .Prompt = "Νέο Όνομα Φίλτρου:", .Editor = Name_Inputbox_Edit, .DefaultButtonIndex = 0}
+            Dim Name_Inputbox_Result As Object = XtraInputBox.Show(Name_Inputbox_Args)
 
-        ' Nothing means the box was cancelled; an empty entry still passes and is written as the
-        ' new name.
-        If Name_Inputbox_Result IsNot Nothing Then
-            ' The limit is applied to the raw text, before escaping.
-            Name_Inputbox_Result = String_Limit(Name_Inputbox_Result.ToString, 50)
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Name_Inputbox_Result.ToString) & "' WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ToD_Name) & "'")
-            Fr_Load_Row_Filters()
-            ' The filters are reloaded first so the new name shows, then the same key is selected
-            ' again. CULng throws if the key is not a whole number, and this handler has no Try.
-            LUE_Row_Filter.EditValue = CULng(ToD_Name)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+            ' Nothing means the box was cancelled; an empty entry still passes and is written as the
+            ' new name.
+            If Name_Inputbox_Result IsNot Nothing Then
+                ' The limit is applied to the raw text, before escaping.
+                Name_Inputbox_Result = String_Limit(Name_Inputbox_Result.ToString, 50)
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Name_Inputbox_Result.ToString) & "' WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ToD_Name) & "'")
+                Fr_Load_Row_Filters()
+                ' The filters are reloaded first so the new name shows, then the same key is selected
+                ' again. CULng throws if the key is not a whole number, and this handler has no Try.
+                LUE_Row_Filter.EditValue = CULng(ToD_Name)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     Private Sub BTN_Export_XLS_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLSX.ItemClick

@@ -235,34 +235,38 @@ Partial Public Class Yphresies
         End Try
     End Sub
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
-        ' Without a selected filter there is no key to rename.
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            DevExpress.XtraEditors.XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Exit Sub
-        End If
-        ' The ID is copied before the reload because Fr_Load_Row_Filters clears the selection, and
-        ' it is needed again to select the renamed row.
-        Dim FilterID As String = LUE_Row_Filter.EditValue.ToString
+        Try
+            ' Without a selected filter there is no key to rename.
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                DevExpress.XtraEditors.XtraMessageBox.Show("Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            ' The ID is copied before the reload because Fr_Load_Row_Filters clears the selection, and
+            ' it is needed again to select the renamed row.
+            Dim FilterID As String = LUE_Row_Filter.EditValue.ToString
 
-        Dim TXTEditor As New DevExpress.XtraEditors.TextEdit
-        Dim intBox As New DevExpress.XtraEditors.XtraInputBoxArgs
-        With intBox
-            .Caption = "Μετονομασία Φίλτρου"
-            .Prompt = "Νέο Όνομα Φίλτρου:"
-            .Editor = TXTEditor
-            .DefaultButtonIndex = 0
-        End With
+            Dim TXTEditor As New DevExpress.XtraEditors.TextEdit
+            Dim intBox As New DevExpress.XtraEditors.XtraInputBoxArgs
+            With intBox
+                .Caption = "Μετονομασία Φίλτρου"
+                .Prompt = "Νέο Όνομα Φίλτρου:"
+                .Editor = TXTEditor
+                .DefaultButtonIndex = 0
+            End With
 
-        Dim Result = DevExpress.XtraEditors.XtraInputBox.Show(intBox)
-        If Result IsNot Nothing Then
-            Result = String_Limit(Result.ToString, 50)
-            ' Only the name changes. The stored filter string stays as it was.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & EscapeSTR(FilterID) & "'")
-            Fr_Load_Row_Filters()
-            LUE_Row_Filter.EditValue = CULng(FilterID)
+            Dim Result = DevExpress.XtraEditors.XtraInputBox.Show(intBox)
+            If Result IsNot Nothing Then
+                Result = String_Limit(Result.ToString, 50)
+                ' Only the name changes. The stored filter string stays as it was.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & EscapeSTR(Result.ToString) & "' WHERE nr01 = '" & EscapeSTR(FilterID) & "'")
+                Fr_Load_Row_Filters()
+                LUE_Row_Filter.EditValue = CULng(FilterID)
 
-            DevExpress.XtraEditors.XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
-        End If
+                DevExpress.XtraEditors.XtraMessageBox.Show("Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
     Private Sub BTN_Export_XLS_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Export_XLS.ItemClick
         'Προς το παρόν εξετάζεται μόνο το GV_List. Δεν εξετάζεται το GV_Agores.

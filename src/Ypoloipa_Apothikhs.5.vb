@@ -21,41 +21,45 @@ Partial Public Class Ypoloipa_Apothikhs
     'Φίλτρα Πλέγματος
     '------------------------------------------------------------------------------------------------------------------------------
     Private Sub BTN_Rename_Filter_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Rename_Filter.ItemClick
+        Try
 
-        If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
-            XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Return
-        End If
+            If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString = "-1" Then
+                XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End If
 
-        Dim TMP_ID As String = LUE_Row_Filter.EditValue.ToString()
-        Dim New_Name As New TextEdit()
+            Dim TMP_ID As String = LUE_Row_Filter.EditValue.ToString()
+            Dim New_Name As New TextEdit()
 
-        Dim Args As New XtraInputBoxArgs()
-        Args.Caption = "Μετονομασία Φίλτρου"
-        Args.Prompt = "Νέο Όνομα Φίλτρου:"
-        Args.Editor = New_Name
-        Args.DefaultButtonIndex = 0
+            Dim Args As New XtraInputBoxArgs()
+            Args.Caption = "Μετονομασία Φίλτρου"
+            Args.Prompt = "Νέο Όνομα Φίλτρου:"
+            Args.Editor = New_Name
+            Args.DefaultButtonIndex = 0
 
-        Dim Result As Object = XtraInputBox.Show(Args)
+            Dim Result As Object = XtraInputBox.Show(Args)
 
-        ' XtraInputBox returns Nothing on cancel, which leaves the filter untouched. An empty
-        ' entry is not Nothing and is stored as an empty name.
-        If Not Result Is Nothing Then
+            ' XtraInputBox returns Nothing on cancel, which leaves the filter untouched. An empty
+            ' entry is not Nothing and is stored as an empty name.
+            If Not Result Is Nothing Then
 
-            Result = String_Limit(Result.ToString(), 50)
+                Result = String_Limit(Result.ToString(), 50)
 
-            ' The name is escaped and the ID is rewritten as an invariant unsigned number, so only
-            ' digits reach the WHERE clause. CULng throws if the selected value is not numeric.
-            DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Result.ToString) & "' WHERE nr01 = '" & CULng(TMP_ID).ToString(Globalization.CultureInfo.InvariantCulture) & "'")
-            Fr_Load_Row_Filters()
+                ' The name is escaped and the ID is rewritten as an invariant unsigned number, so only
+                ' digits reach the WHERE clause. CULng throws if the selected value is not numeric.
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Result.ToString) & "' WHERE nr01 = '" & CULng(TMP_ID).ToString(Globalization.CultureInfo.InvariantCulture) & "'")
+                Fr_Load_Row_Filters()
 
-            ' The selection is set back after the reload, as the same number used in the WHERE
-            ' clause, so the renamed filter stays selected.
-            LUE_Row_Filter.EditValue = CULng(TMP_ID)
-            XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' The selection is set back after the reload, as the same number used in the WHERE
+                ' clause, so the renamed filter stays selected.
+                LUE_Row_Filter.EditValue = CULng(TMP_ID)
+                XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
-        End If
+            End If
 
+        Catch ex As Exception
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Rename_Filter_ItemClick)." & vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
     End Sub
 
     '------------------------------------------------------------------------------------------------------------------------------
