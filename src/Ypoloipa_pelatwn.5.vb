@@ -195,6 +195,7 @@ Partial Public Class Ypoloipa_pelatwn
             If item.Tag.ToString = "2" Then e.TotalValue = Math.Round(((CDbl(GV_List.Columns("Περίοδος 2").SummaryText.Split("€"c)(0)) / CDbl(GV_List.Columns("Σύνολο").SummaryText))) * 100, 2)
             If item.Tag.ToString = "3" Then e.TotalValue = Math.Round(((CDbl(GV_List.Columns("Περίοδος 3").SummaryText.Split("€"c)(0)) / CDbl(GV_List.Columns("Σύνολο").SummaryText))) * 100, 2)
             If item.Tag.ToString = "4" Then e.TotalValue = Math.Round(((CDbl(GV_List.Columns("Περίοδος 4").SummaryText.Split("€"c)(0)) / CDbl(GV_List.Columns("Σύνολο").SummaryText))) * 100, 2)
+            If TypeOf e.TotalValue Is Double AndAlso (Double.IsNaN(DirectCast(e.TotalValue, Double)) OrElse Double.IsInfinity(DirectCast(e.TotalValue, Double))) Then e.TotalValue = 0
 
         Catch ex As Exception
             ' Any failure shows 0 instead of breaking the footer, such as unparsable summary text
