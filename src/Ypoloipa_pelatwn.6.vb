@@ -364,7 +364,8 @@ Partial Public Class Ypoloipa_pelatwn
             Next
 
         Catch ex As Exception
-
+            XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (BTN_Mass_Send_Selected_ItemClick)." &
+                                vbNewLine & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             ' Whatever happened in the loop, the statement form is disposed, the progress controls
             ' are hidden, and the grid and ribbon are left enabled.
