@@ -189,9 +189,23 @@ Public Class SettingsTests
                        login.Pass_From_Argument = "pw1"
                        Assert.Equal(DialogResult.OK, login.ShowDialog())
                        Assert.Equal(user, main.Username)
+                       ' A user new in the ERP logs in from the arguments too (the copy runs first); a time past 24:00 (no
+                       ' date-time) or a newer time without a date does not stop later copies from removing the deleted users.
+                       Dim peg2 = CInt(Db.Scalar("INSERT INTO [PEG_DB].us0 (p01, pp01, remdate, remtime) VALUES (@p0, 'pw2', CURDATE(), '25:00:00'); SELECT LAST_INSERT_ID()", user & "b"))
+                       Dim peg3 = CInt(Db.Scalar("INSERT INTO [PEG_DB].us0 (p01, remtime) VALUES (@p0, '08:00:00'); SELECT LAST_INSERT_ID()", user & "c"))
+                       login = Ui.Forms.User_Login
+                       login.User_From_Argument = user & "b"
+                       login.Pass_From_Argument = "pw2"
+                       login.Show()
+                       Assert.Equal(DialogResult.OK, login.DialogResult)
+                       login.Close()
+                       Db.Exec("UPDATE [PEG_DB].us0 SET remtime = '09:00:00' WHERE nr01 = @p0", peg3)
+                       Ui.Forms.User_Login.Show()
+                       Ui.Forms.User_Login.Close()
                        Db.Exec("DELETE FROM [PEG_DB].us0 WHERE nr01 = @p0", pegId)
                        Ui.Forms.User_Login.Show()
                        Ui.Forms.User_Login.Close()
+                       Db.Exec("DELETE FROM [PEG_DB].us0 WHERE nr01 IN (@p0, @p1)", peg2, peg3)
                        Assert.Equal(0, CInt(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_users WHERE peg_nr01 = @p0", pegId)))
                    End Using
                End Sub)
