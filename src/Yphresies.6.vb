@@ -206,17 +206,19 @@ Partial Public Class Yphresies
 
                 End If
 
-                ' This runs after the layout restore, so a saved layout that includes the
-                ' financial band cannot show it to a user without the permission.
-                If Not Mod_SQL_Functions.Check_User_Access(My.Forms.MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") Then
-                    GV_Yphresies_Ana_Etos.Bands.Remove(Stoixeia_Extra_Financial_Arxikhs)
-                End If
-
             End With
 
         Catch ex As Exception
             ' The view may be left partly built when this message appears.
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Grid_Arxikopoihsh_Yphresies_Ana_Etos)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' This runs after the layout restore, so a saved layout that includes the
+            ' financial band cannot show it to a user without the permission. It runs in
+            ' Finally, so an exception earlier in the method does not skip it.
+            If Not Mod_SQL_Functions.Check_User_Access(My.Forms.MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") Then
+                Dim Extra_Band = GV_Yphresies_Ana_Etos.Bands("Στοιχεία Οικονομικά")
+                If Extra_Band IsNot Nothing Then GV_Yphresies_Ana_Etos.Bands.Remove(Extra_Band)
+            End If
         End Try
     End Sub
     Private Sub BTN_Refresh_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Refresh.ItemClick
