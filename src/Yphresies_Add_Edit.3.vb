@@ -266,19 +266,22 @@ Partial Public Class Yphresies_Add_Edit
                 Col_Grid_First_Year_Sale_TotalPurchases_Value.OptionsColumn.AllowMerge = If(CHK_Katakermatismos.Checked Or RDG_Typos.EditValue.ToString = "2", DefaultBoolean.True, DefaultBoolean.False)
                 Col_Grid_First_Year_Sale_Total_Earnings_Value.OptionsColumn.AllowMerge = If(CHK_Katakermatismos.Checked Or RDG_Typos.EditValue.ToString = "2", DefaultBoolean.True, DefaultBoolean.False)
                 Col_Grid_First_Year_Sale_Total_Earnings_Percentage_Value.OptionsColumn.AllowMerge = If(CHK_Katakermatismos.Checked Or RDG_Typos.EditValue.ToString = "2", DefaultBoolean.True, DefaultBoolean.False)
-                'Απόκρυψη Ενότητας - Μπάντας με Οικονομικά στοιχεία αν δεν έχει δικαιώματα σε αυτά ο Χρήστης.
-                If Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Διαχείριση Υπηρεσίας -> Προβολή Extra Οικονομικών Στοιχείων") = False Then
-                    For Each column As BandedGridColumn In Band_2.Columns
-                        column.Visible = False
-                        column.OptionsColumn.ShowInCustomizationForm = False
-                    Next
-                    .Bands.Remove(Band_2)
-                End If
             End With
         Catch ex As Exception
             ' Any failure above ends here. The grid may be left partly built, with the view
             ' cleared but bands or columns missing.
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Arxikopoihsh_View_Main)." + vbNewLine + "Σφάλμα: " + ex.Message + " " + If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            'Απόκρυψη Ενότητας - Μπάντας με Οικονομικά στοιχεία αν δεν έχει δικαιώματα σε αυτά ο Χρήστης.
+            ' It runs in Finally, so an exception earlier in the method does not skip it.
+            Dim Band_2 = GV_List.Bands("Στοιχεία Οικονομικά")
+            If Band_2 IsNot Nothing AndAlso Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Διαχείριση Υπηρεσίας -> Προβολή Extra Οικονομικών Στοιχείων") = False Then
+                For Each column As BandedGridColumn In Band_2.Columns
+                    column.Visible = False
+                    column.OptionsColumn.ShowInCustomizationForm = False
+                Next
+                GV_List.Bands.Remove(Band_2)
+            End If
         End Try
     End Sub
 
