@@ -425,16 +425,10 @@ Partial Public Class Yphresies
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Arxikopoihsh_View_Main)." &
  vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            ' This check runs after the layout is restored or the defaults are applied, so a
-            ' saved layout can never bring the financial columns back. Removing them also
-            ' drops their footer summaries and the icon rule bound to the profit percentage
-            ' column. It runs in Finally, so an exception earlier in the method does not skip it.
-            If Not Mod_SQL_Functions.Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") Then
-                For Each Extra_Field_Name In {"Αγορές", "Πωλήσεις", "Κέρδος", "Ποσοστό Κέρδους"}
-                    Dim Extra_Col = GV_List.Columns.ColumnByFieldName(Extra_Field_Name)
-                    If Extra_Col IsNot Nothing Then GV_List.Columns.Remove(Extra_Col)
-                Next
-            End If
+            ' This runs after the layout is restored or the defaults are applied, so a saved
+            ' layout can never bring the financial columns back. It runs in Finally, so an
+            ' exception earlier in the method does not skip it.
+            Fr_Remove_Extra_Financial_Columns(GV_List)
         End Try
 
     End Sub

@@ -231,16 +231,23 @@ Partial Public Class Yphresies
                                 "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             'ΑΦΑΙΡΩ ΤΙΣ ΣΤΗΛΕΣ ΜΕ ΤΑ EXTRA ΟΙΚONOMIKA ΣΤΟΙΧΕΙΑ
-            If Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") = False Then
-                ' This check comes after the layout restore, so a saved layout cannot bring these
-                ' columns back. The columns are removed rather than hidden, so they are not
-                ' offered for re-showing, and their footer summaries go with them. It runs in
-                ' Finally, so an exception earlier in the method does not skip this removal.
-                For Each Extra_Field_Name In {"Αγορές", "Πωλήσεις", "Κέρδος", "Ποσοστό Κέρδους"}
-                    Dim Extra_Col = GV_Katakermatismenes_Yphresies.Columns.ColumnByFieldName(Extra_Field_Name)
-                    If Extra_Col IsNot Nothing Then GV_Katakermatismenes_Yphresies.Columns.Remove(Extra_Col)
-                Next
-            End If
+            ' This comes after the layout restore, so a saved layout cannot bring these columns
+            ' back. It runs in Finally, so an exception earlier in the method does not skip it.
+            Fr_Remove_Extra_Financial_Columns(GV_Katakermatismenes_Yphresies)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Removes the financial columns (Αγορές, Πωλήσεις, Κέρδος, Ποσοστό Κέρδους) from the view for a
+    ''' user without the right to see them. They are removed rather than hidden, so they are not
+    ''' offered for re-showing, and their footer summaries and icon rules go with them.
+    ''' </summary>
+    Private Sub Fr_Remove_Extra_Financial_Columns(View As DevExpress.XtraGrid.Views.Grid.GridView)
+        If Check_User_Access(MainForm.Username, "Διαχείριση Συνδρομητικών Υπηρεσιών", "Προβολή Extra Οικονομικών Στοιχείων") = False Then
+            For Each Extra_Field_Name In {"Αγορές", "Πωλήσεις", "Κέρδος", "Ποσοστό Κέρδους"}
+                Dim Extra_Col = View.Columns.ColumnByFieldName(Extra_Field_Name)
+                If Extra_Col IsNot Nothing Then View.Columns.Remove(Extra_Col)
+            Next
+        End If
     End Sub
 End Class
