@@ -386,7 +386,8 @@ Partial Public Class Tziros_Pelatwn
             Case "Ποσό"
                 ' A Ποσό cell is shown red when it is lower than the same row's Υπόλοιπο.
                 ' A row with an empty Ποσό or Υπόλοιπο is left uncoloured.
-                If Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) AndAlso Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) AndAlso CDbl(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) < CDbl(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) Then
+                Dim Poso = GV_List.GetRowCellValue(e.RowHandle, "Ποσό"), Ypoloipo = GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")
+                If Not IsDBNull(Poso) AndAlso Not IsDBNull(Ypoloipo) AndAlso CDbl(Poso) < CDbl(Ypoloipo) Then
                     e.Appearance.BackColor = Color.Red
                 End If
 

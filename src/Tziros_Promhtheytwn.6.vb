@@ -299,7 +299,8 @@ Partial Public Class Tziros_Promhtheytwn
 
                     ' Highlights the amount in red when it is below the balance of the same row.
                     ' A row with an empty Ποσό or Υπόλοιπο is left uncoloured.
-                    If Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Ποσό")) AndAlso Not IsDBNull(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")) AndAlso CType(GV_List.GetRowCellValue(e.RowHandle, "Ποσό"), Double) < CType(GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο"), Double) Then
+                    Dim Poso = GV_List.GetRowCellValue(e.RowHandle, "Ποσό"), Ypoloipo = GV_List.GetRowCellValue(e.RowHandle, "Υπόλοιπο")
+                    If Not IsDBNull(Poso) AndAlso Not IsDBNull(Ypoloipo) AndAlso CType(Poso, Double) < CType(Ypoloipo, Double) Then
                         e.Appearance.BackColor = Color.Red
                     End If
 
