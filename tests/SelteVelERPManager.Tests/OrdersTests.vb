@@ -1,6 +1,6 @@
 ''' <summary>
-''' Customer orders, health-fund (EOPYY) invoicing, patients, doctors, B2B and the hearing-aid catalogue
-''' (issue 16): each screen opened as its MainForm ribbon item opens it, driven through its own buttons.
+''' Customer orders, health-fund (EOPYY) invoicing, patients, doctors, B2B and the hearing-aid catalogue:
+''' each screen opened as its MainForm ribbon item opens it, driven through its own buttons.
 ''' </summary>
 Public Class OrdersTests
 

@@ -1,4 +1,4 @@
-''' <summary>Issue 18: employees, salary defaults and benefit labels, payroll (single and mass), the employee's
+''' <summary>Employees, salary defaults and benefit labels, payroll (single and mass), the employee's
 ''' financial card, and the VAT, income-tax and social-insurance remittances. Each remittance test keeps to a year
 ''' of its own (1991 funds, 1992 VAT, 1993 income tax), as these lists sum over every row of their period.</summary>
 Public Class PayrollTests

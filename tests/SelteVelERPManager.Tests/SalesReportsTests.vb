@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid.Views.Grid
 
 ''' <summary>
-''' Item movements and sales reports (issue 15): movements from sales and purchases, plain
+''' Item movements and sales reports: movements from sales and purchases, plain
 ''' (Kinhseis_Eidwn_Pwlhseis / _Agores) and statistical (…_Statistiko), the purchases-sales tool (Agores_Pwlhseis)
 ''' and the hearing-aid sales reports (Pwlhseis_Akoustikwn, …_Group_Eidos, Statistiko_Pelatwn_Akoustikwn_ana_etos,
 ''' Telos_Etoimothtas), each on ERP documents and movements the test inserts on a day of its own.

@@ -1,4 +1,4 @@
-''' <summary>Settings, users and administration (issue 11), through the program's own forms and modules.</summary>
+''' <summary>Settings, users and administration, through the program's own forms and modules.</summary>
 Public Class SettingsTests
 
     ' Answers the program's dialogs as a user would: a question Yes, a message OK; a program form shown modally is

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Stock-taking (issue 14): counts made and edited in Apografh_Apothikhs (+ Add_Edit), run offline
+''' Stock-taking: counts made and edited in Apografh_Apothikhs (+ Add_Edit), run offline
 ''' (Apografh_Apothikhs_start) and online (Apografh_Apothikhs_Start_Online, Search_Form), posted to the ERP as
 ''' i01 movements.
 ''' </summary>

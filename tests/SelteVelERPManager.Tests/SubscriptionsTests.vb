@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors
 
-''' <summary>Issue 17: customer subscriptions, renewals, renewal notices, automation settings and the services catalogue.</summary>
+''' <summary>Customer subscriptions, renewals, renewal notices, automation settings and the services catalogue.</summary>
 Public Class SubscriptionsTests
 
     Private Const User As String = "jobs17_user"
