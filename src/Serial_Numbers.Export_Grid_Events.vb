@@ -226,7 +226,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
             End If
 
             If e.MenuType = GridMenuType.Column Then
-                Dim View_Name As String = CStr(View.Name.ToString)
+                Dim View_Name As String = View.Name.ToString
                 ' The group and ungroup items are removed only for a view named "View_Main".
                 If View_Name = "View_Main" Then
                     e.Menu.Remove(GridStringId.MenuColumnUnGroup)
@@ -257,7 +257,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
             bGroundRectangle.Inflate(-1, -1)
             Dim myFont As Font = New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Blue, e.Bounds)
-            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(CType(e.Column.AppearanceHeader.BackColor, Color)), bGroundRectangle)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), bGroundRectangle)
             e.Appearance.Font = myFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bGroundRectangle)
             myFont.Dispose()
@@ -282,7 +282,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
             bGroundRectangle.Inflate(-1, -1)
             Dim myFont As Font = New Font("Tahoma", 10, FontStyle.Bold)
             e.Graphics.FillRectangle(Brushes.Red, e.Bounds)
-            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(CType(e.Column.AppearanceHeader.BackColor, Color)), bGroundRectangle)
+            e.Graphics.FillRectangle(e.Cache.GetSolidBrush(e.Column.AppearanceHeader.BackColor), bGroundRectangle)
             e.Appearance.Font = myFont
             e.Appearance.DrawString(e.Cache, e.Info.DisplayText, bGroundRectangle)
             myFont.Dispose()
