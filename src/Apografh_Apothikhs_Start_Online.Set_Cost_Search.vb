@@ -32,7 +32,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             DX_Input_Box.Editor = Num_Spin
             ' Starts the editor at the current cost. With no focused row the cell value is Nothing
             ' and ToString throws, which ends in the error box.
-            DX_Input_Box.DefaultResponse = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("Κόστος Τεμαχίου"), Columns.GridColumn)).ToString
+            DX_Input_Box.DefaultResponse = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("Κόστος Τεμαχίου")).ToString
             Dim DX_Input_Box_Result = DevExpress.XtraEditors.XtraInputBox.Show(DX_Input_Box)
 
             ' XtraInputBox.Show returns Nothing when the dialog is cancelled.
@@ -53,17 +53,17 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             ' exactly two decimals, so 12.5 becomes 12.50 with each culture's decimal separator.
             DATABASE_UPDATE("UPDATE [DEM_DB].m0_apografh_eidh SET
                     kostos = '" & Result_Value.ToString("F2", US_Culture.NumberFormat) & "', 
-                    sxolia = 'Αλλαγή Κόστους => " & Result_Value.ToString("F2", GR_Culture.NumberFormat) & "', " & GET_REM_For_ERP_Update() & " WHERE nr01 = '" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("ΜΚ Εγγραφής"), Columns.GridColumn)).ToString & "'")
+                    sxolia = 'Αλλαγή Κόστους => " & Result_Value.ToString("F2", GR_Culture.NumberFormat) & "', " & GET_REM_For_ERP_Update() & " WHERE nr01 = '" & GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("ΜΚ Εγγραφής")).ToString & "'")
             TXT_Dedomena_Eisodou.Text = "(Επιλογή από Λίστα)"
-            TXT_Stoixeia_Eidous.Text = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("Περιγραφή"), Columns.GridColumn)).ToString
+            TXT_Stoixeia_Eidous.Text = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("Περιγραφή")).ToString
             TXT_Stoixeia_Eidous.BackColor = System.Drawing.Color.LightGreen
             TXT_Katastash_1.Text = "Αλλαγή Κόστους"
             TXT_Katastash_1.BackColor = System.Drawing.Color.LightGreen
             ' The old cost uses N2 in the current culture. The new one uses GR_Culture.
-            TXT_Katastash_2.Text = CDbl(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("Κόστος Τεμαχίου"), Columns.GridColumn))).ToString("N2") & "€  =>  " & Result_Value.ToString("F2", GR_Culture.NumberFormat) & "€"
+            TXT_Katastash_2.Text = CDbl(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("Κόστος Τεμαχίου"))).ToString("N2") & "€  =>  " & Result_Value.ToString("F2", GR_Culture.NumberFormat) & "€"
             TXT_Katastash_2.BackColor = System.Drawing.Color.LightGreen
             ' Ανανεώνει ΜΟΝΟ Αυτή την εγγραφή
-            Dim MK_Grammhs_Read As Integer = CInt(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, CType(GV_List.Columns("ΜΚ Εγγραφής"), Columns.GridColumn)).ToString)
+            Dim MK_Grammhs_Read As Integer = CInt(GV_List.GetRowCellValue(GV_List.FocusedRowHandle, GV_List.Columns("ΜΚ Εγγραφής")).ToString)
             Fr_Search_After_Add_Edit_GV_List(MK_Grammhs_Read)
 
             ' Each row of View_Main_Edited_Rows overwrites, through ItemArray, every View_Main row
