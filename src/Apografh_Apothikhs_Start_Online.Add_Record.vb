@@ -253,8 +253,8 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             ''----------------------------------------------''
             ''  ΓΙΑ ΝΑ ΕΠΙΛΕΓΕΙ ΜΕΤΑ ΤΟ ΣΩΣΤΟ ΣΤΟΙΧΕΙΟ
             ''----------------------------------------------''
-            Dim IDDDD As Integer = If(MK_m0 > 0, MK_m0, CInt(Current_Row("ΜΚ Εγγραφής Είδους Απογραφής")))
-            Fr_Search_After_Add_Edit_GV_List(IDDDD)
+            Dim MK_Eggrafhs As Integer = If(MK_m0 > 0, MK_m0, CInt(Current_Row("ΜΚ Εγγραφής Είδους Απογραφής")))
+            Fr_Search_After_Add_Edit_GV_List(MK_Eggrafhs)
             ' A new list row is appended to View_Main. An existing one has its values replaced in
             ' place, so the grid row keeps its position.
             If MK_m0 > 0 Then
@@ -263,7 +263,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
                 Next
             Else
                 For Each Edited_Row As DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
-                    For Each row As DataRow In TMP_DataSet.Tables("View_Main").Select("[ΜΚ Εγγραφής] = " & IDDDD)
+                    For Each row As DataRow In TMP_DataSet.Tables("View_Main").Select("[ΜΚ Εγγραφής] = " & MK_Eggrafhs)
                         Dim index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(row)
                         If index >= 0 Then
                             TMP_DataSet.Tables("View_Main").Rows(index).ItemArray = Edited_Row.ItemArray
@@ -278,7 +278,7 @@ Partial Public Class Apografh_Apothikhs_Start_Online
             ''------------------------''
             If MK_m0 > 0 Then
                 TXT_Katastash_1.Text = "Προσθήκη Είδους & Ποσότητας"
-                Fr_Markarisma_Eggrafhs(IDDDD)
+                Fr_Markarisma_Eggrafhs(MK_Eggrafhs)
             Else
                 TXT_Katastash_1.Text = "Τροποποίηση Ποσότητας"
             End If

@@ -346,15 +346,15 @@ i01_nr01    = '-1',
                 ' The index is found before anything is deleted. If no View_Main row has this ΜΚ
                 ' Εγγραφής, Select returns an empty array and (0) throws, so the Catch stops the
                 ' batch. Rows already handled stay deleted.
-                Dim View_Main_Www3_Row_Index As Int32 = TMP_DataSet.Tables("View_Main").Rows.IndexOf(TMP_DataSet.Tables("View_Main").Select("[ΜΚ Εγγραφής]='" & ID_Apografhs & "'")(0))
+                Dim MK_Index_Table_View_Main As Int32 = TMP_DataSet.Tables("View_Main").Rows.IndexOf(TMP_DataSet.Tables("View_Main").Select("[ΜΚ Εγγραφής]='" & ID_Apografhs & "'")(0))
 
                 ' The database row is deleted only after Move_From_i01_To_Dels reports success. On
                 ' failure the row stays in the grid, the reason is written to sxolia, and the
                 ' failure is counted for the message after the loop.
                 If Move_From_i01_To_Dels(Map_State) Then 'Move the item from Item_Master to Item_Delete_Master
                     DATABASE_DELETE("DELETE FROM [DEM_DB].m0_apografh_eidh WHERE nr01 = '" & ID_Apografhs & "'")
-                    Dim www3 As DataRow = TMP_DataSet.Tables("View_Main").Rows(View_Main_Www3_Row_Index)
-                    TMP_DataSet.Tables("View_Main").Rows.Remove(www3)
+                    Dim Selected_Row As DataRow = TMP_DataSet.Tables("View_Main").Rows(MK_Index_Table_View_Main)
+                    TMP_DataSet.Tables("View_Main").Rows.Remove(Selected_Row)
                     TXT_Stoixeia_Eidous.BackColor = Color.LightGreen
 
                     TXT_Katastash_1.Text = "Διαγραφή Είδους"
