@@ -379,9 +379,9 @@ Cancel_This_Quantity_Set:
                 SelectedRowsIndex = GV_List.GetSelectedRows.ToList
             ElseIf GV_List.GetSelectedCells IsNot Nothing Then
                 Dim GridCells() As GridCell = GV_List.GetSelectedCells
-                For xy = 0 To GridCells.Count - 1 Step 1
-                    If SelectedRowsIndex.Contains(GridCells(xy).RowHandle) = False Then
-                        SelectedRowsIndex.Add(GridCells(xy).RowHandle)
+                For i = 0 To GridCells.Count - 1 Step 1
+                    If SelectedRowsIndex.Contains(GridCells(i).RowHandle) = False Then
+                        SelectedRowsIndex.Add(GridCells(i).RowHandle)
                     End If
                 Next
             End If
