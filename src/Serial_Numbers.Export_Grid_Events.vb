@@ -210,7 +210,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
         e.Appearance.ForeColor = Color.Blue
     End Sub
 
-    Private Sub GV_Serials_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
+    Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         Dim View As GridView = TryCast(sender, GridView)
         Try
             If e.MenuType = GridMenuType.Row Then
@@ -243,7 +243,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
     ''' Custom painting applies only to the three listed columns. All other footer cells keep the
     ''' library's drawing.
     ''' </summary>
-    Private Sub GV_Serials_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
+    Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
         Try
             If Not e.Column.Visible Then Exit Sub
             '
@@ -271,7 +271,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
     ''' <summary>
     ''' Same drawing as the total footer, but group footers get a red border instead of a blue one.
     ''' </summary>
-    Private Sub GV_Serials_CustomDrawRowFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
+    Private Sub GV_List_CustomDrawRowFooterCell(sender As Object, e As FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
         Try
             If Not e.Column.Visible Then Exit Sub
             '
@@ -296,7 +296,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
     ''' Negative handles belong to group and other service rows, which have no "Τεμάχια" value. Only
     ''' data rows are styled.
     ''' </summary>
-    Private Sub GV_Serials_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GV_List.RowStyle
+    Private Sub GV_List_RowStyle(sender As Object, e As RowStyleEventArgs) Handles GV_List.RowStyle
         Try
             If e.RowHandle < 0 Then Exit Sub
             ' If the cell is empty or not numeric, CLng throws. The Catch then leaves the row in
@@ -318,7 +318,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & FILTER
     ''' Calculate adds one per row, and Finalize publishes the total. For example, 5 rows with 2
     ''' empty comments give a footer value of 3.
     ''' </summary>
-    Private Sub GV_Serials_CustomSummaryCalculate(sender As Object, e As CustomSummaryEventArgs) Handles GV_List.CustomSummaryCalculate
+    Private Sub GV_List_CustomSummaryCalculate(sender As Object, e As CustomSummaryEventArgs) Handles GV_List.CustomSummaryCalculate
         Try
             Dim summaryID As String = TryCast(e.Item, GridSummaryItem).FieldName
             If summaryID = "Σχόλια Serial Number" Then
