@@ -447,10 +447,10 @@ Partial Public Class Serial_Numbers
             'Vres ti perigrafh tou filtrou poy tha diagrapei
             Dim row As DataRowView = REP_LUE_Row_Filter.GetDataSourceRowByKeyValue(LUE_Row_Filter.EditValue)
             ' The name is read before the delete so the confirmation message can show it.
-            Dim forno As String = row("Όνομα Φίλτρου").ToString
+            Dim Filter_Name As String = row("Όνομα Φίλτρου").ToString
 
             'An einai ok na diagrafei to diagrapse kai kane refresh to combo
-            If XtraMessageBox.Show(Me, "Θέλετε να διαγράψετε το φίλτρο [" & forno & "] ?", "Μήνυμα Επιβεβαίωσης",
+            If XtraMessageBox.Show(Me, "Θέλετε να διαγράψετε το φίλτρο [" & Filter_Name & "] ?", "Μήνυμα Επιβεβαίωσης",
                                    MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 ' The row is removed by its key. The reload that follows resets the selection to
                 ' Nothing.
