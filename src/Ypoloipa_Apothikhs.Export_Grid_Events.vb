@@ -226,7 +226,7 @@ Partial Public Class Ypoloipa_Apothikhs
         e.Appearance.BackColor = Color.LightYellow
         e.Appearance.ForeColor = Color.Blue
     End Sub
-    Private Sub GV_Serials_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
+    Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
 
         Dim View As GridView = TryCast(sender, GridView)
 
@@ -427,7 +427,7 @@ Partial Public Class Ypoloipa_Apothikhs
         Dispose()
 
     End Sub
-    Private Sub BarCheckItem2_CheckedChanged(sender As Object, e As ItemClickEventArgs) Handles CHK_Arnhtiko.CheckedChanged
+    Private Sub CHK_Arnhtiko_CheckedChanged(sender As Object, e As ItemClickEventArgs) Handles CHK_Arnhtiko.CheckedChanged
     End Sub
 
     Partial Public Class MessageControl
