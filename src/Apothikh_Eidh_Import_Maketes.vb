@@ -31,7 +31,7 @@ Public Class Apothikh_Eidh_Import_Maketes
 
         InitializeComponent()
 
-        AddHandler GV_List.CustomDrawFilterPanel, AddressOf GV_Kartela_CustomDrawFilterPanel
+        AddHandler GV_List.CustomDrawFilterPanel, AddressOf GV_List_CustomDrawFilterPanel
 
     End Sub
 
@@ -459,7 +459,7 @@ Public Class Apothikh_Eidh_Import_Maketes
         End Try
     End Sub
 
-    Private Sub GV_Kartela_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs)
+    Private Sub GV_List_CustomDrawFilterPanel(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomDrawObjectEventArgs)
         ' The filter panel shows only while the list is filtered; these colours make that stand out.
         e.Appearance.BackColor = Color.LightYellow
         e.Appearance.ForeColor = Color.Blue
