@@ -354,27 +354,27 @@ Partial Public Class Telos_Etoimothtas
     End Sub
     Private Sub Get_Checked_Pelates()
 
-        Dim Str1 As String = ""
-        Dim Str2 As String = ""
+        Dim Kwdikoi_Pelatwn As String = ""
+        Dim Perigrafes_Pelatwn As String = ""
 
         ' Codes and descriptions are collected in the same order, each followed by ", ". For
         ' example, codes 12 and 40 give "12, 40, ", which is trimmed to "12, 40".
         For Each item As DataRowView In Me.CHK_LB_Pelates.CheckedItems
-            Str1 += item("Κωδικός").ToString + ", "
-            Str2 += item("Περιγραφή").ToString + ", "
+            Kwdikoi_Pelatwn += item("Κωδικός").ToString + ", "
+            Perigrafes_Pelatwn += item("Περιγραφή").ToString + ", "
         Next
         ' The visible text shows the customer names, while Tag carries the matching codes. With
         ' nothing checked, both end up as empty strings.
         Popup_Pelates.EditValue = ""
-        If Not Str2 = "" Then
-            If Str2.Length > 2 Then
-                Popup_Pelates.EditValue = Str2.Substring(0, Str2.Length - 2)
+        If Not Perigrafes_Pelatwn = "" Then
+            If Perigrafes_Pelatwn.Length > 2 Then
+                Popup_Pelates.EditValue = Perigrafes_Pelatwn.Substring(0, Perigrafes_Pelatwn.Length - 2)
             End If
         End If
         Popup_Pelates.Tag = ""
-        If Not Str1 = "" Then
-            If Str1.Length > 2 Then
-                Popup_Pelates.Tag = Str1.Substring(0, Str1.Length - 2)
+        If Not Kwdikoi_Pelatwn = "" Then
+            If Kwdikoi_Pelatwn.Length > 2 Then
+                Popup_Pelates.Tag = Kwdikoi_Pelatwn.Substring(0, Kwdikoi_Pelatwn.Length - 2)
             End If
         End If
 
