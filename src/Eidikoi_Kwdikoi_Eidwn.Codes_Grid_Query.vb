@@ -140,11 +140,11 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
                     ' Band header colours must be set before this loop, because each column header
                     ' copies its owner band's colour.
                     For i = 0 To .Bands.Count - 1
-                        With CType(.Bands(i), GridBand)
+                        With .Bands(i)
                             .AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
                             .AppearanceHeader.FontStyleDelta = FontStyle.Bold
                             For i2 = 0 To .Columns.Count - 1
-                                With CType(.Columns(i2), BandedGridColumn)
+                                With .Columns(i2)
                                     .AppearanceHeader.BackColor = .OwnerBand.AppearanceHeader.BackColor
                                     .AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
                                 End With
@@ -154,21 +154,21 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
 
                     ' Widths are scaled by MainForm.X_Ratio, for example 80 * 1.25 = 100 and 140 *
                     ' 1.25 = 175.
-                    CType(.Columns("Κωδ."), GridColumn).Width = 80 * MainForm.X_Ratio
-                    CType(.Columns("Κωδ. Είδους"), GridColumn).Width = 70 * MainForm.X_Ratio
-                    CType(.Columns("Ειδικός Κωδικός"), GridColumn).Width = 140 * MainForm.X_Ratio
+                    .Columns("Κωδ.").Width = 80 * MainForm.X_Ratio
+                    .Columns("Κωδ. Είδους").Width = 70 * MainForm.X_Ratio
+                    .Columns("Ειδικός Κωδικός").Width = 140 * MainForm.X_Ratio
 
-                    CType(.Columns("Ημ. Καταχώρησης"), GridColumn).Width = 120 * MainForm.X_Ratio
-                    CType(.Columns("Χρήστης Καταχώρησης"), GridColumn).Width = 110 * MainForm.X_Ratio
-                    CType(.Columns("Ημ. Τελευταίας Τροποποίησης"), GridColumn).Width = 120 * MainForm.X_Ratio
-                    CType(.Columns("Χρήστης Τελευταίας Τροποποίησης"), GridColumn).Width = 110 * MainForm.X_Ratio
+                    .Columns("Ημ. Καταχώρησης").Width = 120 * MainForm.X_Ratio
+                    .Columns("Χρήστης Καταχώρησης").Width = 110 * MainForm.X_Ratio
+                    .Columns("Ημ. Τελευταίας Τροποποίησης").Width = 120 * MainForm.X_Ratio
+                    .Columns("Χρήστης Τελευταίας Τροποποίησης").Width = 110 * MainForm.X_Ratio
 
-                    CType(.Columns("Ημ. Καταχώρησης"), GridColumn).AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
-                    CType(.Columns("Ημ. Τελευταίας Τροποποίησης"), GridColumn).AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
+                    .Columns("Ημ. Καταχώρησης").AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
+                    .Columns("Ημ. Τελευταίας Τροποποίησης").AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
 
 
                     ' Count summary in the footer, for example 12 detail rows show as "# 12 # ".
-                    CType(.Columns("Κωδ."), GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # "))
+                    .Columns("Κωδ.").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # "))
                 End If
             End With
 

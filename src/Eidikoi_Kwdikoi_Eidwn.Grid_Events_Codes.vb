@@ -26,20 +26,20 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
             ' The default menu is replaced only when the click lands on a data cell. Group rows
             ' and headers have negative handles or no column and keep the standard menu.
             If e.MenuType = GridMenuType.Row AndAlso e.HitInfo.Column IsNot Nothing AndAlso e.HitInfo.RowHandle > -1 Then
-                CType(e.Menu, DXSubMenuItem).Items.Clear()
+                e.Menu.Items.Clear()
 
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DevExpress.Utils.Menu.DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
+                e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
+                e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
+                e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
 
                 Select Case GV_Anal.Name.ToString
                     Case "View_Main", "View_Eidikoi_Kwdikoi"
                         Dim Add_Kwd As DevExpress.Utils.Menu.DXMenuItem = New DevExpress.Utils.Menu.DXMenuItem("Προσθήκη Ειδικού Κωδικού", AddressOf Me.On_add_Kwdiko, My.Resources.add_16x16)
                         Add_Kwd.BeginGroup = True
-                        CType(e.Menu, DXSubMenuItem).Items.Add(Add_Kwd)
+                        e.Menu.Items.Add(Add_Kwd)
 
-                        CType(e.Menu, DXSubMenuItem).Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Διαχείριση Ειδικού Κωδικού", AddressOf Me.On_Edit_Kwdiko, My.Resources.edit_16x16))
-                        CType(e.Menu, DXSubMenuItem).Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Διαγραφή Ειδικού Κωδικού", AddressOf Me.On_Delete_Kwdiko, My.Resources.remove_16x16))
+                        e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Διαχείριση Ειδικού Κωδικού", AddressOf Me.On_Edit_Kwdiko, My.Resources.edit_16x16))
+                        e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Διαγραφή Ειδικού Κωδικού", AddressOf Me.On_Delete_Kwdiko, My.Resources.remove_16x16))
                 End Select
             End If
 

@@ -276,7 +276,7 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
             ' The message names this method and adds the inner exception text when there is one,
             ' so the failing step can be traced from the dialog alone.
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Fr_Arxikopoihsh_View_Main)." & vbNewLine &
-                                "Σφάλμα: " & CType(ex.Message, String) & " " & If(ex.InnerException?.ToString() Is Nothing, "", ex.InnerException?.ToString()),
+                                "Σφάλμα: " & ex.Message & " " & If(ex.InnerException?.ToString() Is Nothing, "", ex.InnerException?.ToString()),
                                 "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
