@@ -64,7 +64,7 @@ Partial Public Class Image_Gallery
         Catch ex As Exception
             ' The inner exception is added in full with its stack trace. When there is none, only
             ' the message is shown.
-            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Image_Gallery_Load)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & CStr(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Image_Gallery_Load)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -78,7 +78,7 @@ Partial Public Class Image_Gallery
             ' the toolbar layout from this form.
             RibbonControl1.ShowToolbarCustomizeItem = False
         Catch ex As Exception
-            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Load_Defaults)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & CStr(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Load_Defaults)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
