@@ -74,7 +74,7 @@ Public Class Image_Gallery_Add_Edit
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Image_Gallery_Add_Edit_Load)." & vbNewLine &
-                            "Σφάλμα: " & ex.Message & " " & CStr(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")),
+                            "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
                             "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             BTN_Cancel_Click(BTN_Cancel, EventArgs.Empty)
             Exit Sub
@@ -109,7 +109,7 @@ Public Class Image_Gallery_Add_Edit
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Load_Categories)." & vbNewLine &
-                            "Σφάλμα: " & ex.Message & " " & CStr(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")),
+                            "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
                             "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Exit Sub
         End Try
@@ -183,7 +183,7 @@ height     = '" & PictureEdit1.Image.Height.ToString & "',
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (BTN_OK_Click)." & vbNewLine &
-                        "Σφάλμα: " & ex.Message & " " & CStr(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, "")),
+                        "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
                         "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
             Exit Sub
         End Try
