@@ -240,7 +240,7 @@ Partial Public Class Eidh_markup
             If Fr_dictionary.ContainsKey(Fr_Key) Then
                 ' If the cell is back at its original formatted value, the change is dropped
                 ' instead of tracked.
-                If CStr(New_Cell_Value_Formated) = Fr_dictionary(Fr_Key)(6).ToString Then
+                If New_Cell_Value_Formated = Fr_dictionary(Fr_Key)(6).ToString Then
                     Fr_dictionary.Remove(Fr_Key)
                 Else
                     ' A repeated edit keeps the first original value and formatted value, so undo

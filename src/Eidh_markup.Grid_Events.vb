@@ -104,7 +104,7 @@ Partial Public Class Eidh_markup
                 SplashScreenManager1.SetWaitFormDescription("Επικόλληση τιμών σε εξέλιξη...")
                 Paste_Cells = GV_List.GetSelectedCells
                 For i As Integer = 0 To Paste_Cells.Count - 1
-                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(i).RowHandle, CType(GV_List.Columns("ΜΚ"), GridColumn)).ToString)
+                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(i).RowHandle, GV_List.Columns("ΜΚ")).ToString)
                     Paste_List_Cols.Add(Paste_Cells(i).Column.ToString)
                 Next
                 Paste_First_Row = Paste_Cells(0).RowHandle
@@ -115,9 +115,9 @@ Partial Public Class Eidh_markup
             ' edits refresh the grid.
             If e.DataRowCount = 1 And e.OriginalValues.Count = 1 Then
                 For i As Integer = Paste_List_Rows.Count - 1 To 0 Step -1
-                    Dim RowFocus As Integer = GV_List.LocateByDisplayText(0, CType(GV_List.Columns("ΜΚ"), GridColumn), Paste_List_Rows(i).ToString)
+                    Dim RowFocus As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Paste_List_Rows(i).ToString)
                     If RowFocus > -1 Then
-                        GV_List.FocusedColumn = CType(GV_List.Columns(Paste_List_Cols(i).ToString), GridColumn)
+                        GV_List.FocusedColumn = GV_List.Columns(Paste_List_Cols(i).ToString)
                         GV_List.FocusedRowHandle = RowFocus
                         GV_List.ShowEditor()
                         If GV_List.ActiveEditor IsNot Nothing Then
@@ -146,7 +146,7 @@ Partial Public Class Eidh_markup
                 GV_List.MakeRowVisible(Paste_First_Row)
                 ' Sorting is held off from the first clipboard row until the last, so rows do not
                 ' move under Paste_First_Row in the middle of the paste.
-                GV_List.FocusedColumn = CType(GV_List.Columns(Paste_Cells(0).Column.AbsoluteIndex), GridColumn)
+                GV_List.FocusedColumn = GV_List.Columns(Paste_Cells(0).Column.AbsoluteIndex)
                 GV_List.FocusedRowHandle = Paste_First_Row
                 For j As Integer = 0 To e.OriginalValues.Count - 1
                     GV_List.ShowEditor()
@@ -185,7 +185,7 @@ Partial Public Class Eidh_markup
             ' The menu is rebuilt only for a click on a data cell. Header and group rows keep the
             ' grid's standard menu.
             If e.MenuType = GridMenuType.Row AndAlso e.HitInfo.Column IsNot Nothing AndAlso e.HitInfo.RowHandle > -1 Then   'Show Menu Only for grid cell clicking
-                CType(e.Menu, DXSubMenuItem).Items.Clear()
+                e.Menu.Items.Clear()
                 Dim cells() As GridCell = GV_List.GetSelectedCells  'check If only ONE Column is Selected
                 Dim distinct_col_list As New List(Of String)
                 For i As Integer = 0 To cells.Count - 1
@@ -194,12 +194,12 @@ Partial Public Class Eidh_markup
                 distinct_col_list = distinct_col_list.Distinct.ToList
 
                 'check GridColumn Copy Behavior
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
+                e.Menu.Items.Add(New DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
 
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
+                e.Menu.Items.Add(New DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
+                e.Menu.Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
                 If CHK_Enable_Edit.Checked AndAlso e.HitInfo.Column.Tag IsNot Nothing Then
-                    CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Επικόλληση", AddressOf OnPaste_Text_ItemClick, My.Resources.paste_16x16) With {.BeginGroup = True, .Enabled = Clipboard.ContainsText})
+                    e.Menu.Items.Add(New DXMenuItem("Επικόλληση", AddressOf OnPaste_Text_ItemClick, My.Resources.paste_16x16) With {.BeginGroup = True, .Enabled = Clipboard.ContainsText})
                     ' The inline value editor and undo appear only when the clicked column is an
                     ' editable price, markup or flag column and exactly one column is selected.
                     If distinct_col_list.Count = 1 AndAlso {"Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)", "Τιμή Αγοράς", "Τιμή Υπερχονδρικής", "Τιμή Χονδρικής", "Τιμή Λιανικής", "Markup Λιανικής", "Markup Χονδρικής", "Markup Υπερχονδρικής", "Υπολογισμός Τιμών από Markup"}.Contains(e.HitInfo.Column.ToString) Then
@@ -210,24 +210,24 @@ Partial Public Class Eidh_markup
                             ' Boolean flag columns get the Right_Click_LUE_True_False editor
                             ' instead of their own CheckEdit.
                             If editor_type = "CheckEdit" Then
-                                CType(e.Menu, DXSubMenuItem).Items.Add(New DXEditMenuItem("", Right_Click_LUE_True_False, New EventHandler(AddressOf OnREPEdit_ValueChanged), My.Resources.insertcolumns_16x16, Nothing, 100, 0) With {.BeginGroup = True})
+                                e.Menu.Items.Add(New DXEditMenuItem("", Right_Click_LUE_True_False, New EventHandler(AddressOf OnREPEdit_ValueChanged), My.Resources.insertcolumns_16x16, Nothing, 100, 0) With {.BeginGroup = True})
                             Else
-                                CType(e.Menu, DXSubMenuItem).Items.Add(New DXEditMenuItem("", GV_List.FocusedColumn.RealColumnEdit, New EventHandler(AddressOf OnREPEdit_ValueChanged), My.Resources.insertcolumns_16x16, Nothing, 100, 0) With {.BeginGroup = True})
+                                e.Menu.Items.Add(New DXEditMenuItem("", GV_List.FocusedColumn.RealColumnEdit, New EventHandler(AddressOf OnREPEdit_ValueChanged), My.Resources.insertcolumns_16x16, Nothing, 100, 0) With {.BeginGroup = True})
                             End If
                         End If
 
                         'Show Undo for Values Changes
-                        CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Επαναφορά Αρχικών Τιμών", AddressOf GV_List_Undo_Value_Change, My.Resources.undo_16x16) With {.Tag = New CellInfo(e.HitInfo.RowHandle, e.HitInfo.Column.FieldName.ToString, GV_List.GetRowCellValue(e.HitInfo.RowHandle, "ΜΚ").ToString), .BeginGroup = {"Συνοπτική Περιγραφή Gr"}.Contains(e.HitInfo.Column.ToString) Or distinct_col_list.Count > 1, .Enabled = Fr_dictionary.ContainsKey(GV_List.GetRowCellValue(e.HitInfo.RowHandle, "ΜΚ").ToString & "[[]]" & e.HitInfo.Column.FieldName.ToString)})
+                        e.Menu.Items.Add(New DXMenuItem("Επαναφορά Αρχικών Τιμών", AddressOf GV_List_Undo_Value_Change, My.Resources.undo_16x16) With {.Tag = New CellInfo(e.HitInfo.RowHandle, e.HitInfo.Column.FieldName.ToString, GV_List.GetRowCellValue(e.HitInfo.RowHandle, "ΜΚ").ToString), .BeginGroup = {"Συνοπτική Περιγραφή Gr"}.Contains(e.HitInfo.Column.ToString) Or distinct_col_list.Count > 1, .Enabled = Fr_dictionary.ContainsKey(GV_List.GetRowCellValue(e.HitInfo.RowHandle, "ΜΚ").ToString & "[[]]" & e.HitInfo.Column.FieldName.ToString)})
                         Dim chk_vat_state As Boolean = False
                         ' Clearing values is offered for price and markup columns, but not for the
                         ' markup-calculation flag.
                         If {"Τιμή Κόστους (Συμφωνημένη Τιμή Αγοράς)", "Τιμή Αγοράς", "Τιμή Υπερχονδρικής", "Τιμή Χονδρικής", "Τιμή Λιανικής", "Markup Λιανικής", "Markup Χονδρικής", "Markup Υπερχονδρικής"}.Contains(e.HitInfo.Column.ToString) Then
                             chk_vat_state = True
                         End If
-                        CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αφαίρεση Τιμών", AddressOf GV_List_Value_To_Zero, My.Resources.delete_16x16) With {.Tag = New CellInfo(e.HitInfo.RowHandle, e.HitInfo.Column.FieldName.ToString, GV_List.GetRowCellValue(e.HitInfo.RowHandle, "ΜΚ").ToString), .Enabled = chk_vat_state})
+                        e.Menu.Items.Add(New DXMenuItem("Αφαίρεση Τιμών", AddressOf GV_List_Value_To_Zero, My.Resources.delete_16x16) With {.Tag = New CellInfo(e.HitInfo.RowHandle, e.HitInfo.Column.FieldName.ToString, GV_List.GetRowCellValue(e.HitInfo.RowHandle, "ΜΚ").ToString), .Enabled = chk_vat_state})
                     End If
                 End If
-                CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Επιλεγμένα Κελιά: " + cells.Count().ToString) With {.BeginGroup = True})
+                e.Menu.Items.Add(New DXMenuItem("Επιλεγμένα Κελιά: " + cells.Count().ToString) With {.BeginGroup = True})
             End If
 
             If e.MenuType = GridMenuType.Column Then
