@@ -256,9 +256,9 @@ ORDER BY `Υποοικογένεια`"
             If e.MenuType = GridMenuType.Column Then
                 ' These calls remove three built-in items from the column header menu. The ids are
                 ' integers cast to GridStringId, so they depend on that enum's numbering.
-                CType(e.Menu, ViewMenu).Remove(CType(79, GridStringId))
-                CType(e.Menu, ViewMenu).Remove(CType(96, GridStringId))
-                CType(e.Menu, ViewMenu).Remove(CType(95, GridStringId))
+                e.Menu.Remove(CType(79, GridStringId))
+                e.Menu.Remove(CType(96, GridStringId))
+                e.Menu.Remove(CType(95, GridStringId))
 
             End If
 

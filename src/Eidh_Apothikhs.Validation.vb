@@ -49,7 +49,7 @@ Partial Public Class Eidh_Apothikhs
         ' given, and the column rules below are skipped.
         If e.Valid = False Then
             If e.ErrorText = "" Then
-                e.ErrorText = CType(GV_List, ColumnView).ActiveEditor.ErrorText
+                e.ErrorText = GV_List.ActiveEditor.ErrorText
             End If
             Fr_Error_Alert("Λανθασμένη Τιμή", Col.FieldName, e.ErrorText)
             Exit Sub
@@ -183,7 +183,7 @@ Partial Public Class Eidh_Apothikhs
                     If ypoomada_edited = omada_selected Or CStr(e.Value).ToString = "0" Then
                     Else
                         HasError = True
-                        e.ErrorText = "Η Υποομάδα που επιλέξατε δεν ανήκει στην Ομάδα [" & CType(GV_List, ColumnView).GetRowCellDisplayText(View.FocusedRowHandle, "Ομάδα") & "]."
+                        e.ErrorText = "Η Υποομάδα που επιλέξατε δεν ανήκει στην Ομάδα [" & GV_List.GetRowCellDisplayText(View.FocusedRowHandle, "Ομάδα") & "]."
                     End If
 
                 Case "Οικογένεια" '"Οικογένεια" Combo Box Οθόνης
@@ -207,7 +207,7 @@ Partial Public Class Eidh_Apothikhs
                     If oikogeneia_edited = ypoomada_slected Or CStr(e.Value).ToString = "0" Then
                     Else
                         HasError = True
-                        e.ErrorText = "Η Οικογένεια που επιλέξατε δεν ανήκει στην Υποομάδα [" & CType(GV_List, ColumnView).GetRowCellDisplayText(View.FocusedRowHandle, "Υποομάδα") & "]."
+                        e.ErrorText = "Η Οικογένεια που επιλέξατε δεν ανήκει στην Υποομάδα [" & GV_List.GetRowCellDisplayText(View.FocusedRowHandle, "Υποομάδα") & "]."
                     End If
 
                 Case "Υποοικογένεια" '"Υποοικογένειες" Combo Box Οθόνης
@@ -231,7 +231,7 @@ Partial Public Class Eidh_Apothikhs
                     If ypooikos_edited = oikogeneia_selected Or CStr(e.Value).ToString = "0" Then
                     Else
                         HasError = True
-                        e.ErrorText = "Η Υποοικογένεια που επιλέξατε δεν ανήκει στην Οικογένεια [" & CType(GV_List, ColumnView).GetRowCellDisplayText(View.FocusedRowHandle, "Οικογένεια") & "]."
+                        e.ErrorText = "Η Υποοικογένεια που επιλέξατε δεν ανήκει στην Οικογένεια [" & GV_List.GetRowCellDisplayText(View.FocusedRowHandle, "Οικογένεια") & "]."
                     End If
 
 
