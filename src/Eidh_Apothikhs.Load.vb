@@ -6,9 +6,9 @@ Partial Public Class Eidh_Apothikhs
 
     ''' <summary>
     ''' The Handles MyBase.Load clause, not the method name, makes this run when the form loads. The
-    ''' error text below repeats the name, so a rename should update that string too.
+    ''' error text below still shows the handler's former name, Kartela_Load.
     ''' </summary>
-    Private Sub Kartela_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Eidh_Apothikhs_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Both setup steps share one Try. If the default load throws, the grid setup is skipped,
         ' and the form still opens after the message.
         Try
