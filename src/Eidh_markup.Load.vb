@@ -21,7 +21,7 @@ Partial Public Class Eidh_markup
     ''' Wired through Handles MyBase.Load, so renaming the method does not affect wiring. Any
     ''' exception from the three steps below is caught here, and the form still opens.
     ''' </summary>
-    Private Sub Kartela_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Eidh_markup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Order matters: both setup calls run before the refresh, so the refresh handler finds
             ' the defaults and grid already prepared. If one of them throws, the steps after it
