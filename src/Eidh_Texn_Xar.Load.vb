@@ -4,7 +4,7 @@ Partial Public Class Eidh_Texn_Xar
     ''' <summary>
     ''' Runs once, when the form is first loaded.
     ''' </summary>
-    Private Sub Kartela_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Eidh_Texn_Xar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Errors from the default load are caught and not rethrown, so Load still completes and
         ' the user sees the message instead of an unhandled exception.
         Try

@@ -270,7 +270,7 @@ Partial Public Class Eidh_Texn_Xar
 
 #Region "Form Functions"
 
-    Private Sub Eidh_Apothikhs_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Eidh_Texn_Xar_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         If Fr_Save_Unsaved_Before_Close() = False Then
             e.Cancel = True
