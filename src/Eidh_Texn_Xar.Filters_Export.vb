@@ -361,7 +361,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & ROW_ID
 #End Region
 
 #Region "Ενέργεια Grid Βαφής Επικεφαλίδων"
-    Private Sub GV_Kartela_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
+    Private Sub GV_List_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
         Try
             ' The band's own header color is painted only in the customization form. Color.Empty
             ' means no color was set, and the default skin paint is kept.
@@ -376,7 +376,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & ROW_ID
 
         End Try
     End Sub
-    Private Sub GV_Kartela_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
+    Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
         Try
             ' This is the same rule as for band headers, applied to column headers in the
             ' customization form.

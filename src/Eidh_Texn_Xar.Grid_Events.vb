@@ -16,7 +16,7 @@ Partial Public Class Eidh_Texn_Xar
 
     '===================================Data for Grid ROW FILTERs
     '------------------------------------------------------------------------------------------------------
-    Private Sub GV_Kartela_Analytikh_CustomDrawFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
+    Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
         Try
             If Not e.Column.Visible Then
                 Exit Sub
@@ -53,7 +53,7 @@ Partial Public Class Eidh_Texn_Xar
         End Try
     End Sub
     '==============================================================================================================================
-    Private Sub GV_Kartela_CustomDrawRowFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
+    Private Sub GV_List_CustomDrawRowFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
         Try
             If Not e.Column.Visible Then
                 Exit Sub
