@@ -48,7 +48,7 @@ Public Class Eidh_Sysxetizomena_Eidh
 
 #Region "Load Form Items"
 
-    Private Sub Foros_Economics_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Eidh_Sysxetizomena_Eidh_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The order matters. The filter list loads before the grid is built, the grid's
             ' columns exist before data is bound, and then the first refresh runs.
