@@ -11,7 +11,7 @@ Public Class Eidh_kyria_Eidh_Add_Edit
     Public Do_Edit As Boolean
     Public Do_Edit_ID As Long
     Public Last_Inserted_ID As Long = 0
-    Private Sub Eidh_Sysxetizomena_Eidh_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Eidh_kyria_Eidh_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Runs first in both modes, and catches its own errors, so the lookup is filled even
             ' when the edit load later fails.
