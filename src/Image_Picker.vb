@@ -19,7 +19,7 @@ Public Class Image_Picker
     End Function
 
 
-    Private Sub Imager_Picker_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Image_Picker_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         provider = New DragDropProvider(PictureEdit1)
         provider.EnableDragDrop()
         PictureEdit1.Tag = "" ' https://supportcenter.devexpress.com/ticket/details/k18296
