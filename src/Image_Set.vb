@@ -11,7 +11,7 @@ Imports DevExpress.XtraEditors
 Public Class Image_Set
     Private ReadOnly TMP_DataSet As New DataSet
     Public Selected_Image_Nr01 As String = ""
-    Private Sub Apothikh_Eidh_Set_Image_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Image_Set_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' The LEFT JOIN keeps categories with no images in the list, with a count of 0.
             Dim QueryText As String = "SELECT
