@@ -52,7 +52,7 @@ Public Class Eidh_markup_epilogh_timokatalogou
 
 
     'Load
-    Private Sub Epilogh_Apo_Pinaka_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Eidh_markup_epilogh_timokatalogou_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             With LUE_List.Properties
                 .DisplayMember = "Περιγραφή"
