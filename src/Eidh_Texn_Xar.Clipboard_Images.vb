@@ -128,24 +128,24 @@ Partial Public Class Eidh_Texn_Xar
                 'Χρησιμοποιούμε ΜΚ & Column
 
                 'Επαναλαμβάνεται για όσα κελία υπάρχει στην επιλογή
-                Dim CIx12 As Integer
-                For CIx12 = 0 To Paste_Cells.Count - 1
-                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(CIx12).RowHandle, GV_List.Columns("ΜΚ")).ToString)
-                    Paste_List_Cols.Add(Paste_Cells(CIx12).Column.ToString)
+                Dim Cell_Index As Integer
+                For Cell_Index = 0 To Paste_Cells.Count - 1
+                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(Cell_Index).RowHandle, GV_List.Columns("ΜΚ")).ToString)
+                    Paste_List_Cols.Add(Paste_Cells(Cell_Index).Column.ToString)
                 Next
 
                 'Same Loop to paste all values from Last position to First
                 'To avoid PAste Special Infinite form
                 'Vga apo deksia pano mexri na ftasei aristera
-                For CIx1 As Integer = Paste_List_Rows.Count - 1 To 0 Step -1
+                For Paste_Index As Integer = Paste_List_Rows.Count - 1 To 0 Step -1
 
                     'Βρίσκει το select row στο allocated table
-                    Dim LFoundRowindex2 As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Paste_List_Rows(CIx1).ToString)
-                    If LFoundRowindex2 > -1 Then
+                    Dim Found_Row_Index As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Paste_List_Rows(Paste_Index).ToString)
+                    If Found_Row_Index > -1 Then
                         'Αλλαγή selection στο πρώτο κελί και κάνει focus στο γκρουπ text το πρώτο κελί
                         'εδώ Δεν θα μείνω στο αησθητικό του προγράμματος
-                        GV_List.FocusedColumn = GV_List.Columns(Paste_List_Cols(CIx1).ToString)
-                        GV_List.FocusedRowHandle = LFoundRowindex2
+                        GV_List.FocusedColumn = GV_List.Columns(Paste_List_Cols(Paste_Index).ToString)
+                        GV_List.FocusedRowHandle = Found_Row_Index
                         GV_List.ShowEditor()
                         If GV_List.ActiveEditor IsNot Nothing Then
                             GV_List.ActiveEditor.Properties.EditValueChangedFiringMode = EditValueChangedFiringMode.Default
@@ -154,7 +154,7 @@ Partial Public Class Eidh_Texn_Xar
                         GV_List.RefreshData()
                     End If
 
-                Next CIx1
+                Next Paste_Index
 
             End If
         Catch ex As Exception
@@ -203,24 +203,24 @@ Partial Public Class Eidh_Texn_Xar
                 'Χρησιμοποιούμε ΜΚ & Column
 
                 'Επαναλαμβάνεται για όσα κελία υπάρχει στην επιλογή
-                Dim CIx12 As Integer
-                For CIx12 = 0 To Paste_Cells.Count - 1
-                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(CIx12).RowHandle, GV_List.Columns("ΜΚ")).ToString)
-                    Paste_List_Cols.Add(Paste_Cells(CIx12).Column.ToString)
+                Dim Cell_Index As Integer
+                For Cell_Index = 0 To Paste_Cells.Count - 1
+                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(Cell_Index).RowHandle, GV_List.Columns("ΜΚ")).ToString)
+                    Paste_List_Cols.Add(Paste_Cells(Cell_Index).Column.ToString)
                 Next
 
                 'Same Loop to paste all values from Last position to First
                 'To avoid PAste Special Infinite form
                 'Vga apo deksia pano mexri na ftasei aristera
-                For CIx1 As Integer = Paste_List_Rows.Count - 1 To 0 Step -1
+                For Paste_Index As Integer = Paste_List_Rows.Count - 1 To 0 Step -1
 
                     'Βρίσκει το select row στο allocated table
-                    Dim LFoundRowindex2 As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Paste_List_Rows(CIx1).ToString)
-                    If LFoundRowindex2 > -1 Then
+                    Dim Found_Row_Index As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Paste_List_Rows(Paste_Index).ToString)
+                    If Found_Row_Index > -1 Then
                         'Αλλαγή selection στο πρώτο κελί και κάνει focus στο γκρουπ text το πρώτο κελί
                         'εδώ Δεν θα μείνω στο αησθητικό του προγράμματος
-                        GV_List.FocusedColumn = GV_List.Columns(Paste_List_Cols(CIx1).ToString)
-                        GV_List.FocusedRowHandle = LFoundRowindex2
+                        GV_List.FocusedColumn = GV_List.Columns(Paste_List_Cols(Paste_Index).ToString)
+                        GV_List.FocusedRowHandle = Found_Row_Index
                         GV_List.ShowEditor()
                         If GV_List.ActiveEditor IsNot Nothing Then
                             GV_List.ActiveEditor.Properties.EditValueChangedFiringMode = EditValueChangedFiringMode.Default
@@ -229,7 +229,7 @@ Partial Public Class Eidh_Texn_Xar
                         GV_List.RefreshData()
                     End If
 
-                Next CIx1
+                Next Paste_Index
                 End Using
 
             End If
@@ -269,17 +269,17 @@ Partial Public Class Eidh_Texn_Xar
             Dim Var_Fieldname_List = New Generic.List(Of String)
             Dim Var_MK_List = New Generic.List(Of Integer)
 
-            For CIx As Integer = 0 To Select_Cells.Count - 1
+            For Cell_Index As Integer = 0 To Select_Cells.Count - 1
 
-                Var_Fieldname_List.Add(Select_Cells(CIx).Column.FieldName.ToString)
-                Var_MK_List.Add(CInt(GV_List.GetRowCellValue(Select_Cells(CIx).RowHandle, GV_List.Columns("ΜΚ"))))
+                Var_Fieldname_List.Add(Select_Cells(Cell_Index).Column.FieldName.ToString)
+                Var_MK_List.Add(CInt(GV_List.GetRowCellValue(Select_Cells(Cell_Index).RowHandle, GV_List.Columns("ΜΚ"))))
 
             Next
 
-            For CIx1 As Integer = 0 To Var_Fieldname_List.Count - 1
+            For List_Index As Integer = 0 To Var_Fieldname_List.Count - 1
 
-                GV_List.FocusedColumn = GV_List.Columns(Var_Fieldname_List(CIx1).ToString)
-                GV_List.FocusedRowHandle = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Var_MK_List(CIx1).ToString)
+                GV_List.FocusedColumn = GV_List.Columns(Var_Fieldname_List(List_Index).ToString)
+                GV_List.FocusedRowHandle = GV_List.LocateByDisplayText(0, GV_List.Columns("ΜΚ"), Var_MK_List(List_Index).ToString)
                 GV_List.ShowEditor()
 
                 If GV_List.ActiveEditor IsNot Nothing Then
@@ -291,7 +291,7 @@ Partial Public Class Eidh_Texn_Xar
                     End If
                 End If
 
-            Next CIx1
+            Next List_Index
 
 
         Catch ex As Exception
@@ -415,9 +415,9 @@ Partial Public Class Eidh_Texn_Xar
             GV_List.BeginSort()
 
             'Ανάγνωσε ένα-ένα τα selected cells
-            For CIx As Integer = 0 To Select_Cells.Count - 1
+            For Cell_Index As Integer = 0 To Select_Cells.Count - 1
 
-                Dim Var_Key = GV_List.GetRowCellValue(Select_Cells(CIx).RowHandle, GV_List.Columns("ΜΚ")).ToString & "[[]]" & Select_Cells(CIx).Column.FieldName.ToString
+                Dim Var_Key = GV_List.GetRowCellValue(Select_Cells(Cell_Index).RowHandle, GV_List.Columns("ΜΚ")).ToString & "[[]]" & Select_Cells(Cell_Index).Column.FieldName.ToString
                 'Αν υπάρχει το κελί στο Dictionary χειρίσου το
                 If Fr_dictionary.ContainsKey(Var_Key) Then
 
@@ -428,7 +428,7 @@ Partial Public Class Eidh_Texn_Xar
                     Fr_dictionary.Remove(Var_Key)
 
                     '2b Γράψε την Original τιμή στο κελί
-                    GV_List.SetRowCellValue(Select_Cells(CIx).RowHandle, GV_List.Columns(Select_Cells(CIx).Column.FieldName.ToString), Original_Value)
+                    GV_List.SetRowCellValue(Select_Cells(Cell_Index).RowHandle, GV_List.Columns(Select_Cells(Cell_Index).Column.FieldName.ToString), Original_Value)
 
                 End If
 

@@ -314,7 +314,7 @@ Partial Public Class Eidh_Texn_Xar
                 SplashScreenManager1.ShowWaitForm()
             End If
             SplashScreenManager1.SetWaitFormDescription("Επαναφορά τιμών σε εξέλιξη...")
-            Dim no_2 = 0
+            Dim Restored_Count = 0
             ' Each key is taken once, from the end of the dictionary.
             For Each MK_Column_Key As String In Fr_dictionary.Keys.Reverse().ToList()
                 ' MK must be integer text. Otherwise CInt throws, the error is shown and the
@@ -334,12 +334,12 @@ Partial Public Class Eidh_Texn_Xar
                     Fr_dictionary.Remove(MK_Column_Key)
                     ' Writes back the raw old value (index 5), not its formatted text.
                     GV_List.SetRowCellValue(Row_Handle, GV_List.Columns(Col_Name_View), Restore_Cell_Value)
-                    no_2 += 1
+                    Restored_Count += 1
                     ' After every 8 restored cells the message queue is pumped so the wait form
                     ' keeps repainting during long restores.
-                    If no_2 = 8 Then
+                    If Restored_Count = 8 Then
                         Application.DoEvents()
-                        no_2 = 0
+                        Restored_Count = 0
                     End If
                 End If
             Next

@@ -93,10 +93,10 @@ Partial Public Class Eidh_Texn_Xar
 
                 TMP_DataSet.Tables.Add(RETURN_TABLE(TX_i55, "TX_omada"))
 
-                Dim MyTX_i55 As Integer = TMP_DataSet.Tables("TX_omada").Rows.Count
+                Dim Omada_Rows_Count As Integer = TMP_DataSet.Tables("TX_omada").Rows.Count
 
                 ' Αν υπάρχει ρυθμισμένη Ομάδα και Υποομάδα Ειδών Τεχνικών Χαρακτηριστικών, συμπληρώνουμε
-                If MyTX_i55 = 1 Then
+                If Omada_Rows_Count = 1 Then
                     TX_Kwd_Omadas_Xarakthristikwn = TMP_DataSet.Tables("TX_omada").Rows(0)("ΜΚ").ToString
 
                     TX_i53 = "SET @rownum = -1;
@@ -150,10 +150,10 @@ Partial Public Class Eidh_Texn_Xar
 
                         AddHandler Col_Grid_LUE_TX(My_Index_0).EditValueChanged, AddressOf Col_Grid_LUE_Editor_EditValueChanged
                     Next
-                ElseIf MyTX_i55 > 1 Then
+                ElseIf Omada_Rows_Count > 1 Then
                     XtraMessageBox.Show("Βρέθηκαν πολλές ομάδες Τεχνικών Χαρακτηριστικών που αφορούν την ίδια Ομάδα & Υποομάδα Ειδών. Διορθώστε το λάθος για να προχωρήσετε.",
                             "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ElseIf MyTX_i55 < 1 Then
+                ElseIf Omada_Rows_Count < 1 Then
                     XtraMessageBox.Show("Δεν βρέθηκε ρυθμισμένη ομάδα Συγκριτικών Τεχνικών Χαρακτηριστικών για την επιλεγμένη Ομάδα & Υποομάδα Ειδών.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
                 Fr_Load_Row_Filters()
