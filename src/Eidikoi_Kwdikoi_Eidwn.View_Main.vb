@@ -205,16 +205,16 @@ Partial Public Class Eidikoi_Kwdikoi_Eidwn
                     Banded_Grid_Band_Column.AppearanceHeader.BackColor = Color.Aquamarine
                     Banded_Grid_Band_Audit.AppearanceHeader.BackColor = Color.SkyBlue
 
-                    For X01 As Integer = 0 To .Bands.Count - 1
-                        .Bands(X01).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-                        .Bands(X01).AppearanceHeader.FontStyleDelta = FontStyle.Bold
-                        For X02 As Integer = 0 To .Bands(X01).Columns.Count - 1
+                    For Band_Index As Integer = 0 To .Bands.Count - 1
+                        .Bands(Band_Index).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                        .Bands(Band_Index).AppearanceHeader.FontStyleDelta = FontStyle.Bold
+                        For Column_Index As Integer = 0 To .Bands(Band_Index).Columns.Count - 1
                             ' Item columns get Aquamarine headers and audit columns get SkyBlue,
                             ' matching their band.
-                            .Bands(X01).Columns(X02).AppearanceHeader.BackColor = .Bands(X01).AppearanceHeader.BackColor
-                            .Bands(X01).Columns(X02).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-                        Next X02
-                    Next X01
+                            .Bands(Band_Index).Columns(Column_Index).AppearanceHeader.BackColor = .Bands(Band_Index).AppearanceHeader.BackColor
+                            .Bands(Band_Index).Columns(Column_Index).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                        Next Column_Index
+                    Next Band_Index
 
                     ' Widths are scaled by MainForm.X_Ratio and rounded by CInt. For example, 70 ×
                     ' 1.25 = 87.5, which rounds to 88, and 70 × 1.5 = 105.
