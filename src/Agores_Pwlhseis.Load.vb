@@ -35,7 +35,7 @@ Partial Public Class Agores_Pwlhseis
         InitializeComponent()
     End Sub
 
-    Private Sub Mainform_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub Agores_Pwlhseis_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' The default range runs from January 1 of the current year up to the current date and
         ' time.
         DT_Hm_Apo.EditValue = New DateTime(DateTime.Now.Year, 1, 1)
