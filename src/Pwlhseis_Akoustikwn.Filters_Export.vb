@@ -298,7 +298,7 @@ Partial Public Class Pwlhseis_Akoustikwn
         End Try
     End Sub
 
-    Private Sub GV_Kartela_CustomDrawCell(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles GV_List.CustomDrawCell
+    Private Sub GV_List_CustomDrawCell(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowCellCustomDrawEventArgs) Handles GV_List.CustomDrawCell
         Try
             ' Negative handles are group and special rows, which have no quantities to compare.
             If e.RowHandle < 0 Then
@@ -317,7 +317,7 @@ Partial Public Class Pwlhseis_Akoustikwn
         End Try
     End Sub
 
-    Private Sub GV_Kartela_CellMerge(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CellMergeEventArgs) Handles GV_List.CellMerge
+    Private Sub GV_List_CellMerge(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CellMergeEventArgs) Handles GV_List.CellMerge
         If {"Τύπος Παραστατικού Κίνησης"}.Contains(e.Column.FieldName) Then
             Dim view As GridView = CType(sender, GridView)
             Dim docId1 As String = view.GetRowCellValue(e.RowHandle1, "ΜΚ Παραστατικού Κίνησης").ToString()

@@ -20,7 +20,7 @@ Partial Public Class Pwlhseis_Akoustikwn
 
     'Start Events
 
-    Private Sub Kartela_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub Pwlhseis_Akoustikwn_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         Try
 
