@@ -192,7 +192,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
         End Try
     End Sub
 
-    Private Sub Kinhseis_Eidwn_Agores_Statistiko_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Kinhseis_Eidwn_Pwlhseis_Statistiko_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Chk_Show_Find.Checked = False
         Chk_Show_Row_Filters.Checked = False
         Dispose()

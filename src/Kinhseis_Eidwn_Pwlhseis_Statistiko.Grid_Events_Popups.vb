@@ -164,7 +164,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     ''' document number and the cell's own value match. For example, quantity 5 in document 101 and
     ''' quantity 5 in document 102 stay separate.
     ''' </summary>
-    Private Sub GV_List_CellMerge(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CellMergeEventArgs) Handles View_Analysis_Kinhsh.CellMerge
+    Private Sub View_Analysis_Kinhsh_CellMerge(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CellMergeEventArgs) Handles View_Analysis_Kinhsh.CellMerge
         Try
             Dim View As Views.Grid.GridView = TryCast(sender, Views.Grid.GridView)
             Dim v1, v2 As String
