@@ -166,7 +166,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
     ''' values from different documents stay in separate cells. Setting Handled stops the grid's own
     ''' value-only merge rule from overriding this result.
     ''' </summary>
-    Private Sub GV_List_CellMerge(sender As Object, e As CellMergeEventArgs) Handles View_Analysis_Kinhsh.CellMerge
+    Private Sub View_Analysis_Kinhsh_CellMerge(sender As Object, e As CellMergeEventArgs) Handles View_Analysis_Kinhsh.CellMerge
         Try
             Dim View As GridView = sender
             Dim Αριθμός_Παραστατικού_Υπάρχον As String = View.GetRowCellValue(e.RowHandle1, "Αριθμός Παραστατικού").ToString
