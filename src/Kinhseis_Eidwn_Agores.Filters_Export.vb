@@ -88,13 +88,13 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
             ' Get selected filter
             Row_Filter_Nr = LUE_Row_Filter.EditValue.ToString
 
-            Dim tcAge As New TextEdit
+            Dim Filter_Name_Edit As New TextEdit
             Dim args As New XtraInputBoxArgs
 
             args.Caption = "Μετονομασία Φίλτρου"
             args.Prompt = "Νέο Όνομα Φίλτρου:"
             ' The editor supplies the input control shown in the box.
-            args.Editor = tcAge
+            args.Editor = Filter_Name_Edit
             args.DefaultButtonIndex = 0
 
             Row_Caption = XtraInputBox.Show(args)

@@ -40,7 +40,7 @@ Partial Public Class Kinhseis_Eidwn_Agores
 
     End Sub
 
-    Private Sub CHK_Kathgories_Pelatwn_EditValueChanged(sender As Object, e As EventArgs) Handles CHK_Kathgories_Promhtheytwn.EditValueChanged
+    Private Sub CHK_Kathgories_Promhtheytwn_EditValueChanged(sender As Object, e As EventArgs) Handles CHK_Kathgories_Promhtheytwn.EditValueChanged
 
         Fr_Combo_Promhtheytes_Refresh()
 
