@@ -277,14 +277,14 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     ''' checked, both become empty strings.
     ''' </summary>
     Private Sub Get_Checked_Pelates()
-        Dim selectedCountryNames As New List(Of String)()
-        Dim selcets As New List(Of String)()
+        Dim RecordsDisplayText As New List(Of String)()
+        Dim RecordsMemberValue As New List(Of String)()
         For Each row As DataRowView In CHK_LB_Pelates.CheckedItems
-            selectedCountryNames.Add(row("Περιγραφή").ToString().Trim())
-            selcets.Add(row("Κωδικός").ToString())
+            RecordsDisplayText.Add(row("Περιγραφή").ToString().Trim())
+            RecordsMemberValue.Add(row("Κωδικός").ToString())
         Next
-        Popup_Pelates.EditValue = String.Join(", ", selectedCountryNames)
-        Popup_Pelates.Tag = String.Join(", ", selcets)
+        Popup_Pelates.EditValue = String.Join(", ", RecordsDisplayText)
+        Popup_Pelates.Tag = String.Join(", ", RecordsMemberValue)
     End Sub
 
     Private Sub BTN_Kataskeyastes_Check_Click(sender As Object, e As EventArgs) Handles BTN_Kataskeyastes_Check.Click
@@ -306,14 +306,14 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     ''' 12 and 15 give "12, 15".
     ''' </summary>
     Private Sub Get_Checked_Kataskeyastes()
-        Dim selectedCountryNames As New List(Of String)()
-        Dim selcets As New List(Of String)()
+        Dim RecordsDisplayText As New List(Of String)()
+        Dim RecordsMemberValue As New List(Of String)()
         For Each row As DataRowView In CHK_LB_Kataskeyastes.CheckedItems
-            selectedCountryNames.Add(row("Περιγραφή").ToString().Trim())
-            selcets.Add(row("Κωδικός").ToString())
+            RecordsDisplayText.Add(row("Περιγραφή").ToString().Trim())
+            RecordsMemberValue.Add(row("Κωδικός").ToString())
         Next
-        Popup_Kataskeyastes.EditValue = String.Join(", ", selectedCountryNames)
-        Popup_Kataskeyastes.Tag = String.Join(", ", selcets)
+        Popup_Kataskeyastes.EditValue = String.Join(", ", RecordsDisplayText)
+        Popup_Kataskeyastes.Tag = String.Join(", ", RecordsMemberValue)
     End Sub
 
     Private Sub BTN_Typoi_Eidwn_Check_Click(sender As Object, e As EventArgs) Handles BTN_Typoi_Eidwn_Check.Click
@@ -336,14 +336,14 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     ''' The item-type selection uses the same display/Tag pairing as the other lists.
     ''' </summary>
     Private Sub Get_Checked_Typoi_Eidwn()
-        Dim selectedCountryNames As New List(Of String)()
-        Dim selcets As New List(Of String)()
+        Dim RecordsDisplayText As New List(Of String)()
+        Dim RecordsMemberValue As New List(Of String)()
         For Each row As DataRowView In CHK_LB_Typoi_Eidwn.CheckedItems
-            selectedCountryNames.Add(row("Περιγραφή").ToString().Trim())
-            selcets.Add(row("Κωδικός").ToString())
+            RecordsDisplayText.Add(row("Περιγραφή").ToString().Trim())
+            RecordsMemberValue.Add(row("Κωδικός").ToString())
         Next
-        Popup_Typoi_Eidwn.EditValue = String.Join(", ", selectedCountryNames)
-        Popup_Typoi_Eidwn.Tag = String.Join(", ", selcets)
+        Popup_Typoi_Eidwn.EditValue = String.Join(", ", RecordsDisplayText)
+        Popup_Typoi_Eidwn.Tag = String.Join(", ", RecordsMemberValue)
     End Sub
 
     Private Sub BTN_Omades_Check_Click(sender As Object, e As EventArgs) Handles BTN_Omades_Check.Click
@@ -363,14 +363,14 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     ''' This builds the group text and Tag, then reloads the subgroup list.
     ''' </summary>
     Private Sub Get_Checked_Omades()
-        Dim selectedCountryNames As New List(Of String)()
-        Dim selcets As New List(Of String)()
+        Dim RecordsDisplayText As New List(Of String)()
+        Dim RecordsMemberValue As New List(Of String)()
         For Each row As DataRowView In CHK_LB_Omades.CheckedItems
-            selectedCountryNames.Add(row("Περιγραφή").ToString().Trim())
-            selcets.Add(row("Κωδικός").ToString())
+            RecordsDisplayText.Add(row("Περιγραφή").ToString().Trim())
+            RecordsMemberValue.Add(row("Κωδικός").ToString())
         Next
-        Popup_Omades.EditValue = String.Join(", ", selectedCountryNames)
-        Popup_Omades.Tag = String.Join(", ", selcets)
+        Popup_Omades.EditValue = String.Join(", ", RecordsDisplayText)
+        Popup_Omades.Tag = String.Join(", ", RecordsMemberValue)
         ' The reload comes only after Popup_Omades.Tag holds the new group codes.
         Fr_Combo_Ypoomades_Refresh()
     End Sub
@@ -393,14 +393,14 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
     ''' is refreshed.
     ''' </summary>
     Private Sub Get_Checked_Ypoomades()
-        Dim selectedCountryNames As New List(Of String)()
-        Dim selcets As New List(Of String)()
+        Dim RecordsDisplayText As New List(Of String)()
+        Dim RecordsMemberValue As New List(Of String)()
         For Each row As DataRowView In CHK_LB_Ypoomades.CheckedItems
-            selectedCountryNames.Add(row("Περιγραφή").ToString().Trim())
-            selcets.Add(row("Κωδικός").ToString())
+            RecordsDisplayText.Add(row("Περιγραφή").ToString().Trim())
+            RecordsMemberValue.Add(row("Κωδικός").ToString())
         Next
-        Popup_Ypoomades.EditValue = String.Join(", ", selectedCountryNames)
-        Popup_Ypoomades.Tag = String.Join(", ", selcets)
+        Popup_Ypoomades.EditValue = String.Join(", ", RecordsDisplayText)
+        Popup_Ypoomades.Tag = String.Join(", ", RecordsMemberValue)
     End Sub
 
     Private Sub BTN_Katasthmata_Check_Click(sender As Object, e As EventArgs) Handles BTN_Katasthmata_Check.Click
