@@ -263,9 +263,9 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & ID & "
 			Dim Msg As New MessageControl
 			If Grid_List.Views.Count > 1 Then
 				'DIALOGRESULT WILL RETURN IF RDG_Value = 1 TO DECISION ON VALUES: ALL DATA OR ONLY FILTERED
-				Dim UlaF As New UserLookAndFeel(Me)
-				UlaF.SetSkinStyle(SkinStyle.Bezier)
-				Dim DR_Result = XtraDialog.Show(UlaF, Msg, "Εντοπίστηκαν Θυγατρικές Λίστες", MessageBoxButtons.OKCancel)
+				Dim UserLook As New UserLookAndFeel(Me)
+				UserLook.SetSkinStyle(SkinStyle.Bezier)
+				Dim DR_Result = XtraDialog.Show(UserLook, Msg, "Εντοπίστηκαν Θυγατρικές Λίστες", MessageBoxButtons.OKCancel)
 				If DR_Result <> Windows.Forms.DialogResult.OK Then
 					Exit Sub
 				End If
