@@ -184,8 +184,7 @@ Partial Class Pwlhseis_Akoustikwn_Group_Eidos
                 ' branch runs.
                 Dim Layout_Read() As Byte = Load_Grid_Layout(Me.Name, .Name)
                 If Layout_Read IsNot Nothing Then
-                    Dim byteaArray As Byte() = Layout_Read
-                    Dim stream As System.IO.MemoryStream = New System.IO.MemoryStream(byteaArray)
+                    Dim stream As System.IO.MemoryStream = New System.IO.MemoryStream(Layout_Read)
                     ' Everything the layout stored replaces what was built above, including
                     ' widths, colours and summaries.
                     .RestoreLayoutFromStream(stream)
