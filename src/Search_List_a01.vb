@@ -26,7 +26,7 @@ Public Class Search_List_a01
     '                   Φόρμα Αναζήτησης
     '----------------------------------------------------
 
-    Private Sub Add_Woo_Customers_To_ERP_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Search_List_a01_Load(sender As Object, e As EventArgs) Handles Me.Load
         List_Refresh()
     End Sub
 
