@@ -248,7 +248,7 @@ Public Class Search_List_a01
         Try
 
             ' Φόρτωση του πίνακα Grid_CON_Customers με τα δεδομένα που εμφανίζονται στο Grid-View GV_CON_Customers
-            Dim Xarak_Result As DataTable = RETURN_TABLE("SELECT
+            Dim Customers_Table As DataTable = RETURN_TABLE("SELECT
                     nr01 AS `ID`,
                     p19  AS `Επωνυμία`,
                     p190 AS `Διακριτικό`,
@@ -268,7 +268,7 @@ Public Class Search_List_a01
 
             ' The aliases in the query become the DataTable column names that the grid columns
             ' bind to by FieldName.
-            Grid_a01.DataSource = Xarak_Result
+            Grid_a01.DataSource = Customers_Table
 
         Catch ex As Exception
             ' With no data source, the grid is empty and OK has no row to read.
