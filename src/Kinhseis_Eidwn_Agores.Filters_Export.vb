@@ -310,9 +310,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Row_Fi
             End If
 
             If e.MenuType = GridMenuType.Group Then
-                Dim ViewName As String = gridView.Name.ToString
-
-                If ViewName = "View_Main" Then
+                If gridView.Name = "View_Main" Then
                     e.Menu.Remove(CType(96, GridStringId))
                     e.Menu.Remove(CType(95, GridStringId))
                 End If
