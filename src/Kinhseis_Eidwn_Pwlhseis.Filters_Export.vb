@@ -311,8 +311,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis
 
             If e.MenuType = GridMenuType.Column Then
                 ' Best Fit entries are removed only for a view named View_Main.
-                Dim Grid_Str = View.Name.ToString
-                Select Case Grid_Str
+                Select Case View.Name
                     Case "View_Main"
                         CType(e.Menu, ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnBestFitAllColumns)
                         CType(e.Menu, ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnBestFit)
