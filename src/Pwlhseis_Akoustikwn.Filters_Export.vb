@@ -231,9 +231,8 @@ Partial Public Class Pwlhseis_Akoustikwn
                 e.Menu.Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
             End If
             If e.MenuType = GridMenuType.Column Then
-                Dim viewName As String = view.Name.ToString()
                 ' Column-menu entries are removed only for a view with this name.
-                If viewName = "View_Main" Then
+                If view.Name = "View_Main" Then
                     e.Menu.Remove(CType(96, DevExpress.XtraGrid.Localization.GridStringId))
                     e.Menu.Remove(CType(95, DevExpress.XtraGrid.Localization.GridStringId))
                 End If
