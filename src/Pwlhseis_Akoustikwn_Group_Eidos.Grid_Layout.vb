@@ -113,9 +113,7 @@ Partial Public Class Pwlhseis_Akoustikwn_Group_Eidos
 
             If e.MenuType = GridMenuType.Column Then
 
-                Dim View_Name = View.Name.ToString
-
-                Select Case View_Name
+                Select Case View.Name
                     Case "View_Main"
                         ' Conditional formatting menu items are removed only for a view named
                         ' "View_Main".
