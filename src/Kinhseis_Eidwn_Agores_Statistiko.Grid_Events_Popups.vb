@@ -44,7 +44,7 @@ Partial Public Class Kinhseis_Eidwn_Agores_Statistiko
             ' no longer matches any case and keeps the full header menu. Main and Mhnes also lose
             ' column customization and clear sorting. The other views only lose the sort entries.
             If (e.MenuType = GridMenuType.Column) Then
-                Select Case View.Name.ToString
+                Select Case View.Name
                     Case "View_Main"
                         e.Menu.Remove(GridStringId.MenuColumnColumnCustomization)
                         e.Menu.Remove(GridStringId.MenuColumnClearSorting)
