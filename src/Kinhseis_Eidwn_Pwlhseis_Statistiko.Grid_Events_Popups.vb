@@ -38,7 +38,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             ' Views are told apart by their Name string. If a view is renamed in the designer, its
             ' items silently stop being removed.
             If e.MenuType = Views.Grid.GridMenuType.Column Then
-                Dim view_name As String = g.Name.ToString
+                Dim view_name As String = g.Name
                 If view_name = "View_Main" Then
                     e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuFooterSumAll)
                     e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnFindFilterShowRows)

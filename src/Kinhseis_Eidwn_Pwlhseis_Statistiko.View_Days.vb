@@ -270,7 +270,7 @@ Partial Public Class Kinhseis_Eidwn_Pwlhseis_Statistiko
             ' A failure anywhere above leaves the view partly built, keeping whatever bands,
             ' columns and rules were added before the exception.
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Arxikopoihsh_View_Month)." & vbCrLf &
-         "Σφάλμα: " & ex.Message.ToString & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
+         "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
