@@ -90,21 +90,21 @@ Partial Public Class Agores_Pwlhseis
                 Dim Splitter As String() = {" [] "}
                 Select Case e.SummaryProcess
                     Case DevExpress.Data.CustomSummaryProcess.Start
-                        List.Clear()
+                        Custom_Calc_Entries.Clear()
                     Case DevExpress.Data.CustomSummaryProcess.Calculate
                         ' A value exactly 1024 characters long is treated as cut short, so the
                         ' count cannot be trusted.
                         If GV_Reports.GetRowCellValue(e.RowHandle, FooterKey).ToString.Length = 1024 Then Max_Length_Counter += 1
                         For Each Item In GV_Reports.GetRowCellValue(e.RowHandle, FooterKey).ToString.Split(Splitter, StringSplitOptions.RemoveEmptyEntries)
-                            If Item.Length <> 0 Then List.Add(Item)
+                            If Item.Length <> 0 Then Custom_Calc_Entries.Add(Item)
                         Next
                     Case DevExpress.Data.CustomSummaryProcess.Finalize
                         ' Any such row makes the footer value -1 instead of a count.
-                        e.TotalValue = If(Max_Length_Counter > 0, -1, List.Distinct.Count)
+                        e.TotalValue = If(Max_Length_Counter > 0, -1, Custom_Calc_Entries.Distinct.Count)
                         ' The counter and the list are shared across columns, so they are cleared
                         ' after every summary.
                         Max_Length_Counter = 0
-                        List.Clear()
+                        Custom_Calc_Entries.Clear()
                 End Select
         End Select
     End Sub

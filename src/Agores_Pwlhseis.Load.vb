@@ -20,7 +20,7 @@ Partial Public Class Agores_Pwlhseis
     Dim Custom_Calc_SUM As Double = 0
 
     'GRID PROPERTIES
-    ReadOnly List As New List(Of String)
+    ReadOnly Custom_Calc_Entries As New List(Of String)
     ''' <summary>
     ''' Checked cells store the strings "T" and "F" rather than Boolean values, and AllowGrayed is
     ''' False so there is no third, indeterminate state.
