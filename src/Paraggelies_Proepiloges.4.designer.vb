@@ -1,4 +1,0 @@
-Partial Class Paraggelies_Proepiloges
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class Timologhsh_EOPYY
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
