@@ -19,36 +19,36 @@ Partial Public Class Paraggelies_Add_Edit
             '------------------------------------------------------------------------------------------------------'
             A58_Nr01 = Find_New_NR01("a58")
             '------------------------------------------------------------------------------------------------------'
-            Dim SerialNumber As String = CType(GV_List.GetRowCellValue(i, "Serial Number"), Object).ToString
-            Dim BarcodeEOPYY As String = CType(GV_List.GetRowCellValue(i, "Barcode ΕΟΠΥΥ"), Object).ToString
+            Dim SerialNumber As String = GV_List.GetRowCellValue(i, "Serial Number").ToString
+            Dim BarcodeEOPYY As String = GV_List.GetRowCellValue(i, "Barcode ΕΟΠΥΥ").ToString
             '------------------------------------------------------------------------------------------------------'
             Dim Perigrafh_2_Suffix As String = If(SerialNumber = "", "", "SN: " + SerialNumber)
             Perigrafh_2_Suffix += If(BarcodeEOPYY = "", "", " (" + BarcodeEOPYY + ")")
             '------------------------------------------------------------------------------------------------------'
             DATABASE_UPDATE("INSERT INTO [PEG_DB].a58 (v108, timh2, timh3, timh4, timh1, nr01, p00, v101, v102, v160, v103, v104, v105, v106, v107, vd100, v106a, v1042, v309, v308, vapc1, vapcl1, p703, v105a, v105b, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (
-'" + CType(GV_List.GetRowCellValue(i, "Κωδ. Φ.Π.Α"), Object).ToString + "', 
+'" + GV_List.GetRowCellValue(i, "Κωδ. Φ.Π.Α").ToString + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Τιμή Λιανικής"), Double).ToString("F3", US_Culture.NumberFormat) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Τιμή Χονδρικής"), Double).ToString("F3", US_Culture.NumberFormat) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Τιμή Υπερχονδρικής"), Double).ToString("F3", US_Culture.NumberFormat) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Τιμή Κόστους"), Double).ToString("F3", US_Culture.NumberFormat) + "', 
 '" + CType(A58_Nr01, String) + "', 
 '" + CType(A57_Nr01, String) + "', 
-'" + CType(GV_List.GetRowCellValue(i, "Κωδ. Είδους"), Object).ToString + "', 
-'" + EscapeSTR(CType(GV_List.GetRowCellValue(i, "Περιγραφή"), Object).ToString) + "', 
+'" + GV_List.GetRowCellValue(i, "Κωδ. Είδους").ToString + "', 
+'" + EscapeSTR(GV_List.GetRowCellValue(i, "Περιγραφή").ToString) + "', 
 '" + EscapeSTR(Perigrafh_2_Suffix) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Ποσότητα"), Decimal).ToString("F2", US_Culture.NumberFormat) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Τιμή"), Double).ToString("F5", US_Culture.NumberFormat) + "', 
 '" + (CType(GV_List.GetRowCellValue(i, "Φ.Π.Α (%)"), Double) * 100).ToString("F2", US_Culture.NumberFormat) + "', 
 '" + (CType(GV_List.GetRowCellValue(i, "Έκπτωση (%)"), Double) * 100).ToString("F3", US_Culture.NumberFormat) + "', 
 '" + If(CHK_Times_Me_FPA.Checked = True, CType(GV_List.GetRowCellValue(i, "Σύνολο"), Double).ToString("F2", US_Culture.NumberFormat), CType(GV_List.GetRowCellValue(i, "Καθαρό"), Double).ToString("F2", US_Culture.NumberFormat)) + "', 
-'" + CType(GV_List.GetRowCellValue(i, "Α/Α"), Object).ToString + "', 
+'" + GV_List.GetRowCellValue(i, "Α/Α").ToString + "', 
 '" + (CType(GV_List.GetRowCellValue(i, "Επιδότηση ΕΟΠΥΥ (%)"), Double) * 100).ToString("F3", US_Culture.NumberFormat) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Επιπλέον Αξία"), Double).ToString("F5", US_Culture.NumberFormat) + "', 
-'" + CType(GV_List.GetRowCellValue(i, "Τύπος Επιδότησης"), Object).ToString + "', 
-'" + CType(GV_List.GetRowCellValue(i, "Κωδ. Συσκευασίας"), Object).ToString + "', 
-'" + CType(GV_List.GetRowCellValue(i, "Κωδ. Αποθήκης Κίνησης"), Object).ToString + "', 
+'" + GV_List.GetRowCellValue(i, "Τύπος Επιδότησης").ToString + "', 
+'" + GV_List.GetRowCellValue(i, "Κωδ. Συσκευασίας").ToString + "', 
+'" + GV_List.GetRowCellValue(i, "Κωδ. Αποθήκης Κίνησης").ToString + "', 
 '1', 
-'" + CType(GV_List.GetRowCellValue(i, "Κωδ. Αποθήκης Κίνησης"), Object).ToString + "', 
+'" + GV_List.GetRowCellValue(i, "Κωδ. Αποθήκης Κίνησης").ToString + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Φ.Π.Α (€)"), Double).ToString("F2", US_Culture.NumberFormat) + "', 
 '" + CType(GV_List.GetRowCellValue(i, "Φ.Π.Α (€)"), Double).ToString("F2", US_Culture.NumberFormat) + "', 
 " + GET_REM_For_ERP_Insert() + ")")
@@ -64,8 +64,8 @@ Partial Public Class Paraggelies_Add_Edit
 
                 DATABASE_UPDATE("INSERT INTO [PEG_DB].i32 (nr01, p01, p02, p00, p010, pnr01, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (
 '" + CType(NR01_I32, String) + "', 
-'" + CType(GV_List.GetRowCellValue(i, "Κωδ. Είδους"), Object).ToString + "', 
-'" + EscapeSTR(CType(GV_List.GetRowCellValue(i, "Serial Number"), Object).ToString) + "', 
+'" + GV_List.GetRowCellValue(i, "Κωδ. Είδους").ToString + "', 
+'" + EscapeSTR(GV_List.GetRowCellValue(i, "Serial Number").ToString) + "', 
 '" + CType(A58_Nr01, String) + "', 
 '2', 
 '0', 
