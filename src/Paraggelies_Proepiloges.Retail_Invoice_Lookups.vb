@@ -48,7 +48,7 @@ Partial Public Class Paraggelies_Proepiloges
             ' The status row's Χρώμα column is read as an OLE colour integer in 0x00BBGGRR order,
             ' so 255 gives red. It colours the whole status editor. A value CInt cannot convert
             ' throws and ends in the message box.
-            CType(Me.LUE_Lian_Katastash.Properties, RepositoryItemLookUpEdit).Appearance.BackColor = ColorTranslator.FromOle(CInt(LUE_Lian_Katastash.GetColumnValue("Χρώμα")))
+            Me.LUE_Lian_Katastash.Properties.Appearance.BackColor = ColorTranslator.FromOle(CInt(LUE_Lian_Katastash.GetColumnValue("Χρώμα")))
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (LUE_Katastash_EditValueChanged)." & vbNewLine &
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
@@ -319,7 +319,7 @@ Partial Public Class Paraggelies_Proepiloges
 
             ' Same colouring as the other status lookup: the Χρώμα value is an OLE colour integer,
             ' and an unconvertible value ends in the message box.
-            CType(Me.LUE_Tim_Katastash.Properties, RepositoryItemLookUpEdit).Appearance.BackColor = ColorTranslator.FromOle(CInt(LUE_Tim_Katastash.GetColumnValue("Χρώμα")))
+            Me.LUE_Tim_Katastash.Properties.Appearance.BackColor = ColorTranslator.FromOle(CInt(LUE_Tim_Katastash.GetColumnValue("Χρώμα")))
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (LUE_Tim_Katastash_EditValueChanged)." & vbNewLine &
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""),
