@@ -130,10 +130,10 @@ Public Class Settings_M1_Ekmageia_Parts_Edit
             GLUE_Ypoomades_Megafwnwn.Properties.DataSource = TMP_DataSet.Tables("Ypoomades_Eidwn")
             GLUE_Ypoomades_Megafwnwn.Properties.PopulateViewColumns()
 
-            CType(GLUE_Ypoomades_Megafwnwn.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("Κωδικός Υποομάδας").Width = 40
-            CType(GLUE_Ypoomades_Megafwnwn.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("Περιγραφή").Width = 260
+            GLUE_Ypoomades_Megafwnwn.Properties.View.Columns("Κωδικός Υποομάδας").Width = 40
+            GLUE_Ypoomades_Megafwnwn.Properties.View.Columns("Περιγραφή").Width = 260
             ' The group code stays in the table but is hidden in the popup.
-            CType(GLUE_Ypoomades_Megafwnwn.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("Κωδικός Ομάδας").Visible = False
+            GLUE_Ypoomades_Megafwnwn.Properties.View.Columns("Κωδικός Ομάδας").Visible = False
 
         Catch ex As Exception
             XtraMessageBox.Show(Me, "Μη Αναμενόμενο Σφάλμα (Fr_Load_Defaults)." & vbCrLf &
@@ -261,15 +261,15 @@ Public Class Settings_M1_Ekmageia_Parts_Edit
                 GLUE_Megafwna_STX1.Properties.ValueMember = "ΜΚ"
                 GLUE_Megafwna_STX1.Properties.DataSource = TMP_DataSet.Tables("Megafwna_STX")
                 GLUE_Megafwna_STX1.Properties.PopulateViewColumns()
-                CType(GLUE_Megafwna_STX1.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("ΜΚ").Width = 70
-                CType(GLUE_Megafwna_STX1.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("Περιγραφή").Width = 260
+                GLUE_Megafwna_STX1.Properties.View.Columns("ΜΚ").Width = 70
+                GLUE_Megafwna_STX1.Properties.View.Columns("Περιγραφή").Width = 260
 
                 GLUE_Megafwna_STX2.Properties.DisplayMember = "Περιγραφή"
                 GLUE_Megafwna_STX2.Properties.ValueMember = "ΜΚ"
                 GLUE_Megafwna_STX2.Properties.DataSource = TMP_DataSet.Tables("Megafwna_STX")
                 GLUE_Megafwna_STX2.Properties.PopulateViewColumns()
-                CType(GLUE_Megafwna_STX2.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("ΜΚ").Width = 60
-                CType(GLUE_Megafwna_STX2.Properties.View, DevExpress.XtraGrid.Views.Grid.GridView).Columns("Περιγραφή").Width = 260
+                GLUE_Megafwna_STX2.Properties.View.Columns("ΜΚ").Width = 60
+                GLUE_Megafwna_STX2.Properties.View.Columns("Περιγραφή").Width = 260
 
                 CHK_Megafwna_STX1.Enabled = True
                 CHK_Megafwna_STX2.Enabled = True
