@@ -14,7 +14,7 @@ Partial Public Class Paraggelies_Pelatwn_List
     ''' Load order is defaults first, then saved filters, then saved grid views. Any exception is
     ''' shown in a message box and the form still opens.
     ''' </summary>
-    Private Sub Pwlhseis_Akoustikwn_Group_Eidos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Paraggelies_Pelatwn_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             'Εμφάνιση Κατάστασης Φόρτωσης
             Application.DoEvents()
