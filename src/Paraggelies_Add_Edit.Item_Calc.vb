@@ -220,7 +220,7 @@ Partial Public Class Paraggelies_Add_Edit
 
     End Sub
 
-    Private Sub CHK_Ekp1_Poso_CheckedChanged(sender As Object, e As EventArgs) Handles CHK_Ekp1_Euro_Percent.CheckedChanged
+    Private Sub CHK_Ekp1_Euro_Percent_CheckedChanged(sender As Object, e As EventArgs) Handles CHK_Ekp1_Euro_Percent.CheckedChanged
 
         Try
 

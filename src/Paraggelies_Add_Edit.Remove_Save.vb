@@ -105,7 +105,7 @@ Partial Public Class Paraggelies_Add_Edit
         End If
     End Sub
 
-    Private Sub SPIN_Teliko_Synolo_Kathara_A_EditValueChanged(sender As Object, e As EventArgs) Handles SPIN_Teliko_Synolo_A.EditValueChanged
+    Private Sub SPIN_Teliko_Synolo_A_EditValueChanged(sender As Object, e As EventArgs) Handles SPIN_Teliko_Synolo_A.EditValueChanged
         Try
             SPIN_Teliko_Synolo_Kathara.Value = SPIN_Teliko_Synolo_Kathara_A.Value
             SPIN_Teliko_Synolo_FPA.Value = SPIN_Teliko_Synolo_FPA_A.Value
