@@ -66,7 +66,7 @@ Partial Public Class Timologhsh_EOPYY
             BAR_TXT_1_Synolo.EditValue = -1
         End Try
     End Sub
-    Private Sub GV_EOPYY_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GV_List.CellValueChanged
+    Private Sub GV_List_CellValueChanged(sender As Object, e As CellValueChangedEventArgs) Handles GV_List.CellValueChanged
         Try
             If Not New String() {"Επιλογή", "ΕΟΠΥΥ (Σύνολο)"}.Contains(e.Column.FieldName) Then Exit Sub
 
@@ -292,7 +292,7 @@ Partial Public Class Timologhsh_EOPYY
     Private Sub Spin_Rebate_Poso_EditValueChanged(sender As Object, e As EventArgs) Handles Spin_Rebate_Poso.EditValueChanged
         BTN_Rebate_Refresh.PerformClick()
     End Sub
-    Private Sub REP_Spin_Rebate_Poso_EditValueChange(sender As Object, e As EventArgs) Handles REP_Spin_Rebate_Poso.EditValueChanged
+    Private Sub REP_Spin_Rebate_Poso_EditValueChanged(sender As Object, e As EventArgs) Handles REP_Spin_Rebate_Poso.EditValueChanged
         ' Commits the spin value while typing, so Spin_Rebate_Poso raises EditValueChanged and
         ' refreshes the rebate without leaving the editor.
         RibbonControl1.Manager.ActiveEditItemLink.PostEditor()

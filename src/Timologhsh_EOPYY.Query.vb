@@ -53,7 +53,7 @@ Partial Public Class Timologhsh_EOPYY
     ''' Only state 1 allows adding an order. The view layout is rebuilt for the chosen state before
     ''' the reload.
     ''' </summary>
-    Private Sub RG_Katastash_EditValueChanged(sender As Object, e As EventArgs) Handles RDG_Katastash.EditValueChanged
+    Private Sub RDG_Katastash_EditValueChanged(sender As Object, e As EventArgs) Handles RDG_Katastash.EditValueChanged
         Select Case RDG_Katastash.EditValue.ToString
             Case "1" : BTN_Add_Paraggelia.Enabled = True : Fr_Arxikopoihsh_View_Main_RDG_1()
             Case "2" : BTN_Add_Paraggelia.Enabled = False : Fr_Arxikopoihsh_View_Main_RDG_2()
