@@ -30,16 +30,16 @@ Partial Public Class Paraggelies
                     Fr_Search_After_Add_Edit_GV_List(Edit_ID)
 
 
-                    For Each Edited_Roware As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
+                    For Each Edited_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
 
-                        For Each Main_Table_Rower As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Edit_ID)
+                        For Each Main_Table_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Edit_ID)
 
-                            Dim DT_Main_Index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(Main_Table_Rower)
+                            Dim DT_Main_Index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(Main_Table_Row)
 
                             If DT_Main_Index >= 0 Then
                                 ' The edited row overwrites the cached row by position. This
                                 ' relies on both tables being built from the same query.
-                                TMP_DataSet.Tables("View_Main").Rows(DT_Main_Index).ItemArray = Edited_Roware.ItemArray
+                                TMP_DataSet.Tables("View_Main").Rows(DT_Main_Index).ItemArray = Edited_Row.ItemArray
                             End If
 
                         Next
@@ -194,9 +194,9 @@ Partial Public Class Paraggelies
 
                         ' Lines are numbered 1, 2, 3 in the order the query returned them. The
                         ' query orders them by line code.
-                        For Each RWEr As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
+                        For Each Merge_Line As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
 
-                            Movework = "UPDATE [PEG_DB].a58 SET vd100 = '" & Line_Counter.ToString & "' WHERE nr01 = '" & RWEr("Κωδ.").ToString & "'"
+                            Movework = "UPDATE [PEG_DB].a58 SET vd100 = '" & Line_Counter.ToString & "' WHERE nr01 = '" & Merge_Line("Κωδ.").ToString & "'"
 
                             Mod_SQL_Functions.DATABASE_UPDATE(Movework)
 
@@ -207,10 +207,10 @@ Partial Public Class Paraggelies
                         '---------------------------- Τέλος ------------------------------------
 
                         'Αφαίρεση εγγραφής διαγραφής από τους πίνακες της φόρμας.
-                        For Each Main_Table_Rower As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Delete_ID)
+                        For Each Main_Table_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Delete_ID)
                             ' Select returns a separate array, so removing rows from the table
                             ' inside this loop does not disturb the iteration.
-                            TMP_DataSet.Tables("View_Main").Rows.Remove(Main_Table_Rower)
+                            TMP_DataSet.Tables("View_Main").Rows.Remove(Main_Table_Row)
                         Next
 
                         ' This reloads only the target order's row into View_Main_Edited_Rows. If
@@ -219,17 +219,17 @@ Partial Public Class Paraggelies
                         Fr_Search_After_Add_Edit_GV_List(CInt(New_ID))
 
                         'Μεταφορά αλλαγών στο TreeView_View_Main.
-                        For Each Edited_Roware As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
+                        For Each Edited_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
 
-                            For Each Main_Table_Rower As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & CInt(New_ID))
+                            For Each Main_Table_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & CInt(New_ID))
 
-                                Dim DT_Main_Index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(Main_Table_Rower)
+                                Dim DT_Main_Index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(Main_Table_Row)
 
                                 If DT_Main_Index >= 0 Then
                                     ' ItemArray copies by position, so View_Main_Edited_Rows must
                                     ' have the same column order as View_Main. Both come from
                                     ' Query_GV_List.
-                                    TMP_DataSet.Tables("View_Main").Rows(DT_Main_Index).ItemArray = Edited_Roware.ItemArray
+                                    TMP_DataSet.Tables("View_Main").Rows(DT_Main_Index).ItemArray = Edited_Row.ItemArray
                                 End If
 
                             Next
@@ -273,11 +273,11 @@ Partial Public Class Paraggelies
         ' run from 1 to 9.
         Dim FPA_Valuer(9, 1) As Decimal
 
-        For Each RoweR As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
+        For Each Merge_Line As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
             ' Example: two lines with VAT code 2, net 10.00 and 5.50, VAT 2.40 and 1.32, give p202
             ' = '15.50' and p302 = '3.72'.
-            FPA_Valuer(RoweR("Κωδ. Φ.Π.Α"), 0) += CDec(RoweR("Καθαρό"))
-            FPA_Valuer(RoweR("Κωδ. Φ.Π.Α"), 1) += CDec(RoweR("Φ.Π.Α (€)"))
+            FPA_Valuer(Merge_Line("Κωδ. Φ.Π.Α"), 0) += CDec(Merge_Line("Καθαρό"))
+            FPA_Valuer(Merge_Line("Κωδ. Φ.Π.Α"), 1) += CDec(Merge_Line("Φ.Π.Α (€)"))
         Next
 
 
@@ -343,10 +343,10 @@ Partial Public Class Paraggelies
 
                     Fr_Search_After_Add_Edit_GV_List(Focus_ID)
 
-                    For Each Edited_Roware As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
+                    For Each Edited_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
                         ' The new order is added to the cached list here, before the grid row is
                         ' located by its code.
-                        TMP_DataSet.Tables("View_Main").ImportRow(Edited_Roware)
+                        TMP_DataSet.Tables("View_Main").ImportRow(Edited_Row)
                     Next
 
                     ' The search starts at row handle 0 and matches the displayed text of "Κωδ.",
@@ -415,11 +415,11 @@ Partial Public Class Paraggelies
 
             Dim Edit_Katastasi_Code As String = GV_List.GetRowCellValue(GV_List.FocusedRowHandle, "Κωδ. Κατάστασης").ToString
             ' The status code is quoted as a string inside the DataTable filter expression.
-            Dim Found_Katastasi_Roware As DataRow() = TMP_DataSet.Tables("Dikaiwmata_Katastasewn").Select("[Κωδ.] = '" & Edit_Katastasi_Code & "'")
+            Dim Found_Katastasi_Rows As DataRow() = TMP_DataSet.Tables("Dikaiwmata_Katastasewn").Select("[Κωδ.] = '" & Edit_Katastasi_Code & "'")
 
             ' First() throws when the status code has no rights row. The Catch block then shows
             ' the unexpected-error message instead of the rights message.
-            If Found_Katastasi_Roware.First().Item("Edit").ToString() <> "True" Then
+            If Found_Katastasi_Rows.First().Item("Edit").ToString() <> "True" Then
                 DevExpress.XtraEditors.XtraMessageBox.Show(Me, "Ο Τύπος Κατάστασης της Παραγγελίας δεν επιτρέπει την τροποποίηση.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -437,14 +437,14 @@ Partial Public Class Paraggelies
 
                     Fr_Search_After_Add_Edit_GV_List(Edit_ID)
 
-                    For Each Edited_Roware As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
+                    For Each Edited_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main_Edited_Rows").Rows
 
-                        For Each Main_Table_Rower As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Edit_ID)
+                        For Each Main_Table_Row As System.Data.DataRow In TMP_DataSet.Tables("View_Main").Select("[Κωδ.] = " & Edit_ID)
 
-                            Dim DT_Main_Index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(Main_Table_Rower)
+                            Dim DT_Main_Index As Integer = TMP_DataSet.Tables("View_Main").Rows.IndexOf(Main_Table_Row)
 
                             If DT_Main_Index >= 0 Then
-                                TMP_DataSet.Tables("View_Main").Rows(DT_Main_Index).ItemArray = Edited_Roware.ItemArray
+                                TMP_DataSet.Tables("View_Main").Rows(DT_Main_Index).ItemArray = Edited_Row.ItemArray
                             End If
 
                         Next
