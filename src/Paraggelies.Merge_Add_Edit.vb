@@ -118,12 +118,12 @@ Partial Public Class Paraggelies
                                                                   "Η κίνηση είνα οριστική και αμετάκλητη.", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
 
-                        Dim Movework As String
+                        Dim Merge_SQL As String
 
 
                         '--------------------- 1η φάση - Μεταφορά ειδών ---------------------------------
 
-                        Movework = "UPDATE [PEG_DB].a58 SET " & vbNewLine &
+                        Merge_SQL = "UPDATE [PEG_DB].a58 SET " & vbNewLine &
                                     "p00 = '" & New_ID & "', " & vbNewLine &
                                     GET_REM_For_ERP_Update() &
                                     "WHERE p00 = '" & Delete_ID & "'"
@@ -131,7 +131,7 @@ Partial Public Class Paraggelies
                         ' The lines move to the target before the source order is moved to the
                         ' deleted records. Totals are then recomputed from the target's full line
                         ' set, old lines plus moved ones.
-                        Mod_SQL_Functions.DATABASE_UPDATE(Movework)
+                        Mod_SQL_Functions.DATABASE_UPDATE(Merge_SQL)
 
 
                         '------------------- 2η Φάση - Διαγραφή Παραστατικού --------------------------
@@ -142,7 +142,7 @@ Partial Public Class Paraggelies
 
                         'Επαναπροσδιορισμός του Παραστατικού Προορισμού...
 
-                        Movework = "SELECT
+                        Merge_SQL = "SELECT
                                 `Κωδ.`,
                                 `Καθαρό`,
                                 `Κωδ. Φ.Π.Α`,
@@ -165,7 +165,7 @@ Partial Public Class Paraggelies
                         ' earlier merge is dropped first.
                         If TMP_DataSet.Tables.Contains("A58_Merge") Then TMP_DataSet.Tables.Remove("A58_Merge")
 
-                        TMP_DataSet.Tables.Add(Mod_SQL_Functions.RETURN_TABLE(Movework, "A58_Merge"))
+                        TMP_DataSet.Tables.Add(Mod_SQL_Functions.RETURN_TABLE(Merge_SQL, "A58_Merge"))
 
                         ' When a57.p07 = 1 the net is v107 minus v105a, otherwise it is v107
                         ' itself. For example, 124.00 and 24.00 give a net of 100.00 and a total
@@ -176,7 +176,7 @@ Partial Public Class Paraggelies
                         Dim Total_FPA As Decimal = TMP_DataSet.Tables("A58_Merge").Compute("SUM([Φ.Π.Α (€)])", "")
                         Dim Total_Total As Decimal = TMP_DataSet.Tables("A58_Merge").Compute("SUM([Σύνολο])", "")
 
-                        Movework = "UPDATE [PEG_DB].A57 SET " & vbNewLine &
+                        Merge_SQL = "UPDATE [PEG_DB].A57 SET " & vbNewLine &
                                     "p0100  = '" & Total_Clean.ToString("F2", US_Culture.NumberFormat) & "', " & vbNewLine &
                                     "p0105  = '" & Total_FPA.ToString("F2", US_Culture.NumberFormat) & "', " & vbNewLine &
                                     "p0109  = '" & Total_Total.ToString("F2", US_Culture.NumberFormat) & "', " & vbNewLine & vbNewLine &
@@ -185,7 +185,7 @@ Partial Public Class Paraggelies
                                     "WHERE nr01 = '" & New_ID & "'"
 
 
-                        Mod_SQL_Functions.DATABASE_UPDATE(Movework)
+                        Mod_SQL_Functions.DATABASE_UPDATE(Merge_SQL)
 
 
                         '------------ Επαναπροσδιορισμός α/α Γραμμών -----------------------------
@@ -196,9 +196,9 @@ Partial Public Class Paraggelies
                         ' query orders them by line code.
                         For Each Merge_Line As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
 
-                            Movework = "UPDATE [PEG_DB].a58 SET vd100 = '" & Line_Counter.ToString & "' WHERE nr01 = '" & Merge_Line("Κωδ.").ToString & "'"
+                            Merge_SQL = "UPDATE [PEG_DB].a58 SET vd100 = '" & Line_Counter.ToString & "' WHERE nr01 = '" & Merge_Line("Κωδ.").ToString & "'"
 
-                            Mod_SQL_Functions.DATABASE_UPDATE(Movework)
+                            Mod_SQL_Functions.DATABASE_UPDATE(Merge_SQL)
 
                             Line_Counter += 1
 
@@ -271,19 +271,19 @@ Partial Public Class Paraggelies
         ' Rows are indexed by VAT code 0 to 9 and columns hold 0 = net, 1 = VAT. A code outside 0
         ' to 9 raises an index error, and code 0 is summed but never written, because both loops
         ' run from 1 to 9.
-        Dim FPA_Valuer(9, 1) As Decimal
+        Dim FPA_Totals(9, 1) As Decimal
 
         For Each Merge_Line As DataRow In TMP_DataSet.Tables("A58_Merge").Rows
             ' Example: two lines with VAT code 2, net 10.00 and 5.50, VAT 2.40 and 1.32, give p202
             ' = '15.50' and p302 = '3.72'.
-            FPA_Valuer(Merge_Line("Κωδ. Φ.Π.Α"), 0) += CDec(Merge_Line("Καθαρό"))
-            FPA_Valuer(Merge_Line("Κωδ. Φ.Π.Α"), 1) += CDec(Merge_Line("Φ.Π.Α (€)"))
+            FPA_Totals(Merge_Line("Κωδ. Φ.Π.Α"), 0) += CDec(Merge_Line("Καθαρό"))
+            FPA_Totals(Merge_Line("Κωδ. Φ.Π.Α"), 1) += CDec(Merge_Line("Φ.Π.Α (€)"))
         Next
 
 
         ' Each value pair or assignment ends with a comma. The caller must append at least one
         ' more item before closing the list or the WHERE clause.
-        Dim Fr_Sub_Work As String = ""
+        Dim FPA_Values As String = ""
 
         Select Case For_Add
 
@@ -292,10 +292,10 @@ Partial Public Class Paraggelies
                 For L1 As Integer = 1 To 9
                     ' This produces values only, in p20x, p30x order for codes 1 to 9, for an
                     ' INSERT column list that matches that order.
-                    Fr_Sub_Work &= "'" & FPA_Valuer(L1, 0).ToString("F2", US_Culture.NumberFormat) & "', " & "'" & FPA_Valuer(L1, 1).ToString("F2", US_Culture.NumberFormat) & "', "
+                    FPA_Values &= "'" & FPA_Totals(L1, 0).ToString("F2", US_Culture.NumberFormat) & "', " & "'" & FPA_Totals(L1, 1).ToString("F2", US_Culture.NumberFormat) & "', "
                 Next
 
-                Return Fr_Sub_Work
+                Return FPA_Values
 
             Case Else
 
@@ -305,13 +305,13 @@ Partial Public Class Paraggelies
                 For L1 As Integer = 1 To 9
                     ' Formatting with the US number format gives a dot decimal separator whatever
                     ' the UI culture is, so 15.5 becomes '15.50'.
-                    Fr_Sub_Work &= All_FPA_Value_Columns1(L1 - 1) & " = " & "'" & FPA_Valuer(L1, 0).ToString("F2", US_Culture.NumberFormat) & "', " & vbTab &
-                                   All_FPA_Value_Columns2(L1 - 1) & " = " & "'" & FPA_Valuer(L1, 1).ToString("F2", US_Culture.NumberFormat) & "', " & vbNewLine
+                    FPA_Values &= All_FPA_Value_Columns1(L1 - 1) & " = " & "'" & FPA_Totals(L1, 0).ToString("F2", US_Culture.NumberFormat) & "', " & vbTab &
+                                   All_FPA_Value_Columns2(L1 - 1) & " = " & "'" & FPA_Totals(L1, 1).ToString("F2", US_Culture.NumberFormat) & "', " & vbNewLine
                 Next
 
         End Select
 
-        Return Fr_Sub_Work
+        Return FPA_Values
 
     End Function
 
