@@ -44,7 +44,7 @@ Partial Public Class Paraggelies_Pelatwn_List
 
             '----------------------------------------------------------------- Dicance -------------------------------------------------------------------
             'Katastaseis Paraggeliwn
-            Dim Ipoerwtimata As String = "SELECT
+            Dim Query_Katastaseis As String = "SELECT
 				'T'				AS `Check_State`,                
 				p01				AS `Κωδικός`,
                 p02				AS `Περιγραφή`
@@ -53,7 +53,7 @@ Partial Public Class Paraggelies_Pelatwn_List
             ' DataSet.Tables.Add throws on a duplicate table name, so a table left by an earlier
             ' run is removed first.
             If TMP_DataSet.Tables.Contains("Katastaseis_Paraggeliwn") Then TMP_DataSet.Tables.Remove("Katastaseis_Paraggeliwn")
-            TMP_DataSet.Tables.Add(RETURN_TABLE(Ipoerwtimata, "Katastaseis_Paraggeliwn"))
+            TMP_DataSet.Tables.Add(RETURN_TABLE(Query_Katastaseis, "Katastaseis_Paraggeliwn"))
             ' Member names are set before DataSource so binding uses these columns at once. The
             ' query returns 'T' in Check_State for every row, so every status starts ticked.
             Me.CHK_LB_Katastaseis.DisplayMember = "Περιγραφή"
