@@ -39,7 +39,7 @@ Partial Public Class Timologhsh_EOPYY
             End Get
         End Property
         Public Sub New()
-            Dim Magic As New LayoutControl With {.Dock = DockStyle.Fill}
+            Dim HostLayout As New LayoutControl With {.Dock = DockStyle.Fill}
             Question_Label1 = New LabelControl With {.Text = "Θέλετε να γίνει εξαγωγή μόνο της γονικής λίστας ή και όλων των θυγατρικών ?" & vbCrLf, .AutoSizeMode = LabelAutoSizeMode.Vertical}
             Question_Label2 = New LabelControl With {.Text = ""}
             ' Preselects parent only; the string "1" must match rdi1.Value exactly.
@@ -51,12 +51,12 @@ Partial Public Class Timologhsh_EOPYY
             RDG_Type.Properties.Items.AddRange(New RadioGroupItem() {rdi1, rdi2})
             ' One column stacks the two options vertically.
             RDG_Type.Properties.Columns = 1
-            Magic.AddItem(String.Empty, Question_Label1)
-            Magic.AddItem(String.Empty, Question_Label2)
-            Magic.AddItem(" ", RDG_Type)
-            Magic.AddItem(String.Empty, Question_Label3)
-            Magic.AddItem("  ", Question_Label4)
-            Controls.Add(Magic)
+            HostLayout.AddItem(String.Empty, Question_Label1)
+            HostLayout.AddItem(String.Empty, Question_Label2)
+            HostLayout.AddItem(" ", RDG_Type)
+            HostLayout.AddItem(String.Empty, Question_Label3)
+            HostLayout.AddItem("  ", Question_Label4)
+            Controls.Add(HostLayout)
             ' Sizes scale with MainForm's ratios; for example, a ratio of 1.5 gives 225 high by
             ' 750 wide.
             Height = CInt(150 * MainForm.Y_Ratio)
