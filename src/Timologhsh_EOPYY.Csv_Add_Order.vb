@@ -247,7 +247,7 @@ Partial Public Class Timologhsh_EOPYY
                     ' VAT on the net after the rebate percentage, calculated in Decimal and
                     ' rounded to 2 places. Example: net 100, 12.5% rebate and 24% VAT give (100 −
                     ' 12.5) × 0.24 = 21.00.
-                    Dim a58_8On_Value As Decimal = Math.Round((CDec(GV_List.GetRowCellValue(i, "ΕΟΠΥΥ (Καθαρά)")) - ((CDec(GV_List.GetRowCellValue(i, "ΕΟΠΥΥ (Καθαρά)")) * CDec(Spin_Rebate_Pososto.EditValue)) / 100)) * CDec(GV_List.GetRowCellValue(i, "Φ.Π.Α (%)")) / 100, 2)
+                    Dim FPA_After_Rebate As Decimal = Math.Round((CDec(GV_List.GetRowCellValue(i, "ΕΟΠΥΥ (Καθαρά)")) - ((CDec(GV_List.GetRowCellValue(i, "ΕΟΠΥΥ (Καθαρά)")) * CDec(Spin_Rebate_Pososto.EditValue)) / 100)) * CDec(GV_List.GetRowCellValue(i, "Φ.Π.Α (%)")) / 100, 2)
 
                     DATABASE_UPDATE("INSERT INTO [PEG_DB].a58 (v108, timh2, timh3, timh4, timh1, nr01, p00, v101, v102, v160, v103, v104, v105, v106, v107, vd100, v306, v308, vapc1, vapcl1, p703, v105a, v105b, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES (" &
                                     vbCrLf & "'" & EscapeSTR(GV_List.GetRowCellValue(i, "Κωδ. Φ.Π.Α").ToString) & "', " &
@@ -272,7 +272,7 @@ Partial Public Class Timologhsh_EOPYY
                                     vbCrLf & "'1', " &
                                     vbCrLf & "'" & EscapeSTR(GV_List.GetRowCellValue(i, "Κωδ. Αποθήκης Εξαγωγής").ToString) & "', " &
                                     vbCrLf & "'" & CDbl(GV_List.GetRowCellValue(i, "ΕΟΠΥΥ (Φ.Π.Α)")).ToString("F2", US_Culture.NumberFormat) & "', " &
-                                    vbCrLf & "'" & a58_8On_Value.ToString("F2", US_Culture.NumberFormat) & "', " &
+                                    vbCrLf & "'" & FPA_After_Rebate.ToString("F2", US_Culture.NumberFormat) & "', " &
                                     vbCrLf & GET_REM_For_ERP_Insert() & ")")
 
                     ' A serial record is written only when the row has a serial movement code. The
