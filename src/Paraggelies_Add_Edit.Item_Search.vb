@@ -448,7 +448,7 @@ Partial Public Class Paraggelies_Add_Edit
     ''' WHERE, so an item with no stock row in this warehouse is still returned, with Τεμάχια = 0.
     ''' </summary>
     Private Function Fr_Code_Barcode_Query() As String
-        Dim SQL_STR = "SELECT
+        Return "SELECT
                 ''                                                  AS `ΜΚ i31`,
                 ''                                                  AS `Serial Number`,
 	            ''                                                  AS `Σχόλια Serial Number`,
@@ -477,8 +477,6 @@ Partial Public Class Paraggelies_Add_Edit
             LEFT JOIN [PEG_DB].i13      ON i00.fpa      = i13.p01                                                                   /* Κατηγορίες ΦΠΑ */
 	        LEFT JOIN [PEG_DB].i22      ON i00.p9902    = i22.nr01                                                                  /* Υποομάδες Ειδών */
 "
-
-        Return SQL_STR
     End Function
 
 End Class
