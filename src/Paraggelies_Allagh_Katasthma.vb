@@ -37,7 +37,7 @@ Public Class Paraggelies_Allagh_Katasthma
     Private ReadOnly TMP_DataSet As DataSet = New DataSet
     Dim Copy_Headers_Enabled As Boolean = False
 
-    Private Sub Paraggelies_EOPYY_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Paraggelies_Allagh_Katasthma_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             Fr_Load_Defaults()
@@ -980,7 +980,7 @@ Public Class Paraggelies_Allagh_Katasthma
     ''' failure on one view is swallowed so it cannot block closing or the saving of the other
     ''' views.
     ''' </summary>
-    Private Sub Paraggelies_EOPYY_Add_Edit_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Paraggelies_Allagh_Katasthma_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         For Each Single_View As Object In Grid_List.ViewCollection
             Try
                 Dim mStream As New System.IO.MemoryStream
