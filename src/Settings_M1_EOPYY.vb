@@ -21,7 +21,7 @@ Public Class Settings_M1_EOPYY
     ''' First fills every lookup, then loads this user's saved row into the controls. The lists must
     ''' exist before EditValue is set, or the values would have no rows to match.
     ''' </summary>
-    Private Sub Settings_M1_EOPYY_Defaults_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Settings_M1_EOPYY_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             ' Each loader catches and reports its own errors. One failing list shows its message
@@ -526,7 +526,7 @@ WHERE PEG_User = '" & MySqlHelper.EscapeString(MainForm.Username & "") & "'"
     End Sub
 #End Region
 
-    Private Sub Settings_M1_EOPYY_Defaults_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Settings_M1_EOPYY_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         MyBase.Dispose()
     End Sub
 
