@@ -28,7 +28,7 @@ Public Class Settings_M1_Ekmageia_Parts_Edit
     ''' </summary>
     Public Do_Edit_ID As Integer
 
-    Private Sub Settings_M1_Akoustika_Typoi_Parts_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Settings_M1_Ekmageia_Parts_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 
