@@ -91,7 +91,7 @@ Partial Public Class Timologhsh_EOPYY
                 ' included. The .Item(...) and Columns(...) lookups below find columns by these
                 ' names, and a mismatch throws and ends in the Catch block.
                 Dim Col_Code As New BandedGridColumn With {.FieldName = "Κωδ.", .Visible = False}
-                Dim Col_VAT As New BandedGridColumn With {.FieldName = "Α.Φ.Μ", .Visible = False}
+                Dim Col_AFM As New BandedGridColumn With {.FieldName = "Α.Φ.Μ", .Visible = False}
                 Dim Col_Name As New BandedGridColumn With {.FieldName = "Επωνυμία", .Visible = True}
                 Dim Col_Amka As New BandedGridColumn With {.FieldName = "ΑΜΚΑ", .Visible = True}
                 Dim Col_Doc_Code As New BandedGridColumn With {.FieldName = "Κωδ. Παραστατικού", .Visible = False}
@@ -187,7 +187,7 @@ Partial Public Class Timologhsh_EOPYY
                 .Bands.AddRange(New GridBand() {Band_Cus, Band_DOC, Band_I, Band_S_N, Band_DOC_Trn, Band_EOPYY})
                 ' Within a band, columns appear in the order they are added.
                 Band_Cus.Columns.Add(Col_Code)
-                Band_Cus.Columns.Add(Col_VAT)
+                Band_Cus.Columns.Add(Col_AFM)
                 Band_Cus.Columns.Add(Col_Name)
                 Band_Cus.Columns.Add(Col_Amka)
                 Band_DOC.Columns.Add(Col_Doc_Code)
