@@ -350,13 +350,13 @@ Partial Public Class Paraggelies_Add_Edit
                     Dim Prompt_Value = XtraDialog.Show(Pick_SN_Layout, "Το Είδος Παρακολουθεί Serial Number. Επιλέξτε ένα από τα διαθέσιμα.", MessageBoxButtons.OKCancel)
 
                     If Prompt_Value = DialogResult.OK Then
-                        Dim rt As String = Pick_SN_Layout.Selected_Serial
-                        If rt <> "" Then
+                        Dim Picked_Serial As String = Pick_SN_Layout.Selected_Serial
+                        If Picked_Serial <> "" Then
                             ' Έλεγχος διαθεσιμότητας Serial Number
-                            Dim SN_EXIST As Long = RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].i32 WHERE p010 = '2' AND p02 = '" + MySqlHelper.EscapeString(rt) + "'")
+                            Dim SN_EXIST As Long = RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].i32 WHERE p010 = '2' AND p02 = '" + MySqlHelper.EscapeString(Picked_Serial) + "'")
                             If SN_EXIST = 0 Then
                                 ' Ψάχνουμε για το είδος βάσει SN
-                                TXT_Search.Text = rt
+                                TXT_Search.Text = Picked_Serial
                                 ' This re-enters the serial step with the picked serial. Its
                                 ' stock, duplicate and reservation checks then apply as for a
                                 ' typed serial.
@@ -393,13 +393,13 @@ Partial Public Class Paraggelies_Add_Edit
                     Dim Prompt_Value = XtraDialog.Show(Pick_SN_Layout, "Το Είδος Παρακολουθεί Serial Number. Επιλέξτε ένα από τα διαθέσιμα.", MessageBoxButtons.OKCancel)
 
                     If Prompt_Value = DialogResult.OK Then
-                        Dim rt As String = Pick_SN_Layout.Selected_Serial
-                        If rt <> "" Then
+                        Dim Picked_Serial As String = Pick_SN_Layout.Selected_Serial
+                        If Picked_Serial <> "" Then
                             ' Έλεγχος διαθεσιμότητας Serial Number
-                            Dim SN_EXIST As Long = RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].i32 WHERE p010 = '2' AND p02 = '" + MySqlHelper.EscapeString(rt) + "'")
+                            Dim SN_EXIST As Long = RETURN_SINGLE_VALUE_LONG("SELECT COUNT(*) FROM [PEG_DB].i32 WHERE p010 = '2' AND p02 = '" + MySqlHelper.EscapeString(Picked_Serial) + "'")
                             If SN_EXIST = 0 Then
                                 ' Ψάχνουμε για το είδος βάσει SN
-                                TXT_Search.Text = rt
+                                TXT_Search.Text = Picked_Serial
                                 Fr_Do_Anazhthsh()
                             End If
                         End If
