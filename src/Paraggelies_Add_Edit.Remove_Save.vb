@@ -216,8 +216,8 @@ Partial Public Class Paraggelies_Add_Edit
                             GET_REM_For_ERP_Update() & "WHERE nr01 = '" & Do_Edit_ID & "'")
 
                 For iRow As Integer = 0 To GV_List.DataRowCount - 1
-                    Dim str01 As String = GV_List.GetRowCellValue(iRow, "Α/Α").ToString
-                    If str01 = "-1" Then
+                    Dim Line_AA As String = GV_List.GetRowCellValue(iRow, "Α/Α").ToString
+                    If Line_AA = "-1" Then
                         Move_From_Table_To_Dels("a58", CInt(GV_List.GetRowCellValue(iRow, "Κωδ. Εγγραφής Είδους")))
 
                         'delete m1_paraggelies_eggrafes
