@@ -136,10 +136,9 @@ Public Class Paraggelies_pososta_settings_Add_Edit
                         COUNT(*)
                     FROM [DEM_DB].m1_paraggelies_pososta_settings
                     WHERE ypoomades LIKE '%[" & Ypoomades(i).Trim & "]%'" & If(Do_Edit = True, " AND nr01 <> '" & Do_Edit_ID.ToString & "'", "")
-                Dim SelectWHR = RETURN_SINGLE_VALUE_LONG(SqlSelect)
 
                 ' One clash aborts the whole save before anything is written.
-                If SelectWHR > 0 Then
+                If RETURN_SINGLE_VALUE_LONG(SqlSelect) > 0 Then
                     XtraMessageBox.Show(Me, "Οι Υποομάδες ειδών που έχετε επιλέξει υπάρχουν και σε άλλη εγγραφή.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
                 End If
             Next
