@@ -173,7 +173,7 @@ Partial Public Class Syndromes_Ananewsh
                     If e.RowHandle <> -2147483647 Then
                         If e.CellValue IsNot Nothing Then
 
-                            Select Case CType(e.CellValue, Object).ToString
+                            Select Case e.CellValue.ToString
                                 Case "Ανανέωση"
                                     e.RepositoryItem = TextEdit_Ananewsh
                                 Case "Επέκταση"
@@ -215,7 +215,7 @@ Partial Public Class Syndromes_Ananewsh
                     If e.RowHandle <> -2147483647 Then
                         Select Case e.Column.FieldName
                             Case "Τύπος Ανανέωσης"
-                                Select Case CType(e.CellValue, Object).ToString
+                                Select Case e.CellValue.ToString
                                     Case "Ανανέωση"
                                         e.Appearance.BackColor = Color.Plum
                                     Case "Επέκταση"
@@ -308,7 +308,7 @@ Partial Public Class Syndromes_Ananewsh
                 Else
 
                     DT_Enarkshs.DateTime = Fr_Calc_Hm_Enarkshs()
-                    SPIN_Posothta.Value = CType(Fr_Find_Last_Posothta(), Long)
+                    SPIN_Posothta.Value = Fr_Find_Last_Posothta()
 
                 End If
 
@@ -344,7 +344,7 @@ Partial Public Class Syndromes_Ananewsh
 
                 ' A credit can only take back what was bought. For example, a last quantity of 5
                 ' allows -5 to -1.
-                SPIN_Posothta.Properties.MinValue = CType(Fr_Find_Last_Posothta() * (-1), Long)
+                SPIN_Posothta.Properties.MinValue = Fr_Find_Last_Posothta() * (-1)
                 SPIN_Posothta.Properties.MaxValue = (-1)
 
                 If Do_Edit = False Then
@@ -373,8 +373,8 @@ Partial Public Class Syndromes_Ananewsh
 
         ' A price typed freely is not overwritten. Only prices taken from the subscription or the
         ' renewal are recomputed.
-        If CType(Combo_Timh_Agoras_From.EditValue, Object).ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Agoras()
-        If CType(Combo_Timh_Pwlhshs_From.EditValue, Object).ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Pwlhshs()
+        If Combo_Timh_Agoras_From.EditValue.ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Agoras()
+        If Combo_Timh_Pwlhshs_From.EditValue.ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Pwlhshs()
 
     End Sub
 
@@ -382,8 +382,8 @@ Partial Public Class Syndromes_Ananewsh
 
         Fr_Ypologismos_Hm_Lhkshs()
 
-        If CType(Combo_Timh_Agoras_From.EditValue, Object).ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Agoras()
-        If CType(Combo_Timh_Pwlhshs_From.EditValue, Object).ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Pwlhshs()
+        If Combo_Timh_Agoras_From.EditValue.ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Agoras()
+        If Combo_Timh_Pwlhshs_From.EditValue.ToString <> "Ελεύθερη" Then Fr_Ypologismos_Timhs_Pwlhshs()
 
     End Sub
 
@@ -393,7 +393,7 @@ Partial Public Class Syndromes_Ananewsh
 
             If Combo_Typos_Ananewshs.EditValue IsNot Nothing Then
 
-                Select Case CType(Combo_Typos_Ananewshs.EditValue, Object).ToString
+                Select Case Combo_Typos_Ananewshs.EditValue.ToString
 
                     Case "Ανανέωση"
 
@@ -443,7 +443,7 @@ Partial Public Class Syndromes_Ananewsh
 
             If Combo_Typos_Ananewshs.EditValue IsNot Nothing Then
 
-                Select Case CType(Combo_Typos_Ananewshs.EditValue, Object).ToString
+                Select Case Combo_Typos_Ananewshs.EditValue.ToString
 
                     Case "Ανανέωση"
 
@@ -503,7 +503,7 @@ Partial Public Class Syndromes_Ananewsh
 
                 ' Setting this value recomputes the purchase price through its own change handler
                 ' while fragmentation is checked.
-                Spin_Stoixeia_Tim_Agoras.EditValue = CType(If(IsNumeric(tmp_Var), CType(tmp_Var, Double), 0), Double)
+                Spin_Stoixeia_Tim_Agoras.EditValue = If(IsNumeric(tmp_Var), CType(tmp_Var, Double), 0)
 
             End If
 
@@ -520,7 +520,7 @@ Partial Public Class Syndromes_Ananewsh
 
         ' Derived prices are read-only and a free price stays editable. The price is recomputed
         ' either way.
-        Select Case CType(Combo_Timh_Agoras_From.EditValue, Object).ToString
+        Select Case Combo_Timh_Agoras_From.EditValue.ToString
 
             Case "Από Συνδρομή", "Από Ανανέωση"
 
@@ -548,7 +548,7 @@ Partial Public Class Syndromes_Ananewsh
 
     Private Sub Combo_Timh_Pwlhshs_From_EditValueChanged(sender As Object, e As EventArgs) Handles Combo_Timh_Pwlhshs_From.EditValueChanged
 
-        Select Case CType(Combo_Timh_Pwlhshs_From.EditValue, Object).ToString
+        Select Case Combo_Timh_Pwlhshs_From.EditValue.ToString
 
             Case "Από Συνδρομή", "Από Ανανέωση"
 
