@@ -223,15 +223,15 @@ Partial Public Class Syndromes_Send_Info
                     ' Group summaries are cleared before adding, so these items appear only once.
                     .GroupSummary.Clear()
                     ' Items tied to a column show under that column in the group footer.
-                    CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", .Columns("Κωδ."), "# {0} # "))
-                    CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Πρόβλεψη Τιμής Ανανέωσης", .Columns("Πρόβλεψη Τιμής Ανανέωσης"), "{0:0,#.00} € "))
-                    CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Σύνολο Ανανεώσεων", .Columns("Σύνολο Ανανεώσεων"), "# {0} # "))
+                    GV_List.GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", .Columns("Κωδ."), "# {0} # "))
+                    GV_List.GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Πρόβλεψη Τιμής Ανανέωσης", .Columns("Πρόβλεψη Τιμής Ανανέωσης"), "{0:0,#.00} € "))
+                    GV_List.GroupSummary.Add(New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Σύνολο Ανανεώσεων", .Columns("Σύνολο Ανανεώσεων"), "# {0} # "))
 
                     ' Items with no column show in the group row text. For example, a group of 12
                     ' rows reads " [Σύνολο Συνδρομών = 12 ] ".
                     Dim Grid_Band_Level_One_Col_Sum_Count1 As New DevExpress.XtraGrid.GridGroupSummaryItem With {.FieldName = "Κωδ.", .DisplayFormat = " [Σύνολο Συνδρομών = {0} ] ", .SummaryType = DevExpress.Data.SummaryItemType.Count}
                     Dim Grid_Band_Level_One_Col_Sum_Sum_Pros_Timh_Synrom As New DevExpress.XtraGrid.GridGroupSummaryItem With {.FieldName = "Πρόβλεψη Τιμής Ανανέωσης", .DisplayFormat = " [Πρόβλεψη Τιμής Ανανέωσης = {0:0,#.00} € ] ", .SummaryType = DevExpress.Data.SummaryItemType.Sum}
-                    CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {Grid_Band_Level_One_Col_Sum_Count1, Grid_Band_Level_One_Col_Sum_Sum_Pros_Timh_Synrom})
+                    GV_List.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {Grid_Band_Level_One_Col_Sum_Count1, Grid_Band_Level_One_Col_Sum_Sum_Pros_Timh_Synrom})
 
                 End If
 
