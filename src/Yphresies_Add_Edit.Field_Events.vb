@@ -117,10 +117,10 @@ Partial Public Class Yphresies_Add_Edit
         ' The flag and the grid's CopyColumnHeaders option are set together so they stay in step.
         If TryCast(sender, DXMenuCheckItem).Checked Then
             Copy_Headers_Enabled = True
-            CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.True
+            GV_List.OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.True
         Else
             Copy_Headers_Enabled = False
-            CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.False
+            GV_List.OptionsClipboard.CopyColumnHeaders = DevExpress.Utils.DefaultBoolean.False
         End If
     End Sub
 
@@ -128,8 +128,8 @@ Partial Public Class Yphresies_Add_Edit
         Try
             ' Both copy commands share one ClipboardMode setting, so each sets its own mode right
             ' before copying.
-            CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.PlainText
-            CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).CopyToClipboard()
+            GV_List.OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.PlainText
+            GV_List.CopyToClipboard()
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (OnCopy_PainText_ItemClick)." & Chr(13) & Chr(10) &
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -137,8 +137,8 @@ Partial Public Class Yphresies_Add_Edit
     End Sub
     Private Sub OnCopy_Formated_ItemClick(sender As Object, e As EventArgs)
         Try
-            CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.Formatted
-            CType(GV_List, DevExpress.XtraGrid.Views.Grid.GridView).CopyToClipboard()
+            GV_List.OptionsClipboard.ClipboardMode = DevExpress.Export.ClipboardMode.Formatted
+            GV_List.CopyToClipboard()
         Catch ex As Exception
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (OnCopy_Formated_ItemClick)." & Chr(13) & Chr(10) &
                                 "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Hand)
