@@ -117,12 +117,12 @@ Partial Public Class Yphresies_Kerdos
         Dim Item As DXMenuCheckItem = TryCast(sender, DXMenuCheckItem)
         If Item.Checked Then
             Copy_Headers_Enabled = True
-            CType(GV_List, GridView).OptionsClipboard.CopyColumnHeaders = DefaultBoolean.True
-            CType(GV_Ananewseis, GridView).OptionsClipboard.CopyColumnHeaders = DefaultBoolean.True
+            GV_List.OptionsClipboard.CopyColumnHeaders = DefaultBoolean.True
+            GV_Ananewseis.OptionsClipboard.CopyColumnHeaders = DefaultBoolean.True
         Else
             Copy_Headers_Enabled = False
-            CType(GV_List, GridView).OptionsClipboard.CopyColumnHeaders = DefaultBoolean.False
-            CType(GV_Ananewseis, GridView).OptionsClipboard.CopyColumnHeaders = DefaultBoolean.False
+            GV_List.OptionsClipboard.CopyColumnHeaders = DefaultBoolean.False
+            GV_Ananewseis.OptionsClipboard.CopyColumnHeaders = DefaultBoolean.False
         End If
     End Sub
 
