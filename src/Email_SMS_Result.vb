@@ -566,7 +566,7 @@ If(Combo_Xrhsths.EditValue.ToString = "", "", "AND Send_To_Logs.remfuser = '[%%K
         Try
             ' Clearing the items leaves the grids' built-in context menus empty. e.Menu can be
             ' Nothing for some areas, and the empty Catch absorbs the exception that follows.
-            CType(e.Menu, DevExpress.Utils.Menu.DXSubMenuItem).Items.Clear()
+            e.Menu.Items.Clear()
         Catch ex As Exception
 
         End Try
