@@ -90,8 +90,8 @@ Partial Public Class Syndromes_Ananewsh
 
             If e.MenuType = DevExpress.XtraGrid.Views.Grid.GridMenuType.Column Then
                 ' Column menus keep their defaults except clear sorting and column customization.
-                CType(e.Menu, DevExpress.XtraGrid.Menu.ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnClearSorting)
-                CType(e.Menu, DevExpress.XtraGrid.Menu.ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnColumnCustomization)
+                e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnClearSorting)
+                e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnColumnCustomization)
             End If
 
         Catch ex As Exception
