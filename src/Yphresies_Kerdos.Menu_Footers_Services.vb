@@ -28,13 +28,13 @@ Partial Public Class Yphresies_Kerdos
         Try
             ' Handles above -1 are data rows, so group rows and empty space keep the default menu.
             If (e.MenuType = GridMenuType.Row AndAlso e.HitInfo.Column IsNot Nothing AndAlso e.HitInfo.RowHandle > -1) Then
-                DirectCast(e.Menu, DXSubMenuItem).Items.Clear()
+                e.Menu.Items.Clear()
 
                 ' The check state comes from the form-level flag, so the menu shows the last
                 ' choice on either view.
-                DirectCast(e.Menu, DXSubMenuItem).Items.Add(New DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
-                DirectCast(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
-                DirectCast(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
+                e.Menu.Items.Add(New DXMenuCheckItem("Ενεργοποίηση Κεφαλίδων", Copy_Headers_Enabled, My.Resources.grid_16x16, AddressOf OnHeaders_Enabled_ItemCheck))
+                e.Menu.Items.Add(New DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, My.Resources.copy_16x16))
+                e.Menu.Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
             End If
 
             If e.MenuType = GridMenuType.Column Then
@@ -43,11 +43,11 @@ Partial Public Class Yphresies_Kerdos
                 Select Case g.Name.ToString
                     '---------------------Grid Collection Right Control Click-------------------------------------------------'
                     Case "View_Main"
-                        CType(e.Menu, DevExpress.XtraGrid.Menu.ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnShowMoreColumns)
-                        CType(e.Menu, DevExpress.XtraGrid.Menu.ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnColumnCustomization)
+                        e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnShowMoreColumns)
+                        e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnColumnCustomization)
                     Case "View_Ananewseis"
-                        CType(e.Menu, DevExpress.XtraGrid.Menu.ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnShowMoreColumns)
-                        CType(e.Menu, DevExpress.XtraGrid.Menu.ViewMenu).Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnColumnCustomization)
+                        e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnShowMoreColumns)
+                        e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnColumnCustomization)
                 End Select
             End If
 
