@@ -151,8 +151,8 @@ Partial Public Class Yphresies
                         GV_Yphresies_Ana_Etos.Bands(i).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
                         GV_Yphresies_Ana_Etos.Bands(i).AppearanceHeader.FontStyleDelta = FontStyle.Bold
                         For j = 0 To GV_Yphresies_Ana_Etos.Bands(i).Columns.Count - 1
-                            CType(GV_Yphresies_Ana_Etos.Bands(i).Columns(j), DevExpress.XtraGrid.Columns.GridColumn).AppearanceHeader.BackColor = GV_Yphresies_Ana_Etos.Bands(i).AppearanceHeader.BackColor
-                            CType(GV_Yphresies_Ana_Etos.Bands(i).Columns(j), DevExpress.XtraGrid.Columns.GridColumn).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                            GV_Yphresies_Ana_Etos.Bands(i).Columns(j).AppearanceHeader.BackColor = GV_Yphresies_Ana_Etos.Bands(i).AppearanceHeader.BackColor
+                            GV_Yphresies_Ana_Etos.Bands(i).Columns(j).AppearanceHeader.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
                         Next
                     Next
                     ' Icons are tested from the highest threshold down, and a value takes the
@@ -181,28 +181,28 @@ Partial Public Class Yphresies
                     ' Inside the With block, FormatRules belongs to GV_Yphresies_Ana_Etos.
                     .FormatRules.Add(New GridFormatRule With {.Column = GV_Yphresies_Ana_Etos.Columns("Μέσος Όρος Κέρδους"), .Rule = formatConditionRuleIconSet})
 
-                    CType(GV_Yphresies_Ana_Etos.Columns("Κωδ."), DevExpress.XtraGrid.Columns.GridColumn).Width = 120
-                    CType(GV_Yphresies_Ana_Etos.Columns("Έτος"), DevExpress.XtraGrid.Columns.GridColumn).Width = 120
-                    CType(GV_Yphresies_Ana_Etos.Columns("Ανανεώσεις"), DevExpress.XtraGrid.Columns.GridColumn).Width = 120
+                    GV_Yphresies_Ana_Etos.Columns("Κωδ.").Width = 120
+                    GV_Yphresies_Ana_Etos.Columns("Έτος").Width = 120
+                    GV_Yphresies_Ana_Etos.Columns("Ανανεώσεις").Width = 120
 
-                    CType(GV_Yphresies_Ana_Etos.Columns("Κωδ."), DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-                    CType(GV_Yphresies_Ana_Etos.Columns("Έτος"), DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                    GV_Yphresies_Ana_Etos.Columns("Κωδ.").AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+                    GV_Yphresies_Ana_Etos.Columns("Έτος").AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
 
-                    CType(GV_Yphresies_Ana_Etos.Columns("Αγορές"), DevExpress.XtraGrid.Columns.GridColumn).Width = 180
-                    CType(GV_Yphresies_Ana_Etos.Columns("Πωλήσεις"), DevExpress.XtraGrid.Columns.GridColumn).Width = 180
-                    CType(GV_Yphresies_Ana_Etos.Columns("Κέρδος"), DevExpress.XtraGrid.Columns.GridColumn).Width = 180
-                    CType(GV_Yphresies_Ana_Etos.Columns("Μέσος Όρος Κέρδους"), DevExpress.XtraGrid.Columns.GridColumn).Width = 180
+                    GV_Yphresies_Ana_Etos.Columns("Αγορές").Width = 180
+                    GV_Yphresies_Ana_Etos.Columns("Πωλήσεις").Width = 180
+                    GV_Yphresies_Ana_Etos.Columns("Κέρδος").Width = 180
+                    GV_Yphresies_Ana_Etos.Columns("Μέσος Όρος Κέρδους").Width = 180
 
                     ' Count on Έτος counts the rows, with one row per year.
-                    CType(GV_Yphresies_Ana_Etos.Columns("Έτος"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Έτος", "# {0} # "))
+                    GV_Yphresies_Ana_Etos.Columns("Έτος").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Έτος", "# {0} # "))
 
-                    CType(GV_Yphresies_Ana_Etos.Columns("Ανανεώσεις"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ανανεώσεις", "# {0} # "))
-                    CType(GV_Yphresies_Ana_Etos.Columns("Αγορές"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Αγορές", "{0:0,#.00} € "))
-                    CType(GV_Yphresies_Ana_Etos.Columns("Πωλήσεις"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Πωλήσεις", "{0:0,#.00} € "))
-                    CType(GV_Yphresies_Ana_Etos.Columns("Κέρδος"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κέρδος", "{0:0,#.00} € "))
+                    GV_Yphresies_Ana_Etos.Columns("Ανανεώσεις").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ανανεώσεις", "# {0} # "))
+                    GV_Yphresies_Ana_Etos.Columns("Αγορές").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Αγορές", "{0:0,#.00} € "))
+                    GV_Yphresies_Ana_Etos.Columns("Πωλήσεις").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Πωλήσεις", "{0:0,#.00} € "))
+                    GV_Yphresies_Ana_Etos.Columns("Κέρδος").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Κέρδος", "{0:0,#.00} € "))
                     ' A Custom summary has no value of its own. It shows only what the view's
                     ' custom summary calculation supplies.
-                    CType(GV_Yphresies_Ana_Etos.Columns("Μέσος Όρος Κέρδους"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Custom, "Μέσος Όρος Κέρδους", "{0:0,#.00} € "))
+                    GV_Yphresies_Ana_Etos.Columns("Μέσος Όρος Κέρδους").Summary.Add(New GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Custom, "Μέσος Όρος Κέρδους", "{0:0,#.00} € "))
 
                 End If
 
