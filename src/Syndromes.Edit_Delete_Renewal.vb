@@ -23,7 +23,7 @@ Partial Public Class Syndromes
                 Exit Sub
             End If
 
-            Dim CurRowIndex As Integer = CInt(Me.GV_List.FocusedRowHandle)
+            Dim CurRowIndex As Integer = Me.GV_List.FocusedRowHandle
 
             Record_ID = CInt(Me.GV_List.GetRowCellValue(CurRowIndex, "Κωδ."))
 
