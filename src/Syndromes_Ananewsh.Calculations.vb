@@ -163,7 +163,7 @@ Partial Public Class Syndromes_Ananewsh
                     End Select
                     ' The end date is inclusive. A one-month period starting on the 1st ends on
                     ' the last day of that month, not on the 1st of the next.
-                    DT_Lhkshs.EditValue = CDate(DT_Lhkshs.DateTime).AddDays(-1)
+                    DT_Lhkshs.EditValue = DT_Lhkshs.DateTime.AddDays(-1)
 
                 ' Here the dates drive the period: the duration is recomputed as an inclusive day
                 ' count.
