@@ -3,7 +3,7 @@ Imports DevExpress.XtraEditors
 Partial Public Class Yphresies_Add_Edit
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub Syndromes_Yphresies_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Yphresies_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' check if the splash screen is visible
             If SplashScreenManager1.IsSplashFormVisible = False Then
