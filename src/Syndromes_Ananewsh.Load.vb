@@ -128,7 +128,7 @@ Partial Public Class Syndromes_Ananewsh
 
     End Sub
 
-    Private Sub Syndromes_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Syndromes_Ananewsh_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
         Try
 
