@@ -60,7 +60,7 @@ Partial Public Class Syndromes_Send_Info
 
 	' ----------------------------------------------------------------------------------------------------
 
-	Private Sub Syndromes_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+	Private Sub Syndromes_Send_Info_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 		' Reset before the layout loop, so both toggles are off whenever the layouts are saved.
 		Chk_Show_Find.Checked = False

@@ -24,7 +24,7 @@ Partial Public Class Syndromes_Send_Info
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Load Events"
-    Private Sub Syndromes_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Syndromes_Send_Info_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
 
             ' Fr_Load_Defaults catches its own errors, so if it fails the filter and view setup
@@ -43,7 +43,7 @@ Partial Public Class Syndromes_Send_Info
             XtraMessageBox.Show("Μη Αναμενόμενο Σφάλμα (Syndromes_Load)." & vbCrLf & "Σφάλμα: " & ex.Message & " " & If(ex.InnerException IsNot Nothing, ex.InnerException.ToString(), ""), "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Private Sub Syndromes_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Syndromes_Send_Info_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
 
             ' DoEvents lets pending window messages run so the form is drawn before the refresh
