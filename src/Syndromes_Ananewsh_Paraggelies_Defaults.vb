@@ -478,7 +478,7 @@ shmeiwseis             = '" & EscapeSTR(String_Limit(MEMO_Shmeiwseis.Text, 250))
         Me.Close()
     End Sub
 
-    Private Sub Paraggelies_Proepiloges_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Syndromes_Ananewsh_Paraggelies_Defaults_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Dispose()
     End Sub
 End Class
