@@ -74,10 +74,10 @@ Partial Public Class Syndromes
     End Sub
 
     ''' <summary>
-    ''' Despite the name, this handles only GV_Ananewseis. It gives each renewal type its own
+    ''' Gives each renewal type in GV_Ananewseis its own
     ''' editor. The new-item row, empty cells and unknown types keep the column's default editor.
     ''' </summary>
-    Private Sub GV_List_CustomRowCellEdit(sender As Object, e As CustomRowCellEditEventArgs) Handles GV_Ananewseis.CustomRowCellEdit
+    Private Sub GV_Ananewseis_CustomRowCellEdit(sender As Object, e As CustomRowCellEditEventArgs) Handles GV_Ananewseis.CustomRowCellEdit
         Try
 
             If {"Τύπος Ανανέωσης"}.Contains(e.Column.FieldName) = False Then
