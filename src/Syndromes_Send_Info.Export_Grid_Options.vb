@@ -310,7 +310,7 @@ Partial Public Class Syndromes_Send_Info
     End Sub
 
     '----------------------------------------------------------------------------------------------------
-    Private Sub GV_List_CustomRowCellEdit(sender As Object, e As CustomRowCellEditEventArgs) Handles GV_Ananewseis.CustomRowCellEdit
+    Private Sub GV_Ananewseis_CustomRowCellEdit(sender As Object, e As CustomRowCellEditEventArgs) Handles GV_Ananewseis.CustomRowCellEdit
         Try
             ' Only the renewal type column gets a per-row editor.
             If Not New String() {"Τύπος Ανανέωσης"}.Contains(e.Column.FieldName) Then Exit Sub
