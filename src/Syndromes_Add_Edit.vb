@@ -304,7 +304,7 @@ ORDER BY p0400 ASC, p19 ASC"
     End Sub
 
     ' Set Conditional Formating Based on the ''X'' state
-    Private Sub LUE_Pelates_CustomDrawCell(sender As Object, e As LookUpCustomDrawCellArgs) Handles LUE_Pelaths.CustomDrawCell
+    Private Sub LUE_Pelaths_CustomDrawCell(sender As Object, e As LookUpCustomDrawCellArgs) Handles LUE_Pelaths.CustomDrawCell
         ' Selected rows are skipped so the red or green fill does not hide the selection
         ' highlight.
         If e.IsRowSelected = False Then
