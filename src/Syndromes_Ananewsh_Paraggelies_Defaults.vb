@@ -401,7 +401,7 @@ Public Class Syndromes_Ananewsh_Paraggelies_Defaults
     ''' Each row's description cell is painted with that row's Χρώμα, taken from Katastaseis by row
     ''' index. Any error is swallowed, so the cell keeps its default look.
     ''' </summary>
-    Private Sub LUE_Lian_Katastash_CustomDrawCell(sender As Object, e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs) Handles LUE_Katastash.CustomDrawCell
+    Private Sub LUE_Katastash_CustomDrawCell(sender As Object, e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs) Handles LUE_Katastash.CustomDrawCell
         Try
             If e.Column.FieldName = "Περιγραφή" Then
                 Dim backcolor As Integer = CInt(TMP_DataSet.Tables("Katastaseis").Rows(e.RowIndex)("Χρώμα"))
