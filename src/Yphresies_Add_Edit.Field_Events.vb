@@ -145,7 +145,7 @@ Partial Public Class Yphresies_Add_Edit
         End Try
     End Sub
 
-    Private Sub LUE_Eidh_EditValueChanged(sender As Object, e As EventArgs) Handles LUE_Eidh_ERP.EditValueChanged
+    Private Sub LUE_Eidh_ERP_EditValueChanged(sender As Object, e As EventArgs) Handles LUE_Eidh_ERP.EditValueChanged
         Try
             ' Setting EditValue to "" elsewhere, as CHK_Mono_Energa_CheckedChanged and
             ' RDG_Typos_EditValueChanged do, lands here and zeroes both prices. A Nothing value
@@ -208,7 +208,7 @@ Partial Public Class Yphresies_Add_Edit
         End If
     End Sub
 
-    Private Sub LUE_Eidh_CustomDrawCell(sender As Object, e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs) Handles LUE_Eidh_ERP.CustomDrawCell, LUE_Eidh_Katakermatismou.CustomDrawCell
+    Private Sub LUE_Eidh_ERP_CustomDrawCell(sender As Object, e As DevExpress.XtraEditors.Popup.LookUpCustomDrawCellArgs) Handles LUE_Eidh_ERP.CustomDrawCell, LUE_Eidh_Katakermatismou.CustomDrawCell
         ' This matches on the displayed text "Όχι", so it depends on how the lookup renders the
         ' "Ενεργό" column.
         If e.Column.FieldName = "Ενεργό" AndAlso e.DisplayText.ToString = "Όχι" Then
@@ -218,7 +218,7 @@ Partial Public Class Yphresies_Add_Edit
 
     Private Sub CHK_Mono_Energa_CheckedChanged(sender As Object, e As EventArgs) Handles CHK_Mono_Energa.CheckedChanged
         ' Clearing the selection first also clears its code and both prices through
-        ' LUE_Eidh_EditValueChanged, before the item list is reloaded.
+        ' LUE_Eidh_ERP_EditValueChanged, before the item list is reloaded.
         LUE_Eidh_ERP.EditValue = ""
         Fr_Refresh_List_Eidwn()
     End Sub
