@@ -226,7 +226,7 @@ Partial Public Class Yphresies
     ''' Only GV_Agores handles row (group) footers, drawn like the total footer but with a red
     ''' frame.
     ''' </summary>
-    Private Sub GV_List_CustomDrawRowFooterCell(ByVal sender As Object, ByVal e As FooterCellCustomDrawEventArgs) Handles GV_Agores.CustomDrawRowFooterCell
+    Private Sub GV_Agores_CustomDrawRowFooterCell(ByVal sender As Object, ByVal e As FooterCellCustomDrawEventArgs) Handles GV_Agores.CustomDrawRowFooterCell
         Try
             If Not e.Column.Visible Then Exit Sub
             If Not {"Κωδ.", "Τιμή Αγοράς"}.Contains(e.Column.FieldName) Then Exit Sub

@@ -23,7 +23,7 @@ Partial Public Class Yphresies
     ''' refreshes the item row, the purchase row, and the related subscription and renewal rows on
     ''' the Syndromes form.
     ''' </summary>
-    Private Sub BTN_Agores_Eidous_Edit_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Agores_Edit.ItemClick
+    Private Sub BTN_Agores_Edit_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BTN_Agores_Edit.ItemClick
 
         Dim ID As Integer = -1
         Try
