@@ -54,7 +54,7 @@ Partial Public Class Syndromes_Send_Info
 		End Try
 	End Sub
 
-	Private Sub BTN_Paraggelies_Settings_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rythmish.ItemClick
+	Private Sub BTN_Rythmish_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Rythmish.ItemClick
 		Syndromes_Automation_Settings.ShowDialog(Me)
 	End Sub
 
