@@ -83,14 +83,14 @@ Partial Public Class Yphresies
 
                 ' GROUP_CONCAT returns every renewal code tied to this split item as one
                 ' comma-separated string, such as "12,15,20". That string is passed on as a list.
-                Dim KdwnKwds As String = RETURN_SINGLE_VALUE("SELECT
+                Dim Kwdikoi_Ananewsewn As String = RETURN_SINGLE_VALUE("SELECT
                         GROUP_CONCAT(ananewseis.nr01)
                     FROM [DEM_DB].m0_syndromes_ananewseis       AS `ananewseis`
                     LEFT JOIN [DEM_DB].m0_syndromes             AS `syndromes` ON ananewseis.nr01_syndromhs = syndromes.nr01
                     LEFT JOIN [DEM_DB].m0_syndromes_yphresies   AS `yphresies` ON syndromes.nr01_yphresias  = yphresies.nr01
                     WHERE yphresies.nr01_eidous_katakermatismou = '" & KwdYphr & "'")
 
-                My.Forms.Syndromes.Fr_Search_After_Add_Edit_GV_Ananewseis(KdwnKwds)
+                My.Forms.Syndromes.Fr_Search_After_Add_Edit_GV_Ananewseis(Kwdikoi_Ananewsewn)
                 For Each Edited_Row As DataRow In My.Forms.Syndromes.TMP_DataSet.Tables("View_Ananewseis_Edited_Rows").Rows
                     For Each Found_Row As DataRow In My.Forms.Syndromes.TMP_DataSet.Tables("View_Ananewseis").Select("[Κωδ.] = " & Edited_Row("Κωδ.").ToString)
                         Dim Row_Index As Integer = My.Forms.Syndromes.TMP_DataSet.Tables("View_Ananewseis").Rows.IndexOf(Found_Row)
@@ -164,14 +164,14 @@ Partial Public Class Yphresies
                         Next
                     Next
 
-                    Dim KdwnKwds As String = RETURN_SINGLE_VALUE("SELECT
+                    Dim Kwdikoi_Ananewsewn As String = RETURN_SINGLE_VALUE("SELECT
                         GROUP_CONCAT(ananewseis.nr01)
                     FROM [DEM_DB].m0_syndromes_ananewseis       AS `ananewseis`
                     LEFT JOIN [DEM_DB].m0_syndromes             AS `syndromes` ON ananewseis.nr01_syndromhs = syndromes.nr01
                     LEFT JOIN [DEM_DB].m0_syndromes_yphresies   AS `yphresies` ON syndromes.nr01_yphresias  = yphresies.nr01
                     WHERE yphresies.nr01_eidous_katakermatismou = '" & Kwd_Eidous_Katakermatismou & "'")
 
-                    My.Forms.Syndromes.Fr_Search_After_Add_Edit_GV_Ananewseis(KdwnKwds)
+                    My.Forms.Syndromes.Fr_Search_After_Add_Edit_GV_Ananewseis(Kwdikoi_Ananewsewn)
                     For Each Edited_Row As DataRow In My.Forms.Syndromes.TMP_DataSet.Tables("View_Ananewseis_Edited_Rows").Rows
                         For Each Found_Row As DataRow In My.Forms.Syndromes.TMP_DataSet.Tables("View_Ananewseis").Select("[Κωδ.] = " & Edited_Row("Κωδ.").ToString)
                             Dim Row_Index As Integer = My.Forms.Syndromes.TMP_DataSet.Tables("View_Ananewseis").Rows.IndexOf(Found_Row)
