@@ -177,10 +177,10 @@ Partial Public Class Yphresies_Kerdos
 
             ' A failure saving one view is ignored, and the remaining views are still saved.
             Try
-                Dim mStreamu As New MemoryStream()
-                TryCast(View, BandedGridView).SaveLayoutToStream(mStreamu)
+                Dim Layout_Stream As New MemoryStream()
+                TryCast(View, BandedGridView).SaveLayoutToStream(Layout_Stream)
 
-                Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, mStreamu.ToArray())
+                Save_Grid_Layout(Name, TryCast(View, BandedGridView).Name, Layout_Stream.ToArray())
             Catch ex As Exception
             End Try
 
