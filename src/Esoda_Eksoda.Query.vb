@@ -31,12 +31,12 @@ Partial Public Class Esoda_Eksoda
 
             '============================================================================ Καθαρισμός DataSet
 
-            For TMP_iTMP_i As Integer = 0 To TMP_DataSet.Tables.Count - 1 Step 1
+            For Table_Index As Integer = 0 To TMP_DataSet.Tables.Count - 1 Step 1
                 ' Relations.Add at the end puts a unique constraint on View_Main.Έτη and a foreign
                 ' key constraint on View_Mhnes.Έτη. These and the relation must be gone before
                 ' Tables.Remove below, because a table that a relation or constraint still points
                 ' at cannot be removed.
-                TMP_DataSet.Tables(TMP_iTMP_i).Constraints.Clear()
+                TMP_DataSet.Tables(Table_Index).Constraints.Clear()
             Next
 
             ' This also frees the name "Level_Mhnes", since adding a relation under a name already
