@@ -11,7 +11,7 @@ Imports DevExpress.XtraGrid.Views.BandedGrid
 Partial Public Class Doctors_Report
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub GV_Serials_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
+    Private Sub GV_List_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
         Try
             ' Band colour is copied only inside the customization form. AllowColoring lets the
             ' skin show the BackColor.
@@ -24,7 +24,7 @@ Partial Public Class Doctors_Report
         End Try
     End Sub
 
-    Private Sub GV_Serials_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
+    Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
         Try
             If e.Info.CustomizationForm AndAlso (e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
                 e.Appearance.BackColor = e.Column.AppearanceHeader.BackColor
@@ -41,7 +41,7 @@ Partial Public Class Doctors_Report
         e.Appearance.ForeColor = Color.Blue
     End Sub
 
-    Private Sub GV_Serials_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
+    Private Sub GV_List_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         Try
             If e.MenuType = DevExpress.XtraGrid.Views.Grid.GridMenuType.Row Then
                 If e.HitInfo.Column IsNot Nothing Then
@@ -60,7 +60,7 @@ Partial Public Class Doctors_Report
         End Try
     End Sub
 
-    Private Sub GV_Serials_CustomDrawFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
+    Private Sub GV_List_CustomDrawFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawFooterCell
         Try
             If Not e.Column.Visible Then Exit Sub
             ' Only these four total columns are custom drawn; every other footer cell keeps the
@@ -86,7 +86,7 @@ Partial Public Class Doctors_Report
     ''' <summary>
     ''' Same drawing as the main footer, applied to group footers.
     ''' </summary>
-    Private Sub GV_Serials_CustomDrawRowFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
+    Private Sub GV_List_CustomDrawRowFooterCell(sender As Object, e As DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs) Handles GV_List.CustomDrawRowFooterCell
         Try
             If Not e.Column.Visible Then Exit Sub
             If Not {"Κωδ. Κίνησης", "Τεμάχια", "Χρέωση", "Πίστωση"}.Contains(e.Column.FieldName) Then Exit Sub
@@ -104,7 +104,7 @@ Partial Public Class Doctors_Report
         End Try
     End Sub
 
-    Private Sub GV_Serials_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles GV_List.RowStyle
+    Private Sub GV_List_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles GV_List.RowStyle
         Try
             ' Negative row handles are group or special rows, which have no Τύπος value.
             If e.RowHandle < 0 Then Exit Sub
