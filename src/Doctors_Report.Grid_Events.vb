@@ -146,7 +146,7 @@ Partial Public Class Doctors_Report
         End Try
     End Sub
 
-    Private Sub Combo_Omades_EditValueChanged(sender As Object, e As EventArgs) Handles Combo_Katasthmata.EditValueChanged
+    Private Sub Combo_Katasthmata_EditValueChanged(sender As Object, e As EventArgs) Handles Combo_Katasthmata.EditValueChanged
         Fr_Load_Episthmones_After_Katasthma_Changed()
     End Sub
 
