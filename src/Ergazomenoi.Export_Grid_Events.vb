@@ -160,7 +160,7 @@ Partial Public Class Ergazomenoi
         End Try
     End Sub
 
-    Private Sub GV_Ergazomenoi_CustomDrawBandHeader(sender As Object, e As BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
+    Private Sub GV_List_CustomDrawBandHeader(sender As Object, e As BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
         'SHOW ME MY BAND COLOR
         Try
             ' Only inside the customization form do band headers show their own back color.
@@ -174,7 +174,7 @@ Partial Public Class Ergazomenoi
         End Try
     End Sub
 
-    Private Sub GV_Ergazomenoi_CustomDrawColumnHeader(sender As Object, e As ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
+    Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
         Try
             ' Same rule as for band headers, applied to column headers in the customization form.
             If e.Info.CustomizationForm AndAlso (e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
@@ -192,7 +192,7 @@ Partial Public Class Ergazomenoi
         e.Appearance.ForeColor = Color.Blue
     End Sub
 
-    Private Sub GV_Ergazomenoi_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
+    Private Sub GV_List_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         ' This local shadows the field. Sender may be a detail view, so the name checks below test
         ' the view that raised the menu.
         Dim GV_List As GridView = TryCast(sender, GridView)
