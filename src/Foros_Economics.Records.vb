@@ -353,7 +353,7 @@ Partial Public Class Foros_Economics
     ' ***
 
     ' *** Form Closing Event.
-    Private Sub Ergazomenoi_Economics_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Foros_Economics_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' *** ΑΠΑΘΕΤΕΙ ΟΛΑ ΤΑ FIND PANELS.
         Chk_Show_Find.Checked = False
         Chk_Show_Row_Filters.Checked = False
