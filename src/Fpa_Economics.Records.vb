@@ -362,7 +362,7 @@ Partial Public Class Fpa_Economics
 
 #Region "FORM_CLOSING"
 
-    Private Sub Ergazomenoi_Economics_FormClosing(sender As Object, e As Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Fpa_Economics_FormClosing(sender As Object, e As Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Both toggles are cleared before the layouts are saved, so the layouts are taken with
         ' them off.
