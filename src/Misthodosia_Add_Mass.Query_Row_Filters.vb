@@ -352,7 +352,7 @@ ergazomenos_nr01 = '" & EscapeSTR(D_Empl_ID) & "'")) > 0 Then
 '" & EscapeSTR(Name) & "', 
 'Filter', 
 '" & EscapeSTR(InputResult.ToString) & "', 
-'" & EscapeSTR(CStr(GV_List.ActiveFilterString)) & "')")
+'" & EscapeSTR(GV_List.ActiveFilterString) & "')")
 
             Fr_Load_Row_Filters()
             ' The new row is found by its name and the highest key, because its key is only known
