@@ -77,8 +77,8 @@ Partial Public Class Ergazomenoi_Economics
             ' A view that is not a BandedGridView casts to Nothing, throws, and is skipped.
             Try
                 Dim Temp_Memory As New MemoryStream
-                CType(TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView), DevExpress.XtraGrid.Views.Base.BaseView).SaveLayoutToStream(Temp_Memory)
-                Save_Grid_Layout(Name, CType(TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView), DevExpress.XtraGrid.Views.Base.BaseView).Name, Temp_Memory.ToArray)
+                TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).SaveLayoutToStream(Temp_Memory)
+                Save_Grid_Layout(Name, TryCast(Grid, DevExpress.XtraGrid.Views.BandedGrid.BandedGridView).Name, Temp_Memory.ToArray)
             Catch ex As Exception
             End Try
         Next
