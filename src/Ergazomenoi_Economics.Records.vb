@@ -19,33 +19,33 @@ Partial Public Class Ergazomenoi_Economics
     Private Sub GV_List_RowCellStyle(sender As Object, e As RowCellStyleEventArgs) Handles GV_List.RowCellStyle
         ' Any exception leaves the cell with its default look, and painting continues.
         Try
-            If Not {"Τύπος", "Χρέωση", "Προοδευτικό Υπόλοιπο"}.Contains(DirectCast(e, CustomRowCellEventArgs).Column.FieldName) Then Return
+            If Not {"Τύπος", "Χρέωση", "Προοδευτικό Υπόλοιπο"}.Contains(e.Column.FieldName) Then Return
 
             ' The new-item row has no type yet, so it gets no colouring.
-            If DirectCast(e, CustomRowCellEventArgs).RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
-                Select Case DirectCast(e, CustomRowCellEventArgs).Column.FieldName
+            If e.RowHandle <> DevExpress.XtraGrid.GridControl.NewItemRowHandle Then
+                Select Case e.Column.FieldName
                     Case "Προοδευτικό Υπόλοιπο"
                         ' The comparison is against text, so it matches only when the value
                         ' formats as "0,00" under the current culture. The running balance is
                         ' highlighted only when it is zero.
-                        If Not DirectCast(e, CustomRowCellEventArgs).CellValue.ToString = "0,00" Then Return
+                        If Not e.CellValue.ToString = "0,00" Then Return
                         e.Appearance.BackColor = Color.BurlyWood
                     Case "Τύπος", "Χρέωση"
-                        Dim tmp_Row_Type As String = GV_List.GetRowCellValue(DirectCast(e, CustomRowCellEventArgs).RowHandle, GV_List.Columns("Τύπος")).ToString
+                        Dim tmp_Row_Type As String = GV_List.GetRowCellValue(e.RowHandle, GV_List.Columns("Τύπος")).ToString
                         Select Case tmp_Row_Type
                             Case "Δώρο Χριστουγέννων", "Δώρο Πάσχα", "Επίδομα Αδείας"
                                 ' Type and charge cells are coloured by the row's type, but zero
                                 ' amounts stay uncoloured.
-                                If DirectCast(e, CustomRowCellEventArgs).CellValue.ToString = "0,00" Then Return
+                                If e.CellValue.ToString = "0,00" Then Return
                                 e.Appearance.BackColor = Color.Bisque
                             Case "Bonus"
-                                If DirectCast(e, CustomRowCellEventArgs).CellValue.ToString = "0,00" Then Return
+                                If e.CellValue.ToString = "0,00" Then Return
                                 e.Appearance.BackColor = Color.Plum
                             Case "Πληρωμή"
-                                If DirectCast(e, CustomRowCellEventArgs).CellValue.ToString = "0,00" Then Return
+                                If e.CellValue.ToString = "0,00" Then Return
                                 e.Appearance.BackColor = Color.LightGreen
                             Case "Υπόλοιπο Από Μεταφορά"
-                                If DirectCast(e, CustomRowCellEventArgs).CellValue.ToString = "0,00" Then Return
+                                If e.CellValue.ToString = "0,00" Then Return
                                 e.Appearance.BackColor = Color.Yellow
                         End Select
                 End Select
