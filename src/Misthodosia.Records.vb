@@ -309,11 +309,11 @@ Partial Public Class Misthodosia
             Question_Label2 = New DevExpress.XtraEditors.LabelControl With {
                 .Text = ""
             }
-            Dim rdgTest4 As New DevExpress.XtraEditors.RadioGroup
+            Dim New_RDG_Type As New DevExpress.XtraEditors.RadioGroup
             ' The default value is set before the items exist, so RDG_Value returns "1" even if
             ' the user never touches the group.
-            rdgTest4.EditValue = "1"
-            RDG_Type = rdgTest4
+            New_RDG_Type.EditValue = "1"
+            RDG_Type = New_RDG_Type
 
             Question_Label3 = New DevExpress.XtraEditors.LabelControl With {
                 .Text = ""
