@@ -590,7 +590,7 @@ Partial Public Class Astheneis
     Private Sub GV_List_DoubleClick(sender As Object, e As EventArgs) Handles GV_List.DoubleClick
         Try
             Dim DXClickInfo As DXMouseEventArgs = TryCast(e, DXMouseEventArgs)
-            Dim view As GridView = TryCast(TryCast(sender, GridView), GridView)
+            Dim view As GridView = TryCast(sender, GridView)
             Dim RowCell_Info As DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo = view.CalcHitInfo(DXClickInfo.Location)
             If RowCell_Info.InRow OrElse RowCell_Info.InRowCell Then
                 ' CALL PATIENT EDIT FORM WITH AUTO-SELECTION
