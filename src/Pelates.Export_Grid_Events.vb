@@ -361,7 +361,7 @@ Partial Public Class Pelates
                 ' the selection, storing each cell's customer code and column so later passes can
                 ' find the cells again even after edits move rows.
                 For i = 0 To Paste_Cells.Count - 1
-                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(i).RowHandle, CType(GV_List.Columns(x_Code), GridColumn)).ToString)
+                    Paste_List_Rows.Add(GV_List.GetRowCellValue(Paste_Cells(i).RowHandle, GV_List.Columns(x_Code)).ToString)
                     Paste_List_Cols.Add(Paste_Cells(i).Column.ToString)
                 Next
 
@@ -375,7 +375,7 @@ Partial Public Class Pelates
                 ' customer code, not by stored handle, because RefreshData after each edit can
                 ' re-sort or re-filter the grid and change row handles.
                 For i = Paste_List_Rows.Count - 1 To 0 Step -1
-                    Dim Found_Row As Integer = GV_List.LocateByDisplayText(0, CType(GV_List.Columns(x_Code), GridColumn), Paste_List_Rows.Item(i).ToString)
+                    Dim Found_Row As Integer = GV_List.LocateByDisplayText(0, GV_List.Columns(x_Code), Paste_List_Rows.Item(i).ToString)
                     If Found_Row > -1 Then
 
                         GV_List.FocusedColumn = GV_List.Columns.Item(Paste_List_Cols.Item(i).ToString)
