@@ -47,7 +47,7 @@ Partial Public Class Settings_M1_Akoustika_Typoi
                         TMP_DataSet.Tables("View_Main").ImportRow(Row)
                     Next
 
-                    Grid_Row_Index = Me.GV_List.LocateByDisplayText(0, CType(Me.GV_List.Columns("Κωδ."), GridColumn), Last_ID_Inserted.ToString)
+                    Grid_Row_Index = Me.GV_List.LocateByDisplayText(0, Me.GV_List.Columns("Κωδ."), Last_ID_Inserted.ToString)
                     If Grid_Row_Index >= 0 Then
                         Me.GV_List.ClearSelection()
                         Me.GV_List.SelectRow(Grid_Row_Index)
