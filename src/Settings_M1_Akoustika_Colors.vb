@@ -1076,13 +1076,13 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 				Next
 
 				' Επιλογή του Record με βάση το ID που προστέθηκε
-				Last_Inserted_Row_Handle = CType(GV_List, DevExpress.XtraGrid.Views.Base.ColumnView).LocateByDisplayText(0, GV_List.Columns("Κωδ."), Last_inserted_ID.ToString)
+				Last_Inserted_Row_Handle = GV_List.LocateByDisplayText(0, GV_List.Columns("Κωδ."), Last_inserted_ID.ToString)
 
 				' Αν βρέθηκε το ID, επιλέξτε και εστιάστε στο αντίστοιχο row handle
 				If Last_Inserted_Row_Handle >= 0 Then
-					CType(GV_List, DevExpress.XtraGrid.Views.Base.ColumnView).ClearSelection()
+					GV_List.ClearSelection()
 					GV_List.SelectRow(Last_Inserted_Row_Handle)
-					CType(GV_List, DevExpress.XtraGrid.Views.Base.ColumnView).FocusedRowHandle = Last_Inserted_Row_Handle
+					GV_List.FocusedRowHandle = Last_Inserted_Row_Handle
 				End If
 			End If
 		Catch ex As Exception
