@@ -1652,8 +1652,8 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Nr01 &
             ' still closes.
             Try
                 Dim ms As New IO.MemoryStream()
-                TryCast(TryCast(ColView, BandedGridView), BaseView).SaveLayoutToStream(ms)
-                Save_Grid_Layout(Me.Name, TryCast(TryCast(ColView, BandedGridView), BaseView).Name, ms.ToArray())
+                TryCast(ColView, BandedGridView).SaveLayoutToStream(ms)
+                Save_Grid_Layout(Me.Name, TryCast(ColView, BandedGridView).Name, ms.ToArray())
             Catch ex As Exception
             End Try
         Next
