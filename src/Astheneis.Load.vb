@@ -2,7 +2,7 @@ Partial Public Class Astheneis
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Load MAIN Form"
-    Private Sub Astheneis_List_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Astheneis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' This handles pending window messages so the form can paint before the slower setup
             ' starts.
