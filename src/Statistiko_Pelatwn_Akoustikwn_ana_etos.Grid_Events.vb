@@ -437,7 +437,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
 
     End Sub
 
-    Private Sub Kinhseis_Eidwn_Pwlhseis_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Statistiko_Pelatwn_Akoustikwn_ana_etos_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 

@@ -4,7 +4,7 @@ Partial Public Class Statistiko_Pelatwn_Akoustikwn_ana_etos
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Load Form"
-    Private Sub Kinhseis_Eidwn_Pwlhseis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Statistiko_Pelatwn_Akoustikwn_ana_etos_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Lets pending window messages run so the form can paint before the lookups load.
             Application.DoEvents()
