@@ -15,7 +15,7 @@ Public Class Pinakes_Poleis_Add_Edit
     'Last Inserted ID
     Public Last_Inserted_ID As Integer = 0
 
-    Private Sub Astheneis_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Pinakes_Poleis_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             If Do_Edit Then
 
