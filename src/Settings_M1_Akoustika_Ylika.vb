@@ -42,7 +42,7 @@ Public Class Settings_M1_Akoustika_Ylika
 	''' Defaults run first so the checkbox editor has its images before a column is bound to it, and
 	''' the view is built before the refresh binds data to it.
 	''' </summary>
-	Private Sub Settings_M1_Akoustika_Colors_Load(sender As Object, e As EventArgs) Handles Me.Load
+	Private Sub Settings_M1_Akoustika_Ylika_Load(sender As Object, e As EventArgs) Handles Me.Load
 
 		Try
 			Application.DoEvents()
@@ -1219,7 +1219,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Escape
 
 	'********************************************************************************************************************************
 
-	Private Sub Settings_M1_Akoustika_Colors_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+	Private Sub Settings_M1_Akoustika_Ylika_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
 		' Unchecking fires both CheckedChanged handlers, which clear the find text, the auto
 		' filter row and the column filters before the layout is saved, so those are never written
