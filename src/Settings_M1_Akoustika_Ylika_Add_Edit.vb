@@ -9,7 +9,7 @@ Public Class Settings_M1_Akoustika_Ylika_Add_Edit
     ''' Stays 0 after an edit; only an insert sets it.
     ''' </summary>
     Public Last_Inserted_ID As Integer = 0
-    Private Sub Settings_M1_Akoustika_Colors_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Settings_M1_Akoustika_Ylika_Add_Edit_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
 
