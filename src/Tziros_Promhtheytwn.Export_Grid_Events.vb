@@ -359,7 +359,7 @@ Partial Public Class Tziros_Promhtheytwn
 
 #Region "Form"
 
-    Private Overloads Sub Tziros_Pelatwn_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Overloads Sub Tziros_Promhtheytwn_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' These are cleared before the layouts are saved, so any handlers tied to these items run
         ' before the layouts are captured.
