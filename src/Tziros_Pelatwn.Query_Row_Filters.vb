@@ -361,10 +361,10 @@ Partial Public Class Tziros_Pelatwn
             If LUE_Row_Filter.EditValue Is Nothing Then XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο προς διαγραφή", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error) : Exit Sub
             ' The name is read only to show it in the confirmation text; the delete itself uses
             ' the key.
-            Dim selectedWorkFilterName As String = CType(REP_LUE_Row_Filter.GetDataSourceRowByKeyValue(LUE_Row_Filter.EditValue), DataRowView).Item("Όνομα Φίλτρου").ToString()
+            Dim selectedFilterName As String = CType(REP_LUE_Row_Filter.GetDataSourceRowByKeyValue(LUE_Row_Filter.EditValue), DataRowView).Item("Όνομα Φίλτρου").ToString()
 
             'USER CONFIRMED
-            If XtraMessageBox.Show(Me, "Θέλετε να διαγράψετε το φίλτρο [" & selectedWorkFilterName & "] ?", "Μήνυμα Επιβεβαίωσης", Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            If XtraMessageBox.Show(Me, "Θέλετε να διαγράψετε το φίλτρο [" & selectedFilterName & "] ?", "Μήνυμα Επιβεβαίωσης", Windows.Forms.MessageBoxButtons.YesNo, Windows.Forms.MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
 
                 'DELETE FILTER
                 DATABASE_DELETE("DELETE FROM [DEM_DB].m0_settings_layout_filters WHERE nr01 = '" & LUE_Row_Filter.EditValue.ToString() & "'")
@@ -391,17 +391,17 @@ Partial Public Class Tziros_Pelatwn
             If LUE_Row_Filter.EditValue Is Nothing OrElse LUE_Row_Filter.EditValue.ToString() = "-1" Then XtraMessageBox.Show(Me, "Δεν έχετε επιλέξει φίλτρο.", "Μήνυμα Σφάλματος", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Error) : Exit Sub
 
             'GET ITEM ID
-            Dim TMP_Work_Framework_lvItem As String = LUE_Row_Filter.EditValue.ToString()
+            Dim Filter_Code As String = LUE_Row_Filter.EditValue.ToString()
 
             'UPDATE FILTER
             DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET 
-Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & TMP_Work_Framework_lvItem & "'")
+Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & Filter_Code & "'")
 
             'RELOAD FILTERS
             Fr_Load_Row_Filters()
 
             'SET PREV. ITEM
-            LUE_Row_Filter.EditValue = CULng(TMP_Work_Framework_lvItem)
+            LUE_Row_Filter.EditValue = CULng(Filter_Code)
 
             'SHOW MESSAGE
             XtraMessageBox.Show(Me, "Ολοκληρώθηκε η ενημέρωση του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information)
