@@ -19,7 +19,7 @@ Partial Public Class Tziros_Promhtheytwn
                 Exit Sub
             End If
 
-            Dim ToD_Name As String = LUE_Row_Filter.EditValue.ToString()
+            Dim Filter_Code As String = LUE_Row_Filter.EditValue.ToString()
 
             Dim Name_Inputbox_Edit As New DevExpress.XtraEditors.TextEdit
             ' DefaultButtonIndex 0 makes the first button the default.
@@ -31,11 +31,11 @@ Partial Public Class Tziros_Promhtheytwn
             If Name_Inputbox_Result IsNot Nothing Then
                 ' The limit is applied to the raw text, before escaping.
                 Name_Inputbox_Result = String_Limit(Name_Inputbox_Result.ToString, 50)
-                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Name_Inputbox_Result.ToString) & "' WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(ToD_Name) & "'")
+                DATABASE_UPDATE("UPDATE [DEM_DB].m0_settings_layout_filters SET Name = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Name_Inputbox_Result.ToString) & "' WHERE nr01 = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Filter_Code) & "'")
                 Fr_Load_Row_Filters()
                 ' The filters are reloaded first so the new name shows, then the same key is selected
                 ' again. CULng throws if the key is not a whole number, and this handler has no Try.
-                LUE_Row_Filter.EditValue = CULng(ToD_Name)
+                LUE_Row_Filter.EditValue = CULng(Filter_Code)
                 XtraMessageBox.Show(Me, "Ολοκληρώθηκε η μετονομασία του επιλεγμένου φίλτρου.", "Μήνυμα Ενημέρωσης", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
