@@ -421,10 +421,10 @@ Partial Public Class Settings_M1_Akoustika_Typoi
 
             ' The event arguments are cast to DXMouseEventArgs to get the click position for the
             ' hit test.
-            Dim dxErr As DXMouseEventArgs = TryCast(e, DXMouseEventArgs)
+            Dim dxMouse As DXMouseEventArgs = TryCast(e, DXMouseEventArgs)
 
             '' Perform GridView HitTest in response to DoubleClick
-            Dim info As GridHitInfo = TryCast(sender, GridView).CalcHitInfo(dxErr.Location)
+            Dim info As GridHitInfo = TryCast(sender, GridView).CalcHitInfo(dxMouse.Location)
 
             '' Check whether a DoubleClick is performed within a Row Unit Area
             If info.InRow OrElse info.InRowCell Then
