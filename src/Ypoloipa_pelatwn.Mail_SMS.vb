@@ -256,24 +256,24 @@ Partial Public Class Ypoloipa_pelatwn
             ' both channels, give 3 steps.
             Selected_Custommers_List = Selected_Custommers_List.Distinct().ToList() 'Include System.Linq (Remove duplicates)
 
-            ' The _Letweesh flags disable a channel for the whole run while the other channel
+            ' The _Active flags disable a channel for the whole run while the other channel
             ' still proceeds.
-            Dim Send_Email_Pelates_Letweesh As Boolean = True
-            Dim Send_SMS_Pelates_Letweesh As Boolean = True
+            Dim Send_Email_Pelates_Active As Boolean = True
+            Dim Send_SMS_Pelates_Active As Boolean = True
 
             If Send_Email_Pelates Then
                 If Not CType(Mod_Check_Settings.Mail_Server_Settings_Load(1)(0), Boolean) Then
                     XtraMessageBox.Show("Δεν θα εκτελεστεί αποστολή Email." & vbNewLine & vbNewLine &
                                         "Για να χρησιμοποιήσετε την δυνατότητα θα πρέπει να ρυθμίσετε την επικοινωνία με τον Mail Server (Ρυθμίσεις Επικοινωνίας -> Σύνδεση με Mail Server).", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Send_Email_Pelates_Letweesh = False
+                    Send_Email_Pelates_Active = False
                 End If
 
                 ' This runs only if the server check passed, so at most one warning is shown per
                 ' channel.
-                If Send_Email_Pelates_Letweesh And Not CBool(List_Apostoles_Oikonomikh_Kartela_Pelath(0)) Then
+                If Send_Email_Pelates_Active And Not CBool(List_Apostoles_Oikonomikh_Kartela_Pelath(0)) Then
                     XtraMessageBox.Show("Δεν θα εκτελεστεί αποστολή Email." & vbNewLine & vbNewLine &
                                         "Για να χρησιμοποιήσετε την δυνατότητα θα πρέπει να ρυθμίσετε τα πεδία αποστολών (Ρυθμίσεις Επικοινωνίας -> Ρυθμίσεις Αποστολής).", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Send_Email_Pelates_Letweesh = False
+                    Send_Email_Pelates_Active = False
                 End If
             End If
 
@@ -282,13 +282,13 @@ Partial Public Class Ypoloipa_pelatwn
                 If Not CType(Mod_Check_Settings.SMS_Server_Settings_Load()(0), Boolean) Then
                     XtraMessageBox.Show("Δεν θα εκτελεστεί αποστολή SMS." & vbNewLine & vbNewLine &
                                         "Για να χρησιμοποιήσετε την δυνατότητα θα πρέπει να ρυθμίσετε την επικοινωνία με τον SMS Server (Ρυθμίσεις Επικοινωνίας -> Σύνδεση με SMS Server).", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Send_SMS_Pelates_Letweesh = False
+                    Send_SMS_Pelates_Active = False
                 End If
 
-                If Send_SMS_Pelates_Letweesh And Not CBool(List_Apostoles_Oikonomikh_Kartela_Pelath(5)) Then
+                If Send_SMS_Pelates_Active And Not CBool(List_Apostoles_Oikonomikh_Kartela_Pelath(5)) Then
                     XtraMessageBox.Show("Δεν θα εκτελεστεί αποστολή SMS." & vbNewLine & vbNewLine &
                                         "Για να χρησιμοποιήσετε την δυνατότητα θα πρέπει να ρυθμίσετε τα πεδία αποστολών (Ρυθμίσεις Επικοινωνίας -> Ρυθμίσεις Αποστολής).", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                    Send_SMS_Pelates_Letweesh = False
+                    Send_SMS_Pelates_Active = False
                 End If
             End If
 
@@ -316,7 +316,7 @@ Partial Public Class Ypoloipa_pelatwn
                 ' The selection mixes email and SMS customers, so each channel's conditions are
                 ' checked again per row. The run-wide _Letweesh flag also drops a channel whose
                 ' settings were found missing.
-                If Send_Email_Pelates_Letweesh And GV_List.GetRowCellValue(Rowhandle_int, "Send Email").ToString = "T" And (GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T" Or GV_List.GetRowCellValue(Rowhandle_int, "Υπέρβαση Πίστωσης").ToString = "T") Then
+                If Send_Email_Pelates_Active And GV_List.GetRowCellValue(Rowhandle_int, "Send Email").ToString = "T" And (GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T" Or GV_List.GetRowCellValue(Rowhandle_int, "Υπέρβαση Πίστωσης").ToString = "T") Then
                     Send_Result = "Pending"
 
                     Fr_Prepare_Kartela(Rowhandle_int)
@@ -339,7 +339,7 @@ Partial Public Class Ypoloipa_pelatwn
                     End If
                 End If
 
-                If Send_SMS_Pelates_Letweesh And GV_List.GetRowCellValue(Rowhandle_int, "Send SMS").ToString = "T" And (GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T" Or GV_List.GetRowCellValue(Rowhandle_int, "Υπέρβαση Πίστωσης").ToString = "T") Then
+                If Send_SMS_Pelates_Active And GV_List.GetRowCellValue(Rowhandle_int, "Send SMS").ToString = "T" And (GV_List.GetRowCellValue(Rowhandle_int, "Υπόλοιπο").ToString = "T" Or GV_List.GetRowCellValue(Rowhandle_int, "Υπέρβαση Πίστωσης").ToString = "T") Then
                     Send_Result = "Pending"
 
                     ' In bulk, the SMS goes out directly without the Send_SMS dialog. The returned
