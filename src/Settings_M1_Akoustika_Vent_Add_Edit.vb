@@ -74,12 +74,12 @@ enabled =  " & CHK_Enabled.Checked & ",
 " & GET_REM_For_ERP_Update() & "WHERE nr01 = '" & CStr(Do_Edit_ID) & "'")
                     End If
                 Case False
-                    Dim aa As String = "INSERT INTO [DEM_DB].m1_akoustika_vent (name, enabled, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES ( 
+                    Dim SQL_Insert_String As String = "INSERT INTO [DEM_DB].m1_akoustika_vent (name, enabled, remdate, remtime, remuser, remfdate, remftime, remfuser) VALUES ( 
 '" & EscapeSTR(TXT_Perigrafh.Text) & "', 
  " & CHK_Enabled.Checked & ", 
 " & GET_REM_For_ERP_Insert() & "); SELECT LAST_INSERT_ID();"
                     ' Last_Inserted_ID is set only when adding; after an edit it stays 0.
-                    Last_Inserted_ID = DATABASE_UPDATE_RETURN_LAST_ID(aa)
+                    Last_Inserted_ID = DATABASE_UPDATE_RETURN_LAST_ID(SQL_Insert_String)
             End Select
             ' This is reached only when the save did not throw, so an error leaves the dialog
             ' open.
