@@ -95,8 +95,8 @@ Partial Public Class Tziros_Promhtheytwn
                 If saveDlg.ShowDialog() = DialogResult.OK Then
                     ' SingleFile writes the whole grid into one document, and KeepRowHeight keeps
                     ' the grid's row heights.
-                    Dim X As New DevExpress.XtraPrinting.DocxExportOptions With {.ExportMode = DevExpress.XtraPrinting.DocxExportMode.SingleFile, .KeepRowHeight = True}
-                    GV_List.ExportToDocx(saveDlg.FileName, X)
+                    Dim Docx_Options As New DevExpress.XtraPrinting.DocxExportOptions With {.ExportMode = DevExpress.XtraPrinting.DocxExportMode.SingleFile, .KeepRowHeight = True}
+                    GV_List.ExportToDocx(saveDlg.FileName, Docx_Options)
                     If Check_File_Exists(saveDlg.FileName) Then
                         If XtraMessageBox.Show(Me, "Επιτυχής εξαγωγή δεδομένων." & vbNewLine & "Θέλετε να ανοίξετε το αρχείο ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                             Process.Start(ControlChars.Quote & saveDlg.FileName & ControlChars.Quote)
