@@ -288,11 +288,11 @@ Partial Public Class Tziros_Pelatwn
 
 
             If e.MenuType = GridMenuType.Column Then
-                Dim X = View.Name.ToString()
+                Dim View_Name = View.Name.ToString()
 
                 ' Sort entries are removed only for a view named "View_Main". Other views keep the
                 ' full column menu.
-                If X = "View_Main" Then
+                If View_Name = "View_Main" Then
                     e.Menu.Remove(GridStringId.MenuColumnSortDescending) 'Remove column sort option > descending
                     e.Menu.Remove(GridStringId.MenuColumnSortAscending) 'Remove column sort option > Ascending
 
