@@ -57,16 +57,14 @@ Module Mod_Functions
     ''' Checks if a path exists
     ''' </summary>
     Public Function Check_Path_Exists(Path As String) As Boolean
-        Dim bl As Boolean = System.IO.Directory.Exists(Path)
-        Return bl
+        Return System.IO.Directory.Exists(Path)
     End Function
 
     ''' <summary>
     ''' Checks if a file exists
     ''' </summary>
     Public Function Check_File_Exists(ByVal FileName As String) As Boolean
-        Dim File_Exists As Boolean = My.Computer.FileSystem.FileExists(FileName)
-        Return File_Exists
+        Return My.Computer.FileSystem.FileExists(FileName)
     End Function
 
     ''' <summary>
