@@ -73,86 +73,86 @@ Partial Public Class B2B_Incomming
 
             'VIEW_EGGRAFES
             'ΒΑΣΙΚΑ ΣΤΟΙΧΕΙΑ
-            Dim c0v19 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Κωδ.", .Visible = True} '0
-            Dim c0v20 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Κωδ. Παραγγελίας", .Visible = True} '1
+            Dim Col_Code As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Κωδ.", .Visible = True} '0
+            Dim Col_Kodikos_Paraggelias As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Κωδ. Παραγγελίας", .Visible = True} '1
             'ΣΤΟΙΧΕΙΑ ΕΙΔΩΝ
-            Dim c1v19 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "ΜΚ Είδους", .Caption = "ΜΚ", .Visible = True} '2
-            Dim c1v20 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Κωδ. Είδους", .Caption = "Κωδικός", .Visible = True} '3
-            Dim c1v21 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Περιγραφή Είδους (Από Παραγγελία)", .Caption = "Περιγραφή (Από Παραγγελία)", .Visible = True} '4
+            Dim Col_MK_Eidous As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "ΜΚ Είδους", .Caption = "ΜΚ", .Visible = True} '2
+            Dim Col_Kodikos_Eidous As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Κωδ. Είδους", .Caption = "Κωδικός", .Visible = True} '3
+            Dim Col_Perigrafh_Apo_Paraggelia As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Περιγραφή Είδους (Από Παραγγελία)", .Caption = "Περιγραφή (Από Παραγγελία)", .Visible = True} '4
             ' The warehouse descriptions start hidden and can be shown by the user through column
             ' customisation.
-            Dim c1v22 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Περιγραφή Είδους (Από Αποθήκη)", .Caption = "Περιγραφή (Από Αποθήκη)", .Visible = False} '5
-            Dim c1v23 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Περιγραφή Είδους 2 (Από Αποθήκη)", .Caption = "Περιγραφή 2 (Από Αποθήκη)", .Visible = False} '6
-            Dim c1v24 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Υποομάδα Είδους", .Caption = "Υποομάδα", .Visible = True} '7
+            Dim Col_Perigrafh_Apo_Apothikh As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Περιγραφή Είδους (Από Αποθήκη)", .Caption = "Περιγραφή (Από Αποθήκη)", .Visible = False} '5
+            Dim Col_Perigrafh_2_Apo_Apothikh As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Περιγραφή Είδους 2 (Από Αποθήκη)", .Caption = "Περιγραφή 2 (Από Αποθήκη)", .Visible = False} '6
+            Dim Col_Ypoomada_Eidous As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Υποομάδα Είδους", .Caption = "Υποομάδα", .Visible = True} '7
             'ΣΤΟΙΧΕΙΑ ΟΙΚΟΝΟΜΙΚΑ
-            Dim c2v25 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Ποσότητα", .Visible = True} '8
-            Dim c2v26 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Τιμή Μονάδος", .Visible = True} '9
-            Dim c2v27 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Έκπτωση", .Visible = True} '10
-            Dim c2v28 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Μερικό Σύνολο", .Visible = True} '11
-            Dim c2v29 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Φ.Π.Α", .Visible = True} '12
-            Dim c2v30 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Τελικό Σύνολο", .Visible = True} '13
-            c2v25.DisplayFormat.FormatType = FormatType.Numeric
-            c2v25.DisplayFormat.FormatString = "#,0.00"
-            c2v26.DisplayFormat.FormatType = FormatType.Numeric
+            Dim Col_Posothta As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Ποσότητα", .Visible = True} '8
+            Dim Col_Timh_Monados As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Τιμή Μονάδος", .Visible = True} '9
+            Dim Col_Ekptwsh As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Έκπτωση", .Visible = True} '10
+            Dim Col_Meriko_Synolo As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Μερικό Σύνολο", .Visible = True} '11
+            Dim Col_FPA As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Φ.Π.Α", .Visible = True} '12
+            Dim Col_Teliko_Synolo As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Τελικό Σύνολο", .Visible = True} '13
+            Col_Posothta.DisplayFormat.FormatType = FormatType.Numeric
+            Col_Posothta.DisplayFormat.FormatString = "#,0.00"
+            Col_Timh_Monados.DisplayFormat.FormatType = FormatType.Numeric
             ' A unit price keeps three decimals while the totals keep two. For example, 2.5 shows
             ' as 2.500 €.
-            c2v26.DisplayFormat.FormatString = "#,0.000 €"
-            c2v27.DisplayFormat.FormatType = FormatType.Numeric
+            Col_Timh_Monados.DisplayFormat.FormatString = "#,0.000 €"
+            Col_Ekptwsh.DisplayFormat.FormatType = FormatType.Numeric
             ' "p3" multiplies by 100 and adds the percent sign. A value of 0.15 shows as 15.000 %,
             ' with separators and symbol placement set by the current culture.
-            c2v27.DisplayFormat.FormatString = "p3"
-            c2v28.DisplayFormat.FormatType = FormatType.Numeric
-            c2v28.DisplayFormat.FormatString = "#,0.00 €"
-            c2v29.DisplayFormat.FormatType = FormatType.Numeric
-            c2v29.DisplayFormat.FormatString = "#,0.00 €"
-            c2v30.DisplayFormat.FormatType = FormatType.Numeric
-            c2v30.DisplayFormat.FormatString = "#,0.00 €"
+            Col_Ekptwsh.DisplayFormat.FormatString = "p3"
+            Col_Meriko_Synolo.DisplayFormat.FormatType = FormatType.Numeric
+            Col_Meriko_Synolo.DisplayFormat.FormatString = "#,0.00 €"
+            Col_FPA.DisplayFormat.FormatType = FormatType.Numeric
+            Col_FPA.DisplayFormat.FormatString = "#,0.00 €"
+            Col_Teliko_Synolo.DisplayFormat.FormatType = FormatType.Numeric
+            Col_Teliko_Synolo.DisplayFormat.FormatString = "#,0.00 €"
             'ΣΤΟΙΧΕΙΑ ΕΓΓΡΑΦΗΣ
-            Dim c3v14 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Ημ. Καταχώρησης", .Visible = True}
-            Dim c3v15 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Χρήστης Καταχώρησης", .Visible = True}
-            Dim c3v16 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Ημ. Τροποποίησης", .Visible = True}
-            Dim c3v17 As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Χρήστης Τροποποίησης", .Visible = True}
-            c3v14.DisplayFormat.FormatType = FormatType.DateTime
+            Dim Col_Record_Creation_Date As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Ημ. Καταχώρησης", .Visible = True}
+            Dim Col_Record_Creation_User As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Χρήστης Καταχώρησης", .Visible = True}
+            Dim Col_Record_Modification_Date As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Ημ. Τροποποίησης", .Visible = True}
+            Dim Col_Record_Modification_User As New DevExpress.XtraGrid.Views.BandedGrid.BandedGridColumn With {.FieldName = "Χρήστης Τροποποίησης", .Visible = True}
+            Col_Record_Creation_Date.DisplayFormat.FormatType = FormatType.DateTime
             ' A fixed day-first, 24-hour pattern is used whatever the Windows culture is.
-            c3v14.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
-            c3v16.DisplayFormat.FormatType = FormatType.DateTime
-            c3v16.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
+            Col_Record_Creation_Date.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
+            Col_Record_Modification_Date.DisplayFormat.FormatType = FormatType.DateTime
+            Col_Record_Modification_Date.DisplayFormat.FormatString = "dd/MM/yyyy HH:mm:ss"
 
             'ΟΡΙΣΜΟΣ ΚΟΡΥΦΩΝ
-            Dim gb_0v14 As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Βασικά Στοιχεία", .Name = "Βασικά Στοιχεία", .VisibleIndex = 0}
-            Dim gb_1v2 As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Στοιχεία Ειδών", .Name = "Στοιχεία Ειδών", .VisibleIndex = 1}
-            Dim gb_2v2 As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Στοιχεία Οικονομικά", .Name = "Στοιχεία Οικονομικά", .VisibleIndex = 2}
+            Dim Band_Basika_Stoixeia As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Βασικά Στοιχεία", .Name = "Βασικά Στοιχεία", .VisibleIndex = 0}
+            Dim Band_Stoixeia_Eidwn As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Στοιχεία Ειδών", .Name = "Στοιχεία Ειδών", .VisibleIndex = 1}
+            Dim Band_Oikonomika_Stoixeia As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Στοιχεία Οικονομικά", .Name = "Στοιχεία Οικονομικά", .VisibleIndex = 2}
             ' The record-details band starts hidden. It still gets default colours and keeps its
             ' columns, so showing it later needs no other setup.
-            Dim gb_3v2 As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Στοιχεία Εγγραφής", .Name = "Στοιχεία Εγγραφής", .VisibleIndex = 3, .Visible = False}
+            Dim Band_Stoixeia_Eggrafhs As New DevExpress.XtraGrid.Views.BandedGrid.GridBand With {.Caption = "Στοιχεία Εγγραφής", .Name = "Στοιχεία Εγγραφής", .VisibleIndex = 3, .Visible = False}
 
-            gb_0v14.ImageOptions.Image = My.Resources.grid_16x16
-            gb_1v2.ImageOptions.Image = My.Resources.boproductgroup_16x16
-            gb_2v2.ImageOptions.Image = My.Resources.currency_16x16
-            gb_3v2.ImageOptions.Image = My.Resources.Record_Info_16x16
+            Band_Basika_Stoixeia.ImageOptions.Image = My.Resources.grid_16x16
+            Band_Stoixeia_Eidwn.ImageOptions.Image = My.Resources.boproductgroup_16x16
+            Band_Oikonomika_Stoixeia.ImageOptions.Image = My.Resources.currency_16x16
+            Band_Stoixeia_Eggrafhs.ImageOptions.Image = My.Resources.Record_Info_16x16
 
             Grid_List.ViewCollection.Add(View_Eggrafes)
 
-            View_Eggrafes.Bands.AddRange(New DevExpress.XtraGrid.Views.BandedGrid.GridBand() {gb_0v14, gb_1v2, gb_2v2, gb_3v2})
+            View_Eggrafes.Bands.AddRange(New DevExpress.XtraGrid.Views.BandedGrid.GridBand() {Band_Basika_Stoixeia, Band_Stoixeia_Eidwn, Band_Oikonomika_Stoixeia, Band_Stoixeia_Eggrafhs})
 
-            gb_0v14.Columns.Add(c0v19)
-            gb_0v14.Columns.Add(c0v20)
-            gb_1v2.Columns.Add(c1v19)
-            gb_1v2.Columns.Add(c1v20)
-            gb_1v2.Columns.Add(c1v21)
-            gb_1v2.Columns.Add(c1v22)
-            gb_1v2.Columns.Add(c1v23)
-            gb_1v2.Columns.Add(c1v24)
-            gb_2v2.Columns.Add(c2v25)
-            gb_2v2.Columns.Add(c2v26)
-            gb_2v2.Columns.Add(c2v27)
-            gb_2v2.Columns.Add(c2v28)
-            gb_2v2.Columns.Add(c2v29)
-            gb_2v2.Columns.Add(c2v30)
-            gb_3v2.Columns.Add(c3v14)
-            gb_3v2.Columns.Add(c3v15)
-            gb_3v2.Columns.Add(c3v16)
-            gb_3v2.Columns.Add(c3v17)
+            Band_Basika_Stoixeia.Columns.Add(Col_Code)
+            Band_Basika_Stoixeia.Columns.Add(Col_Kodikos_Paraggelias)
+            Band_Stoixeia_Eidwn.Columns.Add(Col_MK_Eidous)
+            Band_Stoixeia_Eidwn.Columns.Add(Col_Kodikos_Eidous)
+            Band_Stoixeia_Eidwn.Columns.Add(Col_Perigrafh_Apo_Paraggelia)
+            Band_Stoixeia_Eidwn.Columns.Add(Col_Perigrafh_Apo_Apothikh)
+            Band_Stoixeia_Eidwn.Columns.Add(Col_Perigrafh_2_Apo_Apothikh)
+            Band_Stoixeia_Eidwn.Columns.Add(Col_Ypoomada_Eidous)
+            Band_Oikonomika_Stoixeia.Columns.Add(Col_Posothta)
+            Band_Oikonomika_Stoixeia.Columns.Add(Col_Timh_Monados)
+            Band_Oikonomika_Stoixeia.Columns.Add(Col_Ekptwsh)
+            Band_Oikonomika_Stoixeia.Columns.Add(Col_Meriko_Synolo)
+            Band_Oikonomika_Stoixeia.Columns.Add(Col_FPA)
+            Band_Oikonomika_Stoixeia.Columns.Add(Col_Teliko_Synolo)
+            Band_Stoixeia_Eggrafhs.Columns.Add(Col_Record_Creation_Date)
+            Band_Stoixeia_Eggrafhs.Columns.Add(Col_Record_Creation_User)
+            Band_Stoixeia_Eggrafhs.Columns.Add(Col_Record_Modification_Date)
+            Band_Stoixeia_Eggrafhs.Columns.Add(Col_Record_Modification_User)
 
             Dim Stream_ As System.IO.MemoryStream
             Dim Layout() As Byte
@@ -164,10 +164,10 @@ Partial Public Class B2B_Incomming
             If Layout Is Nothing Then
                 ' The band colours must be set before the loop, because the loop copies each
                 ' band's colour onto its column headers.
-                gb_0v14.AppearanceHeader.BackColor = Color.Aquamarine
-                gb_1v2.AppearanceHeader.BackColor = Color.SkyBlue
-                gb_2v2.AppearanceHeader.BackColor = Color.LightGreen
-                gb_3v2.AppearanceHeader.BackColor = Color.LightBlue
+                Band_Basika_Stoixeia.AppearanceHeader.BackColor = Color.Aquamarine
+                Band_Stoixeia_Eidwn.AppearanceHeader.BackColor = Color.SkyBlue
+                Band_Oikonomika_Stoixeia.AppearanceHeader.BackColor = Color.LightGreen
+                Band_Stoixeia_Eggrafhs.AppearanceHeader.BackColor = Color.LightBlue
                 For i As Integer = 0 To View_Eggrafes.Bands.Count - 1
                     View_Eggrafes.Bands(i).AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
                     View_Eggrafes.Bands(i).AppearanceHeader.FontStyleDelta = FontStyle.Bold
