@@ -179,39 +179,39 @@ Partial Public Class B2B_Incomming
                 Next
                 ' Widths are scaled by MainForm.X_Ratio. For example, with a ratio of 1.25 this
                 ' column becomes 80 × 1.25 = 100 pixels.
-                DirectCast(View_Eggrafes.Columns("Κωδ."), DevExpress.XtraGrid.Columns.GridColumn).Width = 80 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Κωδ. Παραγγελίας"), DevExpress.XtraGrid.Columns.GridColumn).Width = 80 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("ΜΚ Είδους"), DevExpress.XtraGrid.Columns.GridColumn).Width = 60 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Κωδ. Είδους"), DevExpress.XtraGrid.Columns.GridColumn).Width = 60 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Περιγραφή Είδους (Από Παραγγελία)"), DevExpress.XtraGrid.Columns.GridColumn).Width = 250 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Περιγραφή Είδους (Από Αποθήκη)"), DevExpress.XtraGrid.Columns.GridColumn).Width = 250 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Περιγραφή Είδους 2 (Από Αποθήκη)"), DevExpress.XtraGrid.Columns.GridColumn).Width = 250 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Υποομάδα Είδους"), DevExpress.XtraGrid.Columns.GridColumn).Width = 140 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("ΜΚ Είδους"), DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
-                DirectCast(View_Eggrafes.Columns("Κωδ. Είδους"), DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
-                DirectCast(View_Eggrafes.Columns("Ποσότητα"), DevExpress.XtraGrid.Columns.GridColumn).Width = 60 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Τιμή Μονάδος"), DevExpress.XtraGrid.Columns.GridColumn).Width = 80 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Έκπτωση"), DevExpress.XtraGrid.Columns.GridColumn).Width = 80 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Μερικό Σύνολο"), DevExpress.XtraGrid.Columns.GridColumn).Width = 90 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Φ.Π.Α"), DevExpress.XtraGrid.Columns.GridColumn).Width = 90 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Τελικό Σύνολο"), DevExpress.XtraGrid.Columns.GridColumn).Width = 90 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Ημ. Καταχώρησης"), DevExpress.XtraGrid.Columns.GridColumn).Width = 110 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Χρήστης Καταχώρησης"), DevExpress.XtraGrid.Columns.GridColumn).Width = 110 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Ημ. Τροποποίησης"), DevExpress.XtraGrid.Columns.GridColumn).Width = 110 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Χρήστης Τροποποίησης"), DevExpress.XtraGrid.Columns.GridColumn).Width = 110 * MainForm.X_Ratio
-                DirectCast(View_Eggrafes.Columns("Ημ. Καταχώρησης"), DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
-                DirectCast(View_Eggrafes.Columns("Ημ. Τροποποίησης"), DevExpress.XtraGrid.Columns.GridColumn).AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
+                View_Eggrafes.Columns("Κωδ.").Width = 80 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Κωδ. Παραγγελίας").Width = 80 * MainForm.X_Ratio
+                View_Eggrafes.Columns("ΜΚ Είδους").Width = 60 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Κωδ. Είδους").Width = 60 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Περιγραφή Είδους (Από Παραγγελία)").Width = 250 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Περιγραφή Είδους (Από Αποθήκη)").Width = 250 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Περιγραφή Είδους 2 (Από Αποθήκη)").Width = 250 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Υποομάδα Είδους").Width = 140 * MainForm.X_Ratio
+                View_Eggrafes.Columns("ΜΚ Είδους").AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
+                View_Eggrafes.Columns("Κωδ. Είδους").AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
+                View_Eggrafes.Columns("Ποσότητα").Width = 60 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Τιμή Μονάδος").Width = 80 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Έκπτωση").Width = 80 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Μερικό Σύνολο").Width = 90 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Φ.Π.Α").Width = 90 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Τελικό Σύνολο").Width = 90 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Ημ. Καταχώρησης").Width = 110 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Χρήστης Καταχώρησης").Width = 110 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Ημ. Τροποποίησης").Width = 110 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Χρήστης Τροποποίησης").Width = 110 * MainForm.X_Ratio
+                View_Eggrafes.Columns("Ημ. Καταχώρησης").AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
+                View_Eggrafes.Columns("Ημ. Τροποποίησης").AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
                 ' The row count is shown between hash marks. For example, 12 rows display as "# 12
                 ' # ".
-                DirectCast(View_Eggrafes.Columns("Κωδ."), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # "))
+                View_Eggrafes.Columns("Κωδ.").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Count, "Κωδ.", "# {0} # "))
                 ' The quantity total uses group separators and two decimals. For example, 1234.5
                 ' shows as 1,234.50 with invariant separators.
-                DirectCast(View_Eggrafes.Columns("Ποσότητα"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα", "{0:#,0.00} "))
+                View_Eggrafes.Columns("Ποσότητα").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Ποσότητα", "{0:#,0.00} "))
                 ' The leading 0 keeps a zero total visible as 0.00 €. For example, 1234.5 shows as
                 ' 1,234.50 €.
-                DirectCast(View_Eggrafes.Columns("Μερικό Σύνολο"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Μερικό Σύνολο", "{0:0,#.00} € "))
-                DirectCast(View_Eggrafes.Columns("Φ.Π.Α"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Φ.Π.Α", "{0:0,#.00} € "))
-                DirectCast(View_Eggrafes.Columns("Τελικό Σύνολο"), DevExpress.XtraGrid.Columns.GridColumn).Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελικό Σύνολο", "{0:0,#.00} € "))
+                View_Eggrafes.Columns("Μερικό Σύνολο").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Μερικό Σύνολο", "{0:0,#.00} € "))
+                View_Eggrafes.Columns("Φ.Π.Α").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Φ.Π.Α", "{0:0,#.00} € "))
+                View_Eggrafes.Columns("Τελικό Σύνολο").Summary.Add(New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum, "Τελικό Σύνολο", "{0:0,#.00} € "))
             Else
                 Stream_ = New System.IO.MemoryStream(Layout)
                 ' The saved layout replaces the settings made above, including which columns and
