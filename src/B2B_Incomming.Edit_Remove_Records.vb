@@ -218,7 +218,7 @@ Partial Public Class B2B_Incomming
         Call Doctors_Report.ShowDialog()
     End Sub
 
-    Private Sub Astheneis_List_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub B2B_Incomming_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Me.Chk_Show_Find.Checked = False
         Me.Chk_Show_Row_Filters.Checked = False
 

@@ -8,7 +8,7 @@ Imports System.Data.SqlClient
 Partial Public Class B2B_Incomming
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub Astheneis_List_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub B2B_Incomming_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' Lets pending window messages, such as painting the form, run before the setup steps
             ' start.
