@@ -182,7 +182,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
         End Try
     End Sub
 
-    Private Sub GV_Serials_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
+    Private Sub GV_List_CustomDrawBandHeader(sender As Object, e As DevExpress.XtraGrid.Views.BandedGrid.BandHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawBandHeader
         Try
 
             ' Recolouring happens only inside the customization form, where the header takes the
@@ -197,7 +197,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
         End Try
     End Sub
 
-    Private Sub GV_Serials_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
+    Private Sub GV_List_CustomDrawColumnHeader(sender As Object, e As DevExpress.XtraGrid.Views.Grid.ColumnHeaderCustomDrawEventArgs) Handles GV_List.CustomDrawColumnHeader
         Try
 
             If (e.Info.CustomizationForm) AndAlso (e.Column IsNot Nothing And e.Column.AppearanceHeader.BackColor <> Color.Empty) Then
@@ -216,7 +216,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
         e.Appearance.ForeColor = Color.Blue
     End Sub
 
-    Private Sub GV_Serials_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
+    Private Sub GV_List_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GV_List.PopupMenuShowing
         Try
             ' Only the column-header menu loses these items; row and footer menus are untouched.
             If e.MenuType = DevExpress.XtraGrid.Views.Grid.GridMenuType.Column Then
