@@ -297,7 +297,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
     ''' <summary>
     ''' Deletes the user's saved layout for every view on this form and rebuilds the default one.
     ''' </summary>
-    Private Sub BTN_Layout_Restore_PEG_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Layout_Restore.ItemClick
+    Private Sub BTN_Layout_Restore_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BTN_Layout_Restore.ItemClick
         Try
             ' The wait form is shown only if it is not already up, since showing it twice is not
             ' allowed.
