@@ -189,7 +189,7 @@ Partial Public Class MainForm
         BAR_BTN_Paraggelies_B2B.PerformClick()
     End Sub
 
-    Private Sub Ribbon_BTN_Paraggelies_Lianikhs_EOPYY_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles Ribbon_BTN_Paraggelies_Pelatwn.ItemClick
+    Private Sub Ribbon_BTN_Paraggelies_Pelatwn_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles Ribbon_BTN_Paraggelies_Pelatwn.ItemClick
         BAR_BTN_Paraggelies_Pelatwn.PerformClick()
     End Sub
 
@@ -197,7 +197,7 @@ Partial Public Class MainForm
         BAR_BTN_Timologhsh_EOPYY.PerformClick()
     End Sub
 
-    Private Sub Ribbon_BTN_Serial_Numbers_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles Ribbon_BTN_Barcode_EOPYY_Import.ItemClick
+    Private Sub Ribbon_BTN_Barcode_EOPYY_Import_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles Ribbon_BTN_Barcode_EOPYY_Import.ItemClick
         BAR_BTN_EOPYY_Barcode_Import.PerformClick()
     End Sub
 
