@@ -782,8 +782,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
                 ' height.
                 Dim Docx_Export_Options As DocxExportOptions = New DocxExportOptions With {.ExportMode = DocxExportMode.SingleFile, .KeepRowHeight = True}
 
-                ' BandedGridView derives from GridView, so this cast succeeds for GV_List.
-                TryCast(GV_List, GridView).ExportToDocx(FileSaveDialog_Temp.FileName, Docx_Export_Options)
+                GV_List.ExportToDocx(FileSaveDialog_Temp.FileName, Docx_Export_Options)
 
                 If Mod_Functions.Check_File_Exists(FileSaveDialog_Temp.FileName) = True Then
                     If XtraMessageBox.Show(Me, "Επιτυχής εξαγωγή δεδομένων." & vbNewLine & "Θέλετε να ανοίξετε το αρχείο ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
@@ -820,7 +819,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
             FileSaveDialog_Temp.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
 
             If FileSaveDialog_Temp.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                TryCast(GV_List, GridView).ExportToPdf(FileSaveDialog_Temp.FileName)
+                GV_List.ExportToPdf(FileSaveDialog_Temp.FileName)
 
                 If Mod_Functions.Check_File_Exists(FileSaveDialog_Temp.FileName) = True Then
                     If XtraMessageBox.Show(Me, "Επιτυχής εξαγωγή δεδομένων." & vbNewLine & "Θέλετε να ανοίξετε το αρχείο ?", "Μήνυμα Επιβεβαίωσης", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
