@@ -118,7 +118,7 @@ Partial Public Class B2B_Incomming
                 CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή", AddressOf OnCopy_PainText_ItemClick, CType(My.Resources.Resources.copy_16x16, Image)))
                 CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, CType(My.Resources.Resources.copy_16x16, Image)))
 
-                Select Case GridView_View.Name.ToString
+                Select Case GridView_View.Name
                     Case "View_Main"
                 End Select
 
@@ -127,7 +127,7 @@ Partial Public Class B2B_Incomming
             ' Column menus are trimmed per view Name. Detail views also lose totals, column
             ' chooser and group expand/collapse items.
             If e.MenuType = DevExpress.XtraGrid.Views.Grid.GridMenuType.Column Then
-                Select Case GridView_View.Name.ToString
+                Select Case GridView_View.Name
                     Case "View_Main"
                         e.Menu.Remove(GridStringId.MenuGroupPanelShow)
                         e.Menu.Remove(GridStringId.MenuGroupPanelHide)
@@ -218,7 +218,7 @@ Partial Public Class B2B_Incomming
         If e.RowHandle = GridView_View.FocusedRowHandle And GridView_View.GetMasterRowExpanded(e.RowHandle) = True Then
             ' Colours are chosen by the view's Name. A view with any other Name gets no colour but
             ' still gets HighPriority.
-            Select Case GridView_View.Name.ToString
+            Select Case GridView_View.Name
                 Case "View_Main"
                     e.Appearance.BackColor = Color.Gold
                 Case "View_Eggrafes"
