@@ -240,7 +240,7 @@ Partial Public Class Barcode_EOPYY_Import
 
                     Repository_Fyllo_Excel.Items.Clear()
                     For Items As Integer = 0 To workbook.Worksheets.Count - 1
-                        Repository_Fyllo_Excel.Items.Add(workbook.Worksheets(Items).Name.ToString())
+                        Repository_Fyllo_Excel.Items.Add(workbook.Worksheets(Items).Name)
                     Next
 
                     ' A workbook with no sheets leaves the sheet unselected and the column lists
