@@ -405,7 +405,7 @@ Partial Public Class Parastatiko_Apo_Excel_Unitron
                         REP_Combo_Fyllo_Excel.Items.Clear()
 
                         For I As Integer = 0 To XLS_Workbook.Worksheets.Count - 1
-                            REP_Combo_Fyllo_Excel.Items.Add(XLS_Workbook.Worksheets(I).Name.ToString)
+                            REP_Combo_Fyllo_Excel.Items.Add(XLS_Workbook.Worksheets(I).Name)
                         Next I
 
                         ' A workbook with no sheets leaves the sheet list empty, yet the combo is
