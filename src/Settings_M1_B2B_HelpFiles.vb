@@ -1002,7 +1002,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
                 CType(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
 
                 'Προσθήκη λειτουργιών Διαχείρισης Εγγραφών
-                Select Case View.Name.ToString
+                Select Case View.Name
                     Case "View_Main"
                         ' The Add and Delete entries are kept disabled, matching the ribbon
                         ' buttons disabled in the designer.
@@ -1016,7 +1016,7 @@ Value = '" & EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01 = '" & V_ID &
             End If
 
             If e.MenuType = GridMenuType.Column Then
-                Select Case View.Name.ToString
+                Select Case View.Name
                     Case "View_Main"
 
                         'Διαγραφή του Context Menu
