@@ -895,7 +895,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
                 Grid_View_Menu.Items.Add(New DXMenuItem("Αντιγραφή (Formated)", AddressOf OnCopy_Formated_ItemClick, My.Resources.copy_16x16))
 
                 '/// Add Item Conditioning.
-                Dim Current_Grid_Name As String = View_GV_List.Name.ToString
+                Dim Current_Grid_Name As String = View_GV_List.Name
                 ' "View_Main" is the name given in Fr_Arxikopoihsh_View_Main. Renaming the view
                 ' there drops these items and also changes the key used for saved layouts.
                 Select Case Current_Grid_Name
@@ -912,7 +912,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 
             If e.MenuType = GridMenuType.Column Then
 
-                Dim Current_Grid_Name As String = View_GV_List.Name.ToString
+                Dim Current_Grid_Name As String = View_GV_List.Name
                 Select Case Current_Grid_Name
                     Case "View_Main"
                         ' Column Chooser and Best Fit are removed from the column header menu of
