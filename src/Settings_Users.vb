@@ -715,7 +715,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 				e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Αντιγραφή (Formated)",
 																						New EventHandler(AddressOf OnCopy_Formated_ItemClick),
 																						My.Resources.copy_16x16))
-				Select Case TMP_View_List.Name.ToString
+				Select Case TMP_View_List.Name
 					Case "View_Main"
 						e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Προσθήκη Χρήστη",
 																							New EventHandler(AddressOf On_add_GV_List), My.Resources.add_16x16) With {.Enabled = False, .BeginGroup = True})
@@ -727,7 +727,7 @@ Value = '" & Mod_Functions.EscapeSTR(GV_List.ActiveFilterString) & "' WHERE nr01
 
 			End If
 			If e.MenuType = Views.Grid.GridMenuType.Column Then
-				Select Case TMP_View_List.Name.ToString
+				Select Case TMP_View_List.Name
 					Case "View_Main"
 						e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnBestFit)
 						e.Menu.Remove(DevExpress.XtraGrid.Localization.GridStringId.MenuColumnBestFitAllColumns)
