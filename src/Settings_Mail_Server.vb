@@ -104,7 +104,7 @@ Public Class Settings_Mail_Server
 "password               = '" + Mod_Functions.EscapeSTR(Fr_Encrypt_Me(TXT_Email_Sender_Password.Text, 4)) + "', " & vbCrLf &
 "smtp_server_address    = '" + Mod_Functions.EscapeSTR(Fr_Encrypt_Me(TXT_Email_SMTP_Address.Text, 5)) + "', " & vbCrLf &
 "smtp_server_port       = '" + Mod_Functions.EscapeSTR(Fr_Encrypt_Me(TXT_Email_SMTP_Port.Text, 6)) + "', " & vbCrLf &
-"smtp_server_type       = '" + Mod_Functions.EscapeSTR(Fr_Encrypt_Me(If(CB_Email_SMTP_Type.Text <> "", CB_Email_SMTP_Type.Text.ToString, ""), 7)) + "', " & vbCrLf &
+"smtp_server_type       = '" + Mod_Functions.EscapeSTR(Fr_Encrypt_Me(If(CB_Email_SMTP_Type.Text <> "", CB_Email_SMTP_Type.Text, ""), 7)) + "', " & vbCrLf &
 GET_REM_For_ERP_Update() + "WHERE nr01 = '1'")
 
         Catch ex As Exception
