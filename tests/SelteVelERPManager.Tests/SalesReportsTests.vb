@@ -132,7 +132,7 @@ Public Class SalesReportsTests
         Assert.Equal(items, Col(Detail(v, "Level_Analysis_Eidos"), "Καθαρή Αξία"))
     End Sub
 
-    ''' <summary>Job 1 (sales movements): Kinhseis_Eidwn_Pwlhseis as its ribbon item opens it lists one row per
+    ''' <summary>Sales movements: Kinhseis_Eidwn_Pwlhseis as its ribbon item opens it lists one row per
     ''' movement of the chosen days' sales documents with the footer sums of quantity, value, VAT and purchase
     ''' value; the XLSX export writes those rows.</summary>
     <Fact>
@@ -162,7 +162,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 2 (purchase movements): Kinhseis_Eidwn_Agores lists one row per movement of the days' purchase
+    ''' <summary>Purchase movements: Kinhseis_Eidwn_Agores lists one row per movement of the days' purchase
     ''' documents (i01 of a56) with the footer sums.</summary>
     <Fact>
     Public Sub Purchase_movements_list_sums()
@@ -182,7 +182,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 3 (sales statistics): Kinhseis_Eidwn_Pwlhseis_Statistiko gives a row per year with a column per
+    ''' <summary>Sales statistics: Kinhseis_Eidwn_Pwlhseis_Statistiko gives a row per year with a column per
     ''' item subgroup and the totals; its levels break the year down by month (and day), by movement and by item.</summary>
     <Fact>
     Public Sub Sales_statistics_by_year_month_day_movement_item()
@@ -216,7 +216,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 4 (purchase statistics): Kinhseis_Eidwn_Agores_Statistiko, the same breakdown over purchase
+    ''' <summary>Purchase statistics: Kinhseis_Eidwn_Agores_Statistiko, the same breakdown over purchase
     ''' documents; it refreshes only with a store and a warehouse chosen: unchecking all stores, then all warehouses,
     ''' gives the program's messages.</summary>
     <Fact>
@@ -251,7 +251,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 5 (purchases-sales tool): Agores_Pwlhseis, opened modal by its ribbon item, reports the days'
+    ''' <summary>Purchases-sales tool: Agores_Pwlhseis, opened modal by its ribbon item, reports the days'
     ''' sales per document (document totals counted once per document), per movement, and grouped by item and
     ''' month; purchases read the supplier documents; the XLSX and PDF exports write the rows shown.</summary>
     <Fact>
@@ -348,7 +348,7 @@ Public Class SalesReportsTests
         GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Job 6 (hearing-aid sales): Pwlhseis_Akoustikwn lists the hearing-aid sale movements of the chosen
+    ''' <summary>Hearing-aid sales: Pwlhseis_Akoustikwn lists the hearing-aid sale movements of the chosen
     ''' customer category's customers with the item's style and the footer sums; with no customer checked the
     ''' list is empty.</summary>
     <Fact>
@@ -382,7 +382,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 7 (hearing-aid sales per item): Pwlhseis_Akoustikwn_Group_Eidos totals the sales per item, and
+    ''' <summary>Hearing-aid sales per item: Pwlhseis_Akoustikwn_Group_Eidos totals the sales per item, and
     ''' its level breaks each item down per customer.</summary>
     <Fact>
     Public Sub Hearing_aid_sales_per_item_and_customer()
@@ -405,7 +405,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 8 (hearing-aid sales per year): Statistiko_Pelatwn_Akoustikwn_ana_etos gives per year (the end
+    ''' <summary>Hearing-aid sales per year: Statistiko_Pelatwn_Akoustikwn_ana_etos gives per year (the end
     ''' date's year first) the pieces sold, their cost, the calculated turnover at retail price, and the share of RIC
     ''' styles.</summary>
     <Fact>
@@ -433,7 +433,7 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 9 (end of readiness): Telos_Etoimothtas totals the pieces invoiced per hearing-aid item on the
+    ''' <summary>End of readiness: Telos_Etoimothtas totals the pieces invoiced per hearing-aid item on the
     ''' chosen document types and their value at the super-wholesale price; a customer checked in its list is left
     ''' out.</summary>
     <Fact>

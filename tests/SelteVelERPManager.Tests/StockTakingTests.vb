@@ -81,7 +81,7 @@ Public Class StockTakingTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
     End Sub
 
-    ''' <summary>Job 1: a count made through Add_Edit holds one line per participating item with stock in its
+    ''' <summary>A count made through Add_Edit holds one line per participating item with stock in its
     ''' warehouse; an edit renames it; the cost calculation writes the chosen method's cost; the list's settings
     ''' (movement types, cost method) are stored per user on closing and read back on the next opening. Add_Edit
     ''' without a store gives the program's message.</summary>
@@ -152,7 +152,7 @@ Public Class StockTakingTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 2 (offline): scanning an item's barcode in the offline count adds one piece per scan (auto
+    ''' <summary>The offline count: scanning an item's barcode in the offline count adds one piece per scan (auto
     ''' add one); posting the count writes one i01 movement per line with a difference (import type for a surplus,
     ''' export type for a shortage) dated the 31st of December of the count's year, and marks the count finished.
     ''' Too short an input gives the program's message.</summary>
@@ -207,7 +207,7 @@ Public Class StockTakingTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 2 (online): a scanned barcode opens the item panel; the counted quantity is posted at once as
+    ''' <summary>The online count: a scanned barcode opens the item panel; the counted quantity is posted at once as
     ''' an i01 movement of the difference (import type, cost from the chosen method); zeroing a selected line
     ''' posts an export of its whole stock; closing the count then marks it finished.</summary>
     <Fact>
@@ -251,7 +251,7 @@ Public Class StockTakingTests
                End Sub)
     End Sub
 
-    ''' <summary>Job 2 (search form): an input that is no barcode or code opens Apografh_Apothikhs_Search_Form with
+    ''' <summary>The search form: an input that is no barcode or code opens Apografh_Apothikhs_Search_Form with
     ''' the items whose texts match; Enter on the found row returns its code to the online count, which counts it.</summary>
     <Fact>
     Public Sub Online_count_search_form_picks_item()
