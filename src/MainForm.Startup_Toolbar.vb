@@ -220,7 +220,7 @@ Partial Public Class MainForm
 
         ' Versions are compared part by part as numbers. An empty DB_Version sorts below
         ' any app version, so a database without a stored version always gets the upgrade prompt.
-        If Fn_Version_Older(DB_Version, App_Version) Then
+        If Compare_Versions(DB_Version, App_Version) < 0 Then
 
             If XtraMessageBox.Show("Ασυμβατότητα Βάσης Δεδομένων." & vbNewLine & vbNewLine &
                                    "Η έκδοση της Βάσης Δεδομένων [v" + If(DB_Version = "", "0", DB_Version) + "], διαφέρει από την έκδοση της Εφαρμογής [v" + App_Version + "]." & vbNewLine &
@@ -267,9 +267,9 @@ Partial Public Class MainForm
                     'TRY TO get [SCRIPT UPDATE SQL FILES]
                     Dim Updates_Counter As Integer = 0
                     Dim Step_Version As String = DB_Version
-                    Do While Fn_Version_Older(Step_Version, App_Version)
+                    Do While Compare_Versions(Step_Version, App_Version) < 0
                         Dim Next_Version As String = DB_Next_Ver(Step_Version)
-                        If Not Fn_Version_Older(Step_Version, Next_Version) Then Exit Do
+                        If Compare_Versions(Step_Version, Next_Version) >= 0 Then Exit Do
                         Updates_Counter += 1
                         Step_Version = Next_Version
                     Loop
@@ -329,7 +329,7 @@ Partial Public Class MainForm
         DB_Version = Get_DataBase_Version()
         ' Final gate. Whatever happened in the upgrade loop, the app refuses to run against a
         ' database older than itself.
-        If Fn_Version_Older(DB_Version, App_Version) Then
+        If Compare_Versions(DB_Version, App_Version) < 0 Then
             XtraMessageBox.Show("Ασυμβατότητα Βάσης Δεδομένων. Η λειτουργία της εφαρμογής θα διακοπεί.", "Μήνυμα Ειδοποίησης", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Me.Close()
             Exit Sub
@@ -379,13 +379,6 @@ Partial Public Class MainForm
             'Bug on Scheduler
         End Try
     End Sub
-
-    Private Function Fn_Version_Older(Older As String, Newer As String) As Boolean
-        Dim V_Old As System.Version = Nothing
-        Dim V_New As System.Version = Nothing
-        If System.Version.TryParse(Older, V_Old) AndAlso System.Version.TryParse(Newer, V_New) Then Return V_Old < V_New
-        Return Older < Newer
-    End Function
 
 
 #End Region

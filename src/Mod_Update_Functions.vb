@@ -75,7 +75,7 @@ Module Mod_Update_Functions
 
     End Function
 
-    Private Function Compare_Versions(a As String, b As String) As Integer
+    Public Function Compare_Versions(a As String, b As String) As Integer
         Dim pa() As String = a.Split("."c)
         Dim pb() As String = b.Split("."c)
         For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
