@@ -293,7 +293,7 @@ Partial Public Class B2B_Incomming
                 Try
                     ' Images are cached by the code's string form, so each gallery image is loaded
                     ' at most once per form.
-                    Dim TMP_Str As String = TryCast(sender, BandedGridView).GetRowCellValue(e.ListSourceRowIndex, "Κωδ. Εικόνας").ToString
+                    Dim TMP_Str As String = TryCast(sender, BandedGridView).GetListSourceRowCellValue(e.ListSourceRowIndex, "Κωδ. Εικόνας").ToString
                     ' IsNumeric guards the Integer conversion below. Empty or text codes leave the
                     ' cell without an image.
                     If Not IsNumeric(TMP_Str) Then Exit Sub

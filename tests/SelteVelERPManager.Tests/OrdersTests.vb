@@ -691,7 +691,8 @@ Public Class OrdersTests
 #Region "B2B"
 
     ''' <summary>Incoming B2B orders: an order from the B2B shows with its patient and doctor, and its detail levels show the
-    ''' order line (with the ERP item) and the line's hearing-aid material, colour and vent as the settings name them.</summary>
+    ''' order line (with the ERP item) and the line's hearing-aid material, colour and vent as the settings name them, and
+    ''' each of its ear moulds with the gallery picture of its type, also when the moulds' view shows only the second.</summary>
     <Fact>
     Public Sub B2B_Incomming_shows_order_with_lines_and_details()
         Ui.Run(Sub()
@@ -704,6 +705,11 @@ Public Class OrdersTests
                    Dim order = NewId("INSERT INTO [DEM_DB].m1_b2b_paraggelies (aa_paraggelias_pelath, hm_kataxwrhshs, wra_kataxwrhshs, id_asthenh, type) VALUES (7, CURDATE(), CURTIME(), @p0, 'Ακουστικά')", pat)
                    Dim line = NewId("INSERT INTO [DEM_DB].m1_b2b_paraggelies_eggrafes (id_paraggelias, mk_eidous, perigrafh_eidous, posothta, timh, teliko_synolo) VALUES (@p0, @p1, 'Apo B2B', 2, 100, 248)", order, item)
                    Db.Exec("INSERT INTO [DEM_DB].m1_b2b_paraggelies_eggrafes_akoustika (id_paraggelias, id_eggrafhs, styl, id_ylikou, yliko) VALUES (@p0, @p1, 'RIC', @p2, 'Yliko B2B')", order, line, yliko)
+                   Dim moulds = {10, 20}.Select(Function(w)
+                                                    Dim pic = NewId("INSERT INTO [DEM_DB].m0_image_gallery (name, pic) VALUES (@p0, @p1)", "Eikona " & t, Picture(w))
+                                                    Dim typos = NewId("INSERT INTO [DEM_DB].m1_akoustika_typoi (name, styl, picture) VALUES (@p0, 'Custom', @p1)", "Typos " & t, pic)
+                                                    Return NewId("INSERT INTO [DEM_DB].m1_b2b_paraggelies_eggrafes_ekmageia (id_paraggelias, id_eggrafhs, id_ekmageiou, ekmageio) VALUES (@p0, @p1, @p2, 'Ekmageio B2B')", order, line, typos)
+                                                End Function).ToArray()
                    Using d As New Driver()
                        Ui.Forms.MainForm.BAR_BTN_Paraggelies_B2B.PerformClick()
                        Dim view = Ui.Forms.B2B_Incomming
@@ -719,6 +725,11 @@ Public Class OrdersTests
                        lines.ExpandMasterRow(0, 0)
                        Dim details = CType(lines.GetDetailView(0, 0), DevExpress.XtraGrid.Views.Grid.GridView)
                        Assert.Equal({"Yliko B2B", "Yliko " & t}, {"Υλικό (Από Παραγγελία)", "Υλικό (Από Ρυθμίσεις)"}.Select(Function(c) details.GetRowCellValue(0, c).ToString()).ToArray())
+                       lines.ExpandMasterRow(0, 1)
+                       Dim ekmageia = CType(lines.GetDetailView(0, 1), DevExpress.XtraGrid.Views.Grid.GridView)
+                       Assert.Equal({10, 20}, {0, 1}.Select(Function(r) CType(ekmageia.GetRowCellValue(r, "Εικόνα"), Image).Width).ToArray())
+                       ekmageia.ActiveFilterString = "[Κωδ.] = " & moulds(1)
+                       Assert.Equal(20, CType(ekmageia.GetRowCellValue(0, "Εικόνα"), Image).Width)
                        view.Close()
                        Assert.Empty(d.Seen)
                    End Using
@@ -834,6 +845,14 @@ Public Class OrdersTests
 
     Private Shared Function NewId(sql As String, ParamArray values() As Object) As Integer
         Return CInt(Db.Scalar(sql & "; SELECT LAST_INSERT_ID();", values))
+    End Function
+
+    ''' <summary>A JPEG picture of this width (and 10 high).</summary>
+    Private Shared Function Picture(width As Integer) As Byte()
+        Using b As New Bitmap(width, 10), ms As New MemoryStream()
+            b.Save(ms, Imaging.ImageFormat.Jpeg)
+            Return ms.ToArray()
+        End Using
     End Function
 
     ''' <summary>An item group of the ERP with subgroups A (hearing aids) and M (speakers), each with its set of
