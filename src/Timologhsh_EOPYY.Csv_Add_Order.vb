@@ -21,9 +21,10 @@ Partial Public Class Timologhsh_EOPYY
 
             End If
 
-            ' A zero rebate copies the totals unchanged and leaves the percentage as it was.
+            ' A zero rebate clears the percentage and copies the totals unchanged.
             If CDbl(Spin_Rebate_Poso.EditValue) = 0 Then
 
+                Spin_Rebate_Pososto.EditValue = 0
                 BAR_TXT_2_Kathara.EditValue = BAR_TXT_1_Kathara.EditValue
                 BAR_TXT_2_FPA.EditValue = BAR_TXT_1_FPA.EditValue
                 BAR_TXT_2_Synolo.EditValue = BAR_TXT_1_Synolo.EditValue

@@ -510,7 +510,7 @@ Public Class OrdersTests
     ''' <summary>EOPYY invoicing: a subsidised retail sale line of the user's retail document type and store is listed;
     ''' marking it sets its EOPYY amounts (the subsidy, split by its VAT rate), which the grid's footer totals (a
     ''' quantity of one shows as 1.00, without a leading zero); the export writes them as a Windows-1253 CSV, and the new order for the health fund (the user's insurer
-    ''' defaults) carries the totals and a line linked to the sale line. For a user without order defaults it says so and
+    ''' defaults) carries the totals and a line linked to the sale line, without a rebate once the rebate entered is set back to zero. For a user without order defaults it says so and
     ''' locks its editing tools.</summary>
     <Fact>
     Public Sub Timologhsh_EOPYY_marks_line_exports_csv_and_orders()
@@ -541,6 +541,9 @@ Public Class OrdersTests
                            form.Grid_List.DrawToBitmap(bmp, New Rectangle(Point.Empty, bmp.Size))
                        End Using
                        quantity = form.GV_List.Columns("Ποσότητα").SummaryText
+                       form.Spin_Rebate_Poso.EditValue = 100D
+                       form.BTN_Rebate_Refresh.PerformClick()
+                       form.Spin_Rebate_Poso.EditValue = 0D
                        form.BTN_Rebate_Refresh.PerformClick()
                        totals = String.Join("|", {form.BAR_TXT_Temaxia, form.BAR_TXT_1_Kathara, form.BAR_TXT_1_FPA, form.BAR_TXT_2_Synolo}.Select(Function(b) Num(b.EditValue)))
                        form.BTN_Export_CSV.PerformClick()
@@ -553,9 +556,9 @@ Public Class OrdersTests
                    Dim content = File.ReadAllText(csv, System.Text.Encoding.GetEncoding(1253))
                    Assert.Contains("1;" & o.Item & ";Akoustiko Ελληνικά;1;241,9355;0;0;0;0;0;0;SN:  ;0;0;0;0;;" & line & ";", content)
                    Assert.Equal(System.Text.Encoding.GetEncoding(1253).GetBytes("Ελληνικά"), File.ReadAllBytes(csv).Skip(content.IndexOf("Ελληνικά")).Take(8).ToArray())
-                   Dim head = Db.Table("SELECT nr01, p05, p09, p0100, p0105, p0109, p703 FROM [PEG_DB].a57 WHERE p03 = @p0 ORDER BY nr01 DESC LIMIT 1", o.Customer.ToString()).Rows(0)
-                   Assert.Equal({o.Code, o.Code, "241.94", "58.06", "300", o.Code}, head.ItemArray.Skip(1).Select(Function(x) Num0(x)).ToArray())
-                   Assert.Equal({o.Item, "241.94", line.ToString()}, Db.Table("SELECT v101, v107, v306 FROM [PEG_DB].a58 WHERE p00 = @p0", head("nr01")).Rows(0).ItemArray.Select(Function(x) Num0(x)).ToArray())
+                   Dim head = Db.Table("SELECT nr01, p05, p09, p0100, p0101, p0105, p0109, p207, p307, p703 FROM [PEG_DB].a57 WHERE p03 = @p0 ORDER BY nr01 DESC LIMIT 1", o.Customer.ToString()).Rows(0)
+                   Assert.Equal({o.Code, o.Code, "241.94", "0", "58.06", "300", "241.94", "58.06", o.Code}, head.ItemArray.Skip(1).Select(Function(x) Num0(x)).ToArray())
+                   Assert.Equal({o.Item, "241.94", "58.06", line.ToString()}, Db.Table("SELECT v101, v107, v105b, v306 FROM [PEG_DB].a58 WHERE p00 = @p0", head("nr01")).Rows(0).ItemArray.Select(Function(x) Num0(x)).ToArray())
                End Sub)
     End Sub
 
