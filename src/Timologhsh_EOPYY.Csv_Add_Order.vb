@@ -66,7 +66,7 @@ Partial Public Class Timologhsh_EOPYY
             ' Counts output lines, not columns. Each selected item adds two lines.
             Dim Total_File_Cols As Integer = 0
 
-            Dim Temp_Export_Data(200, 100) As String
+            Dim Temp_Export_Data(2 * GV_List.DataRowCount, 100) As String
 
             For i As Integer = 0 To GV_List.DataRowCount - 1 Step 1
 

@@ -562,6 +562,31 @@ Public Class OrdersTests
                End Sub)
     End Sub
 
+    ''' <summary>EOPYY export of more than a hundred marked lines: the CSV holds every one of them.</summary>
+    <Fact>
+    Public Sub Timologhsh_EOPYY_exports_over_a_hundred_lines()
+        Ui.Run(Sub()
+                   Db.Connect(OrderUser)
+                   Dim o As New Orders()
+                   Dim doc = NewId("INSERT INTO [PEG_DB].a55 (p01, p05, p03, p0121, p701, p06) VALUES (CURDATE(), @p0, @p1, @p0, 'Α', '18')", o.Code, o.Customer)
+                   Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p01, p02, p03, p04, p309, p306, p610) VALUES " & String.Join(", ", Enumerable.Repeat("(@p0, 2, @p1, 'Akoustiko', 1, 100, 1, 0, @p2)", 101)), doc, o.Item, o.Code)
+                   Dim csv = Path.Combine(Path.GetTempPath(), "eopyy-" & o.T & ".csv")
+                   Using d As New Driver() With {.MessageAnswer = DialogResult.Yes}
+                       d.OnText("Αποθήκευση Αρχείου", Sub(f) Ui.FileDialogAccept(f, csv))
+                       Ui.Forms.MainForm.BAR_BTN_Timologhsh_EOPYY.PerformClick()
+                       Dim form = Ui.Forms.Timologhsh_EOPYY
+                       Ui.Pump(300)
+                       For h = 0 To form.GV_List.RowCount - 1
+                           form.GV_List.SetRowCellValue(h, "Επιλογή", "T")
+                       Next
+                       form.BTN_Export_CSV.PerformClick()
+                       form.Close()
+                       d.Check("ολοκληρώθηκαν επιτυχώς")
+                   End Using
+                   Assert.Equal(101, File.ReadAllLines(csv, System.Text.Encoding.GetEncoding(1253)).Count(Function(l) l.StartsWith("1;" & o.Item & ";")))
+               End Sub)
+    End Sub
+
     ''' <summary>EOPYY invoicing defaults: stored for the user (price mode as true/false), shown again and updated on the
     ''' next opening; missing required fields are refused.</summary>
     <Fact>
