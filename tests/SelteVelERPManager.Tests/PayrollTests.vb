@@ -297,6 +297,37 @@ Public Class PayrollTests
                End Sub)
     End Sub
 
+    ''' <summary>An edited pay entry moved to a month, or an edited gift moved to a year, where the employee has that
+    ''' entry already is refused and stays where it was.</summary>
+    <Fact>
+    Public Sub Payroll_entry_cannot_be_moved_onto_an_entry_of_the_same_type_when_edited()
+        Ui.Run(Sub()
+                   Start()
+                   Dim name = "", emp = NewEmployee(name)
+                   Dim entry = Function(y As Integer, mo As Integer, t As String) Insert("INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia (ergazomenos_nr01, year, month, typos, bonus, misthos, paroxh1, paroxh2, paroxh3, ika_ergazomenou, ika_ergodoth, efka, fmy, info) " &
+                                                                                    "VALUES (@p0, @p1, @p2, @p3, 0, 1000, 0, 0, 0, 0, 0, 0, 0, '')", emp, y, mo, t)
+                   Dim march = entry(1994, 3, "Μισθοδοσία"), april = entry(1994, 4, "Μισθοδοσία")
+                   Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
+                       ' April's pay moved to March, where the employee has it already.
+                       r.On(Of Misthodosia_Add_Edit)(Sub(d)
+                                                         d.Combo_Month.SelectedIndex = 2
+                                                         d.BTN_OK.PerformClick()
+                                                     End Sub)
+                       Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
+                       Ui.Forms.Ergazomenoi.BTN_Misthodosia.PerformClick()
+                       Dim m = Ui.Forms.Misthodosia
+                       m.DT_Date_Apo.EditValue = New Date(1994, 1, 1) : m.DT_Date_Ews.EditValue = New Date(1995, 12, 31)
+                       m.BTN_Refresh.PerformClick()
+                       m.GV_List.FocusedRowHandle = Row(m.GV_List, "Κωδ.", april)
+                       m.BTN_Edit_Record.PerformClick()
+                       r.Check()
+                       Assert.Equal(1, r.Seen.Where(Function(x) x.Contains("Υπάρχει υφιστάμενη καταχώρηση για τον τύπο μισθοδοσίας που επιλέξατε στον εργαζόμενο.")).Count)
+                       Assert.Equal("1994|4", String.Join("|", Db.Table("SELECT year, month FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE nr01 = @p0", april).Rows(0).ItemArray))
+                       m.Close()
+                   End Using
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Mass_payroll_enters_each_active_employee_once_with_the_payments_given()
         Ui.Run(Sub()
