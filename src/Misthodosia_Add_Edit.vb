@@ -304,10 +304,10 @@ ergazomenos_nr01 = '" & LUE_Ergazomenoi.EditValue.ToString & "' AND nr01 <> @p0"
                         Exit Sub
                     End If
                 Case "Δώρο Χριστουγέννων", "Δώρο Πάσχα", "Επίδομα Αδείας"
-                    If CType(RETURN_SINGLE_VALUE("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE 
+                    If CType(RETURN_TABLE_PARAMS("SELECT COUNT(*) FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE 
 year =             '" & Spin_Year.EditValue.ToString & "'                   AND 
 typos =            '" & Combo_Typos.Text & "'                               AND 
-ergazomenos_nr01 = '" & LUE_Ergazomenoi.EditValue.ToString & "'"), Integer) > If(Do_Edit = True, 1, 0) Then
+ergazomenos_nr01 = '" & LUE_Ergazomenoi.EditValue.ToString & "' AND nr01 <> @p0", "Count", If(Do_Edit = True, Do_Edit_ID, 0)).Rows(0)(0), Integer) > 0 Then
                         XtraMessageBox.Show("Υπάρχει υφιστάμενη καταχώρηση για τον τύπο μισθοδοσίας που επιλέξατε στον εργαζόμενο.", "Μήνυμα Σφάλματος", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     End If

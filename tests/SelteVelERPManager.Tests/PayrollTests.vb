@@ -306,11 +306,11 @@ Public Class PayrollTests
                    Dim name = "", emp = NewEmployee(name)
                    Dim entry = Function(y As Integer, mo As Integer, t As String) Insert("INSERT INTO [DEM_DB].m0_ergazomenoi_misthodosia (ergazomenos_nr01, year, month, typos, bonus, misthos, paroxh1, paroxh2, paroxh3, ika_ergazomenou, ika_ergodoth, efka, fmy, info) " &
                                                                                     "VALUES (@p0, @p1, @p2, @p3, 0, 1000, 0, 0, 0, 0, 0, 0, 0, '')", emp, y, mo, t)
-                   Dim march = entry(1994, 3, "Μισθοδοσία"), april = entry(1994, 4, "Μισθοδοσία")
+                   Dim march = entry(1994, 3, "Μισθοδοσία"), april = entry(1994, 4, "Μισθοδοσία"), gift94 = entry(1994, 3, "Δώρο Πάσχα"), gift95 = entry(1995, 3, "Δώρο Πάσχα")
                    Using r As New Driver() With {.MessageAnswer = DialogResult.Yes}
-                       ' April's pay moved to March, where the employee has it already.
+                       ' April's pay moved to March, and the 1995 Easter gift moved to 1994, where the employee has them already.
                        r.On(Of Misthodosia_Add_Edit)(Sub(d)
-                                                         d.Combo_Month.SelectedIndex = 2
+                                                         If d.Do_Edit_ID = april Then d.Combo_Month.SelectedIndex = 2 Else d.Spin_Year.EditValue = 1994
                                                          d.BTN_OK.PerformClick()
                                                      End Sub)
                        Ui.Forms.MainForm.BAR_BTN_Ergazomenoi.PerformClick()
@@ -318,11 +318,13 @@ Public Class PayrollTests
                        Dim m = Ui.Forms.Misthodosia
                        m.DT_Date_Apo.EditValue = New Date(1994, 1, 1) : m.DT_Date_Ews.EditValue = New Date(1995, 12, 31)
                        m.BTN_Refresh.PerformClick()
-                       m.GV_List.FocusedRowHandle = Row(m.GV_List, "Κωδ.", april)
-                       m.BTN_Edit_Record.PerformClick()
+                       For Each id In {april, gift95}
+                           m.GV_List.FocusedRowHandle = Row(m.GV_List, "Κωδ.", id)
+                           m.BTN_Edit_Record.PerformClick()
+                       Next
                        r.Check()
-                       Assert.Equal(1, r.Seen.Where(Function(x) x.Contains("Υπάρχει υφιστάμενη καταχώρηση για τον τύπο μισθοδοσίας που επιλέξατε στον εργαζόμενο.")).Count)
-                       Assert.Equal("1994|4", String.Join("|", Db.Table("SELECT year, month FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE nr01 = @p0", april).Rows(0).ItemArray))
+                       Assert.Equal(2, r.Seen.Where(Function(x) x.Contains("Υπάρχει υφιστάμενη καταχώρηση για τον τύπο μισθοδοσίας που επιλέξατε στον εργαζόμενο.")).Count)
+                       Assert.Equal("1994|4 1995|3", String.Join(" ", Db.Table("SELECT year, month FROM [DEM_DB].m0_ergazomenoi_misthodosia WHERE nr01 IN (@p0, @p1) ORDER BY nr01", april, gift95).Rows.Cast(Of DataRow)().Select(Function(x) String.Join("|", x.ItemArray))))
                        m.Close()
                    End Using
                End Sub)
