@@ -94,7 +94,6 @@ Partial Public Class Fpa_Economics
 			    		LEFT JOIN [PEG_DB].i01  ON a55.nr01 = i01.p06 AND i01.p07 = 2   /* Κινήσεις Ειδών Αποθήκης */
 				    	LEFT JOIN [PEG_DB].i15  ON i01.p05  = i15.p01 					/* Κωδικοί Κίνησης Αποθήκης */
     					WHERE (a55.p01 >=periodos_apo AND a55.p01 <=periodos_ews) 
-						GROUP BY year(a55.p01)
 						) AS `Φ.Π.Α Πωλήσεων`,
 
 						(SELECT
@@ -104,7 +103,6 @@ Partial Public Class Fpa_Economics
 			    		LEFT JOIN [PEG_DB].i01 ON a56.nr01 = i01.p06 AND i01.p07 = 1    /* Κινήσεις Ειδών Αποθήκης */
 				    	LEFT JOIN [PEG_DB].i15 ON i01.p05  = i15.p01 					/* Κωδικοί Κίνησης Αποθήκης */
 	    				WHERE a56.p01 >=periodos_apo AND a56.p01 <=periodos_ews
-		                GROUP BY year(a56.p01)
 						) AS `Φ.Π.Α Αγορών`,
 
 						sxolia											    AS `Σχόλια Κίνησης`,

@@ -465,7 +465,7 @@ Public Class PayrollTests
         Ui.Run(Sub()
                    Start()
                    Db.Exec("DELETE FROM [DEM_DB].m0_fpa_apodosh WHERE YEAR(hmeromhnia) = 1992;" &
-                           "DELETE FROM [PEG_DB].i01 WHERE p05 IN ('J18S', 'J18P'); DELETE FROM [PEG_DB].a55 WHERE YEAR(p01) = 1992; DELETE FROM [PEG_DB].a56 WHERE YEAR(p01) = 1992;" &
+                           "DELETE FROM [PEG_DB].i01 WHERE p05 IN ('J18S', 'J18P'); DELETE FROM [PEG_DB].a55 WHERE YEAR(p01) IN (1992, 1993); DELETE FROM [PEG_DB].a56 WHERE YEAR(p01) = 1992;" &
                            "DELETE FROM [PEG_DB].i15 WHERE p01 IN ('J18S', 'J18P'); INSERT INTO [PEG_DB].i15 (p01, p05, p06) VALUES ('J18S', 0, 1), ('J18P', 1, 0)")
                    ' Sales of 1000 and purchases of 400 at 24% in February 1992: VAT 240 less 96 = 144 to pay.
                    Dim sale = Insert("INSERT INTO [PEG_DB].a55 (p01) VALUES ('1992-02-10')"), buy = Insert("INSERT INTO [PEG_DB].a56 (p01) VALUES ('1992-02-20')")
@@ -534,6 +534,13 @@ Public Class PayrollTests
                        f.BTN_Remove_Record.PerformClick()
                        r.Check("Θέλετε να διαγράψετε την κίνηση [Κωδ. " & second.ToString & "] ?", "Η διαγραφή ολοκληρώθηκε επιτυχώς.")
                        Assert.Equal(0L, CLng(Db.Scalar("SELECT COUNT(*) FROM [DEM_DB].m0_fpa_apodosh WHERE nr01 = @p0", second)))
+                       ' A credit period over the year end sums the sales of December and January: 240 + 120.
+                       Dim dec = Insert("INSERT INTO [PEG_DB].a55 (p01) VALUES ('1992-12-10')"), jan = Insert("INSERT INTO [PEG_DB].a55 (p01) VALUES ('1993-01-10')")
+                       Db.Exec("INSERT INTO [PEG_DB].i01 (p06, p07, p05, p012, fp011) VALUES (@p0, 2, 'J18S', 1000, 0.24), (@p1, 2, 'J18S', 500, 0.24)", dec, jan)
+                       Dim span = Insert("INSERT INTO [DEM_DB].m0_fpa_apodosh (hmeromhnia, wra, periodos_apo, periodos_ews, typos, poso, sxolia) VALUES ('1992-12-31', '10:00', '1992-12-01', '1993-01-31', 1, 100, '')")
+                       f.BTN_Refresh.PerformClick()
+                       r.Check()
+                       Assert.Equal(360D, Cell(f.GV_List, "Κωδ.", span, "Φ.Π.Α Πωλήσεων"))
                        f.Close()
                    End Using
                End Sub)
