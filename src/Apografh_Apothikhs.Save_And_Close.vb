@@ -121,7 +121,8 @@ Partial Public Class Apografh_Apothikhs
                         'SAVE TO PEG i01
                         Dim New_i01_NR01 As Long = Find_New_NR01("i01")
                         Dim New_i32_NR01 As Long = -1
-                        DATABASE_UPDATE("INSERT INTO [PEG_DB].i01 (nr01, p013, p013t, p01, p02, p0601, p03, p04, p011, p022, p012, p05, p610, p023, remdate, remtime, remuser, remfdate, remftime, remfuser) " &
+                        ' One transaction: the movements and the line's Finished mark are saved together or not at all.
+                        Dim Save_SQL As String = "START TRANSACTION; INSERT INTO [PEG_DB].i01 (nr01, p013, p013t, p01, p02, p0601, p03, p04, p011, p022, p012, p05, p610, p023, remdate, remtime, remuser, remfdate, remftime, remfuser) " &
                                         "VALUES ('" & New_i01_NR01 & "', " & vbCrLf &
                                         "'" & Input_Date & "', " & vbCrLf &
                                         "'" & Date.Now.ToString("HH:mm") & "', " & vbCrLf &
@@ -136,27 +137,27 @@ Partial Public Class Apografh_Apothikhs
                                         "'" & Kinhsh_ID & "', " & vbCrLf &
                                         "'" & GV_List.GetRowCellValue(Row_Handle, GV_List.Columns("Κωδ. Αποθήκης")).ToString & "', " & vbCrLf &
                                         "'" & GV_List.GetRowCellValue(Row_Handle, GV_List.Columns("Κωδ. Καταστήματος")).ToString & "', " & vbCrLf &
-                                        GET_REM_For_ERP_Insert() & ")")
+                                        GET_REM_For_ERP_Insert() & ")"
 
                         'Αν είναι serial number item τότε και
                         If TMP_DataRow("Serial Number").ToString <> "" Then
                             'Εισαγωγή στο αρχείο serial number κίνησης
                             'SAVE TO PEG i32
                             New_i32_NR01 = Find_New_NR01("i32")
-                            DATABASE_UPDATE("INSERT INTO [PEG_DB].i32 (nr01, p01, p02, p00, p010, pnr01, remdate, remtime, remuser, remfdate, remftime, remfuser) " &
+                            Save_SQL &= "; INSERT INTO [PEG_DB].i32 (nr01, p01, p02, p00, p010, pnr01, remdate, remtime, remuser, remfdate, remftime, remfuser) " &
                                             "VALUES ('" & New_i32_NR01 & "', " & vbCrLf &
                                             "'" & EscapeSTR(TMP_DataRow("Κωδικός Είδους").ToString) & "', " & vbCrLf &
                                             "'" & EscapeSTR(TMP_DataRow("Serial Number").ToString) & "', " & vbCrLf &
                                             "'" & New_i01_NR01 & "', " & vbCrLf &
                                             "'1', " & vbCrLf &
                                             "'0', " & vbCrLf &
-                                            GET_REM_For_ERP_Insert() & ")")
+                                            GET_REM_For_ERP_Insert() & ")"
                         End If
-                        DATABASE_UPDATE("UPDATE [DEM_DB].m0_apografh_eidh SET
+                        DATABASE_UPDATE(Save_SQL & "; UPDATE [DEM_DB].m0_apografh_eidh SET
                         Finished = True,
                         i01_nr01 = " & CInt(New_i01_NR01) & ",
                         i32_nr01 = " & CInt(New_i32_NR01) & ", " & GET_REM_For_ERP_Update() & " 
-                    WHERE nr01 = '" & TMP_DataRow("ΜΚ Εγγραφής").ToString & "'")
+                    WHERE nr01 = '" & TMP_DataRow("ΜΚ Εγγραφής").ToString & "'; COMMIT")
                     End If
                 Next
 
