@@ -26,23 +26,25 @@ Partial Public Class Agores_Pwlhseis
         Select Case CInt(RADIO_Group_Report_Type.EditValue) 'Τύπος Αναφοράς (Πωλήσεις / Αγορές)
             Case 0 'Πωλήσεις
                 ' Every movement row repeats its document header values, so the document amounts
-                ' use SUM(DISTINCT ...) to count each amount once. For example, an amount of 100
-                ' on a document with 3 movement rows adds 100, not 300.
+                ' use SUM(DISTINCT ...) to count each document once. For example, an amount of 100
+                ' on a document with 3 movement rows adds 100, not 300. The distinct value is the
+                ' document number times 10^20 plus the amount, so equal amounts of two documents
+                ' both count; the document numbers times 10^20 are then taken off again.
                 Query = "SELECT" & vbCrLf &
 "                GROUP_CONCAT(DISTINCT DATE_FORMAT(a56.p01, '%d/%m/%Y') SEPARATOR ' [] ')                              AS 'Ημερομηνία'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT CONCAT(IFNULL(a00.p19, ''), ' (', IFNULL(a00.nr01, ''), ')') SEPARATOR ' [] ')  AS 'Αντισυμβαλλόμενος'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT a56.nr01 SEPARATOR ' [] ')                                                      AS 'ΜΚ Παραστατικού'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT CONCAT(IFNULL(a11.p02, ''), ' (', IFNULL(a56.p05, ''), ')') SEPARATOR ' [] ')   AS 'Τύπος Παραστατικού'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT TRIM(CONCAT(IFNULL(a56.p701, ''), ' ', IFNULL(a56.p06, '')))  SEPARATOR ' [] ') AS 'Αριθμός Παραστατικού'," & vbCrLf & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.p0100, 0)  * IFNULL(t02.p04, 0))), 2)                                                  AS 'Αρχικό Ποσό Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.p0102, 0)  * IFNULL(t02.p04, 0))), 2)                                                  AS 'Έκπτωση Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.p0108, 0)  * IFNULL(t02.p04, 0))), 2)                                                  AS 'Επιβαρύνσεις Παραστατικού'," & vbCrLf & vbCrLf &
-"                ROUND(SUM(DISTINCT( (IFNULL(a56.p0100, 0) - IFNULL(a56.p0102, 0)) * IFNULL(t02.p04, 0))), 2)                          AS 'Καθαρή Αξία Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.p0105, 0)  * IFNULL(t02.p04, 0))), 2)                                                  AS 'ΦΠΑ Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( (IFNULL(a56.p0109, 0) + IFNULL(a56.vp0112, 0) + IFNULL(a56.vp0113, 0)) * IFNULL(t02.p04, 0))), 2) AS 'Σύνολο Παραστατικού'," & vbCrLf & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.vp0112, 0) * IFNULL(t02.p04, 0))), 2)                                                  AS 'Κρατήσεις Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.vp0113, 0) * IFNULL(t02.p04, 0))), 2)                                                  AS 'Φόροι Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a56.p0109, 0)  * IFNULL(t02.p04, 0))), 2)                                                  AS 'Πληρωτέο Παραστατικού'," & vbCrLf & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.p0100, 0)  * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'Αρχικό Ποσό Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.p0102, 0)  * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'Έκπτωση Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.p0108, 0)  * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'Επιβαρύνσεις Παραστατικού'," & vbCrLf & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( (IFNULL(a56.p0100, 0) - IFNULL(a56.p0102, 0)) * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                          AS 'Καθαρή Αξία Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.p0105, 0)  * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'ΦΠΑ Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( (IFNULL(a56.p0109, 0) + IFNULL(a56.vp0112, 0) + IFNULL(a56.vp0113, 0)) * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2) AS 'Σύνολο Παραστατικού'," & vbCrLf & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.vp0112, 0) * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'Κρατήσεις Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.vp0113, 0) * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'Φόροι Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a56.nr01 * 100000000000000000000 + ( IFNULL(a56.p0109, 0)  * IFNULL(t02.p04, 0))) - SUM(DISTINCT a56.nr01) * 100000000000000000000, 2)                                                  AS 'Πληρωτέο Παραστατικού'," & vbCrLf & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i01.p01, '') SEPARATOR ' [] ')                                         AS 'Κωδικός Είδους Κίνησης',                " & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i01.p02, '') SEPARATOR ' [] ')                                         AS 'Είδος Κίνησης'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i01.p0601, '') SEPARATOR ' [] ')                                       AS 'Αιτιολογία Κίνησης'," & vbCrLf &
@@ -100,15 +102,15 @@ Partial Public Class Agores_Pwlhseis
 "                GROUP_CONCAT(DISTINCT a55.nr01 SEPARATOR ' [] ')                                                      AS 'ΜΚ Παραστατικού'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT CONCAT(IFNULL(a10.p02, ''), ' (', IFNULL(a55.p05, ''), ')') SEPARATOR ' [] ')         AS 'Τύπος Παραστατικού'," & vbCrLf &
 "                GROUP_CONCAT(DISTINCT TRIM(CONCAT(IFNULL(a55.p701, ''), ' ', IFNULL(a55.p06, '')))  SEPARATOR ' [] ') AS 'Αριθμός Παραστατικού'," & vbCrLf & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.p0100, 0) * IFNULL(t02.p03, 0))), 2)                                                   AS 'Αρχικό Ποσό Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.p0102, 0) * IFNULL(t02.p03, 0))), 2)                                                   AS 'Έκπτωση Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.p0108, 0) * IFNULL(t02.p03, 0))), 2)                                                   AS 'Επιβαρύνσεις Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( (IFNULL(a55.p0100, 0) - IFNULL(a55.p0102, 0) ) * IFNULL(t02.p03, 0))), 2)                         AS 'Καθαρή Αξία Παραστατικού'," & vbCrLf & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.p0105, 0) * IFNULL(t02.p03, 0))), 2)                                                   AS 'ΦΠΑ Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( (IFNULL(a55.p0109, 0) + IFNULL(a55.vp0112, 0) + IFNULL(a55.vp0113, 0)) * IFNULL(t02.p03, 0))), 2) AS 'Σύνολο Παραστατικού'," & vbCrLf & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.vp0112, 0) * IFNULL(t02.p03, 0))), 2)                                                  AS 'Κρατήσεις Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.vp0113, 0) * IFNULL(t02.p03, 0))), 2)                                                  AS 'Φόροι Παραστατικού'," & vbCrLf &
-"                ROUND(SUM(DISTINCT( IFNULL(a55.p0109, 0) *  IFNULL(t02.p03, 0))), 2)                                                  AS 'Πληρωτέο Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.p0100, 0) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                   AS 'Αρχικό Ποσό Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.p0102, 0) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                   AS 'Έκπτωση Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.p0108, 0) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                   AS 'Επιβαρύνσεις Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( (IFNULL(a55.p0100, 0) - IFNULL(a55.p0102, 0) ) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                         AS 'Καθαρή Αξία Παραστατικού'," & vbCrLf & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.p0105, 0) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                   AS 'ΦΠΑ Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( (IFNULL(a55.p0109, 0) + IFNULL(a55.vp0112, 0) + IFNULL(a55.vp0113, 0)) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2) AS 'Σύνολο Παραστατικού'," & vbCrLf & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.vp0112, 0) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                  AS 'Κρατήσεις Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.vp0113, 0) * IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                  AS 'Φόροι Παραστατικού'," & vbCrLf &
+"                ROUND(SUM(DISTINCT a55.nr01 * 100000000000000000000 + ( IFNULL(a55.p0109, 0) *  IFNULL(t02.p03, 0))) - SUM(DISTINCT a55.nr01) * 100000000000000000000, 2)                                                  AS 'Πληρωτέο Παραστατικού'," & vbCrLf &
 "    " & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i01.p01, '') SEPARATOR ' [] ')                                          AS 'Κωδικός Είδους Κίνησης',                " & vbCrLf &
 "                GROUP_CONCAT(DISTINCT IFNULL(i01.p02, '') SEPARATOR ' [] ')                                          AS 'Είδος Κίνησης'," & vbCrLf &

@@ -310,6 +310,42 @@ Public Class SalesReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>Purchases-sales tool grouped by item, then by year: two documents of equal total (one of them with
+    ''' two lines of the item) each count their total once in the group, for both report types.</summary>
+    <Fact>
+    Public Sub Purchases_sales_tool_grouped_counts_each_document_once()
+        Ui.Run(Sub()
+                   Db.Connect("j15k" & Tag())
+                   Dim w = Seed()
+                   For Each sale In {True, False}
+                       Doc(w, sale, 0, Ln(0, 1, 100, 24))
+                       Doc(w, sale, 0, Ln(0, 1, 50, 12), Ln(0, 1, 50, 12))
+                   Next
+                   Dim got As New List(Of Object)
+                   Using d As New Driver()
+                       d.On("Agores_Pwlhseis", Sub(o)
+                                                   Dim f = DirectCast(o, Agores_Pwlhseis)
+                                                   f.DT_Hm_Apo.EditValue = w.Day
+                                                   f.DT_Hm_Ews.EditValue = w.Day
+                                                   For Each type In {0, 1}
+                                                       f.RADIO_Group_Report_Type.EditValue = type
+                                                       f.CHK_Enable_Grouping_Fields.Checked = True
+                                                       f.BTN_Refresh.PerformClick()
+                                                       got.AddRange({f.GV_Reports.RowCount, CDec(f.GV_Reports.GetRowCellValue(0, "Σύνολο Παραστατικού"))})
+                                                       f.CHK_Enable_Grouping_Fields.Checked = False
+                                                       f.CHK_Enable_Grouping_Periods.Checked = True
+                                                       f.BTN_Refresh.PerformClick()
+                                                       got.AddRange({f.GV_Reports.RowCount, CDec(f.GV_Reports.GetRowCellValue(0, "Σύνολο Παραστατικού"))})
+                                                       f.CHK_Enable_Grouping_Periods.Checked = False
+                                                   Next
+                                               End Sub)
+                       Ui.Forms.MainForm.BAR_ΒΤΝ_Agores_Pwlhseis.PerformClick()
+                       Assert.True(got.Count = 8, d.Log)
+                   End Using
+                   Assert.Equal(New Object() {1, 248D, 1, 248D, 1, 248D, 1, 248D}, got.ToArray())
+               End Sub)
+    End Sub
+
     ''' <summary>The hearing-aid documents of the reports: on the day two items (A marked RIC by its style
     ''' attribute), the next day one more A; returns the World.</summary>
     Private Shared Function HearingSales() As World
