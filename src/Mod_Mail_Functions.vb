@@ -79,8 +79,17 @@ Module Mod_Mail_Functions
             If mySETTINGS(7).ToString = "SSL/TLS" Or mySETTINGS(7).ToString = "START TLS" Then
                 smtp.EnableSsl = True
             End If
-            'Αποστολή μηνύματος
-            smtp.Send(mymail)
+            'Αποστολή μηνύματος (SSL/TLS: κρυπτογράφηση από τη σύνδεση, που ο SmtpClient δεν κάνει)
+            If mySETTINGS(7).ToString = "SSL/TLS" Then
+                Using ssl_smtp As New MailKit.Net.Smtp.SmtpClient()
+                    ssl_smtp.Connect(smtp.Host, smtp.Port, MailKit.Security.SecureSocketOptions.SslOnConnect)
+                    ssl_smtp.Authenticate(mySETTINGS(3).ToString, mySETTINGS(4).ToString)
+                    ssl_smtp.Send(MimeKit.MimeMessage.CreateFromMailMessage(mymail))
+                    ssl_smtp.Disconnect(True)
+                End Using
+            Else
+                smtp.Send(mymail)
+            End If
             End Using
 
             Send_Email = "Επιτυχημένη Αποστολή"

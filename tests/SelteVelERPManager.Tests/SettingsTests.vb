@@ -470,8 +470,8 @@ Public Class SettingsTests
     End Sub
 
     ''' <summary>
-    ''' Settings_Mail_Server's test sends a mail through the SMTP server with the entered settings and, when it
-    ''' arrives, stores them enabled (the secrets encrypted); missing fields are refused.
+    ''' Settings_Mail_Server's test sends a mail through the SMTP server with the entered settings, plain or SSL/TLS,
+    ''' and, when it arrives, stores them enabled (the secrets encrypted); missing fields are refused.
     ''' </summary>
     <Fact>
     Public Sub Mail_server_test_sends_a_mail_and_enables_the_settings()
@@ -500,6 +500,25 @@ Public Class SettingsTests
                        Dim mail = Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Select(Function(p) File.ReadAllText(p)).Single(Function(t) t.Contains(sender))
                        Assert.Contains("X-Auth-User: erp", mail)
                        Assert.Contains("<p>Mail Server Test</p>", mail)
+                       ' SSL/TLS: encrypted from the connection on, through a TLS relay (socat) to the same server,
+                       ' whose certificate, made here, alone is trusted.
+                       Dim key = Path.Combine(Servers.OutDir, "smtps.key"), crt = Path.Combine(Servers.OutDir, "smtps.crt"), tlsPort = Servers.FreePort()
+                       Process.Start("openssl", String.Format("req -x509 -newkey rsa:2048 -nodes -days 1 -subj /CN=127.0.0.1 -keyout ""{0}"" -out ""{1}""", key, crt)).WaitForExit()
+                       Dim trusted = New Security.Cryptography.X509Certificates.X509Certificate2(crt).GetCertHashString()
+                       Net.ServicePointManager.ServerCertificateValidationCallback = Function(s, c, ch, err) c.GetCertHashString() = trusted
+                       Dim relay = Process.Start("socat", String.Format("OPENSSL-LISTEN:{0},bind=127.0.0.1,reuseaddr,fork,cert=""{1}"",key=""{2}"",verify=0 TCP:127.0.0.1:{3}", tlsPort, crt, key, Servers.SmtpPort))
+                       Try
+                           Threading.Thread.Sleep(1000)
+                           f.TXT_Email_SMTP_Port.Text = tlsPort.ToString
+                           f.CB_Email_SMTP_Type.EditValue = "SSL/TLS"
+                           f.BTN_OK.PerformClick()
+                           Assert.Contains("Επιτυχημένη Αποστολή", f.TXT_SMTP_Report.Text)
+                           Assert.Equal("SSL/TLS", Mail_Server_Settings_Load(1)(7))
+                           Assert.Equal(2, Directory.GetFiles(Path.Combine(Servers.OutDir, "mail")).Count(Function(p) File.ReadAllText(p).Contains(sender)))
+                       Finally
+                           relay.Kill()
+                           Net.ServicePointManager.ServerCertificateValidationCallback = Nothing
+                       End Try
                        f.Close()
                    End Using
                End Sub)

@@ -308,7 +308,7 @@ Friend Module Servers
     End Function
 
 
-    Private Function FreePort() As Integer
+    Public Function FreePort() As Integer
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         l.Start()
         FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
