@@ -43,6 +43,17 @@ Friend Module Db
         End Using
     End Function
 
+    ''' <summary>A JPEG picture for the image gallery, of this width and 30 high.</summary>
+    Public Function Jpeg(Optional width As Integer = 40) As Byte()
+        Using b As New Bitmap(width, 30), ms As New MemoryStream()
+            Using g = Graphics.FromImage(b)
+                g.Clear(Color.SteelBlue)
+            End Using
+            b.Save(ms, Imaging.ImageFormat.Jpeg)
+            Return ms.ToArray()
+        End Using
+    End Function
+
     Private Function Command(sql As String, values() As Object) As MySqlCommand
         Dim cn As New MySqlConnection(ConnectionString("erp_manager"))
         cn.Open()

@@ -45,21 +45,11 @@ Public Class ItemsTests
         Gesture(e.Menu.Items.Cast(Of DevExpress.Utils.Menu.DXMenuItem)().First(Function(i) i.Caption = caption), "GenerateClickEvent")
     End Sub
 
-    Private Shared Function Jpeg() As Byte()
-        Using b As New Bitmap(40, 30), ms As New MemoryStream()
-            Using g = Graphics.FromImage(b)
-                g.Clear(Color.SteelBlue)
-            End Using
-            b.Save(ms, Imaging.ImageFormat.Jpeg)
-            Return ms.ToArray()
-        End Using
-    End Function
-
     ''' <summary>A gallery image of this test's own in a category of its own: (category, image) nr01.</summary>
     Private Shared Function NewImage(name As String) As Tuple(Of Integer, Integer)
         Db.Exec("INSERT INTO [DEM_DB].m0_image_gallery_categories (name) VALUES (@p0)", "Κατ " & name)
         Dim cat = CInt(Db.Scalar("SELECT MAX(nr01) FROM [DEM_DB].m0_image_gallery_categories"))
-        Db.Exec("INSERT INTO [DEM_DB].m0_image_gallery (name, category, pic) VALUES (@p0, @p1, @p2)", name, cat.ToString, Jpeg())
+        Db.Exec("INSERT INTO [DEM_DB].m0_image_gallery (name, category, pic) VALUES (@p0, @p1, @p2)", name, cat.ToString, Db.Jpeg())
         Return Tuple.Create(cat, CInt(Db.Scalar("SELECT MAX(nr01) FROM [DEM_DB].m0_image_gallery")))
     End Function
 

@@ -734,7 +734,7 @@ Public Class OrdersTests
                    Dim line = NewId("INSERT INTO [DEM_DB].m1_b2b_paraggelies_eggrafes (id_paraggelias, mk_eidous, perigrafh_eidous, posothta, timh, teliko_synolo) VALUES (@p0, @p1, 'Apo B2B', 2, 100, 248)", order, item)
                    Db.Exec("INSERT INTO [DEM_DB].m1_b2b_paraggelies_eggrafes_akoustika (id_paraggelias, id_eggrafhs, styl, id_ylikou, yliko) VALUES (@p0, @p1, 'RIC', @p2, 'Yliko B2B')", order, line, yliko)
                    Dim moulds = {10, 20}.Select(Function(w)
-                                                    Dim pic = NewId("INSERT INTO [DEM_DB].m0_image_gallery (name, pic) VALUES (@p0, @p1)", "Eikona " & t, Picture(w))
+                                                    Dim pic = NewId("INSERT INTO [DEM_DB].m0_image_gallery (name, pic) VALUES (@p0, @p1)", "Eikona " & t, Db.Jpeg(w))
                                                     Dim typos = NewId("INSERT INTO [DEM_DB].m1_akoustika_typoi (name, styl, picture) VALUES (@p0, 'Custom', @p1)", "Typos " & t, pic)
                                                     Return NewId("INSERT INTO [DEM_DB].m1_b2b_paraggelies_eggrafes_ekmageia (id_paraggelias, id_eggrafhs, id_ekmageiou, ekmageio) VALUES (@p0, @p1, @p2, 'Ekmageio B2B')", order, line, typos)
                                                 End Function).ToArray()
@@ -873,14 +873,6 @@ Public Class OrdersTests
 
     Private Shared Function NewId(sql As String, ParamArray values() As Object) As Integer
         Return CInt(Db.Scalar(sql & "; SELECT LAST_INSERT_ID();", values))
-    End Function
-
-    ''' <summary>A JPEG picture of this width (and 10 high).</summary>
-    Private Shared Function Picture(width As Integer) As Byte()
-        Using b As New Bitmap(width, 10), ms As New MemoryStream()
-            b.Save(ms, Imaging.ImageFormat.Jpeg)
-            Return ms.ToArray()
-        End Using
     End Function
 
     ''' <summary>An item group of the ERP with subgroups A (hearing aids) and M (speakers), each with its set of
